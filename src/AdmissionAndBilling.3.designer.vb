@@ -1,0 +1,63 @@
+Partial Class AdmissionAndBilling
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GroupBox9 As System.Windows.Forms.GroupBox
+    Friend WithEvents CmbChargeHead As System.Windows.Forms.ComboBox
+    Friend WithEvents RdbOPDCharge As System.Windows.Forms.RadioButton
+    Friend WithEvents RdbAdmissionCharge As System.Windows.Forms.RadioButton
+    Friend WithEvents RdbAllCharge As System.Windows.Forms.RadioButton
+    Friend WithEvents CMSRemoveRow As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents TSMDeletGridRow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CMSChargeType As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents TSMChargeType As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GrpbFacilityType As System.Windows.Forms.GroupBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents BtnFacilityOk As System.Windows.Forms.Button
+    Friend WithEvents DGVFacilityType As System.Windows.Forms.DataGridView
+    Friend WithEvents LblCheckCashDetail As System.Windows.Forms.Label
+    Friend WithEvents CmbAdmissionCategory As System.Windows.Forms.ComboBox
+    Friend WithEvents LblAdmissionCategory As System.Windows.Forms.Label
+    Friend WithEvents GrbSurgeryDescription As System.Windows.Forms.GroupBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents DGVSurgertDescription As System.Windows.Forms.DataGridView
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents ColChargeDescription As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColDescriptionAmount As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TSMChargeDescription As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CmbDiscountHead As System.Windows.Forms.ComboBox
+    Friend WithEvents LblDiscountHead As System.Windows.Forms.Label
+    Friend WithEvents TxtDiscountAmount As System.Windows.Forms.TextBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents ColMrNo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColIPANo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColName As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColNOK As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColAgeSex As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColAddress As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColCampCode As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PnlPaymentType As System.Windows.Forms.Panel
+    Friend WithEvents CmbPaymentType As System.Windows.Forms.ComboBox
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents LblCounselDetail As System.Windows.Forms.Label
+    Friend WithEvents DGVAdmittedfor As System.Windows.Forms.DataGridView
+    Friend WithEvents ColCmbAdmittedfor As System.Windows.Forms.DataGridViewComboBoxColumn
+    Friend WithEvents CMSAdmittedfor As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents TSAdmittedforAddRow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSAdmittedforRemoveRow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CmbPaymentMode As System.Windows.Forms.ComboBox
+    Friend WithEvents LblPaymentMode As System.Windows.Forms.Label
+    Friend WithEvents CmbAuthority As System.Windows.Forms.ComboBox
+    Friend WithEvents CmbPatientType As System.Windows.Forms.ComboBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents ColChargeType As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColAmount As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColTypeCode As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColType As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents LblHoldRoom As System.Windows.Forms.Label
+    Friend WithEvents GrbRoomDetail As System.Windows.Forms.GroupBox
+    Friend WithEvents LblMaleFemale As System.Windows.Forms.Label
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+
+End Class
