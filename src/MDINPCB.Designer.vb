@@ -42,6 +42,8 @@ Partial Class MDINPCB
         Me.TSMIProcessing = New System.Windows.Forms.ToolStripLabel()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
         Me.TSMIDataSheet = New System.Windows.Forms.ToolStripButton()
+        Me.TSMINPCBAccountSetting = New System.Windows.Forms.ToolStripButton()
+        Me.TSMIChangeUserPassword = New System.Windows.Forms.ToolStripButton()
         Me.StatusStrip.SuspendLayout()
         Me.ToolStrip.SuspendLayout()
         Me.SuspendLayout()
@@ -98,7 +100,7 @@ Partial Class MDINPCB
         'ToolStrip
         '
         Me.ToolStrip.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
-        Me.ToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TSMIWebSitePanel, Me.ToolStripSeparator3, Me.TSMINPCBEntryPanle, Me.ToolStripSeparator2, Me.TSMIDefaultSoftwareSetting, Me.ToolStripSeparator4, Me.TSMIDataSheet, Me.ToolStripSeparator1, Me.TSLogout, Me.TSMIProcessing})
+        Me.ToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TSMIWebSitePanel, Me.ToolStripSeparator3, Me.TSMINPCBEntryPanle, Me.ToolStripSeparator2, Me.TSMIDefaultSoftwareSetting, Me.ToolStripSeparator4, Me.TSMIDataSheet, Me.ToolStripSeparator1, Me.TSMINPCBAccountSetting, Me.TSMIChangeUserPassword, Me.TSLogout, Me.TSMIProcessing})
         Me.ToolStrip.Location = New System.Drawing.Point(0, 0)
         Me.ToolStrip.Name = "ToolStrip"
         Me.ToolStrip.Size = New System.Drawing.Size(796, 25)
@@ -180,6 +182,22 @@ Partial Class MDINPCB
         Me.TSMIDataSheet.Size = New System.Drawing.Size(23, 22)
         Me.TSMIDataSheet.ToolTipText = "Generatee Surgical Patient Data Sheet"
         '
+        'TSMINPCBAccountSetting
+        '
+        Me.TSMINPCBAccountSetting.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.TSMINPCBAccountSetting.Image = My.Resources.Resources.SecurityLock
+        Me.TSMINPCBAccountSetting.Name = "TSMINPCBAccountSetting"
+        Me.TSMINPCBAccountSetting.Size = New System.Drawing.Size(23, 22)
+        Me.TSMINPCBAccountSetting.ToolTipText = "NPCB Account Setting"
+        '
+        'TSMIChangeUserPassword
+        '
+        Me.TSMIChangeUserPassword.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.TSMIChangeUserPassword.Image = My.Resources.Resources.user_group
+        Me.TSMIChangeUserPassword.Name = "TSMIChangeUserPassword"
+        Me.TSMIChangeUserPassword.Size = New System.Drawing.Size(23, 22)
+        Me.TSMIChangeUserPassword.ToolTipText = "Change Password"
+        '
         'MDINPCB
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -220,5 +238,7 @@ Partial Class MDINPCB
     Friend WithEvents TSMIDefaultSoftwareSetting As System.Windows.Forms.ToolStripButton
     Friend WithEvents TSMIProcessing As System.Windows.Forms.ToolStripLabel
     Friend WithEvents TSMIDataSheet As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSMINPCBAccountSetting As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSMIChangeUserPassword As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
 End Class

@@ -27,7 +27,7 @@ Public Class MDINPCB
         NPCBWebPanel.Show()
     End Sub
 
-    Private Sub TSMIChangeUserPassword_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TSMIChangeUserPassword_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSMIChangeUserPassword.Click
         FormName = "MDIEHMS"
         ' Disposing first makes the default instance create a fresh form on ShowDialog, so each
         ' opening starts without leftover state.
@@ -35,7 +35,7 @@ Public Class MDINPCB
         ChangePassword.ShowDialog()
     End Sub
 
-    Private Sub TSMINPCBAccountSetting_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TSMINPCBAccountSetting_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSMINPCBAccountSetting.Click
         NPCBAccountSetting.Dispose()
         NPCBAccountSetting.ShowDialog()
     End Sub
