@@ -3,7 +3,6 @@ Imports System
 Imports System.Data
 Imports System.Data.SqlClient
 Imports System.Data.OleDb
-Imports System.String
 Imports System.Drawing
 Imports System.Drawing.Printing
 Imports CrystalDecisions.CrystalReports.Engine

@@ -262,7 +262,7 @@ Partial Public Class Patient_Registration
                 If ShopOwner = "HOSPITAL" Then
                     PrintOpticalReceipt()
                 Else
-                    PrintSlipPellezo()
+                    PrintSlipContacare()
                 End If
             End If
         Catch ex As Exception

@@ -1,0 +1,36 @@
+' Helpers of the tests: SQL run on the program's own connections against the stand-in database,
+' and the wait for a form's timers and events.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Public Module TestDb
+    Public Sub Exec(ByVal con As SqlConnection, ByVal sqlText As String)
+        Dim Cmd As New SqlCommand(sqlText, con)
+        con.Open()
+        Try
+            Cmd.ExecuteNonQuery()
+        Finally
+            con.Close()
+        End Try
+    End Sub
+
+    Public Function Scalar(ByVal con As SqlConnection, ByVal sqlText As String) As Object
+        Dim Cmd As New SqlCommand(sqlText, con)
+        con.Open()
+        Try
+            Return Cmd.ExecuteScalar()
+        Finally
+            con.Close()
+        End Try
+    End Function
+
+    ''' <summary>Pumps the form's messages until the condition holds or the seconds run out.</summary>
+    Public Function WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 10) As Boolean
+        Dim Until As Date = Now.AddSeconds(seconds)
+        While Now < Until
+            Application.DoEvents()
+            If condition() Then Return True
+            Threading.Thread.Sleep(20)
+        End While
+        Return condition()
+    End Function
+End Module
