@@ -1,0 +1,135 @@
+' Forms shared by the modules and the NPCB module, opened as their main windows open them.
+Public Class SharedFormsTests
+
+    ''' <summary>
+    ''' While a modal window is up: runs act once on the first modal form of type T, and closes
+    ''' every message box. Stops when the test's Using block ends.
+    ''' </summary>
+    Private Function Answer(Of T As Form)(ByVal act As Action(Of T)) As IDisposable
+        Dim Tm As New Timer With {.Interval = 50}
+        AddHandler Tm.Tick, Sub()
+                                For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
+                                    If F.GetType.Name = "MessageBoxForm" Then
+                                        F.Close()
+                                    ElseIf TypeOf F Is T AndAlso F.Modal AndAlso act IsNot Nothing Then
+                                        Dim A = act : act = Nothing : A(F)
+                                    End If
+                                Next
+                            End Sub
+        Tm.Start()
+        Return Tm
+    End Function
+
+    <Fact>
+    Public Sub ChangePasswordFromTheOpticalMenuSavesTheNewPassword()
+        Exec(ConOptical, "DELETE FROM OPERATOR_MASTER WHERE OPERATOR_CODE='T81'")
+        Exec(ConOptical, "INSERT INTO OPERATOR_MASTER(OPERATOR_CODE,OPERATOR_NAME,PASSWORD,GROUP_CODE,ACTIVE) VALUES('T81','Test Eighty One','old81','O','Y')")
+        USERCODE = "T81" : FormName = ""
+        OpticalMDI.Show()
+        OpticalMDI.TSMChangePassword.Enabled = True
+        OpticalMDI.TSMChangePassword.PerformClick()
+        Dim F As ChangePassword = ChangePassword
+        Assert.Equal("Test Eighty One", F.CmbUserName.Text)
+        F.TxtOldPassword.Text = "old81" : F.TxtNewPassword.Text = "new81" : F.TxtConfirmPassword.Text = "new81"
+        Using Answer(Of Form)(Nothing)
+            F.BtnSave.PerformClick()
+        End Using
+        Assert.Equal("new81", Scalar(ConOptical, "SELECT PASSWORD FROM OPERATOR_MASTER WHERE OPERATOR_CODE='T81'"))
+    End Sub
+
+    <Fact>
+    Public Sub ChangePasswordOfTheHospitalKeepsTheOldOneWhenTheOldIsWrong()
+        Exec(ConSNC, "DELETE FROM OPERATOR_MASTER WHERE OPERATOR_CODE='T82'")
+        Exec(ConSNC, "INSERT INTO OPERATOR_MASTER(OPERATOR_CODE,OPERATOR_NAME,GROUP_CODE,OPERATOR_PASSWORD,ACTIVE) VALUES('T82','Test Eighty Two','001','old82','Y')")
+        USERCODE = "T82"
+        MDIEHMS.Show()
+        MDIEHMS.TSMChangePassword.Enabled = True
+        MDIEHMS.TSMChangePassword.PerformClick()
+        Dim F As ChangePassword = ChangePassword
+        F.TxtOldPassword.Text = "wrong" : F.TxtNewPassword.Text = "new82" : F.TxtConfirmPassword.Text = "new82"
+        Using Answer(Of Form)(Nothing)
+            F.BtnSave.PerformClick()
+            Assert.Equal("old82", Scalar(ConSNC, "SELECT OPERATOR_PASSWORD FROM OPERATOR_MASTER WHERE OPERATOR_CODE='T82'"))
+            F.TxtOldPassword.Text = "old82"
+            F.BtnSave.PerformClick()
+        End Using
+        Assert.Equal("new82", Scalar(ConSNC, "SELECT OPERATOR_PASSWORD FROM OPERATOR_MASTER WHERE OPERATOR_CODE='T82'"))
+    End Sub
+
+    <Fact>
+    Public Sub ProxySettingSetsTheProxyThatTheSmsSendersRead()
+        MDIEmailSmsSystem.Show()
+        MDIEmailSmsSystem.TSMProxySetting.Enabled = True
+        Using Answer(Of ProxySetting)(Sub(F)
+                                          F.ChkProxyOn.Checked = True
+                                          F.TxtProxyIP.Text = "127.0.0.1" : F.TxtProxyPort.Text = "3128"
+                                          F.TxtUserName.Text = "proxyuser" : F.TxtPassword.Text = "proxypass"
+                                          F.BtnApply.PerformClick()
+                                      End Sub)
+            MDIEmailSmsSystem.TSMProxySetting.PerformClick()
+        End Using
+        Assert.Equal({"On", "127.0.0.1", "3128", "proxyuser", "proxypass"}, {VarProxySetting, ProxyIP, CStr(ProxyPort), NetUserName, NetPassword})
+        VarProxySetting = "" : NetLogin()
+        Assert.Equal("On", VarProxySetting)
+        SaveSoftwareSetting(My.Settings.SettingsLocation, "[PROXY SETTING]", {"Proxy", "Off"}) : NetLogin()
+    End Sub
+
+    <Fact>
+    Public Sub AboutOpensInsideTheEmailAndSmsWindow()
+        MDIEmailSmsSystem.Show()
+        MDIEmailSmsSystem.AboutTSM.PerformClick()
+        Assert.Same(MDIEmailSmsSystem, AboutESAS.MdiParent)
+        Assert.Equal("Version " & My.Application.Info.Version.ToString, AboutESAS.LblVersion.Text)
+        AboutESAS.Close()
+    End Sub
+
+    <Fact>
+    Public Sub NpcbAccountSettingWritesTheAccountTheWebPanelSignsInWith()
+        MDINPCB.Show()
+        Using Answer(Of NPCBAccountSetting)(Sub(F)
+                                                F.TxtUserID.Text = "npcbuser" : F.TxtPassword.Text = "npcbpass"
+                                                F.BtnSave.PerformClick()
+                                            End Sub)
+            MDINPCB.TSMINPCBAccountSetting.PerformClick()
+        End Using
+        Assert.Equal({"npcbuser", "npcbpass"}, IO.File.ReadAllLines("C:\Windows\NPCB\NPCB.txt"))
+        IO.File.Delete("C:\Windows\NPCB\NPCB.txt")
+    End Sub
+
+    <Fact>
+    Public Sub NpcbEntryPanelTakesTheDataSheetAndMovesToTheNextPatient()
+        Dim Sheet As New DataTable
+        For Each Col As String In {"MR_NO", "PATIENT_NAME", "SURGERY_DATE", "UPLOAD_STATUS"}
+            Sheet.Columns.Add(Col, If(Col = "SURGERY_DATE", GetType(Date), GetType(String)))
+        Next
+        Sheet.Rows.Add("M1", "Asha", Date.Today, "N")
+        Sheet.Rows.Add("M2", "Ravi", Date.Today, "N")
+        MDINPCB.Show()
+        ' As the data sheet's Generate button leaves it.
+        GenerateDataSheet.DataGridView1.DataSource = Sheet
+        MDINPCB.TSMINPCBEntryPanle.PerformClick()
+        Dim P As NPCBEntryPanel = NPCBEntryPanel
+        Assert.Equal("M1", P.DataGridView1.CurrentRow.Cells("MR_NO").Value)
+        P.BtnRecordEntryDone_Click(Nothing, EventArgs.Empty)
+        Assert.Equal({"Y", "N"}, Sheet.Rows.Cast(Of DataRow).Select(Function(R) R("UPLOAD_STATUS").ToString))
+        Assert.Equal("M2", P.DataGridView1.CurrentRow.Cells("MR_NO").Value)
+        Assert.Equal("Entered 1 of 2", P.LblMessage.Text)
+        P.Close()
+    End Sub
+
+    <Fact>
+    Public Sub SoftwareUpdateShowsTheNewestVersionAboveThisOne()
+        Exec(ConSydaraBen, "DELETE FROM SOFTWARE_UPDATE_DETAIL WHERE SOFTWARE_CODE='ESAS'")
+        Exec(ConSydaraBen, "INSERT INTO SOFTWARE_UPDATE_DETAIL(SOFTWARE_CODE,VERSION,UPDATE_DESCRIPTION,DOWNLOAD_LOCATION) VALUES" &
+             "('ESAS','0.9','Old','x'),('ESAS','99.1','Newest','\\server\setup'),('ESAS','99.0','Older','y')")
+        Dim Shown As String = ""
+        Using Answer(Of SoftwareUpdate)(Sub(F)
+                                            Shown = F.TxtUpdateDescription.Text & "|" & F.TxtDownloadLocation.Text
+                                            F.Close()
+                                        End Sub)
+            SoftwareUpdateDetail("ESAS")
+        End Using
+        Exec(ConSydaraBen, "DELETE FROM SOFTWARE_UPDATE_DETAIL WHERE SOFTWARE_CODE='ESAS'")
+        Assert.Equal("Newest|\\server\setup", Shown)
+    End Sub
+End Class
