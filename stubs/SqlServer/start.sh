@@ -16,15 +16,22 @@ psql_pg() { "$PGBIN/psql" -h 127.0.0.1 -p $PGPORT -U postgres -v ON_ERROR_STOP=1
 port_open() { (exec 3<>"/dev/tcp/127.0.0.1/$1") 2>/dev/null; }
 
 mkdir -p "$RUN"
-if [ ! -s "$RUN/pg/PG_VERSION" ]; then
-  mkdir -p "$RUN/pg"
-  [ "$(id -u)" = 0 ] && chown postgres: "$RUN/pg"
-  chmod 700 "$RUN/pg"
-  as_pg "$PGBIN/initdb" -D "$RUN/pg" -U postgres -A trust -E UTF8 --locale=C.UTF-8 >"$RUN/initdb.log"
+PGDATA=$RUN/pg
+mkdir -p "$PGDATA"
+if [ "$(id -u)" = 0 ]; then
+  chown postgres: "$PGDATA"
+  # a folder the postgres user cannot reach (e.g. under /root): keep the cluster in its home instead
+  runuser -u postgres -- test -w "$PGDATA" || PGDATA=~postgres/itdept-$(echo "$ROOT" | md5sum | cut -c1-8)
 fi
-if ! port_open $PGPORT; then
-  as_pg "$PGBIN/pg_ctl" -D "$RUN/pg" -l "$RUN/pg/server.log" -w \
-    -o "-p $PGPORT -k '$RUN/pg' -c listen_addresses=127.0.0.1" start >/dev/null
+echo "$PGDATA" >"$RUN/pgdata"
+if [ ! -s "$PGDATA/PG_VERSION" ]; then
+  as_pg mkdir -p "$PGDATA"
+  chmod 700 "$PGDATA"
+  as_pg "$PGBIN/initdb" -D "$PGDATA" -U postgres -A trust -E UTF8 --locale=C.UTF-8 >"$RUN/initdb.log"
+fi
+if ! as_pg "$PGBIN/pg_ctl" -D "$PGDATA" status >/dev/null 2>&1; then
+  as_pg "$PGBIN/pg_ctl" -D "$PGDATA" -l "$PGDATA/server.log" -w \
+    -o "-p $PGPORT -k '$PGDATA' -c listen_addresses=127.0.0.1" start >/dev/null
 fi
 if [ "$1" = --reset ]; then
   [ -f "$RUN/sqlserver.pid" ] && bash "$ROOT/stubs/SqlServer/stop.sh" --keep-pg

@@ -12,11 +12,12 @@ if [ -f "$RUN/sqlserver.pid" ]; then
   rm -f "$RUN/sqlserver.pid"
 fi
 [ "$1" = --keep-pg ] && exit 0
-if [ -s "$RUN/pg/postmaster.pid" ]; then
+PGDATA=$(cat "$RUN/pgdata" 2>/dev/null || echo "$RUN/pg")
+if [ -s "$PGDATA/postmaster.pid" ]; then
   if [ "$(id -u)" = 0 ]; then
-    runuser -u postgres -- "$PGBIN/pg_ctl" -D "$RUN/pg" -m fast -w stop >/dev/null
+    runuser -u postgres -- "$PGBIN/pg_ctl" -D "$PGDATA" -m fast -w stop >/dev/null
   else
-    "$PGBIN/pg_ctl" -D "$RUN/pg" -m fast -w stop >/dev/null
+    "$PGBIN/pg_ctl" -D "$PGDATA" -m fast -w stop >/dev/null
   fi
 fi
 exit 0
