@@ -207,6 +207,7 @@ Public Class TdsConnection
 
     Private Function Execute(sql As String, params As List(Of SqlParam), inProc As Boolean) As Byte()
         Dim doneToken = If(inProc, DONEINPROC, DONE)
+        Dim keyInfo = Regex.IsMatch(sql, "SET\s+NO_BROWSETABLE\s+ON", RegexOptions.IgnoreCase)
         Return Tokens(Sub(w)
                           Dim failed = False
                           Try
@@ -215,7 +216,7 @@ Public Class TdsConnection
                               If session.Database <> database Then WriteEnvChange(w, 1, session.Database, database)
                               For Each res In results
                                   If res.IsQuery Then
-                                      TdsValues.WriteResultSet(w, res)
+                                      TdsValues.WriteResultSet(w, res, keyInfo)
                                       WriteDone(w, doneToken, DONE_MORE Or DONE_COUNT, &HC1, res.Rows.Count)
                                   ElseIf res.RowCount >= 0 Then
                                       WriteDone(w, doneToken, DONE_MORE Or DONE_COUNT, &HC3, res.RowCount)

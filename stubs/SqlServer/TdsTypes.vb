@@ -11,6 +11,8 @@ End Class
 Public Class ResultColumn
     Public Name As String
     Public ClrType As Type
+    Public BaseTable As String    ' optional: the table the column comes from, and whether it is a key column; sent back
+    Public IsKey As Boolean       ' when the client asks for key information (SET NO_BROWSETABLE ON, SqlCommandBuilder)
 End Class
 
 ''' <summary>What one statement gave: a result set, or a row count (-1 when none).</summary>

@@ -132,7 +132,7 @@ Public Module TdsValues
 
     ' ---- result sets: COLMETADATA then one ROW per row
 
-    Public Sub WriteResultSet(w As BinaryWriter, res As StatementResult)
+    Public Sub WriteResultSet(w As BinaryWriter, res As StatementResult, keyInfo As Boolean)
         Dim n = res.Columns.Count
         Dim kinds(n - 1) As Type, scales(n - 1) As Byte, plp(n - 1) As Boolean
         w.Write(CByte(&H81)) : w.Write(CUShort(n))
@@ -163,11 +163,26 @@ Public Module TdsValues
             End Select
             TdsConnection.WriteBVarChar(w, If(res.Columns(c).Name, ""))
         Next
+        If keyInfo Then WriteKeyInfo(w, res.Columns)
         For Each row In res.Rows
             w.Write(CByte(&HD1))
             For c = 0 To n - 1
                 WriteValue(w, kinds(c), scales(c), plp(c), row(c))
             Next
+        Next
+    End Sub
+
+    ' TABNAME (the base tables, one part each) and COLINFO (table number and key flag of each column)
+    Private Sub WriteKeyInfo(w As BinaryWriter, cols As List(Of ResultColumn))
+        Dim tables = cols.Where(Function(c) c.BaseTable IsNot Nothing).Select(Function(c) c.BaseTable).Distinct().ToList()
+        w.Write(CByte(&HA4)) : w.Write(CUShort(tables.Sum(Function(t) 3 + t.Length * 2)))
+        For Each t In tables
+            w.Write(CByte(1)) : w.Write(CUShort(t.Length)) : w.Write(Encoding.Unicode.GetBytes(t))
+        Next
+        w.Write(CByte(&HA5)) : w.Write(CUShort(cols.Count * 3))
+        For c = 0 To cols.Count - 1
+            Dim table = tables.IndexOf(cols(c).BaseTable) + 1
+            w.Write(CByte(c + 1)) : w.Write(CByte(table)) : w.Write(CByte(If(table = 0, 4, If(cols(c).IsKey, 8, 0))))
         Next
     End Sub
 
