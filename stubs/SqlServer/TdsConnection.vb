@@ -187,7 +187,7 @@ Public Class TdsConnection
         Try
             Dim envType As Byte, id As Long
             Select Case request
-                Case 5 : session.BeginTransaction() : lastTransaction += 1 : transactionId = lastTransaction : envType = 8 : id = transactionId
+                Case 5 : session.BeginTransaction() : transactionId = Threading.Interlocked.Increment(lastTransaction) : envType = 8 : id = transactionId
                 Case 7 : session.Commit() : envType = 9 : id = transactionId
                 Case 8 : session.Rollback() : envType = 10 : id = transactionId
                 Case Else : Throw New StandInSqlException("Transaction request " & request & " is not supported.")
