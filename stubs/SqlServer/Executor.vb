@@ -151,7 +151,7 @@ Public Class Session
             Case TypeOf st Is SelectStatement
                 Dim sel = CType(st, SelectStatement)
                 Dim tr As New Translator(sel)
-                If TypeOf sel.QueryExpression Is BinaryQueryExpression Then MatchUnionTypes(sel, tr)
+                For Each u In tr.Unions : MatchUnionTypes(u, tr) : Next
                 results.Add(Query(tr, tr.Render(sel)))
             Case TypeOf st Is InsertStatement, TypeOf st Is UpdateStatement, TypeOf st Is DeleteStatement
                 Dim tr As New Translator(st)
@@ -244,8 +244,9 @@ Public Class Session
             ElseIf TypeOf v Is DateTime Then
                 np.NpgsqlDbType = If(typeName = "date", NpgsqlDbType.Date, NpgsqlDbType.Timestamp)
                 np.Value = DateTime.SpecifyKind(CDate(v), DateTimeKind.Unspecified)
-            ElseIf TypeOf v Is TimeSpan AndAlso typeName = "time" Then
-                np.NpgsqlDbType = NpgsqlDbType.Time : np.Value = v
+            ElseIf TypeOf v Is TimeSpan Then
+                ' a time: SQL Server stores it into datetime as 1900-01-01 + time; PostgreSQL reads this text as either
+                np.NpgsqlDbType = NpgsqlDbType.Unknown : np.Value = New DateTime(1900, 1, 1).Add(CType(v, TimeSpan)).ToString("yyyy-MM-dd HH:mm:ss.fff")
             ElseIf TypeOf v Is Byte Then
                 np.Value = CShort(v)
             Else
@@ -277,8 +278,8 @@ Public Class Session
     End Sub
 
     ' UNION arms whose columns differ (text against number): SQL Server converts the text to the number
-    Private Sub MatchUnionTypes(sel As SelectStatement, tr As Translator)
-        Dim arms = Translator.Specs(sel.QueryExpression)
+    Private Sub MatchUnionTypes(union As QueryExpression, tr As Translator)
+        Dim arms = Translator.Specs(union)
         If Not arms.Any(Function(a) a.SelectElements.OfType(Of SelectScalarExpression)().Any(Function(e) TypeOf e.Expression Is Literal)) Then Return
         Dim types As New List(Of String())
         For Each a In arms

@@ -25,6 +25,8 @@ Friend Class Translator
     Public ReadOnly ParamNames As New List(Of String)
     ''' <summary>Names of the result columns given in the SELECT list (as SQL Server names them).</summary>
     Public ReadOnly OutputNames As New List(Of String)
+    ''' <summary>UNIONs whose arms may need their column types matched: the statement's own and those in FROM (...).</summary>
+    Public ReadOnly Unions As New List(Of QueryExpression)
     ''' <summary>Result columns holding a SUM (SQL Server gives int where PostgreSQL gives bigint).</summary>
     Public ReadOnly SumNames As New HashSet(Of String)
 
@@ -34,6 +36,7 @@ Friend Class Translator
         If sel IsNot Nothing Then
             Dim q = sel.QueryExpression
             Union = TypeOf q Is BinaryQueryExpression
+            If Union Then Unions.Add(q)
             Dim spec = Specs(q).FirstOrDefault()
             If spec IsNot Nothing Then
                 For Each se In spec.SelectElements.OfType(Of SelectScalarExpression)()
@@ -79,6 +82,9 @@ Friend Class Translator
 
     Public Overrides Sub Visit(node As TSqlFragment)
         If IsSpecial(node) Then AddSpecial(node)
+        If TypeOf node Is QueryDerivedTable AndAlso TypeOf CType(node, QueryDerivedTable).QueryExpression Is BinaryQueryExpression Then
+            Unions.Add(CType(node, QueryDerivedTable).QueryExpression)
+        End If
     End Sub
 
     Private Sub AddSpecial(f As TSqlFragment)
