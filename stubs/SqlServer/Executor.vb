@@ -146,6 +146,9 @@ Public Class Session
                 Commit()
             Case TypeOf st Is RollbackTransactionStatement
                 Rollback()
+            Case TypeOf st Is BackupDatabaseStatement
+                Dim bk = CType(st, BackupDatabaseStatement)
+                Backup(CStr(Value(bk.DatabaseName.ValueExpression, bk.DatabaseName.Value)), CStr(Value(bk.Devices(0).PhysicalDevice, "")))
             Case TypeOf st Is CreateTableStatement
                 CreateTable(CType(st, CreateTableStatement))
             Case TypeOf st Is SelectStatement
@@ -162,6 +165,41 @@ Public Class Session
                 Dim tr As New Translator(st)
                 Using cmd = Command(tr.Render(st), tr.ParamNames) : cmd.ExecuteNonQuery() : End Using
         End Select
+    End Sub
+
+    ' a name or path given as literal or variable/parameter
+    Private Function Value(e As ScalarExpression, name As String) As Object
+        If TypeOf e Is Literal Then Return CType(e, Literal).Value
+        If TypeOf e Is VariableReference Then
+            Dim tr As New Translator(e)
+            Return Scalar(tr, "SELECT CAST(" & tr.Render(e) & " AS text)")
+        End If
+        Return name
+    End Function
+
+    ' BACKUP DATABASE db TO DISK = path: the tables of the schema as COPY blocks (psql can load them), appended like a backup set
+    Private Sub Backup(database As String, path As String)
+        Dim schema = database.ToLowerInvariant(), tables As New List(Of String)
+        Using cmd As New NpgsqlCommand("SELECT table_name FROM information_schema.tables WHERE table_schema = $1 ORDER BY 1", Conn)
+            cmd.Parameters.Add(New NpgsqlParameter With {.Value = schema})
+            Using rd = cmd.ExecuteReader()
+                While rd.Read() : tables.Add(rd.GetString(0)) : End While
+            End Using
+        End Using
+        If tables.Count = 0 Then Throw New StandInSqlException("Database '" & database & "' does not exist. Make sure that the name is entered correctly.", 911)
+        Try
+            Using w As New StreamWriter(path.Replace("\"c, "/"c), True)
+                w.WriteLine("-- BACKUP DATABASE " & database & " " & DateTime.Now.ToString("s"))
+                For Each t In tables
+                    Dim name = Translator.Quote(schema) & "." & Translator.Quote(t)
+                    w.WriteLine("COPY " & name & " FROM stdin;")
+                    Using r = Conn.BeginTextExport("COPY " & name & " TO STDOUT") : w.Write(r.ReadToEnd()) : End Using
+                    w.WriteLine("\.")
+                Next
+            End Using
+        Catch ex As IOException
+            Throw New StandInSqlException("Cannot open backup device '" & path & "'. " & ex.Message & vbCrLf & "BACKUP DATABASE is terminating abnormally.", 3201)
+        End Try
     End Sub
 
     ' SET @v = expr: the value is read back from PostgreSQL in the declared type
@@ -189,7 +227,8 @@ Public Class Session
             Dim to32(rd.FieldCount - 1) As Boolean
             For i = 0 To rd.FieldCount - 1
                 Dim pgName = rd.GetName(i), t = rd.GetFieldType(i)
-                Dim name = If(pgName = "?column?", "", If(tr.OutputNames.Contains(pgName), pgName, DeclaredName(pgName)))
+                Dim name = If(pgName = "?column?", "", If(tr.OutputNames.Contains(pgName), pgName, Nothing))
+                If name Is Nothing AndAlso Not tr.WrittenNames.TryGetValue(pgName, name) Then name = DeclaredName(pgName)
                 If t Is GetType(Long) AndAlso tr.SumNames.Contains(pgName) Then t = GetType(Integer) : to32(i) = True
                 r.Columns.Add(New ResultColumn With {.Name = name, .ClrType = t})
             Next

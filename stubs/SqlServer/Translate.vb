@@ -25,6 +25,8 @@ Friend Class Translator
     Public ReadOnly ParamNames As New List(Of String)
     ''' <summary>Names of the result columns given in the SELECT list (as SQL Server names them).</summary>
     Public ReadOnly OutputNames As New List(Of String)
+    ''' <summary>Every column name and alias written in a SELECT list, by its lower-case form (for SELECT * over FROM (...)).</summary>
+    Public ReadOnly WrittenNames As New Dictionary(Of String, String)
     ''' <summary>UNIONs whose arms may need their column types matched: the statement's own and those in FROM (...).</summary>
     Public ReadOnly Unions As New List(Of QueryExpression)
     ''' <summary>Result columns holding a SUM (SQL Server gives int where PostgreSQL gives bigint).</summary>
@@ -82,6 +84,10 @@ Friend Class Translator
 
     Public Overrides Sub Visit(node As TSqlFragment)
         If IsSpecial(node) Then AddSpecial(node)
+        If TypeOf node Is SelectScalarExpression Then
+            Dim n = OutName(CType(node, SelectScalarExpression))
+            If n <> "" AndAlso Not WrittenNames.ContainsKey(n.ToLowerInvariant()) Then WrittenNames(n.ToLowerInvariant()) = n
+        End If
         If TypeOf node Is QueryDerivedTable AndAlso TypeOf CType(node, QueryDerivedTable).QueryExpression Is BinaryQueryExpression Then
             Unions.Add(CType(node, QueryDerivedTable).QueryExpression)
         End If
