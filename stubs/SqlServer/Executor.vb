@@ -100,7 +100,7 @@ Public Class Session
         Catch ex As Exception
             ' the transaction stays usable after an error, as in SQL Server
             If startTx IsNot Nothing AndAlso Tx Is startTx Then startTx.Rollback("tsql_batch")
-            If TypeOf ex Is PostgresException Then Throw ToSqlError(CType(ex, PostgresException))
+            If TypeOf ex Is PostgresException Then Throw ToSqlError(CType(ex, PostgresException), sql)
             If TypeOf ex Is StandInSqlException Then Throw
             Throw New StandInSqlException(ex.Message)
         End Try
@@ -222,21 +222,30 @@ Public Class Session
 
     Private Function Query(tr As Translator, sql As String) As StatementResult
         Dim r As New StatementResult With {.IsQuery = True, .Columns = New List(Of ResultColumn), .Rows = New List(Of Object()), .RowCount = -1}
-        DeclaredName("")
+        DeclaredName("", tr.Tables)
         Using cmd = Command(sql, tr.ParamNames), rd = cmd.ExecuteReader()
-            Dim to32(rd.FieldCount - 1) As Boolean
+            Dim conv(rd.FieldCount - 1) As Boolean
             For i = 0 To rd.FieldCount - 1
                 Dim pgName = rd.GetName(i), t = rd.GetFieldType(i)
                 Dim name = If(pgName = "?column?", "", If(tr.OutputNames.Contains(pgName), pgName, Nothing))
-                If name Is Nothing AndAlso Not tr.WrittenNames.TryGetValue(pgName, name) Then name = DeclaredName(pgName)
-                If t Is GetType(Long) AndAlso tr.SumNames.Contains(pgName) Then t = GetType(Integer) : to32(i) = True
+                If name Is Nothing AndAlso Not tr.WrittenNames.TryGetValue(pgName, name) Then name = DeclaredName(pgName, tr.Tables)
+                If t Is GetType(Long) AndAlso tr.SumNames.Contains(pgName) Then t = GetType(Integer) : conv(i) = True
+                If t Is GetType(DateOnly) Then t = GetType(DateTime) : conv(i) = True
+                If t Is GetType(TimeOnly) Then t = GetType(TimeSpan) : conv(i) = True
                 r.Columns.Add(New ResultColumn With {.Name = name, .ClrType = t})
             Next
             While rd.Read()
                 Dim row(rd.FieldCount - 1) As Object
                 rd.GetValues(row)
                 For i = 0 To row.Length - 1
-                    If to32(i) AndAlso row(i) IsNot DBNull.Value Then row(i) = CInt(row(i))
+                    If Not conv(i) OrElse row(i) Is DBNull.Value Then Continue For
+                    If TypeOf row(i) Is DateOnly Then
+                        row(i) = CType(row(i), DateOnly).ToDateTime(TimeOnly.MinValue)
+                    ElseIf TypeOf row(i) Is TimeOnly Then
+                        row(i) = CType(row(i), TimeOnly).ToTimeSpan()
+                    Else
+                        row(i) = CInt(row(i))
+                    End If
                 Next
                 r.Rows.Add(row)
             End While
@@ -245,18 +254,24 @@ Public Class Session
         Return r
     End Function
 
-    ' a column from SELECT *: its name as declared in CREATE TABLE
-    Private Function DeclaredName(pgName As String) As String
+    ' a column from SELECT *: its name as declared in CREATE TABLE (by "table.column", else by column alone)
+    Private Function DeclaredName(pgName As String, tables As List(Of String)) As String
         If NameCase Is Nothing Then
             NameCase = New Dictionary(Of String, String)
-            Using cmd As New NpgsqlCommand("SELECT column_name FROM tsql.declared_columns ORDER BY schema_name = $1", Conn)
+            Using cmd As New NpgsqlCommand("SELECT table_name, column_name FROM tsql.declared_columns ORDER BY schema_name = $1", Conn)
                 cmd.Parameters.Add(New NpgsqlParameter With {.Value = Db.ToLowerInvariant()})
                 Using rd = cmd.ExecuteReader()
-                    While rd.Read() : NameCase(rd.GetString(0).ToLowerInvariant()) = rd.GetString(0) : End While
+                    While rd.Read()
+                        NameCase(rd.GetString(0) & "." & rd.GetString(1).ToLowerInvariant()) = rd.GetString(1)
+                        NameCase(rd.GetString(1).ToLowerInvariant()) = rd.GetString(1)
+                    End While
                 End Using
             End Using
         End If
         Dim n As String = Nothing
+        For Each t In tables
+            If NameCase.TryGetValue(t & "." & pgName, n) Then Return n
+        Next
         Return If(NameCase.TryGetValue(pgName, n), n, pgName)
     End Function
 
@@ -386,7 +401,11 @@ Public Class Session
     End Sub
 
     ' PostgreSQL's error as SQL Server words it where the program reads it
-    Private Shared Function ToSqlError(e As PostgresException) As StandInSqlException
+    Private Shared Function ToSqlError(e As PostgresException, sql As String) As StandInSqlException
+        ' a name from the message, as the batch writes it
+        Dim named = Regex.Match(e.MessageText, """(.*)""").Groups(1).Value
+        Dim m0 = Regex.Match(sql, "(?<!\w)" & Regex.Escape(named) & "(?!\w)", RegexOptions.IgnoreCase)
+        If named <> "" AndAlso m0.Success Then named = m0.Value
         Select Case e.SqlState
             Case "23505"
                 Dim m = Regex.Match(If(e.Detail, ""), "\)=\((.*)\) already exists")
@@ -395,11 +414,11 @@ Public Class Session
                 Return New StandInSqlException("Violation of " & If(pk, "PRIMARY KEY", "UNIQUE KEY") & " constraint '" & name &
                     "'. Cannot insert duplicate key in object 'dbo." & e.TableName.ToUpperInvariant() & "'. The duplicate key value is (" & m.Groups(1).Value & ").", 2627)
             Case "42P01"
-                Return New StandInSqlException("Invalid object name '" & Regex.Match(e.MessageText, """(.*)""").Groups(1).Value & "'.", 208)
+                Return New StandInSqlException("Invalid object name '" & named & "'.", 208)
             Case "42P07"
-                Return New StandInSqlException("There is already an object named '" & Regex.Match(e.MessageText, """(.*)""").Groups(1).Value & "' in the database.", 2714)
+                Return New StandInSqlException("There is already an object named '" & named & "' in the database.", 2714)
             Case "42703"
-                Return New StandInSqlException("Invalid column name '" & Regex.Match(e.MessageText, """(.*)""").Groups(1).Value & "'.", 207)
+                Return New StandInSqlException("Invalid column name '" & named & "'.", 207)
             Case "23502"
                 Return New StandInSqlException("Cannot insert the value NULL into column '" & e.ColumnName & "', table '" & e.SchemaName & ".dbo." &
                     e.TableName & "'; column does not allow nulls. INSERT fails.", 515)

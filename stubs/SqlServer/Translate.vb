@@ -27,6 +27,8 @@ Friend Class Translator
     Public ReadOnly OutputNames As New List(Of String)
     ''' <summary>Every column name and alias written in a SELECT list, by its lower-case form (for SELECT * over FROM (...)).</summary>
     Public ReadOnly WrittenNames As New Dictionary(Of String, String)
+    ''' <summary>Tables named in the statement (lower case), to find the declared case of SELECT * columns.</summary>
+    Public ReadOnly Tables As New List(Of String)
     ''' <summary>UNIONs whose arms may need their column types matched: the statement's own and those in FROM (...).</summary>
     Public ReadOnly Unions As New List(Of QueryExpression)
     ''' <summary>Result columns holding a SUM (SQL Server gives int where PostgreSQL gives bigint).</summary>
@@ -84,6 +86,7 @@ Friend Class Translator
 
     Public Overrides Sub Visit(node As TSqlFragment)
         If IsSpecial(node) Then AddSpecial(node)
+        If TypeOf node Is NamedTableReference Then Tables.Add(CType(node, NamedTableReference).SchemaObject.BaseIdentifier.Value.ToLowerInvariant())
         If TypeOf node Is SelectScalarExpression Then
             Dim n = OutName(CType(node, SelectScalarExpression))
             If n <> "" AndAlso Not WrittenNames.ContainsKey(n.ToLowerInvariant()) Then WrittenNames(n.ToLowerInvariant()) = n
