@@ -19,6 +19,7 @@ Public Class Session
     Private ReadOnly VarTypes As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
     Private ReadOnly Params As New Dictionary(Of String, SqlParam)(StringComparer.OrdinalIgnoreCase)
     Private NameCase As Dictionary(Of String, String)
+    Private KeyInfo As Boolean
     Private Shared ReadOnly SetUpDone As New HashSet(Of String)
 
     Public Sub New(pgConnectionString As String, database As String)
@@ -134,8 +135,11 @@ Public Class Session
                         Run("SET DateStyle = 'ISO, " & CType(c.Parameter, Literal).Value.ToUpperInvariant().Replace("'", "") & "'")
                     End If
                 Next
-            Case TypeOf st Is PredicateSetStatement, TypeOf st Is PrintStatement
-                ' SET NOCOUNT/ANSI_... ON: nothing to do
+            Case TypeOf st Is PredicateSetStatement
+                ' SET NO_BROWSETABLE ON: the client wants base tables and keys of the result columns; other SETs: nothing to do
+                Dim ps = CType(st, PredicateSetStatement)
+                If ps.Options.HasFlag(SetOptions.NoBrowsetable) Then KeyInfo = ps.IsOn
+            Case TypeOf st Is PrintStatement
             Case TypeOf st Is UseStatement
                 Database = CType(st, UseStatement).DatabaseName.Value
             Case TypeOf st Is CreateDatabaseStatement
@@ -146,9 +150,6 @@ Public Class Session
                 Commit()
             Case TypeOf st Is RollbackTransactionStatement
                 Rollback()
-            Case TypeOf st Is BackupDatabaseStatement
-                Dim bk = CType(st, BackupDatabaseStatement)
-                Backup(CStr(Value(bk.DatabaseName.ValueExpression, bk.DatabaseName.Value)), CStr(Value(bk.Devices(0).PhysicalDevice, "")))
             Case TypeOf st Is CreateTableStatement
                 CreateTable(CType(st, CreateTableStatement))
             Case TypeOf st Is SelectStatement
@@ -165,41 +166,6 @@ Public Class Session
                 Dim tr As New Translator(st)
                 Using cmd = Command(tr.Render(st), tr.ParamNames) : cmd.ExecuteNonQuery() : End Using
         End Select
-    End Sub
-
-    ' a name or path given as literal or variable/parameter
-    Private Function Value(e As ScalarExpression, name As String) As Object
-        If TypeOf e Is Literal Then Return CType(e, Literal).Value
-        If TypeOf e Is VariableReference Then
-            Dim tr As New Translator(e)
-            Return Scalar(tr, "SELECT CAST(" & tr.Render(e) & " AS text)")
-        End If
-        Return name
-    End Function
-
-    ' BACKUP DATABASE db TO DISK = path: the tables of the schema as COPY blocks (psql can load them), appended like a backup set
-    Private Sub Backup(database As String, path As String)
-        Dim schema = database.ToLowerInvariant(), tables As New List(Of String)
-        Using cmd As New NpgsqlCommand("SELECT table_name FROM information_schema.tables WHERE table_schema = $1 ORDER BY 1", Conn)
-            cmd.Parameters.Add(New NpgsqlParameter With {.Value = schema})
-            Using rd = cmd.ExecuteReader()
-                While rd.Read() : tables.Add(rd.GetString(0)) : End While
-            End Using
-        End Using
-        If tables.Count = 0 Then Throw New StandInSqlException("Database '" & database & "' does not exist. Make sure that the name is entered correctly.", 911)
-        Try
-            Using w As New StreamWriter(path.Replace("\"c, "/"c), True)
-                w.WriteLine("-- BACKUP DATABASE " & database & " " & DateTime.Now.ToString("s"))
-                For Each t In tables
-                    Dim name = Translator.Quote(schema) & "." & Translator.Quote(t)
-                    w.WriteLine("COPY " & name & " FROM stdin;")
-                    Using r = Conn.BeginTextExport("COPY " & name & " TO STDOUT") : w.Write(r.ReadToEnd()) : End Using
-                    w.WriteLine("\.")
-                Next
-            End Using
-        Catch ex As IOException
-            Throw New StandInSqlException("Cannot open backup device '" & path & "'. " & ex.Message & vbCrLf & "BACKUP DATABASE is terminating abnormally.", 3201)
-        End Try
     End Sub
 
     ' SET @v = expr: the value is read back from PostgreSQL in the declared type
@@ -223,7 +189,7 @@ Public Class Session
     Private Function Query(tr As Translator, sql As String) As StatementResult
         Dim r As New StatementResult With {.IsQuery = True, .Columns = New List(Of ResultColumn), .Rows = New List(Of Object()), .RowCount = -1}
         DeclaredName("", tr.Tables)
-        Using cmd = Command(sql, tr.ParamNames), rd = cmd.ExecuteReader()
+        Using cmd = Command(sql, tr.ParamNames), rd = cmd.ExecuteReader(If(KeyInfo, CommandBehavior.KeyInfo, CommandBehavior.Default))
             Dim conv(rd.FieldCount - 1) As Boolean
             For i = 0 To rd.FieldCount - 1
                 Dim pgName = rd.GetName(i), t = rd.GetFieldType(i)
@@ -234,6 +200,13 @@ Public Class Session
                 If t Is GetType(TimeOnly) Then t = GetType(TimeSpan) : conv(i) = True
                 r.Columns.Add(New ResultColumn With {.Name = name, .ClrType = t})
             Next
+            If KeyInfo Then
+                Dim cs = rd.GetColumnSchema()
+                For i = 0 To cs.Count - 1
+                    r.Columns(i).BaseTable = cs(i).BaseTableName
+                    r.Columns(i).IsKey = cs(i).IsKey.GetValueOrDefault()
+                Next
+            End If
             While rd.Read()
                 Dim row(rd.FieldCount - 1) As Object
                 rd.GetValues(row)
