@@ -403,6 +403,8 @@ Public Class Session
                 Return New StandInSqlException("Divide by zero error encountered.", 8134)
             Case "22001"
                 Return New StandInSqlException("String or binary data would be truncated.", 8152)
+            Case "21000"
+                Return New StandInSqlException("Subquery returned more than 1 value. This is not permitted when the subquery follows =, !=, <, <= , >, >= or when the subquery is used as an expression.", 512)
             Case "42601"
                 Return New StandInSqlException("Incorrect syntax: " & e.MessageText, 102)
         End Select

@@ -115,6 +115,7 @@ Friend Class Translator
         End If
         If TypeOf f Is QuerySpecification Then Return CType(f, QuerySpecification).TopRowFilter IsNot Nothing
         If TypeOf f Is SchemaObjectName Then Return CType(f, SchemaObjectName).SchemaIdentifier IsNot Nothing
+        If TypeOf f Is BooleanIsNullExpression Then Return TypeOf CType(f, BooleanIsNullExpression).Expression Is VariableReference
         Return TypeOf f Is ConvertCall OrElse TypeOf f Is CastCall OrElse TypeOf f Is TopRowFilter OrElse
             TypeOf f Is LikePredicate OrElse TopOrder.Contains(f)
     End Function
@@ -211,6 +212,10 @@ Friend Class Translator
                 If sn.DatabaseIdentifier IsNot Nothing Then Return Quote(sn.DatabaseIdentifier.Value.ToLowerInvariant()) & "." & b
                 If sn.SchemaIdentifier.Value.Equals("dbo", StringComparison.OrdinalIgnoreCase) Then Return b
                 Return Quote(sn.SchemaIdentifier.Value.ToLowerInvariant()) & "." & b
+            Case TypeOf f Is BooleanIsNullExpression
+                ' @p IS NULL: PostgreSQL cannot type a parameter from this alone
+                Dim n = CType(f, BooleanIsNullExpression)
+                Return "CAST(" & R(n.Expression) & " AS text) IS " & If(n.IsNot, "NOT ", "") & "NULL"
             Case TypeOf f Is LikePredicate
                 Dim lp = CType(f, LikePredicate)
                 Return "CAST(" & R(lp.FirstExpression) & " AS text) COLLATE ""C"" " & If(lp.NotDefined, "NOT ", "") & "ILIKE CAST(" &
