@@ -201,7 +201,7 @@ Public Class Session
 
     Private Function Query(tr As Translator, sql As String) As StatementResult
         Dim r As New StatementResult With {.IsQuery = True, .Columns = New List(Of ResultColumn), .Rows = New List(Of Object()), .RowCount = -1}
-        DeclaredName("", tr.Tables)
+        DeclaredName("", tr.Tables)   ' loads the declared names now: no other command may run while the reader is open
         Using cmd = Command(sql, tr.ParamNames), rd = cmd.ExecuteReader(If(KeyInfo, CommandBehavior.KeyInfo, CommandBehavior.Default))
             Dim conv(rd.FieldCount - 1) As Boolean
             For i = 0 To rd.FieldCount - 1
