@@ -2,12 +2,12 @@
 # Stand-in for SQL Server for this project: starts PostgreSQL 15 (own cluster in .run/pg, 127.0.0.1:54329) and the
 # TDS stand-in (stubs/SqlServer) on 127.0.0.1:1433, loading db/*.sql then db/*.seed.sql on the first run.
 # Idempotent: a second run finds both up and does nothing. --reset drops the data and loads db/ again.
-# Installs nothing. Settings: ITDEPT_RUN (folder, default <repo>/.run), SQLSERVER_PORT (1433), PGBIN.
+# Installs nothing. Settings: ITDEPT_RUN (folder, default <repo>/.run), ITDEPT_PGPORT (54329), SQLSERVER_PORT (1433), PGBIN.
 set -e
 ROOT=$(cd "$(dirname "$0")/../.." && pwd)
 RUN=${ITDEPT_RUN:-$ROOT/.run}
 PGBIN=${PGBIN:-/usr/lib/postgresql/15/bin}
-PGPORT=54329
+PGPORT=${ITDEPT_PGPORT:-54329}
 PORT=${SQLSERVER_PORT:-1433}
 PGCON="Host=127.0.0.1;Port=$PGPORT;Username=postgres;Database=itdept"
 STANDIN=(dotnet "$RUN/sqlserver/SqlServerStandIn.dll")
