@@ -1,5 +1,6 @@
 ' Forms shared by the modules and the NPCB module, opened as their main windows open them.
 Public Class SharedFormsTests
+    Private ReadOnly Forms As Global.ITDepartment.My.MyProject.MyForms = Global.ITDepartment.My.MyProject.Forms
 
     ''' <summary>
     ''' While a modal window is up: runs act once on the first modal form of type T, and closes
@@ -25,10 +26,10 @@ Public Class SharedFormsTests
         Exec(ConOptical, "DELETE FROM OPERATOR_MASTER WHERE OPERATOR_CODE='T81'")
         Exec(ConOptical, "INSERT INTO OPERATOR_MASTER(OPERATOR_CODE,OPERATOR_NAME,PASSWORD,GROUP_CODE,ACTIVE) VALUES('T81','Test Eighty One','old81','O','Y')")
         USERCODE = "T81" : FormName = ""
-        OpticalMDI.Show()
-        OpticalMDI.TSMChangePassword.Enabled = True
-        OpticalMDI.TSMChangePassword.PerformClick()
-        Dim F As ChangePassword = ChangePassword
+        Forms.OpticalMDI.Show()
+        Forms.OpticalMDI.TSMChangePassword.Enabled = True
+        Forms.OpticalMDI.TSMChangePassword.PerformClick()
+        Dim F As ChangePassword = Forms.ChangePassword
         Assert.Equal("Test Eighty One", F.CmbUserName.Text)
         F.TxtOldPassword.Text = "old81" : F.TxtNewPassword.Text = "new81" : F.TxtConfirmPassword.Text = "new81"
         Using Answer(Of Form)(Nothing)
@@ -42,10 +43,10 @@ Public Class SharedFormsTests
         Exec(ConSNC, "DELETE FROM OPERATOR_MASTER WHERE OPERATOR_CODE='T82'")
         Exec(ConSNC, "INSERT INTO OPERATOR_MASTER(OPERATOR_CODE,OPERATOR_NAME,GROUP_CODE,OPERATOR_PASSWORD,ACTIVE) VALUES('T82','Test Eighty Two','001','old82','Y')")
         USERCODE = "T82"
-        MDIEHMS.Show()
-        MDIEHMS.TSMChangePassword.Enabled = True
-        MDIEHMS.TSMChangePassword.PerformClick()
-        Dim F As ChangePassword = ChangePassword
+        Forms.MDIEHMS.Show()
+        Forms.MDIEHMS.TSMChangePassword.Enabled = True
+        Forms.MDIEHMS.TSMChangePassword.PerformClick()
+        Dim F As ChangePassword = Forms.ChangePassword
         F.TxtOldPassword.Text = "wrong" : F.TxtNewPassword.Text = "new82" : F.TxtConfirmPassword.Text = "new82"
         Using Answer(Of Form)(Nothing)
             F.BtnSave.PerformClick()
@@ -58,39 +59,39 @@ Public Class SharedFormsTests
 
     <Fact>
     Public Sub ProxySettingSetsTheProxyThatTheSmsSendersRead()
-        MDIEmailSmsSystem.Show()
-        MDIEmailSmsSystem.TSMProxySetting.Enabled = True
+        Forms.MDIEmailSmsSystem.Show()
+        Forms.MDIEmailSmsSystem.TSMProxySetting.Enabled = True
         Using Answer(Of ProxySetting)(Sub(F)
                                           F.ChkProxyOn.Checked = True
                                           F.TxtProxyIP.Text = "127.0.0.1" : F.TxtProxyPort.Text = "3128"
                                           F.TxtUserName.Text = "proxyuser" : F.TxtPassword.Text = "proxypass"
                                           F.BtnApply.PerformClick()
                                       End Sub)
-            MDIEmailSmsSystem.TSMProxySetting.PerformClick()
+            Forms.MDIEmailSmsSystem.TSMProxySetting.PerformClick()
         End Using
         Assert.Equal({"On", "127.0.0.1", "3128", "proxyuser", "proxypass"}, {VarProxySetting, ProxyIP, CStr(ProxyPort), NetUserName, NetPassword})
         VarProxySetting = "" : NetLogin()
         Assert.Equal("On", VarProxySetting)
-        SaveSoftwareSetting(My.Settings.SettingsLocation, "[PROXY SETTING]", {"Proxy", "Off"}) : NetLogin()
+        SaveSoftwareSetting(Global.ITDepartment.My.Settings.SettingsLocation, "[PROXY SETTING]", {"Proxy", "Off"}) : NetLogin()
     End Sub
 
     <Fact>
     Public Sub AboutOpensInsideTheEmailAndSmsWindow()
-        MDIEmailSmsSystem.Show()
-        MDIEmailSmsSystem.AboutTSM.PerformClick()
-        Assert.Same(MDIEmailSmsSystem, AboutESAS.MdiParent)
-        Assert.Equal("Version " & My.Application.Info.Version.ToString, AboutESAS.LblVersion.Text)
-        AboutESAS.Close()
+        Forms.MDIEmailSmsSystem.Show()
+        Forms.MDIEmailSmsSystem.AboutTSM.PerformClick()
+        Assert.Same(Forms.MDIEmailSmsSystem, Forms.AboutESAS.MdiParent)
+        Assert.Equal("Version " & GetType(AboutESAS).Assembly.GetName.Version.ToString, Forms.AboutESAS.LblVersion.Text)
+        Forms.AboutESAS.Close()
     End Sub
 
     <Fact>
     Public Sub NpcbAccountSettingWritesTheAccountTheWebPanelSignsInWith()
-        MDINPCB.Show()
+        Forms.MDINPCB.Show()
         Using Answer(Of NPCBAccountSetting)(Sub(F)
                                                 F.TxtUserID.Text = "npcbuser" : F.TxtPassword.Text = "npcbpass"
                                                 F.BtnSave.PerformClick()
                                             End Sub)
-            MDINPCB.TSMINPCBAccountSetting.PerformClick()
+            Forms.MDINPCB.TSMINPCBAccountSetting.PerformClick()
         End Using
         Assert.Equal({"npcbuser", "npcbpass"}, IO.File.ReadAllLines("C:\Windows\NPCB\NPCB.txt"))
         IO.File.Delete("C:\Windows\NPCB\NPCB.txt")
@@ -104,11 +105,11 @@ Public Class SharedFormsTests
         Next
         Sheet.Rows.Add("M1", "Asha", Date.Today, "N")
         Sheet.Rows.Add("M2", "Ravi", Date.Today, "N")
-        MDINPCB.Show()
+        Forms.MDINPCB.Show()
         ' As the data sheet's Generate button leaves it.
-        GenerateDataSheet.DataGridView1.DataSource = Sheet
-        MDINPCB.TSMINPCBEntryPanle.PerformClick()
-        Dim P As NPCBEntryPanel = NPCBEntryPanel
+        Forms.GenerateDataSheet.DataGridView1.DataSource = Sheet
+        Forms.MDINPCB.TSMINPCBEntryPanle.PerformClick()
+        Dim P As NPCBEntryPanel = Forms.NPCBEntryPanel
         Assert.Equal("M1", P.DataGridView1.CurrentRow.Cells("MR_NO").Value)
         P.BtnRecordEntryDone_Click(Nothing, EventArgs.Empty)
         Assert.Equal({"Y", "N"}, Sheet.Rows.Cast(Of DataRow).Select(Function(R) R("UPLOAD_STATUS").ToString))
