@@ -40,12 +40,6 @@ Public Class AdmissionMrNoEntering
             Exit Sub
         End If
         Dim Frm As AdmissionAndBilling = AdmissionAndBilling
-        ' Its Load is not wired to the event: it runs once per instance, here. It closes both
-        ' forms when a printer is not set.
-        If Frm.CmbCounter.DataSource Is Nothing Then
-            Frm.AdmissionAndBilling_Load(Frm, New EventArgs)
-            If Frm.IsDisposed Then Exit Sub
-        End If
         Dim DR As DataRow = Dt.Rows(0)
         If Frm.DGVPatientDetail.Rows.Count = 0 Then Frm.DGVPatientDetail.Rows.Add()
         With Frm.DGVPatientDetail.Rows(0)
@@ -62,6 +56,12 @@ Public Class AdmissionMrNoEntering
         Frm.LblCheckCashDetail.Visible = CInt(DR("BILLS")) > 0
         Dt = Nothing
         Frm.MdiParent = MDIEHMS
+        ' Its Load is not wired to the event: it runs once per instance, here. It closes both
+        ' forms when a printer is not set.
+        If Frm.CmbCounter.DataSource Is Nothing Then
+            Frm.AdmissionAndBilling_Load(Frm, New EventArgs)
+            If Frm.IsDisposed Then Exit Sub
+        End If
         Me.Close()
         Frm.Show()
         Frm.BringToFront()

@@ -1,9 +1,9 @@
 Imports System.Data.SqlClient
 ''' <summary>
 ''' Sign-in of the hospital module: checks the operator's password in OPERATOR_MASTER (SNC) and
-''' enables the MDIEHMS menus named by the operator's AUTHORITY_SETTING_EHMS rows. A row matches
-''' a menu item when MODULE is the text of its top menu and AUTHORITY the item's own text (both
-''' without '&', in capitals), e.g. ('NEW PT''S REGISTRATION','REGISTRATION').
+''' enables the MDIEHMS menu items of the rights in the operator's AUTHORITY_SETTING_EHMS rows
+''' (the rights that the USER_CODE 'MENU' rows list). Items that MDIEHMS never disables need no
+''' right.
 ''' </summary>
 Public Class LoginForm
 
@@ -46,18 +46,48 @@ Public Class LoginForm
 
     Private Sub MenuSetting()
         MDIEHMS.LogoutMenuSetting()
-        Dim Da As New SqlDataAdapter("SELECT AUTHORITY,MODULE FROM AUTHORITY_SETTING_EHMS WHERE USER_CODE=@USER_CODE", ConSNC)
+        Dim Da As New SqlDataAdapter("SELECT AUTHORITY FROM AUTHORITY_SETTING_EHMS WHERE USER_CODE=@USER_CODE", ConSNC)
         Da.SelectCommand.Parameters.AddWithValue("@USER_CODE", USERCODE)
         Dim Dt As New DataTable
         Da.Fill(Dt)
-        For Each DR As DataRow In Dt.Rows
-            For Each Item As ToolStripItem In MDIEHMS.MenuStrip.Items
-                If TypeOf Item Is ToolStripMenuItem AndAlso MenuText(Item) = DR("MODULE").ToString.Trim.ToUpper Then
-                    EnableMenu(Item, DR("AUTHORITY").ToString.Trim.ToUpper)
-                End If
-            Next
-        Next
         With MDIEHMS
+            For Each DR As DataRow In Dt.Rows
+                Select Case DR("AUTHORITY").ToString.Trim.ToUpper
+                    Case "NEW REGISTRATION" : .TSMNewPtsReg.Enabled = True
+                    Case "UPDATE REGISTRATION" : .TSMUpdatePtsRegistration.Enabled = True
+                    Case "MEDICAL RECORD ENTRY" : .TsmMREntry.Enabled = True
+                    Case "FOLLOWUP ENTRY" : .TsmFUPEntry.Enabled = True
+                    Case "ADMISSION AND BILLING" : .TSMSINewAdmission.Enabled = True
+                    Case "REFUND BILL" : .TSMSIRefund.Enabled = True
+                    Case "CANCEL BILL" : .TSMSICancelBill.Enabled = True
+                    Case "DUPLICATE RECEIPT PRINT" : .TSMReprint.Enabled = True
+                    Case "BILL DETAIL" : .TSMCashDetail.Enabled = True
+                    Case "CHARGE LIST" : .TSMChargeList.Enabled = True
+                    Case "SURGERY CHARGE DESCRIPTION" : .TSMChargeDescription.Enabled = True
+                    Case "ADMISSION OPTION" : .TSMSIAdmissionOption.Enabled = True
+                    Case "CHANGE PATIENT STATUS" : .TSMIChangePatientStatus.Enabled = True
+                    Case "ROOM TRANSFER" : .TSMIRoomTransfer.Enabled = True
+                    Case "RECEIVE PATIENT" : .TSMIReceivePatient.Enabled = True
+                    Case "HOLD ROOM" : .TSMIHoldRoom.Enabled = True
+                    Case "RELEASE ROOM" : .TSMIReleaseRoom.Enabled = True
+                    Case "DISCHARGE PATIENT ENTRY" : .TSMIDischargePatient.Enabled = True
+                    Case "DESIGN DISCHARGE MEDICINE TEMPLATE" : .TSMIMedicineTemplate.Enabled = True
+                    Case "ADD MEDICINE" : .TSMIAddMedicine.Enabled = True
+                    Case "FOLLOW-UP PLACE MASTER" : .TSMIFallowupPlaceMaster.Enabled = True
+                    Case "WARD PANEL" : .TSMIWardPanel.Enabled = True
+                    Case "ADMISSION REPORTS"
+                        .TSMAdmissionReport.Enabled = True
+                        For Each Item As ToolStripItem In .TSMAdmissionReport.DropDownItems
+                            Item.Enabled = True
+                        Next
+                    Case "REGISTRATION SMS SERVICE", "PROXY SERVER SETTING" : .TSMMasterSetting.Enabled = True
+                    Case "DEFAULT SOFTWARE SETTING" : .TSMDefaultSoftwareSetting.Enabled = True
+                    Case "USER ACCOUNT MASTER" : .TSMUserMaster.Enabled = True
+                    Case "USER AUTHORITY SETTING" : .TSMMenuAuthoritySetting.Enabled = True
+                    Case "DATA BASE SETTING" : .TSMDataBaseSetting.Enabled = True
+                    Case "BACKUP" : .TSMBackUp.Enabled = True
+                End Select
+            Next
             ' The toolbar buttons follow the menu items they repeat.
             .TSNewPtsRegistration.Enabled = .TSMNewPtsReg.Enabled
             .TSBAdmission.Enabled = .TSMSINewAdmission.Enabled
@@ -74,20 +104,4 @@ Public Class LoginForm
         Da = Nothing
     End Sub
 
-    ''' <summary>
-    ''' Enables every item under Menu whose text is Authority, and the menus above it.
-    ''' </summary>
-    Private Function EnableMenu(ByVal Menu As ToolStripMenuItem, ByVal Authority As String) As Boolean
-        For Each Item As ToolStripItem In Menu.DropDownItems
-            If TypeOf Item Is ToolStripMenuItem AndAlso (MenuText(Item) = Authority OrElse EnableMenu(Item, Authority)) Then
-                Item.Enabled = True
-                Menu.Enabled = True
-                EnableMenu = True
-            End If
-        Next
-    End Function
-
-    Private Function MenuText(ByVal Item As ToolStripItem) As String
-        Return Item.Text.Replace("&", "").Trim.ToUpper
-    End Function
 End Class
