@@ -151,6 +151,10 @@ Public Module Module1
             Case "StateWiseReport" : DGV = StateWiseReport.DataGridView1
             Case "SubsidyFreeReport" : DGV = SubsidyFreeReport.DataGridView1
             Case "WardPatientReport" : DGV = WardPatientsReport.DGVPatientDetail
+            Case "HeadwiseSubsidyFreeReport" : DGV = HeadwiseSubsidyFreeReport.DataGridView1
+            Case "OPDCashDetail" : DGV = OPDCashDetail.DataGridView1
+            Case "OperatorWiseDischargeReport" : DGV = OperatorWiseDischargeReport.DataGridView1
+            Case "ReportGeneration" : DGV = ReportGeneration.DataGridView1
             Case Else : Exit Sub
         End Select
         Dim Sfile As New SaveFileDialog
