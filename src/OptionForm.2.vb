@@ -75,6 +75,24 @@ Partial Public Class OptionForm
     End Sub
 #End Region
 
+    ''' <summary>
+    ''' Enable unlocks the donor's fields and allows Save; Save locks them again.
+    ''' </summary>
+    Private Sub BtnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnEdit.Click
+        BtnSaveEdit.Enabled = True
+        BtnEdit.Enabled = False
+        Call Enable()
+    End Sub
+
+    ''' <summary>
+    ''' The fields that BtnSaveEdit writes to SYDARA_DB can be edited only while Save is allowed.
+    ''' </summary>
+    Private Sub Enable()
+        For Each C As Control In New Control() {DtpRegDate, TxtName, TxtNOK, MS_DOB, CmbSex, MS_Age, TxtAddress1, TxtAddress2, TxtAddress3, CmbDistrict, MS_Pincode, TxtPhoneNo1, TxtPhoneNo2, Txt_MobNo1, Txt_MobNo2, TxtEmail1, TxtEmail2, TxtFax1, TxtFax2, TxtQualification, TxtProfession, TxtGroup, TxtPANNo, TxtFamily, TxtOfficialAddress, TxtCPName, TxtCPCellNo, TxtCPOfficeNo, TxtCPEmailID}
+            C.Enabled = BtnSaveEdit.Enabled
+        Next
+    End Sub
+
 #Region " FUNCTION TO DROPDOWN QUALIFICATION AND PROFESSION"
     ''' <summary>
     ''' One DataSet holds both master tables under separate names. Each list starts with a blank

@@ -62,7 +62,7 @@ Partial Public Class OptionForm
     ''' This searches the current centre and company for one receipt or a range, rebinds every
     ''' detail field and the grid to the result, and shows the row count.
     ''' </summary>
-    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
 
         ' With both boxes blank there is nothing to search. One filled box searches that single
         ' receipt, and two filled boxes search the range.
@@ -381,7 +381,7 @@ Partial Public Class OptionForm
     ''' <summary>
     ''' The combo lists are filled once here, before any search binds values into them.
     ''' </summary>
-    Private Sub OptionForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OptionForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LOAD_DONATIONHEAD()
         GETCOMPANYNAME()
         Load_Centre()
@@ -438,5 +438,24 @@ Partial Public Class OptionForm
             CURR.Position = Me.DataGridView1.CurrentRow.Index
         Catch ex As Exception
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Empties the fields bound to the search result; the receipt search boxes keep their text.
+    ''' </summary>
+    Private Sub cleartextbox()
+        For Each C As Control In Me.Controls
+            If C.DataBindings.Count <> 0 And (TypeOf C Is TextBoxBase Or TypeOf C Is ComboBox) Then C.Text = ""
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' A grid click moves CURR to the clicked row's index, which holds only while the grid keeps
+    ''' the query's order, so its columns cannot be sorted.
+    ''' </summary>
+    Private Sub SetUnsortableDGV()
+        For Each Col As DataGridViewColumn In Me.DataGridView1.Columns
+            Col.SortMode = DataGridViewColumnSortMode.NotSortable
+        Next
     End Sub
 End Class
