@@ -65,7 +65,6 @@ Partial Class Company_Name_Master
         Me.TxtName.Name = "TxtName"
         Me.TxtName.MaxLength = 100
         Me.TxtName.Size = New System.Drawing.Size(330, 24)
-        Me.TxtName.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
         Me.TxtName.TabIndex = 1
         '
         'Label4
@@ -94,7 +93,7 @@ Partial Class Company_Name_Master
         '
         Me.TxtMessageTitle.Location = New System.Drawing.Point(140, 111)
         Me.TxtMessageTitle.Name = "TxtMessageTitle"
-        Me.TxtMessageTitle.MaxLength = 30
+        Me.TxtMessageTitle.MaxLength = 100
         Me.TxtMessageTitle.Size = New System.Drawing.Size(330, 24)
         Me.TxtMessageTitle.TabIndex = 3
         '

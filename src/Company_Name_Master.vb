@@ -51,8 +51,14 @@ Public Class Company_Name_Master
         Cmd.Parameters.AddWithValue("@MESSAGE_TITLE", Trim(TxtMessageTitle.Text))
         Cmd.Parameters.AddWithValue("@ACTIVE", CmbActive.Text)
         ConSydaraBen.Open()
-        Cmd.ExecuteNonQuery()
-        ConSydaraBen.Close()
+        Try
+            Cmd.ExecuteNonQuery()
+        Catch ex As SqlException
+            MessageBox.Show("Company not saved: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        Finally
+            ConSydaraBen.Close()
+        End Try
         BtnClear_Click(Nothing, Nothing)
     End Sub
 

@@ -1,9 +1,10 @@
 Imports System.Data.SqlClient
 ''' <summary>
-''' Master of Donation Kind (DONATION_KIND_MASTER): the active rows are the list that Donation offer.
-''' A clicked grid row loads into the boxes for Update.
+''' Master of Donation Kind (DONATION_KIND_MASTER): the active rows are the list offered by Donation.
+''' The name is the key: a clicked grid row loads into the boxes, and Update renames that row.
 ''' </summary>
 Public Class DonationKindMaster
+    Dim OldName As String = ""
 
     Private Sub DonationKindMaster_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CmbActive.SelectedIndex = 0
@@ -11,7 +12,7 @@ Public Class DonationKindMaster
     End Sub
 
     Private Sub GridData()
-        SQL = "SELECT DONATION_KIND_CODE,DONATION_KIND,ACTIVE FROM DONATION_KIND_MASTER ORDER BY DONATION_KIND"
+        SQL = "SELECT DONATION_KIND,ACTIVE FROM DONATION_KIND_MASTER ORDER BY DONATION_KIND"
         Dim Da As New SqlDataAdapter(SQL, ConSydaraBen)
         Dim Dt As New DataTable
         Da.Fill(Dt)
@@ -20,23 +21,23 @@ Public Class DonationKindMaster
 
     Private Sub DataGridView1_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
         If DataGridView1.CurrentRow Is Nothing Then Exit Sub
-        TxtCode.Text = DataGridView1.CurrentRow.Cells(0).Value.ToString
-        TxtName.Text = Trim(DataGridView1.CurrentRow.Cells(1).Value.ToString)
-        CmbActive.Text = Trim(DataGridView1.CurrentRow.Cells(2).Value.ToString)
+        OldName = DataGridView1.CurrentRow.Cells(0).Value.ToString
+        TxtName.Text = Trim(OldName)
+        CmbActive.Text = Trim(DataGridView1.CurrentRow.Cells(1).Value.ToString)
         BtnUpdate.Enabled = True
     End Sub
 
-    ''' <summary>
-    ''' The new code is one past the highest, 1 for an empty table.
-    ''' </summary>
     Private Sub BtnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAdd.Click
-        SaveRow("INSERT INTO DONATION_KIND_MASTER(DONATION_KIND_CODE,DONATION_KIND,ACTIVE) SELECT COALESCE(MAX(DONATION_KIND_CODE),0)+1,@NAME,@ACTIVE FROM DONATION_KIND_MASTER")
+        SaveRow("INSERT INTO DONATION_KIND_MASTER(DONATION_KIND,ACTIVE) VALUES(@NAME,@ACTIVE)")
     End Sub
 
     Private Sub BtnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUpdate.Click
-        SaveRow("UPDATE DONATION_KIND_MASTER SET DONATION_KIND=@NAME,ACTIVE=@ACTIVE WHERE DONATION_KIND_CODE=@CODE")
+        SaveRow("UPDATE DONATION_KIND_MASTER SET DONATION_KIND=@NAME,ACTIVE=@ACTIVE WHERE DONATION_KIND=@OLD_NAME")
     End Sub
 
+    ''' <summary>
+    ''' A name already in the list breaks the table's key: the error is shown and nothing is saved.
+    ''' </summary>
     Private Sub SaveRow(ByVal Query As String)
         If Trim(TxtName.Text) = "" Then
             MessageBox.Show("Please Enter Donation Kind", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -46,16 +47,22 @@ Public Class DonationKindMaster
         Dim Cmd As New SqlCommand(Query, ConSydaraBen)
         Cmd.Parameters.AddWithValue("@NAME", Trim(TxtName.Text))
         Cmd.Parameters.AddWithValue("@ACTIVE", CmbActive.Text)
-        If Query.Contains("@CODE") Then Cmd.Parameters.AddWithValue("@CODE", CInt(TxtCode.Text))
+        If Query.Contains("@OLD_NAME") Then Cmd.Parameters.AddWithValue("@OLD_NAME", OldName)
         ConSydaraBen.Open()
-        Cmd.ExecuteNonQuery()
-        ConSydaraBen.Close()
+        Try
+            Cmd.ExecuteNonQuery()
+        Catch ex As SqlException
+            MessageBox.Show("Donation Kind not saved: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        Finally
+            ConSydaraBen.Close()
+        End Try
         BtnClear_Click(Nothing, Nothing)
     End Sub
 
     Private Sub BtnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClear.Click
-        TxtCode.Clear()
         TxtName.Clear()
+        OldName = ""
         BtnUpdate.Enabled = False
         GridData()
     End Sub

@@ -19,10 +19,8 @@ Partial Class NOK_Master
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.Label1 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Label3 = New System.Windows.Forms.Label()
-        Me.TxtCode = New System.Windows.Forms.TextBox()
         Me.TxtName = New System.Windows.Forms.TextBox()
         Me.CmbActive = New System.Windows.Forms.ComboBox()
         Me.BtnAdd = New System.Windows.Forms.Button()
@@ -33,85 +31,68 @@ Partial Class NOK_Master
         CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
-        'Label1
-        '
-        Me.Label1.AutoSize = True
-        Me.Label1.Location = New System.Drawing.Point(15, 18)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Text = "Code"
-        '
-        'TxtCode
-        '
-        Me.TxtCode.Location = New System.Drawing.Point(140, 15)
-        Me.TxtCode.Name = "TxtCode"
-        Me.TxtCode.MaxLength = 10
-        Me.TxtCode.Size = New System.Drawing.Size(100, 24)
-        Me.TxtCode.ReadOnly = True
-        Me.TxtCode.TabIndex = 0
-        '
         'Label2
         '
         Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(15, 50)
+        Me.Label2.Location = New System.Drawing.Point(15, 18)
         Me.Label2.Name = "Label2"
         Me.Label2.Text = "Next of Kin"
         '
         'TxtName
         '
-        Me.TxtName.Location = New System.Drawing.Point(140, 47)
+        Me.TxtName.Location = New System.Drawing.Point(140, 15)
         Me.TxtName.Name = "TxtName"
-        Me.TxtName.MaxLength = 100
+        Me.TxtName.MaxLength = 10
         Me.TxtName.Size = New System.Drawing.Size(330, 24)
-        Me.TxtName.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtName.TabIndex = 1
+        Me.TxtName.TabIndex = 0
         '
         'Label3
         '
         Me.Label3.AutoSize = True
-        Me.Label3.Location = New System.Drawing.Point(15, 82)
+        Me.Label3.Location = New System.Drawing.Point(15, 50)
         Me.Label3.Name = "Label3"
         Me.Label3.Text = "Active"
         '
         'CmbActive
         '
-        Me.CmbActive.Location = New System.Drawing.Point(140, 79)
+        Me.CmbActive.Location = New System.Drawing.Point(140, 47)
         Me.CmbActive.Name = "CmbActive"
         Me.CmbActive.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CmbActive.Items.AddRange(New Object() {"Y", "N"})
         Me.CmbActive.Size = New System.Drawing.Size(60, 24)
-        Me.CmbActive.TabIndex = 2
+        Me.CmbActive.TabIndex = 1
         '
         'BtnAdd
         '
-        Me.BtnAdd.Location = New System.Drawing.Point(140, 111)
+        Me.BtnAdd.Location = New System.Drawing.Point(140, 79)
         Me.BtnAdd.Name = "BtnAdd"
         Me.BtnAdd.Size = New System.Drawing.Size(80, 30)
-        Me.BtnAdd.TabIndex = 3
+        Me.BtnAdd.TabIndex = 2
         Me.BtnAdd.Text = "&Add"
         '
         'BtnUpdate
         '
-        Me.BtnUpdate.Location = New System.Drawing.Point(225, 111)
+        Me.BtnUpdate.Location = New System.Drawing.Point(225, 79)
         Me.BtnUpdate.Name = "BtnUpdate"
         Me.BtnUpdate.Size = New System.Drawing.Size(80, 30)
-        Me.BtnUpdate.TabIndex = 4
+        Me.BtnUpdate.TabIndex = 3
         Me.BtnUpdate.Text = "&Update"
         Me.BtnUpdate.Enabled = False
         '
         'BtnClear
         '
-        Me.BtnClear.Location = New System.Drawing.Point(310, 111)
+        Me.BtnClear.Location = New System.Drawing.Point(310, 79)
         Me.BtnClear.Name = "BtnClear"
         Me.BtnClear.Size = New System.Drawing.Size(80, 30)
-        Me.BtnClear.TabIndex = 5
+        Me.BtnClear.TabIndex = 4
         Me.BtnClear.Text = "C&lear"
         '
         'BtnClose
         '
-        Me.BtnClose.Location = New System.Drawing.Point(395, 111)
+        Me.BtnClose.Location = New System.Drawing.Point(395, 79)
         Me.BtnClose.Name = "BtnClose"
         Me.BtnClose.Size = New System.Drawing.Size(80, 30)
-        Me.BtnClose.TabIndex = 6
+        Me.BtnClose.TabIndex = 5
         Me.BtnClose.Text = "&Close"
         '
         'DataGridView1
@@ -119,17 +100,17 @@ Partial Class NOK_Master
         Me.DataGridView1.AllowUserToAddRows = False
         Me.DataGridView1.AllowUserToDeleteRows = False
         Me.DataGridView1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.DataGridView1.Location = New System.Drawing.Point(15, 151)
+        Me.DataGridView1.Location = New System.Drawing.Point(15, 119)
         Me.DataGridView1.Name = "DataGridView1"
         Me.DataGridView1.ReadOnly = True
         Me.DataGridView1.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.DataGridView1.Size = New System.Drawing.Size(540, 300)
-        Me.DataGridView1.TabIndex = 7
+        Me.DataGridView1.TabIndex = 6
         '
         'NOK_Master
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(570, 466)
+        Me.ClientSize = New System.Drawing.Size(570, 434)
         Me.Controls.Add(Me.DataGridView1)
         Me.Controls.Add(Me.BtnClose)
         Me.Controls.Add(Me.BtnClear)
@@ -137,10 +118,8 @@ Partial Class NOK_Master
         Me.Controls.Add(Me.BtnAdd)
         Me.Controls.Add(Me.CmbActive)
         Me.Controls.Add(Me.TxtName)
-        Me.Controls.Add(Me.TxtCode)
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.Label2)
-        Me.Controls.Add(Me.Label1)
         Me.Font = New System.Drawing.Font("Calibri", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "NOK_Master"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
@@ -150,10 +129,8 @@ Partial Class NOK_Master
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents TxtCode As System.Windows.Forms.TextBox
     Friend WithEvents TxtName As System.Windows.Forms.TextBox
     Friend WithEvents CmbActive As System.Windows.Forms.ComboBox
     Friend WithEvents BtnAdd As System.Windows.Forms.Button

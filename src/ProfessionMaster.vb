@@ -1,9 +1,10 @@
 Imports System.Data.SqlClient
 ''' <summary>
-''' Master of Profession (PROFESSION_MASTER): the active rows are the list that Sydara and OptionForm offer.
-''' A clicked grid row loads into the boxes for Update.
+''' Master of Profession (PROFESSION_MASTER): the active rows are the list offered by Sydara and OptionForm.
+''' The name is the key: a clicked grid row loads into the boxes, and Update renames that row.
 ''' </summary>
 Public Class ProfessionMaster
+    Dim OldName As String = ""
 
     Private Sub ProfessionMaster_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CmbActive.SelectedIndex = 0
@@ -11,7 +12,7 @@ Public Class ProfessionMaster
     End Sub
 
     Private Sub GridData()
-        SQL = "SELECT PROFESSION_CODE,PROFESSION,ACTIVE FROM PROFESSION_MASTER ORDER BY PROFESSION"
+        SQL = "SELECT PROFESSION,ACTIVE FROM PROFESSION_MASTER ORDER BY PROFESSION"
         Dim Da As New SqlDataAdapter(SQL, ConSydaraBen)
         Dim Dt As New DataTable
         Da.Fill(Dt)
@@ -20,23 +21,23 @@ Public Class ProfessionMaster
 
     Private Sub DataGridView1_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
         If DataGridView1.CurrentRow Is Nothing Then Exit Sub
-        TxtCode.Text = DataGridView1.CurrentRow.Cells(0).Value.ToString
-        TxtName.Text = Trim(DataGridView1.CurrentRow.Cells(1).Value.ToString)
-        CmbActive.Text = Trim(DataGridView1.CurrentRow.Cells(2).Value.ToString)
+        OldName = DataGridView1.CurrentRow.Cells(0).Value.ToString
+        TxtName.Text = Trim(OldName)
+        CmbActive.Text = Trim(DataGridView1.CurrentRow.Cells(1).Value.ToString)
         BtnUpdate.Enabled = True
     End Sub
 
-    ''' <summary>
-    ''' The new code is one past the highest, 1 for an empty table.
-    ''' </summary>
     Private Sub BtnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAdd.Click
-        SaveRow("INSERT INTO PROFESSION_MASTER(PROFESSION_CODE,PROFESSION,ACTIVE) SELECT COALESCE(MAX(PROFESSION_CODE),0)+1,@NAME,@ACTIVE FROM PROFESSION_MASTER")
+        SaveRow("INSERT INTO PROFESSION_MASTER(PROFESSION,ACTIVE) VALUES(@NAME,@ACTIVE)")
     End Sub
 
     Private Sub BtnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUpdate.Click
-        SaveRow("UPDATE PROFESSION_MASTER SET PROFESSION=@NAME,ACTIVE=@ACTIVE WHERE PROFESSION_CODE=@CODE")
+        SaveRow("UPDATE PROFESSION_MASTER SET PROFESSION=@NAME,ACTIVE=@ACTIVE WHERE PROFESSION=@OLD_NAME")
     End Sub
 
+    ''' <summary>
+    ''' A name already in the list breaks the table's key: the error is shown and nothing is saved.
+    ''' </summary>
     Private Sub SaveRow(ByVal Query As String)
         If Trim(TxtName.Text) = "" Then
             MessageBox.Show("Please Enter Profession", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -46,16 +47,22 @@ Public Class ProfessionMaster
         Dim Cmd As New SqlCommand(Query, ConSydaraBen)
         Cmd.Parameters.AddWithValue("@NAME", Trim(TxtName.Text))
         Cmd.Parameters.AddWithValue("@ACTIVE", CmbActive.Text)
-        If Query.Contains("@CODE") Then Cmd.Parameters.AddWithValue("@CODE", CInt(TxtCode.Text))
+        If Query.Contains("@OLD_NAME") Then Cmd.Parameters.AddWithValue("@OLD_NAME", OldName)
         ConSydaraBen.Open()
-        Cmd.ExecuteNonQuery()
-        ConSydaraBen.Close()
+        Try
+            Cmd.ExecuteNonQuery()
+        Catch ex As SqlException
+            MessageBox.Show("Profession not saved: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        Finally
+            ConSydaraBen.Close()
+        End Try
         BtnClear_Click(Nothing, Nothing)
     End Sub
 
     Private Sub BtnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClear.Click
-        TxtCode.Clear()
         TxtName.Clear()
+        OldName = ""
         BtnUpdate.Enabled = False
         GridData()
     End Sub
