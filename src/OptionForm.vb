@@ -289,11 +289,11 @@ Partial Public Class OptionForm
         Dim DS As New DataSet
         DA = New SqlDataAdapter(SQL, ConSydaraBen)
         DA.Fill(DS, "DISTRICT_MASTER")
-        ' The data source is the whole DataSet, so both members name the table as well as the
-        ' column.
-        Me.CmbDistrict.DisplayMember = "DISTRICT_MASTER.DISTRICT"
-        Me.CmbDistrict.ValueMember = "DISTRICT_MASTER.DISTRICT_CODE"
-        Me.CmbDistrict.DataSource = DS
+        ' The table itself is the data source: Mono's ComboBox lists a DataSet's tables rather than
+        ' following a "TABLE.COLUMN" member, so SelectedValue would not be the district code.
+        Me.CmbDistrict.DisplayMember = "DISTRICT"
+        Me.CmbDistrict.ValueMember = "DISTRICT_CODE"
+        Me.CmbDistrict.DataSource = DS.Tables("DISTRICT_MASTER")
     End Sub
 
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click

@@ -15,8 +15,9 @@ Public Class DonationFormsTests
              idNo & "','" & day & "'," & receipt & ",'" & name & "','TEMPLE','GENERAL'," & amount & ",'Cash','" & DonationCentreCode & "','" & company_code & "'," & status & ")")
     End Sub
 
-    Private Sub Donor(ByVal idNo As String, ByVal name As String, ByVal group As String)
-        Exec(ConSydaraBen, "INSERT INTO SYDARA_DB(ID_NO,REG_DATE,NAME,DISTRICT,GROUP_TYPE,MOB_NO1) VALUES('" & idNo & "','2020-01-01','" & name & "',701,'" & group & "','9000000001')")
+    Private Sub Donor(ByVal idNo As String, ByVal name As String, ByVal group As String, Optional ByVal district As Integer = 0)
+        Exec(ConSydaraBen, "INSERT INTO SYDARA_DB(ID_NO,REG_DATE,NAME,DISTRICT,GROUP_TYPE,MOB_NO1) VALUES('" & idNo & "','2020-01-01','" & name & "'," & district & ",'" & group & "','9000000001')")
+        If district <> 0 Then Exec(ConSydaraBen, "INSERT INTO DISTRICT_MASTER(DISTRICT_CODE,DISTRICT,STATE,COUNTRY,ACTIVE) VALUES(" & district & ",'T7 DISTRICT " & district & "','T7 STATE','INDIA','Y')")
     End Sub
 
     ''' <summary>Runs the action, answering each message box it shows with the button captioned answer, or OK.</summary>
@@ -52,15 +53,15 @@ Public Class DonationFormsTests
         Assert.Equal({"T7CT", "T7CT", "71", "P71"}, {company_code, DonationCentreCode, ReceiptNoPrefixCode, ReceiptNoPrefixTitle})
         Dim MDI As AddressBookMDI = ITDepartment.My.MyProject.Forms.AddressBookMDI
         Assert.True(MDI.Visible)
-        Assert.Contains("TRUST T7CT", MDI.Text)
+        ' Its caption takes the names at the next tick of its scrolling timer.
+        Assert.True(WaitFor(Function() MDI.Text.Contains("TRUST T7CT,CENTRE T7CT,P71")))
         MDI.Dispose()
     End Sub
 
     <Fact>
     Public Sub OptionFormFindsAReceiptAndSavesTheDonorsEdit()
-        Exec(ConSydaraBen, "INSERT INTO DISTRICT_MASTER(DISTRICT_CODE,DISTRICT,STATE,COUNTRY,ACTIVE) VALUES(701,'T7 DISTRICT','T7 STATE','INDIA','Y')")
         UseCodes("T7OF", "T7OF", "72")
-        Donor("T7-OF1", "RAM", "")
+        Donor("T7-OF1", "RAM", "", 701)
         Donation("T7-OF1", 72001, "2020-02-01", "RAM", 500)
         Dim F As New OptionForm
         F.Show()
@@ -82,7 +83,7 @@ Public Class DonationFormsTests
     <Fact>
     Public Sub OptionFormCancelsTheDonationFound()
         UseCodes("T7OC", "T7OC", "73")
-        Donor("T7-OC1", "SITA", "")
+        Donor("T7-OC1", "SITA", "", 702)
         Donation("T7-OC1", 73001, "2020-02-01", "SITA", 700)
         Dim F As New OptionForm
         F.Show()
@@ -126,7 +127,7 @@ Public Class DonationFormsTests
         F.CmbActive.Text = "N"
         F.BtnUpdate.PerformClick()
         Assert.Equal("N", Scalar(ConSydaraBen, "SELECT ACTIVE FROM DONATE_TO_MASTER WHERE DONATE_TO='T7 RENAMED'"))
-        Assert.Equal(0, Scalar(ConSydaraBen, "SELECT COUNT(*) FROM DONATE_TO_MASTER WHERE DONATE_TO='T7 OLD'"))
+        Assert.Equal(0, CInt(Scalar(ConSydaraBen, "SELECT COUNT(*) FROM DONATE_TO_MASTER WHERE DONATE_TO='T7 OLD'")))
         F.Close()
     End Sub
 
@@ -222,5 +223,13 @@ Public Class DonationFormsTests
         F.BtnSave.PerformClick()
         Assert.False(ITDepartment.My.MySettings.Default.SMSService)
         ITDepartment.My.MySettings.Default.SMSService = True
+        ' Mono's Save writes every user setting to the test run's user.config, the connection
+        ' strings blank, which later runs would read over App.config: the file goes.
+        Dim Root As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
+        For Each Company As String In IO.Directory.GetDirectories(Root)
+            For Each Dir As String In IO.Directory.GetDirectories(Company, "ITDepartment.Tests*")
+                IO.Directory.Delete(Dir, True)
+            Next
+        Next
     End Sub
 End Class
