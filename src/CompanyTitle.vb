@@ -31,10 +31,10 @@ Public Class CompanyTitle
 
     ''' <summary>
     ''' Each centre has its own receipt number prefixes (RECEIPT_NO_PREFIX_MASTER), so the list
-    ''' follows the centre.
+    ''' follows the centre. The code comes as text, as ReceiptNoPrefixCode holds it.
     ''' </summary>
     Private Sub CmbCentre_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbCentre.SelectedIndexChanged
-        LoadCombo(CmbPrefix, "SELECT RECEIPT_NO_PREFIX_CODE,RECEIPT_NO_PREFIX_TITLE FROM RECEIPT_NO_PREFIX_MASTER WHERE ACTIVE='Y' AND DONATION_CENTRE_CODE=@CENTRE_CODE ORDER BY RECEIPT_NO_PREFIX_CODE", "RECEIPT_NO_PREFIX_TITLE", "RECEIPT_NO_PREFIX_CODE", CmbCentre.SelectedValue & "")
+        LoadCombo(CmbPrefix, "SELECT CAST(RECEIPT_NO_PREFIX_CODE AS VARCHAR(10)) AS RECEIPT_NO_PREFIX_CODE,RECEIPT_NO_PREFIX_TITLE FROM RECEIPT_NO_PREFIX_MASTER WHERE ACTIVE='Y' AND DONATION_CENTRE_CODE=@CENTRE_CODE ORDER BY RECEIPT_NO_PREFIX_TITLE", "RECEIPT_NO_PREFIX_TITLE", "RECEIPT_NO_PREFIX_CODE", CmbCentre.SelectedValue & "")
     End Sub
 
     Private Sub BtnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOK.Click

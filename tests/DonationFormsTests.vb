@@ -55,6 +55,11 @@ Public Class DonationFormsTests
         Assert.True(MDI.Visible)
         ' Its caption takes the names at the next tick of its scrolling timer.
         Assert.True(WaitFor(Function() MDI.Text.Contains("TRUST T7CT,CENTRE T7CT,P71")))
+        ' Opened again from the MDI's Connection menu, it shows the current choice.
+        Dim Again As New CompanyTitle
+        Again.MdiParent = MDI
+        Again.Show()
+        Assert.Equal("P71", Again.CmbPrefix.Text)
         MDI.Dispose()
     End Sub
 
