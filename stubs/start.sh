@@ -4,3 +4,5 @@
 set -eu
 cd "$(dirname "$0")"
 bash SqlServer/start.sh
+bash SmsGateway/start.sh
+bash MailServer/start.sh
