@@ -1,0 +1,87 @@
+' Tests of the program's SMS and mail sending, against the stand-ins of the SMS gateway and the mail
+' server (stubs/SmsGateway, stubs/MailServer, started by stubs/start.sh), reading what each recorded.
+Imports System.IO
+
+Public Class ServicesTests
+    Private Shared ReadOnly Root As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
+    Private Shared ReadOnly RunFolder As String = If(Environment.GetEnvironmentVariable("ITDEPT_RUN"), Path.Combine(Root, ".run"))
+
+    ''' <summary>A value from a stand-in's settings file (name=value lines).</summary>
+    Private Shared Function Conf(ByVal file As String, ByVal name As String) As String
+        Return IO.File.ReadAllLines(Path.Combine(Root, "stubs", file)).First(Function(L) L.StartsWith(name & "=")).Substring(name.Length + 1).Trim
+    End Function
+
+    ''' <summary>Runs act while a timer presses Yes or OK on the message boxes it opens.</summary>
+    Private Shared Sub AnsweringYes(ByVal act As Action)
+        Dim Tm As New Timer With {.Interval = 100}
+        AddHandler Tm.Tick, Sub()
+                                For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
+                                    If F.Modal Then
+                                        Dim B = F.Controls.OfType(Of Button).FirstOrDefault(Function(C) C.Text.Replace("&", "") = "Yes" Or C.Text.Replace("&", "") = "OK")
+                                        If B IsNot Nothing Then B.PerformClick()
+                                    End If
+                                Next
+                            End Sub
+        Tm.Start()
+        Try
+            act()
+        Finally
+            Tm.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SmsGoesOutThroughTheProxyAndItsStatusComesBack()
+        Dim S = "SmsGateway/SmsGateway.conf"
+        Dim Values As New Dictionary(Of String, String) From {
+            {"[PROXY SETTING]", "On"}, {"[PROXY IP]", "127.0.0.1"}, {"[PROXY PORT]", Conf(S, "port")},
+            {"[PROXY USER NAME]", Conf(S, "proxy_user")}, {"[PROXY PASSWORD]", Conf(S, "proxy_pass")},
+            {"[SMS LOGIN ID]", Conf(S, "sms_user")}, {"[SMS PASSWORD]", Conf(S, "sms_pass")}, {"[SMS GATEWAY]", "TESTGW"}}
+        For Each KV In Values
+            SaveSoftwareSetting("SIS Setting", KV.Key, {"SMS", KV.Value})
+        Next
+        NetLogin()
+        USERCODE = "T90"
+        Dim F As New SendMessage
+        F.TxtMessageTitle.Text = "EYEHSP"
+        F.TxtSMS.Text = "Eye camp on Sunday " & Guid.NewGuid.ToString("N").Substring(0, 8)
+        F.DGVContact.Columns.Add("DONATOR_NAME", "Name")
+        F.DGVContact.Rows.Add(True, "Test Donor")
+
+        Assert.Equal("OK", F.SendingSMS2("9812345678", "91", 0))
+        Dim Id = F.TxtMessageSendSuccess.Text.Substring(F.TxtMessageSendSuccess.Text.LastIndexOf("=") + 1)
+        Dim Rec = File.ReadAllLines(Path.Combine(RunFolder, "sms", "messages.tsv")).Select(Function(L) L.Split(vbTab)).Single(Function(R) R(0) = Id)
+        Assert.Equal({"919812345678", "EYEHSP", "TESTGW", F.TxtSMS.Text}, {Rec(3), Rec(4), Rec(5), Rec(6)})
+        Assert.Equal("9812345678", Scalar(ConSydaraBen, "SELECT MOB_NO FROM SMS_DETAIL_MASTER WHERE TRANSACTION_ID='" & Id & "'"))
+
+        ' The donation form's status button asks the gateway about that transaction id.
+        Dim D As New Sydara
+        D.TxtTransactionID.Text = Id
+        GetType(Sydara).GetMethod("BtnStatus_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(D, {D.BtnStatus, EventArgs.Empty})
+        Assert.Equal("SUBMITTED to 919812345678 at " & Rec(1), D.TxtStatus.Text)
+    End Sub
+
+    <Fact>
+    Public Sub MailFromEmailMessangerReachesTheMailServer()
+        Dim Account = Conf("MailServer/MailServer.conf", "account").Split(" "c)
+        Exec(ConSydaraBen, "DELETE FROM EMAIL_ID_MASTER WHERE EMAIL_FROM='" & Account(0) & "'")
+        Exec(ConSydaraBen, "INSERT INTO EMAIL_ID_MASTER(EMAIL_FROM,SENDER_NAME,PASS,PORT,HOST,ACTIVE) VALUES('" & Account(0) & "','Eye Hospital','" &
+             Account(1) & "','" & Conf("MailServer/MailServer.conf", "port") & "','127.0.0.1','Y')")
+        Exec(ConSydaraBen, "DELETE FROM MEMBER_DETAIL WHERE EMAIL_ID='mail.tester@example.org'")
+        Exec(ConSydaraBen, "INSERT INTO MEMBER_DETAIL(MEMBER_NAME_TITLE,MEMBER_NAME,MEMBER_SURNAME,MEMBERSHIP_CATEGORY_CODE,EMAIL_ID) VALUES('Mr','Mail','Tester',1,'mail.tester@example.org')")
+        Dim F As New EmailMessanger
+        F.Show()
+        Assert.True(WaitFor(Function() F.CmbEmailFrom.Items.Count > 0 AndAlso F.DataGridView1.Rows.Count > 1))
+        F.CmbEmailFrom.SelectedIndex = F.CmbEmailFrom.FindStringExact(Account(0))
+        F.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(R) Convert.ToString(R.Cells("EMAIL_ID").Value) = "mail.tester@example.org").Cells(0).Value = True
+        Dim Subject = "Eye camp " & Guid.NewGuid.ToString("N").Substring(0, 8)
+        F.TxtSubject.Text = Subject
+        F.TxtEmailBody.Text = "See you there."
+
+        AnsweringYes(Sub() F.BtnSend.PerformClick())
+        F.Close()
+        Dim Mail = Directory.GetFiles(Path.Combine(RunFolder, "mail")).Select(AddressOf File.ReadAllText).Single(Function(M) M.Contains("Subject: " & Subject))
+        Assert.Contains("X-Envelope-To: mail.tester@example.org", Mail)
+        Assert.Contains("From: ""Eye Hospital"" <" & Account(0) & ">", Mail)
+    End Sub
+End Class
