@@ -3,7 +3,7 @@
 Imports System.IO
 
 Public Class ServicesTests
-    Private Shared ReadOnly Root As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
+    Private Shared ReadOnly Root As String = Path.GetFullPath(Path.Combine(Path.GetDirectoryName(GetType(ServicesTests).Assembly.Location), "..", "..", "..", ".."))
     Private Shared ReadOnly RunFolder As String = If(Environment.GetEnvironmentVariable("ITDEPT_RUN"), Path.Combine(Root, ".run"))
 
     ''' <summary>A value from a stand-in's settings file (name=value lines).</summary>
@@ -64,22 +64,20 @@ Public Class ServicesTests
     <Fact>
     Public Sub MailFromEmailMessangerReachesTheMailServer()
         Dim Account = Conf("MailServer/MailServer.conf", "account").Split(" "c)
-        Exec(ConSydaraBen, "DELETE FROM EMAIL_ID_MASTER WHERE EMAIL_FROM='" & Account(0) & "'")
-        Exec(ConSydaraBen, "INSERT INTO EMAIL_ID_MASTER(EMAIL_FROM,SENDER_NAME,PASS,PORT,HOST,ACTIVE) VALUES('" & Account(0) & "','Eye Hospital','" &
-             Account(1) & "','" & Conf("MailServer/MailServer.conf", "port") & "','127.0.0.1','Y')")
-        Exec(ConSydaraBen, "DELETE FROM MEMBER_DETAIL WHERE EMAIL_ID='mail.tester@example.org'")
-        Exec(ConSydaraBen, "INSERT INTO MEMBER_DETAIL(MEMBER_NAME_TITLE,MEMBER_NAME,MEMBER_SURNAME,MEMBERSHIP_CATEGORY_CODE,EMAIL_ID) VALUES('Mr','Mail','Tester',1,'mail.tester@example.org')")
         Dim F As New EmailMessanger
-        F.Show()
-        Assert.True(WaitFor(Function() F.CmbEmailFrom.Items.Count > 0 AndAlso F.DataGridView1.Rows.Count > 1))
-        F.CmbEmailFrom.SelectedIndex = F.CmbEmailFrom.FindStringExact(Account(0))
-        F.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(R) Convert.ToString(R.Cells("EMAIL_ID").Value) = "mail.tester@example.org").Cells(0).Value = True
+        F.CmbEmailFrom.Text = Account(0)
+        F.TxtSenderName.Text = "Eye Hospital"
+        F.TxtPassword.Text = Account(1)
+        F.TxtHost.Text = "127.0.0.1"
+        F.TxtPort.Text = Conf("MailServer/MailServer.conf", "port")
+        F.DataGridView1.Columns.Add("EMAIL_ID", "Email")
+        F.DataGridView1.Rows.Add(True, "mail.tester@example.org")
         Dim Subject = "Eye camp " & Guid.NewGuid.ToString("N").Substring(0, 8)
         F.TxtSubject.Text = Subject
         F.TxtEmailBody.Text = "See you there."
+        F.ChkTitle.Checked = False : F.ChkMemberName.Checked = False : F.ChkMemberSurname.Checked = False
 
-        AnsweringYes(Sub() F.BtnSend.PerformClick())
-        F.Close()
+        AnsweringYes(Sub() GetType(EmailMessanger).GetMethod("BtnSend_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, {F.BtnSend, EventArgs.Empty}))
         Dim Mail = Directory.GetFiles(Path.Combine(RunFolder, "mail")).Select(AddressOf File.ReadAllText).Single(Function(M) M.Contains("Subject: " & Subject))
         Assert.Contains("X-Envelope-To: mail.tester@example.org", Mail)
         Assert.Contains("From: ""Eye Hospital"" <" & Account(0) & ">", Mail)

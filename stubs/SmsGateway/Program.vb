@@ -1,10 +1,10 @@
 ' Stand-in for the SMS gateway (sms.mobile-media.in) for this project. It listens on 127.0.0.1 as the
 ' HTTP proxy that the program's proxy setting (or http_proxy) names, and answers the gateway's own
-' calls itself (on "port" it asks the proxy login; on "direct_port", which http_proxy names when the
-' program's proxy setting is off, it asks none, as the open line out would): api/sendsms.php records the message and answers "Transaction ID: <id>",
-' api/querystatus.php answers that message's status; a bad login, a missing number or text, an
-' unknown id get an error line. Messages go to <run folder>/sms/messages.tsv, one a line:
-' id, time, status, number, sender id, gateway, text.
+' calls itself: on "port" it asks the proxy login, on "direct_port" (the open way out that http_proxy
+' names when the program's proxy setting is off) none. api/sendsms.php records the message and
+' answers "Transaction ID: <id>"; api/querystatus.php answers that message's status; a bad login, a
+' missing number or text, an unknown id get an error line. Messages go to <run folder>/sms/messages.tsv,
+' one a line: id, time, status, number, sender id, gateway, text.
 ' Usage: SmsGatewayStandIn <settings file> <run folder>
 Imports System.IO
 Imports System.Net
