@@ -38,7 +38,7 @@ Public Class ServicesTests
             {"[PROXY USER NAME]", Conf(S, "proxy_user")}, {"[PROXY PASSWORD]", Conf(S, "proxy_pass")},
             {"[SMS LOGIN ID]", Conf(S, "sms_user")}, {"[SMS PASSWORD]", Conf(S, "sms_pass")}, {"[SMS GATEWAY]", "TESTGW"}}
         For Each KV In Values
-            SaveSoftwareSetting("SIS Setting", KV.Key, {"SMS", KV.Value})
+            SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, KV.Key, {"SMS", KV.Value})
         Next
         NetLogin()
         USERCODE = "T90"
