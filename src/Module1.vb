@@ -155,6 +155,10 @@ Public Module Module1
             Case "OPDCashDetail" : DGV = OPDCashDetail.DataGridView1
             Case "OperatorWiseDischargeReport" : DGV = OperatorWiseDischargeReport.DataGridView1
             Case "ReportGeneration" : DGV = ReportGeneration.DataGridView1
+            Case "FrmDonationReport" : DGV = FrmDonationReport.DataGridView1
+            Case "AmountByReport" : DGV = AmountByReport.DataGridView1
+            Case "GroupWiseDonator_Report" : DGV = GroupWiseDonator_Report.DataGridView1
+            Case "NamewiseDonationReport" : DGV = CType(AddressBookMDI.ActiveMdiChild, EVTELIO.NamewiseDonationReport).DataGridView1
             Case Else : Exit Sub
         End Select
         Dim Sfile As New SaveFileDialog

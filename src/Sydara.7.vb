@@ -54,7 +54,7 @@ Partial Public Class Sydara
         Dim MyProxy As WebProxy = New WebProxy(ProxyIP, ProxyPort)
         MyProxy.Credentials = New NetworkCredential(NetUserName, NetPassword)
         Dim dSendMSG As New Object
-        dSendMSG = System.Net.WebRequest.Create("http://sms.mobile-media.in/api/querystatus.php?usr=YOUR_SMS_USER&pass=YOUR_SMS_PASSWORD&msgid=" & Me.TxtTransactionID.Text)
+        dSendMSG = System.Net.WebRequest.Create("http://sms.mobile-media.in/api/querystatus.php?usr=" & SMSLoginID & "&pass=" & SMSLoginPass & "&msgid=" & Me.TxtTransactionID.Text)
         ' The proxy is used only when VarProxySetting is exactly "On".
         If VarProxySetting = "On" Then dSendMSG.Proxy = MyProxy
         Dim Response As System.Net.WebResponse = dSendMSG.GetResponse()
