@@ -13,7 +13,9 @@ Public Class SharedFormsTests
                                     If F.GetType.Name = "MessageBoxForm" Then
                                         F.Close()
                                     ElseIf TypeOf F Is T AndAlso F.Modal AndAlso act IsNot Nothing Then
-                                        Dim A = act : act = Nothing : A(F)
+                                        Dim A = act : act = Nothing
+                                        ' Run from the message loop, so this timer still ticks in its message boxes.
+                                        F.BeginInvoke(Sub() A(F))
                                     End If
                                 Next
                             End Sub
@@ -80,7 +82,7 @@ Public Class SharedFormsTests
         Forms.MDIEmailSmsSystem.Show()
         Forms.MDIEmailSmsSystem.AboutTSM.PerformClick()
         Assert.Same(Forms.MDIEmailSmsSystem, Forms.AboutESAS.MdiParent)
-        Assert.Equal("Version " & GetType(AboutESAS).Assembly.GetName.Version.ToString, Forms.AboutESAS.LblVersion.Text)
+        Assert.Equal("Version " & Global.ITDepartment.My.MyProject.Application.Info.Version.ToString, Forms.AboutESAS.LblVersion.Text)
         Forms.AboutESAS.Close()
     End Sub
 
