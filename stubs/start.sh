@@ -1,6 +1,6 @@
 #!/usr/bin/env bash
 # Starts the stand-ins that the program talks to on this machine: the SQL Server stand-in (with
-# its PostgreSQL). A second run finds them running.
+# its PostgreSQL), the SMS gateway and the mail server. A second run finds them running.
 set -eu
 cd "$(dirname "$0")"
 bash SqlServer/start.sh

@@ -6,6 +6,7 @@ cd "$(dirname "$0")/.."
 need=""
 command -v mono >/dev/null || need="$need mono-complete"
 command -v xvfb-run >/dev/null || need="$need xvfb xauth"
+command -v openssl >/dev/null || need="$need openssl"
 [ -x /usr/lib/postgresql/15/bin/pg_ctl ] || need="$need postgresql"
 if [ -n "$need" ]; then
   apt-get update -qq && DEBIAN_FRONTEND=noninteractive apt-get install -y -qq $need >/dev/null
@@ -14,4 +15,4 @@ bash stubs/start.sh
 dotnet build tests/ITDepartment.Tests.vbproj -c Debug -nologo -v q
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 cd tests/bin/Debug/net48
-LANG=en_GB.UTF-8 LC_ALL=en_GB.UTF-8 MONO_IOMAP=all xvfb-run -a mono "$runner" ITDepartment.Tests.dll -parallel none -noshadow -noappdomain
+LANG=en_GB.UTF-8 LC_ALL=en_GB.UTF-8 MONO_IOMAP=all xvfb-run -a mono "$runner" ITDepartment.Tests.dll -parallel none -noshadow
