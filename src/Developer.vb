@@ -50,9 +50,9 @@ Public Class Developer
     End Sub
 
     Private Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer3.Tick
-        ' Each 150 ms tick adds 4. Timer1 sets the bar to 100 and stops this timer when loading
-        ' ends.
-        ProgressBar1.Value += 4
+        ' Each 150 ms tick adds 4, up to the maximum that the 26th tick would pass before Timer1
+        ' sets the bar to 100 and stops this timer when loading ends.
+        ProgressBar1.Value = Math.Min(ProgressBar1.Maximum, ProgressBar1.Value + 4)
 
     End Sub
 
