@@ -52,10 +52,10 @@ Public Class ChangePassword
             Con.Close()
         End Try
         MessageBox.Show("Password of " & CmbUserName.Text & " has been successfully changed !", "Saved !", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        Me.Close()
+        Me.Dispose()
     End Sub
 
     Private Sub BtnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClose.Click
-        Me.Close()
+        Me.Dispose()
     End Sub
 End Class

@@ -21,10 +21,11 @@ Public Class NPCBAccountSetting
         IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(NPCBFile.Replace("\", IO.Path.DirectorySeparatorChar)))
         IO.File.WriteAllLines(NPCBFile, {TxtUserID.Text.Trim, TxtPassword.Text})
         MessageBox.Show("NPCB account has been saved !", "Saved !", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        Me.Close()
+        Me.Dispose()
     End Sub
 
     Private Sub BtnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClose.Click
-        Me.Close()
+        ' Disposed, not hidden, as the callers' ShowDialog leaves it (Escape also comes here).
+        Me.Dispose()
     End Sub
 End Class

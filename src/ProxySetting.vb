@@ -26,10 +26,11 @@ Public Class ProxySetting
         ' The senders read the globals, so they take the new proxy at once.
         NetLogin()
         MessageBox.Show("Setting successfully Apply !", "Saved !", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        Me.Close()
+        Me.Dispose()
     End Sub
 
     Private Sub BtnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClose.Click
-        Me.Close()
+        ' Disposed, not hidden, as the callers' ShowDialog leaves it (Escape also comes here).
+        Me.Dispose()
     End Sub
 End Class
