@@ -1,0 +1,74 @@
+Imports System.Data.SqlClient
+''' <summary>
+''' Master of the authorities who allow a free, subsidised, refunded or cancelled order
+''' (AUTHORITY_MASTER): the active rows are the lists of Patient_Registration and RefundOrder. The
+''' name is the key: a clicked grid row loads into the boxes, and Update renames that row.
+''' </summary>
+Public Class Authority_Master
+    Dim OldName As String = ""
+
+    Private Sub Authority_Master_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        CmbActive.SelectedIndex = 0
+        GridData()
+    End Sub
+
+    Private Sub GridData()
+        SQL = "SELECT AUTHOR_NAME,ACTIVE FROM AUTHORITY_MASTER ORDER BY AUTHOR_NAME"
+        Dim Da As New SqlDataAdapter(SQL, ConOptical)
+        Dim Dt As New DataTable
+        Da.Fill(Dt)
+        DataGridView1.DataSource = Dt
+    End Sub
+
+    Private Sub DataGridView1_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
+        OldName = DataGridView1.CurrentRow.Cells(0).Value.ToString
+        TxtName.Text = Trim(OldName)
+        CmbActive.Text = Trim(DataGridView1.CurrentRow.Cells(1).Value.ToString)
+        BtnUpdate.Enabled = True
+    End Sub
+
+    Private Sub BtnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAdd.Click
+        SaveRow("INSERT INTO AUTHORITY_MASTER(AUTHOR_NAME,ACTIVE) VALUES(@NAME,@ACTIVE)")
+    End Sub
+
+    Private Sub BtnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUpdate.Click
+        SaveRow("UPDATE AUTHORITY_MASTER SET AUTHOR_NAME=@NAME,ACTIVE=@ACTIVE WHERE AUTHOR_NAME=@OLD_NAME")
+    End Sub
+
+    ''' <summary>
+    ''' A name already in the list breaks the table's key: the error is shown and nothing is saved.
+    ''' </summary>
+    Private Sub SaveRow(ByVal Query As String)
+        If Trim(TxtName.Text) = "" Then
+            MessageBox.Show("Please Enter Authority Name", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            TxtName.Focus()
+            Exit Sub
+        End If
+        Dim Cmd As New SqlCommand(Query, ConOptical)
+        Cmd.Parameters.AddWithValue("@NAME", Trim(TxtName.Text))
+        Cmd.Parameters.AddWithValue("@ACTIVE", CmbActive.Text)
+        If Query.Contains("@OLD_NAME") Then Cmd.Parameters.AddWithValue("@OLD_NAME", OldName)
+        ConOptical.Open()
+        Try
+            Cmd.ExecuteNonQuery()
+        Catch ex As SqlException
+            MessageBox.Show("Authority Name not saved: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        Finally
+            ConOptical.Close()
+        End Try
+        BtnClear_Click(Nothing, Nothing)
+    End Sub
+
+    Private Sub BtnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClear.Click
+        TxtName.Clear()
+        OldName = ""
+        BtnUpdate.Enabled = False
+        GridData()
+    End Sub
+
+    Private Sub BtnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClose.Click
+        Me.Close()
+    End Sub
+End Class

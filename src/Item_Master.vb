@@ -1,0 +1,74 @@
+Imports System.Data.SqlClient
+''' <summary>
+''' Master of the stock item types (ITEM_MASTER: FRAME, FITTED, GLASS): the active rows are the item
+''' lists of StockEntry, DamageEntry and StockReport, and the item is the ITEM_NAME of STOCK_STATUS.
+''' The item is the key: a clicked grid row loads into the boxes, and Update renames that row.
+''' </summary>
+Public Class Item_Master
+    Dim OldName As String = ""
+
+    Private Sub Item_Master_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        CmbActive.SelectedIndex = 0
+        GridData()
+    End Sub
+
+    Private Sub GridData()
+        SQL = "SELECT ITEM_NAME,ACTIVE FROM ITEM_MASTER ORDER BY ITEM_NAME"
+        Dim Da As New SqlDataAdapter(SQL, ConOptical)
+        Dim Dt As New DataTable
+        Da.Fill(Dt)
+        DataGridView1.DataSource = Dt
+    End Sub
+
+    Private Sub DataGridView1_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
+        OldName = DataGridView1.CurrentRow.Cells(0).Value.ToString
+        TxtName.Text = Trim(OldName)
+        CmbActive.Text = Trim(DataGridView1.CurrentRow.Cells(1).Value.ToString)
+        BtnUpdate.Enabled = True
+    End Sub
+
+    Private Sub BtnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAdd.Click
+        SaveRow("INSERT INTO ITEM_MASTER(ITEM_NAME,ACTIVE) VALUES(@NAME,@ACTIVE)")
+    End Sub
+
+    Private Sub BtnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUpdate.Click
+        SaveRow("UPDATE ITEM_MASTER SET ITEM_NAME=@NAME,ACTIVE=@ACTIVE WHERE ITEM_NAME=@OLD_NAME")
+    End Sub
+
+    ''' <summary>
+    ''' An item already in the list breaks the table's key: the error is shown and nothing is saved.
+    ''' </summary>
+    Private Sub SaveRow(ByVal Query As String)
+        If Trim(TxtName.Text) = "" Then
+            MessageBox.Show("Please Enter Item Type", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            TxtName.Focus()
+            Exit Sub
+        End If
+        Dim Cmd As New SqlCommand(Query, ConOptical)
+        Cmd.Parameters.AddWithValue("@NAME", Trim(TxtName.Text))
+        Cmd.Parameters.AddWithValue("@ACTIVE", CmbActive.Text)
+        If Query.Contains("@OLD_NAME") Then Cmd.Parameters.AddWithValue("@OLD_NAME", OldName)
+        ConOptical.Open()
+        Try
+            Cmd.ExecuteNonQuery()
+        Catch ex As SqlException
+            MessageBox.Show("Item Type not saved: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        Finally
+            ConOptical.Close()
+        End Try
+        BtnClear_Click(Nothing, Nothing)
+    End Sub
+
+    Private Sub BtnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClear.Click
+        TxtName.Clear()
+        OldName = ""
+        BtnUpdate.Enabled = False
+        GridData()
+    End Sub
+
+    Private Sub BtnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClose.Click
+        Me.Close()
+    End Sub
+End Class
