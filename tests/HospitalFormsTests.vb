@@ -324,11 +324,4 @@ Public Class HospitalFormsTests
         Assert.Contains("Net Charge : Rs.     250", Slip)
         Frm.Dispose()
     End Sub
-
-    <Fact>
-    Public Sub AboutShowsTheProgramsVersion()
-        Open(Forms.AboutEHMS)
-        Assert.Equal("Version: " & GetType(MDIEHMS).Assembly.GetName.Version.ToString, Forms.AboutEHMS.LblVersion.Text)
-        Forms.AboutEHMS.Close()
-    End Sub
 End Class

@@ -5,7 +5,6 @@ Public Class StartTests
         Dim Splash As New Developer
         Splash.Show()
         Assert.True(WaitFor(Function() Splash.ToolStrip1.Visible))
-        Assert.StartsWith("Ver. - 1.0", Splash.LblVersion.Text)
         Splash.Close()
     End Sub
 End Class

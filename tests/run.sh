@@ -11,8 +11,12 @@ command -v openssl >/dev/null || need="$need openssl"
 if [ -n "$need" ]; then
   apt-get update -qq && DEBIAN_FRONTEND=noninteractive apt-get install -y -qq $need >/dev/null
 fi
+bash stubs/SqlServer/start.sh --reset
 bash stubs/start.sh
 dotnet build tests/ITDepartment.Tests.vbproj -c Debug -nologo -v q
-runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
+# The runner runs in the tests' folder with their config as its own, without app domains: the
+# program's settings come from that config, and no domain unload finalizes the forms.
 cd tests/bin/Debug/net48
-LANG=en_GB.UTF-8 LC_ALL=en_GB.UTF-8 MONO_IOMAP=all xvfb-run -a mono "$runner" ITDepartment.Tests.dll -parallel none -noshadow
+cp ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/{xunit.console.exe,xunit.abstractions.dll,xunit.runner.utility.net452.dll,xunit.runner.reporters.net452.dll} .
+cp ITDepartment.Tests.dll.config xunit.console.exe.config
+LANG=en_GB.UTF-8 LC_ALL=en_GB.UTF-8 MONO_IOMAP=all xvfb-run -a mono xunit.console.exe ITDepartment.Tests.dll -parallel none -noshadow -noappdomain -verbose
