@@ -1,7 +1,9 @@
 Imports System.Data.SqlClient
 ''' <summary>
-''' Master of the stock item types (ITEM_MASTER: FRAME, FITTED, GLASS): the active rows are the item
-''' lists of StockEntry, DamageEntry and StockReport, and the item is the ITEM_NAME of STOCK_STATUS.
+''' Master of the stock item types (ITEM_MASTER, e.g. FRAME and FITTED, the items Patient_Registration
+''' issues from stock): the active rows are the item lists of StockEntry, DamageEntry and StockReport,
+''' and the item is the ITEM_NAME of STOCK_STATUS; StockEntry lists the articles of FRAME, FITTED and
+''' GLASS from their masters.
 ''' The item is the key: a clicked grid row loads into the boxes, and Update renames that row.
 ''' </summary>
 Public Class Item_Master
