@@ -370,3 +370,10 @@ CREATE TABLE SOFTWARE_UPDATE_DETAIL (
     PRIMARY KEY (SOFTWARE_CODE, VERSION)
 )
 GO
+
+-- Stock item types (Item_Master); StockEntry, DamageEntry and StockReport list the active ones.
+CREATE TABLE ITEM_MASTER (
+    ITEM_NAME VARCHAR(20) NOT NULL PRIMARY KEY,
+    ACTIVE CHAR(1) NOT NULL DEFAULT 'Y'
+)
+GO

@@ -158,6 +158,14 @@ Public Module Module1
             Case "FrmDonationReport" : DGV = FrmDonationReport.DataGridView1
             Case "AmountByReport" : DGV = AmountByReport.DataGridView1
             Case "GroupWiseDonator_Report" : DGV = GroupWiseDonator_Report.DataGridView1
+            Case "DispenseReport" : DGV = DispenseReport.DataGridView1
+            Case "ItemwiseDispenseReport" : DGV = ItemwiseDispenseReport.DataGridView1
+            Case "DispenseAnalysis" : DGV = DispenseAnalysis.DataGridView1
+            Case "RefundReport" : DGV = RefundReport.DataGridView1
+            Case "FEEDBACK_REPORT" : DGV = FEEDBACK_REPORT.DataGridView1
+            Case "UndeliveredAmountReport" : DGV = UndeliveredAmountReport.DataGridView1
+            Case "ReturnStockReport" : DGV = ReturnStockReport.DataGridView1
+            Case "StockReport" : DGV = StockReport.DataGridView1
             Case "NamewiseDonationReport" : DGV = CType(AddressBookMDI.ActiveMdiChild, EVTELIO.NamewiseDonationReport).DataGridView1
             Case Else : Exit Sub
         End Select

@@ -15,8 +15,10 @@ bash stubs/SqlServer/start.sh --reset
 bash stubs/start.sh
 dotnet build tests/ITDepartment.Tests.vbproj -c Debug -nologo -v q
 # The runner runs in the tests' folder with their config as its own, without app domains: the
-# program's settings come from that config, and no domain unload finalizes the forms.
+# program's settings come from that config, and no domain unload finalizes the forms. The
+# settings that tests save go to a folder of this run's own.
 cd tests/bin/Debug/net48
 cp ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/{xunit.console.exe,xunit.abstractions.dll,xunit.runner.utility.net452.dll,xunit.runner.reporters.net452.dll} .
 cp ITDepartment.Tests.dll.config xunit.console.exe.config
-LANG=en_GB.UTF-8 LC_ALL=en_GB.UTF-8 MONO_IOMAP=all xvfb-run -a mono xunit.console.exe ITDepartment.Tests.dll -parallel none -noshadow -noappdomain -verbose
+rm -rf appdata
+XDG_DATA_HOME=$PWD/appdata LANG=en_GB.UTF-8 LC_ALL=en_GB.UTF-8 MONO_IOMAP=all xvfb-run -a mono xunit.console.exe ITDepartment.Tests.dll -parallel none -noshadow -noappdomain -verbose
