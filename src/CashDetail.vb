@@ -27,7 +27,7 @@ Public Class CashDetail
         SQL &= "ORDER BY C.DATE,C.RECEIPT_NO"
         Dim Da As New SqlDataAdapter(SQL, ConSNC)
         Da.SelectCommand.Parameters.AddWithValue("@SEARCH", TxtSearch.Text.Trim)
-        Da.SelectCommand.Parameters.AddWithValue("@DATE", ServerDate.Date)
+        If RdbTodayDetail.Checked Then Da.SelectCommand.Parameters.AddWithValue("@DATE", ServerDate.Date)
         Dim Dt As New DataTable
         Da.Fill(Dt)
         DataGridView1.DataSource = Dt

@@ -21,4 +21,13 @@ cd tests/bin/Debug/net48
 cp ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/{xunit.console.exe,xunit.abstractions.dll,xunit.runner.utility.net452.dll,xunit.runner.reporters.net452.dll} .
 cp ITDepartment.Tests.dll.config xunit.console.exe.config
 rm -rf appdata
-XDG_DATA_HOME=$PWD/appdata LANG=en_GB.UTF-8 LC_ALL=en_GB.UTF-8 MONO_IOMAP=all xvfb-run -a mono xunit.console.exe ITDepartment.Tests.dll -parallel none -noshadow -noappdomain -verbose
+# Each test class runs in a process of its own, as the program would start afresh: the forms'
+# default instances and the module's globals are not handed from one class to the next. All
+# run on one virtual display.
+export XDG_DATA_HOME=$PWD/appdata LANG=en_GB.UTF-8 LC_ALL=en_GB.UTF-8 MONO_IOMAP=all
+classes=$(grep -l "<Fact>\|<Theory>" ../../../*.vb | xargs -n1 basename | sed 's/\.vb$//' | tr '\n' ' ')
+xvfb-run -a -s "-screen 0 1280x1024x24" bash -c 'failed=0
+for class in '"$classes"'; do
+  mono xunit.console.exe ITDepartment.Tests.dll -parallel none -noshadow -noappdomain -verbose -class "ITDepartment.Tests.$class" || failed=1
+done
+exit $failed'
