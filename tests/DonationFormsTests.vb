@@ -20,27 +20,6 @@ Public Class DonationFormsTests
         If district <> 0 Then Exec(ConSydaraBen, "INSERT INTO DISTRICT_MASTER(DISTRICT_CODE,DISTRICT,STATE,COUNTRY,ACTIVE) VALUES(" & district & ",'T7 DISTRICT " & district & "','T7 STATE','INDIA','Y')")
     End Sub
 
-    ''' <summary>Runs the action, answering each message box it shows with the button captioned answer, or OK.</summary>
-    Private Sub Answering(ByVal answer As String, ByVal action As Action)
-        Dim T As New Timer With {.Interval = 200}
-        AddHandler T.Tick, Sub()
-                               For Each F As Form In Application.OpenForms
-                                   For Each C As Control In F.Controls
-                                       If TypeOf C Is Button AndAlso F.Modal AndAlso (C.Text.Replace("&", "") = answer Or C.Text.Replace("&", "") = "OK") Then
-                                           CType(C, Button).PerformClick()
-                                           Exit Sub
-                                       End If
-                                   Next
-                               Next
-                           End Sub
-        T.Start()
-        Try
-            action()
-        Finally
-            T.Stop()
-        End Try
-    End Sub
-
     <Fact>
     Public Sub CompanyTitleSetsTheCodesAndOpensTheDonationModule()
         UseCodes("T7CT", "T7CT", "71")
@@ -79,7 +58,7 @@ Public Class DonationFormsTests
         Assert.False(F.TxtName.Enabled)
         F.BtnEnable.PerformClick()
         F.TxtName.Text = "RAM KUMAR"
-        Answering("Yes", Sub() F.Btn_Save.PerformClick())
+        Answering(DialogResult.Yes, Sub() F.Btn_Save.PerformClick())
         Assert.Equal("RAM KUMAR", Scalar(ConSydaraBen, "SELECT NAME FROM SYDARA_DB WHERE ID_NO='T7-OF1'"))
         Assert.False(F.TxtName.Enabled)
         F.Close()
@@ -95,7 +74,7 @@ Public Class DonationFormsTests
         F.Btn_Cancel.Enabled = True : F.Btn_Save.Enabled = False : F.BtnEnable.Enabled = False
         F.TxtRecieptNo1.Text = "001"
         F.Button13.PerformClick()
-        Answering("Yes", Sub() F.Btn_Cancel.PerformClick())
+        Answering(DialogResult.Yes, Sub() F.Btn_Cancel.PerformClick())
         Assert.Equal("CANCEL", Scalar(ConSydaraBen, "SELECT STATUS FROM DONATION_DB WHERE RECIEPT_NO=73001"))
         F.Close()
     End Sub

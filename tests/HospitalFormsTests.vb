@@ -10,18 +10,6 @@ Public Class HospitalFormsTests
         Application.DoEvents()
     End Sub
 
-    ' Answers with Result every message box shown until the returned timer is disposed (Mono's
-    ' message box is a form of Application.OpenForms).
-    Private Function Answering(ByVal Result As DialogResult) As Timer
-        Dim T As New Timer With {.Interval = 100}
-        AddHandler T.Tick, Sub()
-                               Dim Box As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(F) F.GetType.Name = "MessageBoxForm")
-                               If Box IsNot Nothing Then Box.DialogResult = Result
-                           End Sub
-        T.Start()
-        Return T
-    End Function
-
     Private Sub Patient(ByVal MrNo As String, ByVal Name As String)
         TestDb.Exec(ConSNC, "DELETE FROM PATIENT_REGISTRATION_MASTER WHERE MR_NO='" & MrNo & "' " &
             "INSERT INTO PATIENT_REGISTRATION_MASTER(MR_NO,PATIENT_NAME,NEXT_OF_KIN,DATE_OF_BIRTH,SEX,DOOR,TOWN_CITY,TALUK,DISTRICT,STATE) " &

@@ -12,22 +12,6 @@ Public Class OpticalFormsTests
         Return Forms.OpticalMDI.ActiveMdiChild
     End Function
 
-    ''' <summary>Runs the action, closing each message box it shows.</summary>
-    Private Sub Answering(ByVal action As Action)
-        Dim Tm As New Timer With {.Interval = 50}
-        AddHandler Tm.Tick, Sub()
-                                For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
-                                    If F.GetType.Name = "MessageBoxForm" Then F.Close()
-                                Next
-                            End Sub
-        Tm.Start()
-        Try
-            action()
-        Finally
-            Tm.Stop()
-        End Try
-    End Sub
-
     Private Sub Pick(ByVal cmb As ComboBox, ByVal text As String)
         cmb.SelectedIndex = cmb.FindStringExact(text)
     End Sub
@@ -68,9 +52,9 @@ Public Class OpticalFormsTests
         Pick(F.CmbShop, "T5 STOCK") : Pick(F.CmbItem, "FRAME") : Pick(F.CmbArticle, "T5 FRAME")
         F.DTP1.Value = #3/2/2020#
         F.NudQuantity.Value = 6
-        Answering(Sub() F.BtnSave.PerformClick())
+        Answering(DialogResult.OK, Sub() F.BtnSave.PerformClick())
         F.NudQuantity.Value = 4
-        Answering(Sub() F.BtnSave.PerformClick())
+        Answering(DialogResult.OK, Sub() F.BtnSave.PerformClick())
         Assert.Equal(10, CInt(Scalar(ConOptical, "SELECT BALANCE FROM STOCK_STATUS WHERE SHOP_NAME='T5 STOCK' AND ITEM_NAME='FRAME' AND ARTICLE_NAME='T5 FRAME'")))
         Assert.Equal(2, CInt(Scalar(ConOptical, "SELECT COUNT(*) FROM STOCK_LEDGER WHERE SHOP_NAME='T5 STOCK' AND STORE_DATE='2020-03-02' AND ISSUE_DATE IS NULL AND USERCODE='T5' AND " &
                                            "((BALANCE=0 AND TOTAL_BALANCE=6 AND STORE=6) OR (BALANCE=6 AND TOTAL_BALANCE=10 AND STORE=4))")))
@@ -85,9 +69,9 @@ Public Class OpticalFormsTests
         Dim F As DamageEntry = Open("DamageItemEntryToolStripMenuItem")
         Pick(F.CmbShop, "T5 DAMAGE") : Pick(F.CmbItem, "FITTED") : Pick(F.CmbArticle, "STANDARD")
         F.NudQuantity.Value = 2
-        Answering(Sub() F.BtnSave.PerformClick())
+        Answering(DialogResult.OK, Sub() F.BtnSave.PerformClick())
         F.NudQuantity.Value = 4
-        Answering(Sub() F.BtnSave.PerformClick())
+        Answering(DialogResult.OK, Sub() F.BtnSave.PerformClick())
         Assert.Equal(3, CInt(Scalar(ConOptical, "SELECT BALANCE FROM STOCK_STATUS WHERE SHOP_NAME='T5 DAMAGE'")))
         Assert.Equal(2, CInt(Scalar(ConOptical, "SELECT SUM(QUANTITY) FROM DAMAGE_ITEM_DB WHERE SHOP_NAME='T5 DAMAGE' AND ITEM='FITTED' AND ARTICLE_NAME='STANDARD'")))
         Assert.Equal(1, F.DataGridView1.Rows.Count)
@@ -106,7 +90,7 @@ Public Class OpticalFormsTests
         GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.TxtRegNo, {New KeyPressEventArgs(ChrW(13))})
         Assert.Equal({"T5 ASHA", CStr(Date.Today.Year - 1980), "T5 DISTRICT"}, {F.TxtName.Text, F.TxtAge.Text, F.TxtDistrict.Text})
         F.ChkMoney.Checked = True : F.ChkOther.Checked = True : F.TxtReason.Text = "Will come later"
-        Answering(Sub() F.BtnSave.PerformClick())
+        Answering(DialogResult.OK, Sub() F.BtnSave.PerformClick())
         Assert.Equal("T5 ASHA|51|True|False|True|Will come later", Scalar(ConOptical, "SELECT PATIENT_NAME+'|'+SALESMAN_CODE+'|'+MONEY+'|'+TIME+'|'+OTHER+'|'+REASON FROM FEEDBACK WHERE REG_NO='T5-1'"))
         F.Close()
     End Sub
@@ -145,7 +129,7 @@ Public Class OpticalFormsTests
         Dim F As ShopNameMaster = Open("ShopMasterToolStripMenuItem")
         ClickRow(F.DataGridView1, "SHOP_NAME", "T5 OLD")
         F.TxtName.Text = "T5 TAKEN"
-        Answering(Sub() F.BtnUpdate.PerformClick())
+        Answering(DialogResult.OK, Sub() F.BtnUpdate.PerformClick())
         F.TxtName.Text = "T5 NEW" : F.TxtExtra.Text = "NEW OWNER"
         F.BtnUpdate.PerformClick()
         Assert.Equal("NEW OWNER|T5|", Scalar(ConOptical, "SELECT (SELECT SHOP_OWNER FROM SHOP_MASTER WHERE SHOP_NAME='T5 NEW')+'|'+(SELECT SHOP_OWNER FROM SHOP_MASTER WHERE SHOP_NAME='T5 TAKEN')+'|'+COALESCE((SELECT SHOP_OWNER FROM SHOP_MASTER WHERE SHOP_NAME='T5 OLD'),'')"))
@@ -284,8 +268,8 @@ Public Class OpticalFormsTests
         Exec(ConOptical, "INSERT INTO DAMAGE_ITEM_DB(SHOP_NAME,ITEM,ARTICLE_NAME,QUANTITY,DATE) VALUES('T5 BACKUP','FRAME','T5 FRAME',2,'2020-03-02')")
         Dim F As ClosingStockBackUp = Open("OpeningStockBalanceBackupToolStripMenuItem")
         F.DTP1.Value = #3/2/2020#
-        Answering(Sub() F.BtnBackup.PerformClick())
-        Answering(Sub() F.BtnBackup.PerformClick())
+        Answering(DialogResult.OK, Sub() F.BtnBackup.PerformClick())
+        Answering(DialogResult.OK, Sub() F.BtnBackup.PerformClick())
         Assert.Equal(7, CInt(Scalar(ConOptical, "SELECT SUM(BALANCE) FROM OPENING_STOCK_BALANCE_BACKUP WHERE SHOP_NAME='T5 BACKUP' AND BACKUP_DATE='2020-03-02'")))
         Assert.Equal(1, F.DataGridView1.Rows.Cast(Of DataGridViewRow).Count(Function(R) R.Cells("SHOP_NAME").Value = "T5 BACKUP"))
         F.Close()

@@ -11,25 +11,6 @@ Public Class ServicesTests
         Return IO.File.ReadAllLines(Path.Combine(Root, "stubs", file)).First(Function(L) L.StartsWith(name & "=")).Substring(name.Length + 1).Trim
     End Function
 
-    ''' <summary>Runs act while a timer presses Yes or OK on the message boxes it opens.</summary>
-    Private Shared Sub AnsweringYes(ByVal act As Action)
-        Dim Tm As New Timer With {.Interval = 100}
-        AddHandler Tm.Tick, Sub()
-                                For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
-                                    If F.Modal Then
-                                        Dim B = F.Controls.OfType(Of Button).FirstOrDefault(Function(C) C.Text.Replace("&", "") = "Yes" Or C.Text.Replace("&", "") = "OK")
-                                        If B IsNot Nothing Then B.PerformClick()
-                                    End If
-                                Next
-                            End Sub
-        Tm.Start()
-        Try
-            act()
-        Finally
-            Tm.Dispose()
-        End Try
-    End Sub
-
     <Fact>
     Public Sub SmsGoesOutThroughTheProxyAndItsStatusComesBack()
         Dim S = "SmsGateway/SmsGateway.conf"
@@ -77,7 +58,7 @@ Public Class ServicesTests
         F.TxtEmailBody.Text = "See you there."
         F.ChkTitle.Checked = False : F.ChkMemberName.Checked = False : F.ChkMemberSurname.Checked = False
 
-        AnsweringYes(Sub() GetType(EmailMessanger).GetMethod("BtnSend_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, {F.BtnSend, EventArgs.Empty}))
+        Answering(DialogResult.Yes, Sub() GetType(EmailMessanger).GetMethod("BtnSend_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, {F.BtnSend, EventArgs.Empty}))
         Dim Mail = Directory.GetFiles(Path.Combine(RunFolder, "mail")).Select(AddressOf File.ReadAllText).Single(Function(M) M.Contains("Subject: " & Subject))
         Assert.Contains("X-Envelope-To: mail.tester@example.org", Mail)
         Assert.Contains("From: ""Eye Hospital"" <" & Account(0) & ">", Mail)

@@ -23,6 +23,28 @@ Public Module TestDb
         End Try
     End Function
 
+    ''' <summary>
+    ''' Answers with result every message box shown until the returned timer is disposed (Mono's
+    ''' message box is a form of Application.OpenForms).
+    ''' </summary>
+    Public Function Answering(ByVal result As DialogResult) As IDisposable
+        Dim Tm As New Timer With {.Interval = 50}
+        AddHandler Tm.Tick, Sub()
+                                For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
+                                    If F.GetType.Name = "MessageBoxForm" Then F.DialogResult = result
+                                Next
+                            End Sub
+        Tm.Start()
+        Return Tm
+    End Function
+
+    ''' <summary>Runs action, answering its message boxes with result.</summary>
+    Public Sub Answering(ByVal result As DialogResult, ByVal action As Action)
+        Using Answering(result)
+            action()
+        End Using
+    End Sub
+
     ''' <summary>Pumps the form's messages until the condition holds or the seconds run out.</summary>
     Public Function WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 10) As Boolean
         Dim Until As Date = Now.AddSeconds(seconds)
