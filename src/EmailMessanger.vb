@@ -41,8 +41,7 @@ Public Class EmailMessanger
         End If
         Dim DS As New DataSet
         DA.Fill(DS, "RECORDS")
-        DataGridView1.DataSource = DS
-        DataGridView1.DataMember = "RECORDS"
+        DataGridView1.DataSource = DS.Tables("RECORDS")
         DS = Nothing
         DA = Nothing
         ' Index 0 is the designer's check column, so the bound columns start at 1. Here 2, 4 and 5

@@ -43,24 +43,31 @@ Public Class ServicesTests
     End Sub
 
     <Fact>
-    Public Sub MailFromEmailMessangerReachesTheMailServer()
+    Public Sub MailToAMemberGoesFromEmailMessangerToTheMailServer()
         Dim Account = Conf("MailServer/MailServer.conf", "account").Split(" "c)
+        Dim Port = Conf("MailServer/MailServer.conf", "port")
+        Dim Tag = Guid.NewGuid.ToString("N").Substring(0, 8)
+        Exec(ConSydaraBen, "INSERT INTO EMAIL_ID_MASTER (EMAIL_FROM,SENDER_NAME,PASS,PORT,HOST,ACTIVE) VALUES ('" & Account(0) & "','Eye Hospital','" & Account(1) & "','" & Port & "','127.0.0.1','Y')")
+        Exec(ConSydaraBen, "INSERT INTO MEMBER_DETAIL (MEMBER_NAME_TITLE,MEMBER_NAME,MEMBER_SURNAME,MEMBERSHIP_CATEGORY_CODE,EMAIL_ID) VALUES ('Mr.','Mail','Tester',1,'m" & Tag & "@example.org')")
         Dim F As New EmailMessanger
-        F.CmbEmailFrom.Text = Account(0)
-        F.TxtSenderName.Text = "Eye Hospital"
-        F.TxtPassword.Text = Account(1)
-        F.TxtHost.Text = "127.0.0.1"
-        F.TxtPort.Text = Conf("MailServer/MailServer.conf", "port")
-        F.DataGridView1.Columns.Add("EMAIL_ID", "Email")
-        F.DataGridView1.Rows.Add(True, "mail.tester@example.org")
-        Dim Subject = "Eye camp " & Guid.NewGuid.ToString("N").Substring(0, 8)
-        F.TxtSubject.Text = Subject
+        F.Show()
+        WaitFor(Function() F.CmbEmailFrom.Items.Count > 0)
+        ' As the user does: the membership, then the sender account, then one member ticked.
+        F.CmbMembership.SelectedIndex = F.CmbMembership.FindStringExact("GENERAL")
+        Assert.Equal(Scalar(ConSydaraBen, "SELECT COUNT(*) FROM MEMBER_DETAIL WHERE EMAIL_ID<>'' AND MEMBERSHIP_CATEGORY_CODE=1").ToString, F.TotalEmail.Text)
+        F.CmbEmailFrom.SelectedIndex = F.CmbEmailFrom.Items.Count - 1
+        F.ReturnEmailDetail()
+        Dim Row = F.DataGridView1.Rows.Cast(Of DataGridViewRow).Single(Function(R) Convert.ToString(R.Cells("EMAIL_ID").Value) = "m" & Tag & "@example.org")
+        Row.Cells(0).Value = True
+        F.TxtSubject.Text = "Eye camp " & Tag
         F.TxtEmailBody.Text = "See you there."
-        F.ChkTitle.Checked = False : F.ChkMemberName.Checked = False : F.ChkMemberSurname.Checked = False
+        F.ChkTitle.Checked = True : F.ChkMemberName.Checked = True
 
-        Answering(DialogResult.Yes, Sub() GetType(EmailMessanger).GetMethod("BtnSend_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, {F.BtnSend, EventArgs.Empty}))
-        Dim Mail = Directory.GetFiles(Path.Combine(RunFolder, "mail")).Select(AddressOf File.ReadAllText).Single(Function(M) M.Contains("Subject: " & Subject))
-        Assert.Contains("X-Envelope-To: mail.tester@example.org", Mail)
+        Answering(DialogResult.Yes, Sub() F.BtnSend.PerformClick())
+        Dim Mail = Directory.GetFiles(Path.Combine(RunFolder, "mail")).Select(AddressOf File.ReadAllText).Single(Function(M) M.Contains("Subject: Eye camp " & Tag))
+        Assert.Contains("X-Envelope-To: m" & Tag & "@example.org", Mail)
         Assert.Contains("From: ""Eye Hospital"" <" & Account(0) & ">", Mail)
+        Assert.Contains("<b>Dear</b> Mr. Mail See you there.", Mail)
+        F.Close()
     End Sub
 End Class
