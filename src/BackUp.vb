@@ -39,15 +39,14 @@ Public Class BackUp
     SQL = "SELECT SERVER_NAME FROM SERVERNAMETABLE WHERE ACTIVE='Y'"
     ADP = New SqlDataAdapter(SQL, ConOptical)
     ADP.Fill(DS, "ServerName")
-    CmbServerName.DataSource = DS
-    ' The DataSet is the source, so the member is named as table.column.
-    CmbServerName.DisplayMember = "ServerName.SERVER_NAME"
+    CmbServerName.DataSource = DS.Tables("ServerName")
+    CmbServerName.DisplayMember = "SERVER_NAME"
 
     SQL = "SELECT USER_NAME FROM SERVERUSERNAMETABLE WHERE ACTIVE='Y'"
     ADP = New SqlDataAdapter(SQL, ConOptical)
     ADP.Fill(DS, "UserName")
-    CmbUserName.DataSource = DS
-    CmbUserName.DisplayMember = "UserName.USER_NAME"
+    CmbUserName.DataSource = DS.Tables("UserName")
+    CmbUserName.DisplayMember = "USER_NAME"
   End Sub
 
   Private Sub BtnDirectorySercher_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDirectorySercher.Click

@@ -99,13 +99,12 @@ Public Class DistrictWiseReport
         Dim ds As New DataSet
         cmd_dis.Fill(ds, "DISTRICT_MASTER")
 
-        ' The DataSource is the whole DataSet, so both members name the table and then the column.
-        Cmb_District.DisplayMember = "DISTRICT_MASTER.DISTRICT"
-        Cmb_District.ValueMember = "DISTRICT_MASTER.DISTRICT_CODE"
+        Cmb_District.DisplayMember = "DISTRICT"
+        Cmb_District.ValueMember = "DISTRICT_CODE"
 
         ' Binding raises SelectedIndexChanged, which looks up the state and country for the first
         ' district.
-        Cmb_District.DataSource = ds
+        Cmb_District.DataSource = ds.Tables("DISTRICT_MASTER")
 
         cmd_dis = Nothing
         ds = Nothing

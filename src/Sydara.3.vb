@@ -39,11 +39,9 @@ Partial Public Class Sydara
         SQL = "SELECT DISTRICT_CODE,DISTRICT,STATE,COUNTRY FROM DISTRICT_MASTER WHERE ACTIVE='Y' ORDER BY DISTRICT"
         da = New SqlDataAdapter(SQL, ConSydaraBen)
         da.Fill(ds, "DISTRICT_MASTER")
-        ' The DataSource is the whole DataSet, so both member paths must start with the table name
-        ' used in Fill.
-        Cmb_District.DisplayMember = "DISTRICT_MASTER.DISTRICT"
-        Cmb_District.ValueMember = "DISTRICT_MASTER.DISTRICT_CODE"
-        Cmb_District.DataSource = ds
+        Cmb_District.DisplayMember = "DISTRICT"
+        Cmb_District.ValueMember = "DISTRICT_CODE"
+        Cmb_District.DataSource = ds.Tables("DISTRICT_MASTER")
     End Sub
 
     'FOR LOAD QUALIFICATION AND PROFESSION

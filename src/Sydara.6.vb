@@ -91,10 +91,9 @@ Partial Public Class Sydara
         SQL = "SELECT DISTRICT_CODE,DISTRICT,STATE,COUNTRY FROM DISTRICT_MASTER WHERE ACTIVE='Y' ORDER BY DISTRICT"
         ADP_DISTRICT = New SqlClient.SqlDataAdapter(SQL, ConSydaraBen)
         ADP_DISTRICT.Fill(DST_DISTRICT, "DISTRICT_MASTER")
-        ' With the whole DataSet as source, the members take the TABLE.COLUMN path form.
-        Cmb_District.DisplayMember = "DISTRICT_MASTER.DISTRICT"
-        Cmb_District.ValueMember = "DISTRICT_MASTER.DISTRICT_CODE"
-        Cmb_District.DataSource = DST_DISTRICT
+        Cmb_District.DisplayMember = "DISTRICT"
+        Cmb_District.ValueMember = "DISTRICT_CODE"
+        Cmb_District.DataSource = DST_DISTRICT.Tables("DISTRICT_MASTER")
 
     End Sub
 

@@ -70,4 +70,26 @@ Public Class ServicesTests
         Assert.Contains("<b>Dear</b> Mr. Mail See you there.", Mail)
         F.Close()
     End Sub
+    <Fact>
+    Public Sub BackupFromTheEmailAndSmsWindowWritesTheDatabaseToTheChosenFolder()
+        Dim Folder = "E:\TestBackup" & Guid.NewGuid.ToString("N").Substring(0, 8)
+        Dim Forms = Global.ITDepartment.My.MyProject.Forms
+        Forms.MDIEmailSmsSystem.Show()
+        Forms.MDIEmailSmsSystem.TSMBackUp.Enabled = True
+        Forms.MDIEmailSmsSystem.TSMBackUp.PerformClick()
+        Dim F As BackUp = Forms.BackUp
+        ' The server and its user come from the lists of this machine's optical database.
+        Assert.Equal({"127.0.0.1", "sa"}, {F.CmbServerName.Text, F.CmbUserName.Text})
+        F.TxtPassword.Text = New SqlConnectionStringBuilder(Global.ITDepartment.My.MySettings.Default.OpticalCon).Password
+        F.BtnConnect.PerformClick()
+        F.ChkDataBaseNames.SetItemChecked(F.ChkDataBaseNames.Items.IndexOf("SYDARA_BEN"), True)
+        F.TxtDestination.Text = Folder
+
+        Answering(DialogResult.Yes, Sub() F.BtnBackup.PerformClick())
+        Assert.StartsWith("SYDARA_BEN Backup Successfull", F.TxtMessage.Text)
+        ' The stand-in keeps a Windows drive path under its backups folder.
+        Dim Dump = Path.Combine(RunFolder, "backups", "E", Folder.Substring(3), "SYDARA_BEN_" & Today.Day & "_" & MonthName(Today.Month) & "_" & Today.Year & ".bak")
+        Assert.Contains("MEMBER_DETAIL", File.ReadAllText(Dump), StringComparison.OrdinalIgnoreCase)
+        F.Close()
+    End Sub
 End Class
