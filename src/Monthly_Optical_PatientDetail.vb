@@ -22,7 +22,7 @@ Public Class Monthly_Optical_PatientDetail
         ' each must start at 0 before the loops add to it.
         Lbl_FFree.Text = Val(0) : Lbl_FSubsidy.Text = Val(0) : Lbl_FPaid.Text = Val(0) : Lbl_FTotal.Text = Val(0)
         Lbl_FtFree.Text = Val(0) : Lbl_FtSubsidy.Text = Val(0) : Lbl_FtPaid.Text = Val(0) : Lbl_FtTotal.Text = Val(0)
-        Lbl_Fg.Text = Val(0) : Lbl_PG.Text = Val(0) : Lbl_SG.Text = Val(0)
+        Lbl_Fg.Text = Val(0) : Lbl_PG.Text = Val(0) : Lbl_SG.Text = Val(0) : Lbl_TG.Text = Val(0)
 
         SQL = ""
         ' Rows are added by hand below, so the grid must not be bound to a data source when it is
@@ -258,7 +258,7 @@ Public Class Monthly_Optical_PatientDetail
             DGVReport.Rows(DGVReport.Rows.Count - 1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         End If
 
-        ' The grand total adds the three category subtotals. Frame and fitted panel totals were
+        ' The grand total adds the three category subtotals. The panel totals were
         ' reset above, so a category that was not run adds 0.
         LblGTotal.Text = Val(Lbl_FTotal.Text) + Val(Lbl_FtTotal.Text) + Val(Lbl_TG.Text)
         ' Each grand-total column adds the matching Free, Subsidy or Paid label from all three
