@@ -49,9 +49,9 @@ Public Class GlassAmountMaster
         ' Added under the same test that added the WHERE clause, so the parameter exists only when
         ' the query uses it.
         If CmbGlassType.Text <> "--- ALL ---" Then ADP.SelectCommand.Parameters.AddWithValue("@GLASS_TYPE", CmbGlassType.Text.Trim)
-        ' Clearing keeps the same bound table, so unsaved edits are lost when the glass type
-        ' changes.
-        DT.Clear()
+        ' A new table each time, as Mono's grid keeps stale rows of a cleared bound table; unsaved
+        ' edits are lost when the glass type changes.
+        DT = New DataTable
         ADP.Fill(DT)
         DataGridView1.DataSource = DT
         LblTotalRecord.Text = "Total Records : " & DT.Rows.Count
