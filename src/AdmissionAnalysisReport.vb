@@ -327,7 +327,7 @@ Public Class AdmissionAnalysisReport
             DataGridView1.DataSource = DS.Tables(0)
             DataGridView1.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.AllCells
             DataGridView1.Columns("AMOUNT").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-            DataGridView1.Columns("SNO").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            DataGridView1.Columns("SNo").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         End If
         ' Every report type ends with its grand total row, so the last row always exists and
         ' receives the total style here.

@@ -98,7 +98,7 @@ Public Class CorporatewiseReport
             ' refund must count in Tot2.
             For Each DRR As DataRow In DS.Tables(1).Rows
                 If DS.Tables(0).Compute("SUM(TOTAL_CREDIT)", "CORPORATE_NAME='" & DRR("CORPORATE_NAME").ToString.Replace("'", "''") & "'").ToString.Trim = "" Then
-                    DS.Tables(0).Rows.Add(DRR("CORPORATE_NAME").ToString, 0, DRR("REFUND_CREDIT"), "-" & DRR("REFUND_CREDIT"))
+                    DS.Tables(0).Rows.Add("", DRR("CORPORATE_NAME").ToString, 0, DRR("REFUND_CREDIT"), "-" & DRR("REFUND_CREDIT"))
                     Tot2 += DRR("REFUND_CREDIT")
                 End If
             Next
