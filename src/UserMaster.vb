@@ -5,7 +5,8 @@ Public Class UserMaster
         Me.Dispose()
     End Sub
     Private Sub UserMaster_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Me.Dispose()
+        ' Mono's ShowDialog never returns when the dialog disposes itself while closing; BtnClose disposes it.
+        If Not Modal Then Me.Dispose()
     End Sub
 
     Private Sub UserMaster_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -15,7 +16,7 @@ Public Class UserMaster
         DataGridView1.DataSource = ds.Tables(0)
         DataGridView1.Columns("OPERATOR_CODE").Width = 150
         DataGridView1.Columns("OPERATOR_NAME").Width = 250
-        DataGridView1.Columns("OPERATOR_PASSWORD").Width = 0
+        DataGridView1.Columns("OPERATOR_PASSWORD").Width = DataGridView1.Columns("OPERATOR_PASSWORD").MinimumWidth
         ds = Nothing
         da = Nothing
     End Sub

@@ -1,0 +1,278 @@
+' Tests of the hospital module's (MDIEHMS) jobs, each through the form as MDIEHMS's menus open it
+' after EHMSADMIN signs in on LoginForm, on rows inserted here. Keys start with T96 so that the
+' rows are these tests' own; each setup deletes them first, so a second run finds the same data.
+Public Class HospitalJobsTests
+    Private ReadOnly Forms As Global.ITDepartment.My.MyProject.MyForms = Global.ITDepartment.My.MyProject.Forms
+
+    ''' <summary>Signs EHMSADMIN in once, then clicks the menu item; returns the child it opened.</summary>
+    Private Function Open(ByVal item As ToolStripItem) As Form
+        If USERCODE <> "1" Then
+            Forms.LoginForm.Dispose()
+            Forms.LoginForm.Show()
+            Application.DoEvents()
+            Forms.LoginForm.CmbUserName.SelectedValue = "1"
+            Forms.LoginForm.TxtPassword.Text = "admin"
+            Forms.LoginForm.BtnLogin.PerformClick()
+        End If
+        Forms.MDIEHMS.Show()
+        item.PerformClick()
+        Application.DoEvents()
+        Return Forms.MDIEHMS.ActiveMdiChild
+    End Function
+
+    ''' <summary>
+    ''' While a modal window is up: runs act once on the first modal form of type T, and answers
+    ''' every message box with result. Stops when the test's Using block ends.
+    ''' </summary>
+    Private Function Answer(Of T As Form)(ByVal result As DialogResult, ByVal act As Action(Of T)) As IDisposable
+        Dim Tm As New Timer With {.Interval = 50}
+        AddHandler Tm.Tick, Sub()
+                                For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
+                                    If F.GetType.Name = "MessageBoxForm" Then
+                                        F.DialogResult = result
+                                    ElseIf TypeOf F Is T AndAlso F.Modal AndAlso act IsNot Nothing Then
+                                        Dim A = act : act = Nothing
+                                        F.BeginInvoke(Sub() A(F))
+                                    End If
+                                Next
+                            End Sub
+        Tm.Start()
+        Return Tm
+    End Function
+
+    Private Sub Pick(ByVal cmb As ComboBox, ByVal text As String)
+        cmb.SelectedIndex = cmb.FindStringExact(text)
+    End Sub
+
+    Private Sub DoubleClickRow(ByVal grid As DataGridView, ByVal col As String, ByVal value As String)
+        Dim R As DataGridViewRow = grid.Rows.Cast(Of DataGridViewRow).First(Function(X) X.Cells(col).Value.ToString.Trim = value)
+        grid.CurrentCell = R.Cells(col)
+        GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(R.Cells(col).ColumnIndex, R.Index)})
+    End Sub
+
+    Private Sub Patient(ByVal MrNo As String, ByVal Name As String)
+        Exec(ConSNC, "DELETE FROM PATIENT_REGISTRATION_MASTER WHERE MR_NO='" & MrNo & "' " &
+            "INSERT INTO PATIENT_REGISTRATION_MASTER(MR_NO,PATIENT_NAME,NEXT_OF_KIN,DATE_OF_BIRTH,SEX,DOOR,TOWN_CITY,TALUK,DISTRICT,STATE) " &
+            "VALUES('" & MrNo & "','" & Name & "','T96 KIN','1970-06-01','M','12','PUNE','TK01','DT01','ST01')")
+    End Sub
+
+    ''' <summary>A patient's stay in room RoomType/RoomNo, and the room's state.</summary>
+    Private Sub Stay(ByVal MrNo As String, ByVal IpaNo As String, ByVal RoomType As String, ByVal RoomNo As String, ByVal status As String, ByVal flag As String, ByVal roomMrNo As String)
+        Patient(MrNo, "T96 PATIENT " & IpaNo)
+        Exec(ConSNC, "DELETE FROM ROOM_MASTER WHERE ROOM_TYPE='" & RoomType & "' INSERT INTO ROOM_MASTER(ROOM_TYPE,ACTIVE) VALUES('" & RoomType & "','Y') " &
+            "DELETE FROM IP_ADMISSION WHERE IPA_NO='" & IpaNo & "' DELETE FROM IN_PATIENT_DETAIL WHERE IPA_NO='" & IpaNo & "' " &
+            "DELETE FROM CURRENT_ROOM_STATUS WHERE ROOM_TYPE='" & RoomType & "' AND ROOM_NO='" & RoomNo & "' " &
+            "INSERT INTO IP_ADMISSION(IPA_NO,MR_NO,ADMISSION_DATE,DISCHARGE_DATE,ROOM_TYPE,ROOM_NO,DISCHARGE_STATUS,SURGERY_CODE) VALUES('" & IpaNo & "','" & MrNo & "','" & Today.AddDays(-2).ToString("yyyy-MM-dd") & "',GETDATE(),'" & RoomType & "','" & RoomNo & "','" & status & "','T96ICD') " &
+            "INSERT INTO IN_PATIENT_DETAIL(IPA_NO,PATIENT_STATUS,DATE) VALUES('" & IpaNo & "','ADMITTED',GETDATE()) " &
+            "INSERT INTO CURRENT_ROOM_STATUS(ROOM_TYPE,ROOM_NO,OCCUPY_FLAG_CODE,MR_NO,ACTIVE) VALUES('" & RoomType & "','" & RoomNo & "','" & flag & "'," & If(roomMrNo Is Nothing, "NULL", "'" & roomMrNo & "'") & ",'Y')")
+    End Sub
+
+    Private Sub ChargeHead()
+        Exec(ConSNC, "DELETE FROM CHARGE_HEAD_MASTER WHERE CODE=961 DELETE FROM CHARGE_TYPE_MASTER WHERE CODE IN (961,962) DELETE FROM CHARGE_DESCRIPTION WHERE CODE=961 " &
+            "INSERT INTO CHARGE_HEAD_MASTER(CODE,CHARGE_HEAD,ACTIVE) VALUES(961,'T96 HEAD','Y') " &
+            "INSERT INTO CHARGE_TYPE_MASTER(CODE,CHARGE_TYPE,CHARGE_HEAD_CODE,CHARGE_NATURE,GENERAL,ACTIVE) VALUES(961,'T96 WARD CHARGE',961,'MOD4',450,'Y') " &
+            "INSERT INTO CHARGE_TYPE_MASTER(CODE,CHARGE_TYPE,CHARGE_HEAD_CODE,CHARGE_NATURE,GENERAL,ACTIVE) VALUES(962,'T96 OPD TEST',961,'MOD2',80,'Y') " &
+            "INSERT INTO CHARGE_DESCRIPTION(CODE,PACKAGE_AMOUNT,ACTIVE) VALUES(961,12000,'Y')")
+    End Sub
+
+    <Fact>
+    Public Sub ChargeListShowsTheHeadsAdmissionChargesWithTheRoomRate()
+        ChargeHead()
+        Dim F As ChargeList = Open(Forms.MDIEHMS.TSMChargeList)
+        Pick(F.CmbChargeHead, "T96 HEAD")
+        F.RdbAdmission.Checked = True
+        F.BtnGenerateReport.PerformClick()
+        Assert.Equal(1, F.DataGridView1.Rows.Cast(Of DataGridViewRow).Count(Function(R) Not R.IsNewRow))
+        Assert.Equal("T96 WARD CHARGE", F.DataGridView1.Rows(0).Cells("CHARGE_TYPE").Value)
+        Assert.Equal(450D, CDec(F.DataGridView1.Rows(0).Cells("GENERAL").Value))
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub SurgeryChargeDescriptionShowsTheHeadsPackages()
+        ChargeHead()
+        Dim F As SurgeryChargeDescription = Open(Forms.MDIEHMS.TSMChargeDescription)
+        Pick(F.CmbChargeHead, "T96 HEAD")
+        Assert.Equal(1, F.DataGridView1.Rows.Cast(Of DataGridViewRow).Count(Function(R) Not R.IsNewRow))
+        Assert.Equal("T96 WARD CHARGE", F.DataGridView1.Rows(0).Cells("CHARGE_TYPE").Value)
+        Assert.Equal(12000D, CDec(F.DataGridView1.Rows(0).Cells("PACKAGE_AMOUNT").Value))
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AdmissionOptionSettingKeepsTheChoicesForTheNextOpening()
+        Using Answer(Of AdmissionOptionSetting)(DialogResult.OK, Sub(F)
+                                                                       F.RdbAdmission.Checked = True
+                                                                       F.RdbDisable.Checked = True
+                                                                       F.BtnApply.PerformClick()
+                                                                   End Sub)
+            Open(Forms.MDIEHMS.TSMSIAdmissionOption)
+        End Using
+        Assert.Equal("Admission", Global.ITDepartment.My.MySettings.Default.ChargeList)
+        Assert.False(Global.ITDepartment.My.MySettings.Default.AccountHeadDisplay)
+        Dim Shown As Boolean() = Nothing
+        Using Answer(Of AdmissionOptionSetting)(DialogResult.OK, Sub(F)
+                                                                       Shown = {F.RdbAdmission.Checked, F.RdbDisable.Checked}
+                                                                       F.BtnClose.PerformClick()
+                                                                   End Sub)
+            Open(Forms.MDIEHMS.TSMSIAdmissionOption)
+        End Using
+        Assert.Equal({True, True}, Shown)
+    End Sub
+
+    <Fact>
+    Public Sub UserMasterUpdatesTheDoubleClickedAccount()
+        Exec(ConSNC, "DELETE FROM OPERATOR_MASTER WHERE OPERATOR_CODE='961' " &
+            "INSERT INTO OPERATOR_MASTER(OPERATOR_CODE,OPERATOR_NAME,GROUP_CODE,OPERATOR_PASSWORD,ACTIVE) VALUES('961','T96 CASHIER','001','old96','Y')")
+        Using Answer(Of UserMaster)(DialogResult.Yes, Sub(F)
+                                                            DoubleClickRow(F.DataGridView1, "OPERATOR_CODE", "961")
+                                                            F.TxtPassword.Text = "new96" : F.TxtRePassword.Text = "new96"
+                                                            F.CmbActive.Text = "N"
+                                                            F.BtnEdit.PerformClick()
+                                                            F.BtnClose.PerformClick()
+                                                        End Sub)
+            Open(Forms.MDIEHMS.TSMUserMaster)
+        End Using
+        Assert.Equal("T96 CASHIER|new96|N", Scalar(ConSNC, "SELECT OPERATOR_NAME+'|'+OPERATOR_PASSWORD+'|'+ACTIVE FROM OPERATOR_MASTER WHERE OPERATOR_CODE='961'"))
+    End Sub
+
+    <Fact>
+    Public Sub MenuAuthoritySettingReplacesTheUsersRightsButKeepsHisModules()
+        Exec(ConSNC, "DELETE FROM OPERATOR_MASTER WHERE OPERATOR_CODE='962' DELETE FROM AUTHORITY_SETTING_EHMS WHERE USER_CODE='962' " &
+            "INSERT INTO OPERATOR_MASTER(OPERATOR_CODE,OPERATOR_NAME,GROUP_CODE,OPERATOR_PASSWORD,ACTIVE) VALUES('962','T96 WARDEN','001','pw','Y') " &
+            "INSERT INTO AUTHORITY_SETTING_EHMS(USER_CODE,AUTHORITY,MODULE) VALUES('962','REFUND BILL','ADMISSION') " &
+            "INSERT INTO AUTHORITY_SETTING_EHMS(USER_CODE,AUTHORITY,MODULE) VALUES('962','EHMS','SOFTWARE MODULE')")
+        Dim F As MenuAuthoritySetting = Open(Forms.MDIEHMS.TSMMenuAuthoritySetting)
+        F.CmbUserName.SelectedValue = "962"
+        F.BtnSubmit.PerformClick()
+        Dim Ticked = F.DGVAuthoritySetting.Rows.Cast(Of DataGridViewRow).Where(Function(R) CBool(R.Cells(0).Value)).Select(Function(R) R.Cells("ColAuthority").Value.ToString).ToList
+        Assert.Equal({"REFUND BILL"}, Ticked)
+        For Each R As DataGridViewRow In F.DGVAuthoritySetting.Rows
+            R.Cells(0).Value = (R.Cells("ColAuthority").Value.ToString = "HOLD ROOM")
+        Next
+        Answering(DialogResult.Yes, Sub() F.BtnApply.PerformClick())
+        Assert.Equal(2, CInt(Scalar(ConSNC, "SELECT COUNT(*) FROM AUTHORITY_SETTING_EHMS WHERE USER_CODE='962'")))
+        Assert.Equal(2, CInt(Scalar(ConSNC, "SELECT COUNT(*) FROM AUTHORITY_SETTING_EHMS WHERE USER_CODE='962' AND (AUTHORITY+'/'+MODULE IN ('HOLD ROOM/WARD','EHMS/SOFTWARE MODULE'))")))
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub FollowupPlaceMasterAddsThePlaceWithItsDays()
+        Dim Place As String = "T96 PLACE " & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
+        Exec(ConSNC, "DELETE FROM REV_FOLLOWUP_PLACE WHERE FOLLOWUP_PLACE LIKE 'T96 PLACE%'")
+        Using Answer(Of FollowupPlaceMaster)(DialogResult.Yes, Sub(F)
+                                                                     F.TxtFollowupPlace.Text = Place
+                                                                     F.ChkMonday.Checked = True : F.ChkFriday.Checked = True
+                                                                     F.BtnAdd.PerformClick()
+                                                                     F.BtnClose.PerformClick()
+                                                                 End Sub)
+            Open(Forms.MDIEHMS.TSMIFallowupPlaceMaster)
+        End Using
+        Assert.Equal("0100010Y", Scalar(ConSNC, "SELECT CAST(CAST(SUN AS INT) AS VARCHAR)+CAST(CAST(MON AS INT) AS VARCHAR)+CAST(CAST(TUE AS INT) AS VARCHAR)+CAST(CAST(WED AS INT) AS VARCHAR)+" &
+            "CAST(CAST(THU AS INT) AS VARCHAR)+CAST(CAST(FRI AS INT) AS VARCHAR)+CAST(CAST(SAT AS INT) AS VARCHAR)+ACTIVE FROM REV_FOLLOWUP_PLACE WHERE FOLLOWUP_PLACE='" & Place & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub HoldRoomHoldsTheFreedRoomOfAPatientDischargedToday()
+        Stay("T96MR1", "T96A1", "T96 HOLD", "961", "DIS", "OFC003", Nothing)
+        Dim F As HoldRoom = Open(Forms.MDIEHMS.TSMIHoldRoom)
+        Pick(F.CmbRoomType, "T96 HOLD")
+        F.BtnSubmit.PerformClick()
+        Assert.Equal(1, F.DGVPatientDetail.Rows.Count)
+        F.ChkAll.Checked = True
+        Answering(DialogResult.Yes, Sub() F.BtnHoldRoom.PerformClick())
+        Assert.Equal("T96MR1|OFC002", Scalar(ConSNC, "SELECT MR_NO+'|'+OCCUPY_FLAG_CODE FROM CURRENT_ROOM_STATUS WHERE ROOM_TYPE='T96 HOLD' AND ROOM_NO='961'"))
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ReleaseRoomFreesTheHeldRoom()
+        Stay("T96MR2", "T96A2", "T96 RELEASE", "962", "DIS", "OFC002", "T96MR2")
+        Dim F As ReleaseRoom = Open(Forms.MDIEHMS.TSMIReleaseRoom)
+        Pick(F.CmbRoomType, "T96 RELEASE")
+        F.BtnSubmit.PerformClick()
+        Assert.Equal(1, F.DGVPatientDetail.Rows.Count)
+        F.ChkAll.Checked = True
+        Answering(DialogResult.Yes, Sub() F.BtnRelease.PerformClick())
+        Assert.Equal("|OFC003", Scalar(ConSNC, "SELECT ISNULL(MR_NO,'')+'|'+OCCUPY_FLAG_CODE FROM CURRENT_ROOM_STATUS WHERE ROOM_TYPE='T96 RELEASE' AND ROOM_NO='962'"))
+        Assert.Equal(0, F.DGVPatientDetail.Rows.Count)
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ReceivePatientMarksTheAdmittedPatientReceived()
+        Exec(ConSNC, "DELETE FROM ICD_CODE_MASTER WHERE ICD_CODE='T96ICD' INSERT INTO ICD_CODE_MASTER(ICD_CODE,ICD_TYPE_CODE,ICD_DESCRIPTION) VALUES('T96ICD','O','T96 CATARACT')")
+        Stay("T96MR3", "T96A3", "T96 RECEIVE", "963", "ADM", "OFC001", "T96MR3")
+        Dim F As ReceivePatient = Open(Forms.MDIEHMS.TSMIReceivePatient)
+        F.TxtIPANo.Text = "T96A3"
+        F.BtnSubmit.PerformClick()
+        Assert.Equal(1, F.DGVPatientDetail.Rows.Count)
+        Assert.Equal("T96 CATARACT", F.DGVPatientDetail.Rows(0).Cells("ADMITTED_FOR").Value)
+        F.ChkAll.Checked = True
+        Answering(DialogResult.Yes, Sub() F.BtnReceivePatients.PerformClick())
+        Assert.Equal("1", Scalar(ConSNC, "SELECT RECEIVE_BY FROM IN_PATIENT_DETAIL WHERE IPA_NO='T96A3' AND RECEIVE_DATE IS NOT NULL"))
+        Assert.Equal(0, F.DGVPatientDetail.Rows.Count)
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub WardPanelSavesTheRoomsFloorAndActivity()
+        Exec(ConSNC, "DELETE FROM ROOM_MASTER WHERE ROOM_TYPE='T96 PANEL' DELETE FROM CURRENT_ROOM_STATUS WHERE ROOM_TYPE='T96 PANEL' " &
+            "DELETE FROM FLOOR_MASTER WHERE FLOOR_CODE IN ('T96F1','T96F2') DELETE FROM TOILET_TYPE_MASTER WHERE TOILET_TYPE_CODE='T96T' " &
+            "INSERT INTO ROOM_MASTER(ROOM_TYPE,ACTIVE) VALUES('T96 PANEL','Y') " &
+            "INSERT INTO FLOOR_MASTER(FLOOR_CODE,FLOOR_DESCRIPTION) VALUES('T96F1','T96 GROUND') INSERT INTO FLOOR_MASTER(FLOOR_CODE,FLOOR_DESCRIPTION) VALUES('T96F2','T96 FIRST') " &
+            "INSERT INTO TOILET_TYPE_MASTER(TOILET_TYPE_CODE,TOILET_DESCRIPTION) VALUES('T96T','T96 ATTACHED') " &
+            "INSERT INTO CURRENT_ROOM_STATUS(ROOM_TYPE,ROOM_NO,FLOOR_CODE,TOILET_TYPE_CODE,PATIENT_TYPE,PACKAGE,WARD_TYPE,OCCUPY_FLAG_CODE,ACTIVE) VALUES('T96 PANEL','964','T96F1','T96T','PAY','','MALE','OFC003','Y')")
+        Dim F As WardPanel = Open(Forms.MDIEHMS.TSMIWardPanel)
+        Pick(F.CmbRoomType, "T96 PANEL")
+        F.CmbFloor.SelectedValue = "ALL" : F.CmbToiletType.SelectedValue = "ALL"
+        F.BtnSubmit.PerformClick()
+        Assert.Equal(1, F.DGVWardDetail.Rows.Count)
+        F.DGVWardDetail.Rows(0).Cells("ColFloor").Value = "T96F2"
+        F.DGVWardDetail.Rows(0).Cells("ColActive").Value = False
+        Answering(DialogResult.Yes, Sub() F.BtnSave.PerformClick())
+        Assert.Equal("T96F2|T96T|MALE|N", Scalar(ConSNC, "SELECT FLOOR_CODE+'|'+TOILET_TYPE_CODE+'|'+WARD_TYPE+'|'+ACTIVE FROM CURRENT_ROOM_STATUS WHERE ROOM_TYPE='T96 PANEL' AND ROOM_NO='964'"))
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub MREntryListsTheTypesCodesAndNamesTheChosenCode()
+        Exec(ConSNC, "DELETE FROM TYPE_MASTER WHERE TYPE_CODE='T96' DELETE FROM ICD_CODE_MASTER WHERE ICD_TYPE_CODE='T96' " &
+            "INSERT INTO TYPE_MASTER(TYPE_CODE,TYPE_DESCRIPTION) VALUES('T96','T96 TYPE') " &
+            "INSERT INTO ICD_CODE_MASTER(ICD_CODE,ICD_TYPE_CODE,ICD_DESCRIPTION) VALUES('T96C1','T96','T96 GLAUCOMA') " &
+            "INSERT INTO ICD_CODE_MASTER(ICD_CODE,ICD_TYPE_CODE,ICD_DESCRIPTION) VALUES('T96C2','T96','T96 SQUINT')")
+        Dim F As MREntry = Open(Forms.MDIEHMS.TsmMREntry)
+        Pick(F.CmbType, "T96 TYPE")
+        Assert.Equal({"", "T96C1", "T96C2"}, F.CmbICode.Items.Cast(Of Object).Select(Function(X) X.ToString).OrderBy(Function(X) X).ToArray)
+        F.CmbICode.SelectedIndex = F.CmbICode.FindStringExact("T96C2")
+        Assert.Equal("T96 SQUINT", F.CmbIDescription.Text)
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub PatientTrackingFindsThePatientByName()
+        Dim Name As String = "T96 TRACKED " & Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
+        Patient("T96MR4", Name)
+        Dim F As PatientTracking = Open(Forms.MDIEHMS.TSEnquiry)
+        F.CmbPatientName.Text = Name
+        F.BtnGenerateReport.PerformClick()
+        Assert.Equal("1 Records founded !", F.LblMessage.Text)
+        Assert.Equal("T96MR4", F.DataGridView1.Rows(0).Cells("MR_NO").Value)
+        Assert.Equal("HOME DISTRICT", F.DataGridView1.Rows(0).Cells("DISTRICT_NAME").Value)
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub DischargeMedicineTemplateAddsTheMedicineToANewGroup()
+        Exec(ConSNC, "DELETE FROM NEW_DISCHARGE_MEDICINE1 WHERE SURCAT='T96GROUP' DELETE FROM EYE_DROPS WHERE DNAME='T96 DROPS' " &
+            "DELETE FROM DAYS_MASTER WHERE DAYS_COUNT=96 DELETE FROM DISCH_MEDICINE_TIME WHERE TSLICE='T96 NOON' " &
+            "INSERT INTO EYE_DROPS(DNAME,ACTIVE) VALUES('T96 DROPS','Y') INSERT INTO DAYS_MASTER(DAYS_COUNT) VALUES(96) INSERT INTO DISCH_MEDICINE_TIME(TSLICE) VALUES('T96 NOON')")
+        Dim F As DesignDischargeMedicineTemplate = Open(Forms.MDIEHMS.TSMIMedicineTemplate)
+        F.CmbMedicineGroupName.Text = "T96GROUP"
+        Pick(F.CmbMedicineName, "T96 DROPS") : Pick(F.CmbDays, "96") : Pick(F.CmbTimming1, "T96 NOON")
+        F.NUDSequence.Value = 3
+        Answering(DialogResult.Yes, Sub() F.BtnAdd.PerformClick())
+        Assert.Equal("T96 DROPS|96|T96 NOON||3|0", Scalar(ConSNC, "SELECT MEDICINE+'|'+CAST(DAYS AS VARCHAR)+'|'+C1+'|'+C2+'|'+CAST(SEQUENCE AS VARCHAR)+'|'+CAST(LINK_RC AS VARCHAR) FROM NEW_DISCHARGE_MEDICINE1 WHERE SURCAT='T96GROUP'"))
+        F.Close()
+    End Sub
+End Class
