@@ -15,6 +15,8 @@ Public Class HospitalJobsTests
             Forms.LoginForm.BtnLogin.PerformClick()
         End If
         Forms.MDIEHMS.Show()
+        ' What the program's Idle handler (My/Application.Designer.vb) does once a self-disposed dialog is gone.
+        Forms.MDIEHMS.Enabled = True
         item.PerformClick()
         Application.DoEvents()
         Return Forms.MDIEHMS.ActiveMdiChild
@@ -274,5 +276,76 @@ Public Class HospitalJobsTests
         Answering(DialogResult.Yes, Sub() F.BtnAdd.PerformClick())
         Assert.Equal("T96 DROPS|96|T96 NOON||3|0", Scalar(ConSNC, "SELECT MEDICINE+'|'+CAST(DAYS AS VARCHAR)+'|'+C1+'|'+C2+'|'+CAST(SEQUENCE AS VARCHAR)+'|'+CAST(LINK_RC AS VARCHAR) FROM NEW_DISCHARGE_MEDICINE1 WHERE SURCAT='T96GROUP'"))
         F.Close()
+    End Sub
+
+    <Theory>
+    <InlineData("GENERAL", "P", 100, "RECPT")>
+    <InlineData("FREE", "F", 0, "HPA")>
+    Public Sub NewRegistrationSavesThePatientWithTheCategorysNumberAndFee(ByVal category As String, ByVal prefix As String, ByVal fee As Integer, ByVal transaction As String)
+        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[EYE PATIENT REGISTRATION PRINTER]", {"PRINTER", "T96PRN"})
+        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[PROXY IP]", {"Proxy", "127.0.0.1"})
+        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[PROXY PORT]", {"Proxy", "3128"})
+        Dim Name As String = "T96 NEW " & Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
+        Dim F As NewPtsRegistration = Open(Forms.MDIEHMS.TSMNewPtsReg)
+        Pick(F.CmbPatientCategory, category) : Pick(F.CmbPatientType, "GENERAL") : Pick(F.CmbBlock, "HOME BLOCK")
+        F.CmbIDProof.SelectedValue = 1
+        F.TxtPatientName.Text = Name : F.TxtNOK.Text = "T96 KIN"
+        F.DTPDOB.Value = Today.AddYears(-40).AddDays(-3)
+        F.TxtDoor.Text = "T96 DOOR" : F.TxtLocality.Text = "T96 STREET" : F.TxtTaluck.Text = "T96 TOWN"
+        Answering(DialogResult.OK, Sub() F.BtnSave.PerformClick())
+        Dim MrNo As String = Scalar(ConSNC, "SELECT MR_NO FROM PATIENT_REGISTRATION_MASTER WHERE PATIENT_NAME='" & Name & "'")
+        Assert.StartsWith(prefix, MrNo)
+        Assert.Contains("MR No is: " & MrNo, F.TxtMessage.Text)
+        Assert.Equal("TK01|DT01|ST01|IN|LC001|" & Today.AddYears(-40).ToString("yyyy"), Scalar(ConSNC, "SELECT TALUK+'|'+DISTRICT+'|'+STATE+'|'+COUNTRY+'|'+BASE_UNIT+'|'+CAST(YEAR(DATE_OF_BIRTH) AS VARCHAR) FROM PATIENT_REGISTRATION_MASTER WHERE MR_NO='" & MrNo & "'"))
+        Assert.Equal(F.CmbPatientCategory.SelectedValue.ToString & "|PT001|LC001", Scalar(ConSNC, "SELECT CATEGORY_CODE+'|'+TYPE_CODE+'|'+ALLOCATION_CODE FROM PATIENT_REGISTRATION_DETAIL WHERE MR_NO='" & MrNo & "'"))
+        Assert.Equal(fee & "|" & transaction & "|1", Scalar(ConSNC, "SELECT CAST(CAST(FEES_PAID AS INT) AS VARCHAR)+'|'+TRANSACTION_CODE+'|'+OPERATOR_CODE FROM CASH_PAID WHERE MODULE_CODE='MOD1' AND MR_NO='" & MrNo & "'"))
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub FollowupEntrySavesTheVisitOfTheOperatedPatient()
+        Patient("T96MR5", "T96 OPERATED")
+        Exec(ConSNC, "DELETE FROM IP_ADMISSION WHERE IPA_NO='T96A5' DELETE FROM MEDICAL_RECORD_DTL WHERE MR_NO='T96MR5' DELETE FROM OT_SURGERY_HDR WHERE SURGERY_NO=9605 " &
+            "DELETE FROM ICD_CODE_MASTER WHERE ICD_CODE='T96S' DELETE FROM MR_FOLLOWUP_HDR WHERE MR_NO='T96MR5' " &
+            "INSERT INTO IP_ADMISSION(IPA_NO,MR_NO,ADMISSION_DATE,DISCHARGE_STATUS) VALUES('T96A5','T96MR5','2026-01-10','DIS') " &
+            "INSERT INTO ICD_CODE_MASTER(ICD_CODE,ICD_TYPE_CODE,ICD_DESCRIPTION) VALUES('T96S','T','T96 PHACO') " &
+            "INSERT INTO MEDICAL_RECORD_DTL(VISIT_DATE,MR_NO,IPA_NO,ICD_CODE,ICD_TYPE_CODE,EYE) VALUES('2026-01-11','T96MR5','T96A5','T96S','T','RE') " &
+            "INSERT INTO OT_SURGERY_HDR(SURGERY_NO,MR_NO,IPA_NO) VALUES(9605,'T96MR5','T96A5')")
+        Dim F As FollowupEntry = Open(Forms.MDIEHMS.TsmFUPEntry)
+        F.BtnNew.PerformClick()
+        F.TxtMrNo.Text = "T96MR5"
+        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.TxtMrNo, {New KeyPressEventArgs(ChrW(13))})
+        F.DgvSurgery.ClearSelection() : F.DgvSurgery.Rows(0).Selected = True
+        Assert.Equal({"T96 OPERATED", "T96A5", "T96S", "T96 PHACO"}, {F.TxtName.Text, F.TxtIpaNo.Text, F.TxtIcdCode.Text, F.TxtSurName.Text})
+        F.TxtAstigmatism.Text = "0.5" : F.TxtRemark.Text = "T96 CLEAR"
+        Answering(DialogResult.OK, Sub() F.BtnSave.PerformClick())
+        Assert.Equal("T96A5|T96S|9605|RE|T96 CLEAR|1|2026-01-11|" & Today.ToString("yyyy-MM-dd"), Scalar(ConSNC, "SELECT IPA_NO+'|'+SURGERY_CODE+'|'+CAST(CAST(SURGERY_NO AS INT) AS VARCHAR)+'|'+EYE+'|'+REMARKSVA+'|'+USER_CODE+'|'+" &
+            "CONVERT(VARCHAR(10),SURGERY_DATE,120)+'|'+CONVERT(VARCHAR(10),VISITDATE,120) FROM MR_FOLLOWUP_HDR WHERE MR_NO='T96MR5'"))
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub RefundBillRefundsHalfTheReceiptAndMarksItRefunded()
+        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[BILLING RECEIPT PRINTER]", {"PRINTER", "T96PRN"})
+        ChargeHead()
+        Patient("T96MR6", "T96 REFUNDED")
+        Exec(ConSNC, "DELETE FROM CASH_DETAIL_MASTER WHERE RECEIPT_NO='T96R6' DELETE FROM BILL_STATUS_MASTER WHERE RECEIPT_NO='T96R6' DELETE FROM REFUND_CATEGORY_MASTER WHERE CATEGORY_CODE='T96H' " &
+            "INSERT INTO REFUND_CATEGORY_MASTER(CATEGORY_CODE,REFUND_CATEGORY,ACTIVE) VALUES('T96H','HALF REFUND','Y') " &
+            "INSERT INTO CASH_DETAIL_MASTER(RECEIPT_NO,MR_NO,MODULE_CODE,CHARGE_TYPE_CODE,DATE,AMOUNT,USER_CODE,BILL_STATUS,PAYMENT_MODE,CATEGORY_CODE) VALUES('T96R6','T96MR6','MOD2',961,GETDATE(),601,'1','BILLING','PC001','CATC001')")
+        Using Answer(Of RefundBill)(DialogResult.Yes, Sub(F)
+                                                            F.TxtReceiptNo.Text = "T96R6"
+                                                            F.BtnSubmit.PerformClick()
+                                                            F.TSRefundDetail.PerformClick()
+                                                            F.CmbRefundCategory.SelectedValue = "T96H"
+                                                            F.CmbRefundMode.SelectedValue = "PC001"
+                                                            F.TxtRemark.Text = "T96 HALF"
+                                                            F.BtnRefundAmount.PerformClick()
+                                                            F.TSClose.PerformClick()
+                                                        End Sub)
+            Open(Forms.MDIEHMS.TSMSIRefund)
+        End Using
+        Assert.Equal("T96MR6|601|300|961|1|T96H|T96 HALF|1|PC001", Scalar(ConSNC, "SELECT MR_NO+'|'+CAST(CAST(TOTAL_AMOUNT AS INT) AS VARCHAR)+'|'+CAST(CAST(REFUND_AMOUNT AS INT) AS VARCHAR)+'|'+CAST(REFUND_HEAD_CODE AS VARCHAR)+'|'+" &
+            "CAST(REFUND_AUTHORITY_CODE AS VARCHAR)+'|'+REFUND_CATEGORY_CODE+'|'+REMARK+'|'+CASHIER_CODE+'|'+REFUND_MODE FROM BILL_STATUS_MASTER WHERE RECEIPT_NO='T96R6' AND BILL_MODE='REFUND'"))
+        Assert.Equal("REFUND", Scalar(ConSNC, "SELECT BILL_STATUS FROM CASH_DETAIL_MASTER WHERE RECEIPT_NO='T96R6'"))
     End Sub
 End Class
