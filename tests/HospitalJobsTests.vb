@@ -348,4 +348,61 @@ Public Class HospitalJobsTests
             "CAST(REFUND_AUTHORITY_CODE AS VARCHAR)+'|'+REFUND_CATEGORY_CODE+'|'+REMARK+'|'+CASHIER_CODE+'|'+REFUND_MODE FROM BILL_STATUS_MASTER WHERE RECEIPT_NO='T96R6' AND BILL_MODE='REFUND'"))
         Assert.Equal("REFUND", Scalar(ConSNC, "SELECT BILL_STATUS FROM CASH_DETAIL_MASTER WHERE RECEIPT_NO='T96R6'"))
     End Sub
+
+    <Fact>
+    Public Sub UserMasterRefusesTheNameOfAnotherAccount()
+        Exec(ConSNC, "DELETE FROM OPERATOR_MASTER WHERE OPERATOR_CODE IN ('963','964') " &
+            "INSERT INTO OPERATOR_MASTER(OPERATOR_CODE,OPERATOR_NAME,GROUP_CODE,OPERATOR_PASSWORD,ACTIVE) VALUES('963','T96 FIRST','001','pw3','Y') " &
+            "INSERT INTO OPERATOR_MASTER(OPERATOR_CODE,OPERATOR_NAME,GROUP_CODE,OPERATOR_PASSWORD,ACTIVE) VALUES('964','T96 SECOND','001','pw4','Y')")
+        Using Answer(Of UserMaster)(DialogResult.Yes, Sub(F)
+                                                            DoubleClickRow(F.DataGridView1, "OPERATOR_CODE", "964")
+                                                            F.TxtUserName.Text = "T96 FIRST" : F.TxtPassword.Text = "new4" : F.TxtRePassword.Text = "new4"
+                                                            F.BtnEdit.PerformClick()
+                                                            F.BtnClose.PerformClick()
+                                                        End Sub)
+            Open(Forms.MDIEHMS.TSMUserMaster)
+        End Using
+        Assert.Equal("T96 SECOND|pw4", Scalar(ConSNC, "SELECT OPERATOR_NAME+'|'+OPERATOR_PASSWORD FROM OPERATOR_MASTER WHERE OPERATOR_CODE='964'"))
+    End Sub
+
+    <Fact>
+    Public Sub RefundBillOffersNoRefundOfACancelledBill()
+        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[BILLING RECEIPT PRINTER]", {"PRINTER", "T96PRN"})
+        ChargeHead()
+        Patient("T96MR7", "T96 CANCELLED")
+        Exec(ConSNC, "DELETE FROM CASH_DETAIL_MASTER WHERE RECEIPT_NO='T96R7' DELETE FROM BILL_STATUS_MASTER WHERE RECEIPT_NO='T96R7' " &
+            "INSERT INTO CASH_DETAIL_MASTER(RECEIPT_NO,MR_NO,MODULE_CODE,CHARGE_TYPE_CODE,DATE,AMOUNT,USER_CODE,BILL_STATUS,PAYMENT_MODE,CATEGORY_CODE) VALUES('T96R7','T96MR7','MOD2',961,GETDATE(),500,'1','CANCEL','PC001','CATC001') " &
+            "INSERT INTO BILL_STATUS_MASTER(RECEIPT_NO,MR_NO,TOTAL_AMOUNT,REFUND_AMOUNT,REFUND_AUTHORITY_CODE,REFUND_CATEGORY_CODE,REMARK,DATE,CASHIER_CODE,BILL_MODE) VALUES('T96R7','T96MR7',500,0,1,'4','T96 WRONG',GETDATE(),'1','CANCEL')")
+        Dim Offered As Boolean() = Nothing
+        Using Answer(Of RefundBill)(DialogResult.OK, Sub(F)
+                                                           F.TxtReceiptNo.Text = "T96R7"
+                                                           F.BtnSubmit.PerformClick()
+                                                           Offered = {F.TSRefundDetail.Enabled, F.GroupBox4.Enabled}
+                                                           F.TSClose.PerformClick()
+                                                       End Sub)
+            Open(Forms.MDIEHMS.TSMSIRefund)
+        End Using
+        Assert.Equal({False, False}, Offered)
+    End Sub
+
+    <Fact>
+    Public Sub NewRegistrationRefusesAMobileNumberStartingWithZero()
+        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[EYE PATIENT REGISTRATION PRINTER]", {"PRINTER", "T96PRN"})
+        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[PROXY IP]", {"Proxy", "127.0.0.1"})
+        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[PROXY PORT]", {"Proxy", "3128"})
+        Dim Name As String = "T96 ZERO " & Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
+        Dim F As NewPtsRegistration = Open(Forms.MDIEHMS.TSMNewPtsReg)
+        Pick(F.CmbPatientCategory, "GENERAL") : Pick(F.CmbPatientType, "GENERAL") : Pick(F.CmbBlock, "HOME BLOCK")
+        F.CmbIDProof.SelectedValue = 1
+        F.TxtPatientName.Text = Name : F.TxtNOK.Text = "T96 KIN"
+        F.DTPDOB.Value = Today.AddYears(-30)
+        F.TxtDoor.Text = "T96 DOOR" : F.TxtLocality.Text = "T96 STREET" : F.TxtTaluck.Text = "T96 TOWN"
+        F.MTxtMobileNo.Text = "0987654321"
+        Answering(DialogResult.OK, Sub() F.BtnSave.PerformClick())
+        Assert.Equal(0, CInt(Scalar(ConSNC, "SELECT COUNT(*) FROM PATIENT_REGISTRATION_MASTER WHERE PATIENT_NAME='" & Name & "'")))
+        F.MTxtMobileNo.Text = "9876543210"
+        Answering(DialogResult.OK, Sub() F.BtnSave.PerformClick())
+        Assert.Equal("9876543210", Scalar(ConSNC, "SELECT POLICE_STATION FROM PATIENT_REGISTRATION_MASTER WHERE PATIENT_NAME='" & Name & "'"))
+        F.Close()
+    End Sub
 End Class
