@@ -405,4 +405,41 @@ Public Class HospitalJobsTests
         Assert.Equal("9876543210", Scalar(ConSNC, "SELECT POLICE_STATION FROM PATIENT_REGISTRATION_MASTER WHERE PATIENT_NAME='" & Name & "'"))
         F.Close()
     End Sub
+
+    <Fact>
+    Public Sub FollowupEntryRefusesASecondFollowupOnTheSameDay()
+        Patient("T96MR8", "T96 REVIEWED")
+        Exec(ConSNC, "DELETE FROM IP_ADMISSION WHERE IPA_NO='T96A8' DELETE FROM MEDICAL_RECORD_DTL WHERE MR_NO='T96MR8' DELETE FROM MR_FOLLOWUP_HDR WHERE MR_NO='T96MR8' " &
+            "DELETE FROM PATIENT_REGISTRATION_DETAIL WHERE MR_NO='T96MR8' DELETE FROM ICD_CODE_MASTER WHERE ICD_CODE='T96S' " &
+            "INSERT INTO ICD_CODE_MASTER(ICD_CODE,ICD_TYPE_CODE,ICD_DESCRIPTION) VALUES('T96S','T','T96 PHACO') " &
+            "INSERT INTO IP_ADMISSION(IPA_NO,MR_NO,ADMISSION_DATE,DISCHARGE_STATUS) VALUES('T96A8','T96MR8','2026-02-10','DIS') " &
+            "INSERT INTO MEDICAL_RECORD_DTL(VISIT_DATE,MR_NO,IPA_NO,ICD_CODE,ICD_TYPE_CODE,EYE) VALUES('2026-02-11','T96MR8','T96A8','T96S','T','LE') " &
+            "INSERT INTO PATIENT_REGISTRATION_DETAIL(MR_NO,VISIT_DATE,CATEGORY_CODE) VALUES('T96MR8','" & Today.ToString("yyyy-MM-dd") & "','CATC001') " &
+            "INSERT INTO MR_FOLLOWUP_HDR(OPNO,MR_NO,IPA_NO,VISITDATE) VALUES('T96OP8','T96MR8','T96A8','" & Today.ToString("yyyy-MM-dd") & "')")
+        Dim F As FollowupEntry = Open(Forms.MDIEHMS.TsmFUPEntry)
+        F.BtnNew.PerformClick()
+        F.TxtMrNo.Text = "T96MR8"
+        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.TxtMrNo, {New KeyPressEventArgs(ChrW(13))})
+        Assert.Equal("T96 REVIEWED", F.TxtName.Text)
+        Answering(DialogResult.OK, Sub() GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.DgvSurgery, {New KeyEventArgs(Keys.Tab)}))
+        Assert.Equal({"", "", False}, {F.TxtMrNo.Text, F.TxtName.Text, F.BtnSave.Enabled})
+        Exec(ConSNC, "DELETE FROM MR_FOLLOWUP_HDR WHERE MR_NO='T96MR8'")
+        F.TxtMrNo.Text = "T96MR8"
+        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.TxtMrNo, {New KeyPressEventArgs(ChrW(13))})
+        Answering(DialogResult.OK, Sub() GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.DgvSurgery, {New KeyEventArgs(Keys.Tab)}))
+        Assert.Equal({"T96MR8", "T96 REVIEWED", True}, {F.TxtMrNo.Text, F.TxtName.Text, F.BtnSave.Enabled})
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub PatientTrackingFindsTheAdmittedPatientByIPANo()
+        Stay("T96MR9", "T96A9", "T96 TRACK", "969", "ADM", "OFC001", "T96MR9")
+        Dim F As PatientTracking = Open(Forms.MDIEHMS.TSPatientEnquiry)
+        F.RdbMRNo_IPANo.Checked = True
+        F.TxtIPANo.Text = "T96A9"
+        F.BtnGenerateReport.PerformClick()
+        Assert.Equal("1 Records founded !", F.LblMessage.Text)
+        Assert.Equal("T96 PATIENT T96A9", F.DataGridView1.Rows(0).Cells("PATIENT_NAME").Value)
+        F.Close()
+    End Sub
 End Class
