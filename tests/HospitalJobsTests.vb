@@ -466,4 +466,28 @@ Public Class HospitalJobsTests
         End Using
         Assert.Equal("T96OLDMR|600|300|961", Scalar(ConSNC, "SELECT MR_NO+'|'+CAST(CAST(TOTAL_AMOUNT AS INT) AS VARCHAR)+'|'+CAST(CAST(REFUND_AMOUNT AS INT) AS VARCHAR)+'|'+CAST(REFUND_HEAD_CODE AS VARCHAR) FROM BILL_STATUS_MASTER WHERE RECEIPT_NO='T96OLD' AND BILL_MODE='REFUND'"))
     End Sub
+
+    <Fact>
+    Public Sub NewRegistrationOfAReferredPatientRecordsTheReferral()
+        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[EYE PATIENT REGISTRATION PRINTER]", {"PRINTER", "T96PRN"})
+        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[PROXY IP]", {"Proxy", "127.0.0.1"})
+        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[PROXY PORT]", {"Proxy", "3128"})
+        Exec(ConSNC, "DELETE FROM REFERRAL_MASTER WHERE REFERRAL_CODE='T96RF' DELETE FROM DOCTOR_MASTER WHERE DOCTOR_CODE='T96D' " &
+            "INSERT INTO REFERRAL_MASTER(REFERRAL_CODE,REFERRAL_NAME) VALUES('T96RF','T96 CLINIC') INSERT INTO DOCTOR_MASTER(DOCTOR_CODE,DOCTOR_NAME,ACTIVE) VALUES('T96D','T96 DOCTOR','Y')")
+        Dim Name As String = "T96 REFERRED " & Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
+        Dim F As NewPtsRegistration = Open(Forms.MDIEHMS.TSMNewPtsReg)
+        Pick(F.CmbPatientCategory, "GENERAL") : Pick(F.CmbPatientType, "GENERAL") : Pick(F.CmbBlock, "HOME BLOCK")
+        F.CmbIDProof.SelectedValue = 1
+        F.RDBReferral.Checked = True
+        F.TxtReferenceNo.Text = "T96REF1" : F.DTPReferDate.Value = #3/4/2026#
+        F.CmbReferFrom.SelectedValue = "T96RF" : F.CmbReferTo.SelectedValue = "T96D"
+        F.BtnReferOk.PerformClick()
+        F.TxtPatientName.Text = Name : F.TxtNOK.Text = "T96 KIN"
+        F.DTPDOB.Value = Today.AddYears(-50)
+        F.TxtDoor.Text = "T96 DOOR" : F.TxtLocality.Text = "T96 STREET" : F.TxtTaluck.Text = "T96 TOWN"
+        Answering(DialogResult.OK, Sub() F.BtnSave.PerformClick())
+        Dim MrNo As String = Scalar(ConSNC, "SELECT MR_NO FROM PATIENT_REGISTRATION_MASTER WHERE PATIENT_NAME='" & Name & "'")
+        Assert.Equal("T96REF1|2026-03-04|T96RF|T96D", Scalar(ConSNC, "SELECT REFERENCE_NO+'|'+CONVERT(VARCHAR(10),REFERENCE_DATE,120)+'|'+REFERRAL_CODE+'|'+REFERRED_TO FROM REFERRAL_PATIENTS_HDR WHERE MR_NO='" & MrNo & "'"))
+        F.Close()
+    End Sub
 End Class
