@@ -490,4 +490,22 @@ Public Class HospitalJobsTests
         Assert.Equal("T96REF1|2026-03-04|T96RF|T96D", Scalar(ConSNC, "SELECT REFERENCE_NO+'|'+CONVERT(VARCHAR(10),REFERENCE_DATE,120)+'|'+REFERRAL_CODE+'|'+REFERRED_TO FROM REFERRAL_PATIENTS_HDR WHERE MR_NO='" & MrNo & "'"))
         F.Close()
     End Sub
+
+    ' Fails while Module1.ReturnQueryValue returns the field's own type: the form compares a group's numeric RECORD_CODE with "".
+    <Fact(Skip:="needs Module1.ReturnQueryValue to return text (report of branch t-hos1)")>
+    Public Sub DischargeMedicineTemplateAddsASecondMedicineToTheGroupAndEditsIt()
+        Exec(ConSNC, "DELETE FROM NEW_DISCHARGE_MEDICINE1 WHERE SURCAT='T96GROUP2' DELETE FROM EYE_DROPS WHERE DNAME IN ('T96 DROPS','T96 GEL') DELETE FROM DAYS_MASTER WHERE DAYS_COUNT IN (96,97) " &
+            "INSERT INTO EYE_DROPS(DNAME,ACTIVE) VALUES('T96 DROPS','Y') INSERT INTO EYE_DROPS(DNAME,ACTIVE) VALUES('T96 GEL','Y') INSERT INTO DAYS_MASTER(DAYS_COUNT) VALUES(96) INSERT INTO DAYS_MASTER(DAYS_COUNT) VALUES(97) " &
+            "INSERT INTO NEW_DISCHARGE_MEDICINE1(SURCAT,MEDICINE,DAYS,C1,C2,C3,C4,SEQUENCE,LINK_RC) VALUES('T96GROUP2','T96 DROPS',96,'','','','',1,0)")
+        Dim F As DesignDischargeMedicineTemplate = Open(Forms.MDIEHMS.TSMIMedicineTemplate)
+        F.CmbMedicineGroupName.Text = "T96GROUP2"
+        Pick(F.CmbMedicineName, "T96 GEL") : Pick(F.CmbDays, "96") : F.NUDSequence.Value = 2
+        Answering(DialogResult.Yes, Sub() F.BtnAdd.PerformClick())
+        Assert.Equal(2, CInt(Scalar(ConSNC, "SELECT COUNT(*) FROM NEW_DISCHARGE_MEDICINE1 WHERE SURCAT='T96GROUP2'")))
+        DoubleClickRow(F.DGVMedicineDetail, "MEDICINE", "T96 GEL")
+        Pick(F.CmbDays, "97")
+        Answering(DialogResult.Yes, Sub() F.BtnEdit.PerformClick())
+        Assert.Equal("97", Scalar(ConSNC, "SELECT CAST(DAYS AS VARCHAR) FROM NEW_DISCHARGE_MEDICINE1 WHERE SURCAT='T96GROUP2' AND MEDICINE='T96 GEL'"))
+        F.Close()
+    End Sub
 End Class
