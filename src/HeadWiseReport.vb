@@ -91,6 +91,7 @@ Public Class HeadWiseReport
         If CmbDonatefor.Text.Trim = "" Then
             DataGridView1.Columns("DONATE_FOR").Width = 150
         End If
+        DataGridView1.CurrentCell = DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells("AMOUNT")
         DataGridView1.Rows(DataGridView1.Rows.Count - 1).DefaultCellStyle.BackColor = Color.Gray
         DataGridView1.Rows(DataGridView1.Rows.Count - 1).DefaultCellStyle.ForeColor = Color.Blue
         DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells("DONATOR_NAME").Style.Alignment = DataGridViewContentAlignment.MiddleRight

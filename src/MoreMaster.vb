@@ -126,6 +126,7 @@ Public Class MoreMaster
         ' the current rows.
         DSDistrict.Clear()
         AdpDistrict.Fill(DSDistrict, "DISTRICT_MASTER")
+        DGV_DISTRICT.DataSource = Nothing
         DGV_DISTRICT.DataSource = DSDistrict
         DGV_DISTRICT.DataMember = "DISTRICT_MASTER"
         ' SELECT * must return DISTRICT, COUNTRY, STATE and DISTRICT_CODE, or setting the widths

@@ -12,7 +12,7 @@ Partial Public Class Sydara
             var_timer = 0
         End If
     End Sub
-    Private Sub Sydara_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Sydara_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.WindowState = FormWindowState.Maximized
         LOAD_COMBOBOX()
         DistrictLoad()

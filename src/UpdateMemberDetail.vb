@@ -295,7 +295,7 @@ Public Class UpdateMemberDetail
         TxtMembershipNo.Text = DSGlobal.Tables(0).Rows(0).Item(3).ToString.Trim
         ' This selects by GROUP_CODE, the ValueMember set in GroupMaster. The list holds only
         ' groups with ACTIVE='Y'.
-        CmbMembershipCategory.SelectedValue = DSGlobal.Tables(0).Rows(0).Item(4).ToString.Trim
+        CmbMembershipCategory.SelectedValue = DSGlobal.Tables(0).Rows(0).Item(4)
         MTxtCellNo.Text = DSGlobal.Tables(0).Rows(0).Item(5).ToString.Trim
         TxtEmailID.Text = DSGlobal.Tables(0).Rows(0).Item(6).ToString.Trim
 
