@@ -144,6 +144,7 @@ Public Class DistrictWiseReport
         ' Appending "" turns a missing SelectedValue into an empty string.
         dat_gu.SelectCommand.Parameters.AddWithValue("@DISTRICT", Cmb_District.SelectedValue & "")
         Dim ds As New DataSet
+        ds.Tables.Add("DONATION_DB").Columns.AddRange({New DataColumn("ID_NO"), New DataColumn("DONATOR_NAME"), New DataColumn("RECIEPT_NO"), New DataColumn("AMOUNT", GetType(Double)), New DataColumn("DONATE_TO")})
 
         dat_gu.Fill(ds, "DONATION_DB")
 
@@ -182,6 +183,7 @@ Public Class DistrictWiseReport
 
         Next
 
+        DataGridView1.CurrentCell = DataGridView1.Rows(J).Cells("AMOUNT")
         DataGridView1.Rows(J).Cells("AMOUNT").Value = total
         DataGridView1.Rows(J).Cells("RECIEPT_NO").Value = "    Total  -"
         DataGridView1.Rows(J).DefaultCellStyle.ForeColor = Color.Blue

@@ -2,10 +2,16 @@
 ' e-mail and SMS module (MDIEmailSmsSystem's menus), each opened from its main window, on rows under
 ' a company, centre, district and group of each test's own (the database is reset per run, not per test).
 Public Class DonationJobsTests
+    Implements IDisposable
     Private ReadOnly Forms As Global.ITDepartment.My.MyProject.MyForms = Global.ITDepartment.My.MyProject.Forms
     Private ReadOnly Tag As String = Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
     ' Company codes are numbers to the forms (Sydara compares the code with 2).
     Private ReadOnly Num As String = New Random().Next(100000000, 999999999).ToString
+
+    ''' <summary>Puts back the SMS service setting (on by default) that the donation tests turn off.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ITDepartment.My.MySettings.Default.SMSService = True
+    End Sub
 
     ''' <summary>A company and centre of this test chosen as CompanyTitle would, under the seed's prefix 10.</summary>
     Private Sub UseCodes()
@@ -73,6 +79,7 @@ Public Class DonationJobsTests
         F.Txt_FName.Text = name
         F.TxtRequiredReceiptName.Text = name
         Dim I = F.Cmb_District.Items.Cast(Of DataRowView).ToList.FindIndex(Function(R) CInt(R("DISTRICT_CODE")) = districtCode)
+        ' Picked afresh (a save leaves the last pick selected under a blanked text).
         F.Cmb_District.SelectedIndex = If(I = 0, 1, 0)
         F.Cmb_District.SelectedIndex = I
         F.TxtRecieptNo.Text = receipt
@@ -95,7 +102,7 @@ Public Class DonationJobsTests
         Assert.StartsWith(Tag, IdNo)
         Assert.Equal(Code, CInt(Scalar(ConSydaraBen, "SELECT DISTRICT FROM SYDARA_DB WHERE ID_NO='" & IdNo & "'")))
         Assert.Equal(1500D, CDec(Scalar(ConSydaraBen, "SELECT AMOUNT FROM DONATION_DB WHERE RECIEPT_NO=10501 AND ID_NO='" & IdNo & "' AND DONATION_CENTRE='" & Num & "' AND DONATION_DATE='2033-03-05'")))
-        ' The SMS service is off: the receipt's message is logged as not sent, and nothing goes to the gateway.
+        ' The SMS service is off: the receipt's message is logged as not sent (NMO) rather than sent.
         Assert.Equal("NMO", Scalar(ConSydaraBen, "SELECT REASON_CODE FROM MESSAGE_SEND WHERE RECEIPT_NO=10501 AND ID_NO='" & IdNo & "' AND STATUS='FAILED'"))
         F.Close()
     End Sub
