@@ -7,7 +7,7 @@ Public Class PrinterSettingOption
     Private Sub BtnBrowsSettingDestination_Click(sender As Object, e As EventArgs) Handles BtnBrowsSettingDestination.Click
         If FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then
             TxtSettingDestination.Text = FolderBrowserDialog1.SelectedPath.ToString()
-            If System.IO.File.Exists(TxtSettingDestination.Text & "\SISSettings.txt") Then
+            If System.IO.File.Exists(System.IO.Path.Combine(TxtSettingDestination.Text, "SISSettings.txt")) Then
                 LoadSettings(TxtSettingDestination.Text)
             End If
         End If
@@ -31,9 +31,9 @@ Public Class PrinterSettingOption
             DGVPrinterDetail.Rows.Add(DRs("PRINTING_MODULE").ToString().Trim(), "", "")
         Next
 
-        If System.IO.File.Exists(Location & "\SISSettings.txt") Then
+        If System.IO.File.Exists(System.IO.Path.Combine(Location, "SISSettings.txt")) Then
             Try
-                Dim SrSettingFile As New System.IO.FileStream(Location & "\SISSettings.txt", System.IO.FileMode.Open, System.IO.FileAccess.Read)
+                Dim SrSettingFile As New System.IO.FileStream(System.IO.Path.Combine(Location, "SISSettings.txt"), System.IO.FileMode.Open, System.IO.FileAccess.Read)
                 Dim SrReader As New System.IO.StreamReader(SrSettingFile)
 
                 ' The file holds three lines per module: its name, then the port type, then the

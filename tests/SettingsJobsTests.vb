@@ -1,0 +1,254 @@
+' The sign-in and the setting forms shared by the modules, opened as their main windows open them;
+' operators get codes and names of their own, and each settings file is put back as it was.
+Public Class SettingsJobsTests
+    Private ReadOnly Forms As Global.ITDepartment.My.MyProject.MyForms = Global.ITDepartment.My.MyProject.Forms
+    Private ReadOnly SettingsFile As String = IO.Path.Combine(Global.ITDepartment.My.Settings.SettingsLocation, "SISSettings.txt")
+
+    ''' <summary>
+    ''' While a modal window is up: runs act once on the first modal form of type T, and closes
+    ''' every message box. Stops when the test's Using block ends.
+    ''' </summary>
+    Private Function Answer(Of T As Form)(ByVal act As Action(Of T)) As IDisposable
+        Dim Tm As New Timer With {.Interval = 50}
+        AddHandler Tm.Tick, Sub()
+                                For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
+                                    If F.GetType.Name = "MessageBoxForm" Then
+                                        F.Close()
+                                    ElseIf TypeOf F Is T AndAlso F.Modal AndAlso act IsNot Nothing Then
+                                        Dim A = act : act = Nothing
+                                        F.BeginInvoke(Sub() A(F))
+                                    End If
+                                Next
+                            End Sub
+        Tm.Start()
+        Return Tm
+    End Function
+
+    ''' <summary>
+    ''' Enables the main windows again once a modal form that disposed itself is gone, as the
+    ''' program's Idle handler does under Mono (src/My/Application.Designer.vb).
+    ''' </summary>
+    Private Sub AfterDialog()
+        For Each F As Form In Application.OpenForms.Cast(Of Form).Where(Function(Top) Top.MdiParent Is Nothing).ToList
+            F.Enabled = True
+        Next
+    End Sub
+
+    ''' <summary>A new operator of the group, with a numeric code (as Operator_Master numbers them); returns its code.</summary>
+    Private Function NewOperator(ByVal name As String, ByVal password As String, ByVal group As String) As String
+        Dim Code As String = CStr(900000000 + New Random().Next(99999999))
+        Exec(ConOptical, "INSERT INTO OPERATOR_MASTER(OPERATOR_CODE,OPERATOR_NAME,PASSWORD,ACTIVE,GROUP_CODE) VALUES('" & Code & "','" & name & "','" & password & "','Y','" & group & "')")
+        Return Code
+    End Function
+
+    ''' <summary>Picks the operator in the sign-in's user list (a private control of Login).</summary>
+    Private Sub Pick(ByVal F As Login, ByVal name As String)
+        Dim Users As ComboBox = F.Controls.Find("CmbUserName", True)(0)
+        Users.SelectedIndex = Users.FindStringExact(name)
+    End Sub
+
+    ''' <summary>Raises a control's event as the user's click does (its handlers are private).</summary>
+    Private Sub Raise(ByVal ctl As Control, ByVal onEvent As String, ByVal e As EventArgs)
+        ctl.GetType.GetMethod(onEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType}, Nothing).Invoke(ctl, {e})
+    End Sub
+
+    Private Function Tag() As String
+        Return Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
+    End Function
+
+    ''' <summary>Runs act, then puts the settings file back as it was.</summary>
+    Private Sub KeepingSettings(ByVal act As Action)
+        Dim Old As String() = If(IO.File.Exists(SettingsFile), IO.File.ReadAllLines(SettingsFile), Nothing)
+        Try
+            act()
+        Finally
+            If Old Is Nothing Then IO.File.Delete(SettingsFile) Else IO.File.WriteAllLines(SettingsFile, Old)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub OpticalLoginEnablesTheMenusOfTheOperatorsRights()
+        Dim Name As String = "SET OPTICAL " & Tag()
+        Dim Code As String = NewOperator(Name, "pw1", "OM")
+        Exec(ConOptical, "INSERT INTO OPTICAL_AUTHORITY_MASTER VALUES('" & Code & "','True','false','false','false','false','false','false','false')")
+        Dim M As OpticalMDI = Forms.OpticalMDI
+        M.Show()
+        M.TSMLogout.Enabled = True : M.TSMLogout.PerformClick()
+        Using Answer(Of Login)(Sub(F)
+                                   Pick(F, Name)
+                                   F.Txt_Password.Text = "pw1"
+                                   F.Button3.PerformClick()
+                               End Sub)
+            M.TSMLogin.PerformClick()
+        End Using
+        Assert.Equal(Code, USERCODE)
+        Assert.Equal(Name, M.ToolStripStatusLabel2.Text)
+        Assert.Equal({True, False, True, False}, {M.OrderBookingToolStripMenuItem.Enabled, M.DeliveryToolStripMenuItem.Enabled, M.TSMMaster.Enabled, M.TSMLogin.Enabled})
+        M.TSMLogout.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub EmailAndSmsLoginWithAWrongPasswordEnablesNothing()
+        Dim Name As String = "SET SMS " & Tag()
+        NewOperator(Name, "pw2", "S")
+        Dim M As MDIEmailSmsSystem = Forms.MDIEmailSmsSystem
+        M.Show()
+        M.TSMLogout.Enabled = True : M.TSMLogout.PerformClick()
+        Forms.Login = Nothing
+        Dim StillOpen As Boolean
+        Using Answer(Of Login)(Sub(F)
+                                   Pick(F, Name)
+                                   F.Txt_Password.Text = "wrong"
+                                   F.Button3.PerformClick()
+                                   StillOpen = F.Visible AndAlso F.Txt_Password.Text = ""
+                                   F.Close()
+                               End Sub)
+            M.TSMLogin.PerformClick()
+        End Using
+        Assert.True(StillOpen)
+        Assert.Equal({False, False, True}, {M.TSMEmailMessanger.Enabled, M.TSMChangePassword.Enabled, M.TSMLogin.Enabled})
+        Assert.Equal("", M.TSUserName.Text)
+    End Sub
+
+    <Fact>
+    Public Sub DonationLoginOfAPlainOperatorLeavesTheMasterClosed()
+        Dim Name As String = "SET DONATION " & Tag()
+        NewOperator(Name, "pw3", "G")
+        ' A company, centre and receipt prefix, as CompanyTitle leaves them before the donation window opens.
+        company_code = "S" & Tag() : DonationCentreCode = company_code : ReceiptNoPrefixCode = CStr(800000 + New Random().Next(99999))
+        Exec(ConSydaraBen, "INSERT INTO COMPANY_NAME_MASTER(COMPANY_CODE,COMPANY_NAME,ACTIVE) VALUES('" & company_code & "','SET TRUST','Y')")
+        Exec(ConSydaraBen, "INSERT INTO DONATION_CENTRE_MASTER(CENTRE_CODE,CENTRE,ACTIVE) VALUES('" & company_code & "','SET CENTRE','Y')")
+        Exec(ConSydaraBen, "INSERT INTO RECEIPT_NO_PREFIX_MASTER(RECEIPT_NO_PREFIX_CODE,RECEIPT_NO_PREFIX_TITLE,DONATION_CENTRE_CODE,ACTIVE) VALUES(" & ReceiptNoPrefixCode & ",'SET','" & company_code & "','Y')")
+        Dim M As AddressBookMDI = Forms.AddressBookMDI
+        M.Show()
+        M.TSMLogOut.Enabled = True : M.TSMLogOut.PerformClick()
+        Forms.Login = Nothing
+        M.TSMLogin.PerformClick()
+        Dim F As Login = Forms.Login
+        Assert.Same(M, F.MdiParent)
+        Pick(F, Name)
+        F.Txt_Password.Text = "pw3"
+        F.Button3.PerformClick()
+        Assert.Equal(Name, M.ToolStripStatusLabel2.Text)
+        Assert.Equal({True, True, False, False}, {M.AddNewPersonToolStripMenuItem.Enabled, M.TSNewDonation.Enabled, M.MasterToolStripMenuItem.Enabled, M.TSMLogin.Enabled})
+        M.Dispose()
+        company_code = "" : DonationCentreCode = "" : ReceiptNoPrefixCode = ""
+    End Sub
+
+    <Fact>
+    Public Sub DataBaseSettingSavesTheFourConnectionsOfTheServer()
+        Dim S = Global.ITDepartment.My.Settings
+        Dim Old As String() = {S.OpticalCon, S.SydaraCon, S.SNCCon, S.CASCon}
+        Dim UserFile As String = S.GetType.GetProperty("UserFile", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(S)
+        Dim OldFile As String = If(IO.File.Exists(UserFile), IO.File.ReadAllText(UserFile), Nothing)
+        Dim Saved As String()
+        Try
+            Assert.NotNull(ConOptical) ' the program's connections are made from the settings first
+            S.OpticalCon = "" : S.SydaraCon = "" : S.SNCCon = "" : S.CASCon = ""
+            Forms.MDIEmailSmsSystem.Show()
+            Forms.MDIEmailSmsSystem.TSMDataBaseSetting.Enabled = True
+            Forms.MDIEmailSmsSystem.TSMDataBaseSetting.PerformClick()
+            Dim F As DataBaseSetting = Forms.DataBaseSetting
+            F.TxtServerName.Text = "127.0.0.1,1433"
+            F.ChkServerAuthentication.Checked = True
+            F.TxtUserName.Text = "sa" : F.TxtPassword.Text = "standin"
+            Raise(F.TxtServerName, "OnLeave", EventArgs.Empty)
+            Answering(DialogResult.OK, Sub() F.BtnConnect.PerformClick())
+            Assert.Equal("Data Source=127.0.0.1,1433", F.LblServer.Text)
+            F.Close()
+            S.Reload()
+            Saved = {S.OpticalCon, S.SydaraCon, S.SNCCon, S.CASCon}
+        Finally
+            If OldFile Is Nothing Then IO.File.Delete(UserFile) Else IO.File.WriteAllText(UserFile, OldFile)
+            S.Reload()
+        End Try
+        Assert.Equal({"optical", "SYDARA_BEN", "SNC", "CAS"}.Select(Function(Db) "Data Source=127.0.0.1,1433;Initial Catalog=" & Db & ";User ID=sa;Password=standin"), Saved)
+        Assert.Equal(Old, {S.OpticalCon, S.SydaraCon, S.SNCCon, S.CASCon})
+    End Sub
+
+    <Fact>
+    Public Sub DefaultSoftwareSettingShowsAndSavesTheModuleTheSplashOpens()
+        KeepingSettings(Sub()
+                            SaveSoftwareSetting(Global.ITDepartment.My.Settings.SettingsLocation, "[Default Software]", {"SoftwareCode", "NPCB"})
+                            Forms.MDIEmailSmsSystem.Show()
+                            Forms.MDIEmailSmsSystem.TSMDefaultSoftwareSetting.Enabled = True
+                            Dim Shown As Boolean
+                            Using Answer(Of DefaultSoftwareSetting)(Sub(F)
+                                                                        Shown = F.RdbNPCBEntryHelper.Checked
+                                                                        F.RdbEmailAndSMSAlerSystem.Checked = True
+                                                                        F.BtnApply.PerformClick()
+                                                                        F.BtnClose.PerformClick()
+                                                                    End Sub)
+                                Forms.MDIEmailSmsSystem.TSMDefaultSoftwareSetting.PerformClick()
+                            End Using
+                            AfterDialog()
+                            Assert.True(Shown)
+                            Assert.Equal("ESMSAS", ReturnSoftwareSetting("[Default Software]"))
+                        End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PrinterSettingShowsTheSavedPortsAndWritesTheNewOne()
+        KeepingSettings(Sub()
+                            SaveSoftwareSetting(Global.ITDepartment.My.Settings.SettingsLocation, "[GLASS PRESCRIPTION PRINTER]", {"LPT", "LPT1"})
+                            Forms.OpticalMDI.Show()
+                            Dim Shown As String = ""
+                            Using Answer(Of PrinterSettingOption)(Sub(F)
+                                                                      WaitFor(Function() F.DGVPrinterDetail.Rows.Count > 0) ' filled when the form is shown
+                                                                      Dim Rows = F.DGVPrinterDetail.Rows.Cast(Of DataGridViewRow).ToDictionary(Function(R) CStr(R.Cells("ColPrintingModule").Value))
+                                                                      Shown = Rows("[GLASS PRESCRIPTION PRINTER]").Cells("ColCmbPrinterPort").Value & " " & Rows("[GLASS PRESCRIPTION PRINTER]").Cells("ColPrinterPortValue").Value
+                                                                      Rows("[OPTICAL RECEIPT PRINTER]").Cells("ColCmbPrinterPort").Value = "USB"
+                                                                      Rows("[OPTICAL RECEIPT PRINTER]").Cells("ColPrinterPortValue").Value = "\\127.0.0.1\receipt"
+                                                                      F.BtnApply.PerformClick()
+                                                                  End Sub)
+                                Forms.OpticalMDI.TSPrinterSetting.PerformClick()
+                            End Using
+                            AfterDialog()
+                            Assert.Equal("LPT LPT1", Shown)
+                            Dim Lines As String() = IO.File.ReadAllLines(SettingsFile)
+                            Dim I As Integer = Array.IndexOf(Lines, "[OPTICAL RECEIPT PRINTER]")
+                            Dim G As Integer = Array.IndexOf(Lines, "[GLASS PRESCRIPTION PRINTER]")
+                            Assert.Equal({"USB", "\\127.0.0.1\receipt", "LPT", "LPT1"}, {Lines(I + 1), Lines(I + 2), Lines(G + 1), Lines(G + 2)})
+                        End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OperatorMasterEditsAnOperatorOfItsModuleAndKeepsTheOthersLocked()
+        Dim Code As String = NewOperator("SET EDIT " & Tag(), "pw4", "O")
+        Dim Other As String = NewOperator("SET OTHER " & Tag(), "pw", "S")
+        Forms.OpticalMDI.Show()
+        Forms.OpticalMDI.OperatorMasterToolStripMenuItem.Enabled = True
+        Forms.OpticalMDI.OperatorMasterToolStripMenuItem.PerformClick()
+        Dim F As Operator_Master = Forms.Operator_Master
+        Dim Listed = Function() F.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells("OPERATOR_CODE").Value.ToString).ToList
+        Raise(F.LblManageAllUser, "OnClick", EventArgs.Empty)
+        F.TxtManageUserPassword.Text = "wrong"
+        Answering(DialogResult.OK, Sub() F.BtnConnect.PerformClick())
+        Assert.DoesNotContain(Other, Listed())
+        Dim Row As Integer = Listed().IndexOf(Code)
+        Raise(F.DataGridView1, "OnCellClick", New DataGridViewCellEventArgs(1, Row))
+        F.Txt_OperatorName.Text = "SET EDITED " & Code
+        F.Txt_Password.Text = "new4" : F.Txt_RePassword.Text = "new4"
+        Answering(DialogResult.Yes, Sub() F.Button3.PerformClick())
+        F.Close()
+        Assert.Equal("SET EDITED " & Code & "|new4|O", Scalar(ConOptical, "SELECT OPERATOR_NAME + '|' + PASSWORD + '|' + GROUP_CODE FROM OPERATOR_MASTER WHERE OPERATOR_CODE='" & Code & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub MenuAccessibilityEnrolsAnOperatorAndAppliesItsRights()
+        Dim Name As String = "SET RIGHTS " & Tag()
+        Dim Code As String = NewOperator(Name, "pw5", "O")
+        Forms.OpticalMDI.Show()
+        Forms.OpticalMDI.TSMenuAuthoritySetting.Enabled = True
+        Forms.OpticalMDI.TSMenuAuthoritySetting.PerformClick()
+        Dim F As MENU_ACCESSIBILITY = Forms.MENU_ACCESSIBILITY
+        F.Cmb_OperatorName.SelectedIndex = F.Cmb_OperatorName.FindStringExact(Name)
+        Answering(DialogResult.Yes, Sub() F.Button3.PerformClick())
+        Assert.Equal(8, F.DataGridView1.Rows.Count)
+        F.DataGridView1.Rows(0).Cells("ACCESSIBILITY").Value = True
+        F.CmbOpticalShop.SelectedIndex = F.CmbOpticalShop.FindStringExact("ALL")
+        Answering(DialogResult.Yes, Sub() F.Button5.PerformClick())
+        F.Close()
+        Assert.Equal("True|false|ALL", Scalar(ConOptical, "SELECT A.ORDER_BOOKING + '|' + A.DELIVERY + '|' + S.SHOP_NAME FROM OPTICAL_AUTHORITY_MASTER A INNER JOIN OPERATOR_SHOP_SETTING S ON S.OPERATOR_CODE=A.OPERATOR_CODE WHERE A.OPERATOR_CODE='" & Code & "'"))
+    End Sub
+End Class
