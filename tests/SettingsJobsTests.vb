@@ -1,7 +1,9 @@
 ' The sign-in and the setting forms shared by the modules, opened as their main windows open them;
 ' operators get codes and names of their own, and each settings file is put back as it was.
 Public Class SettingsJobsTests
+    Implements IDisposable
     Private ReadOnly Forms As Global.ITDepartment.My.MyProject.MyForms = Global.ITDepartment.My.MyProject.Forms
+    Private Shared ReadOnly Rnd As New Random
     Private ReadOnly SettingsFile As String = IO.Path.Combine(Global.ITDepartment.My.Settings.SettingsLocation, "SISSettings.txt")
 
     ''' <summary>
@@ -25,18 +27,27 @@ Public Class SettingsJobsTests
     End Function
 
     ''' <summary>
-    ''' Enables the main windows again once a modal form that disposed itself is gone, as the
-    ''' program's Idle handler does under Mono (src/My/Application.Designer.vb).
+    ''' Before and after each test, enables the main windows again as the program's Idle handler does
+    ''' under Mono once a modal form is gone (src/My/Application.Designer.vb): a dialog that disposes
+    ''' itself leaves them disabled.
     ''' </summary>
-    Private Sub AfterDialog()
+    Private Shared Sub EnableMainWindows()
         For Each F As Form In Application.OpenForms.Cast(Of Form).Where(Function(Top) Top.MdiParent Is Nothing).ToList
             F.Enabled = True
         Next
     End Sub
 
+    Public Sub New()
+        EnableMainWindows()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        EnableMainWindows()
+    End Sub
+
     ''' <summary>A new operator of the group, with a numeric code (as Operator_Master numbers them); returns its code.</summary>
     Private Function NewOperator(ByVal name As String, ByVal password As String, ByVal group As String) As String
-        Dim Code As String = CStr(900000000 + New Random().Next(99999999))
+        Dim Code As String = CStr(900000000 + Rnd.Next(99999999))
         Exec(ConOptical, "INSERT INTO OPERATOR_MASTER(OPERATOR_CODE,OPERATOR_NAME,PASSWORD,ACTIVE,GROUP_CODE) VALUES('" & Code & "','" & name & "','" & password & "','Y','" & group & "')")
         Return Code
     End Function
@@ -115,7 +126,7 @@ Public Class SettingsJobsTests
         Dim Name As String = "SET DONATION " & Tag()
         NewOperator(Name, "pw3", "G")
         ' A company, centre and receipt prefix, as CompanyTitle leaves them before the donation window opens.
-        company_code = "S" & Tag() : DonationCentreCode = company_code : ReceiptNoPrefixCode = CStr(800000 + New Random().Next(99999))
+        company_code = "S" & Tag() : DonationCentreCode = company_code : ReceiptNoPrefixCode = CStr(800000 + Rnd.Next(99999))
         Exec(ConSydaraBen, "INSERT INTO COMPANY_NAME_MASTER(COMPANY_CODE,COMPANY_NAME,ACTIVE) VALUES('" & company_code & "','SET TRUST','Y')")
         Exec(ConSydaraBen, "INSERT INTO DONATION_CENTRE_MASTER(CENTRE_CODE,CENTRE,ACTIVE) VALUES('" & company_code & "','SET CENTRE','Y')")
         Exec(ConSydaraBen, "INSERT INTO RECEIPT_NO_PREFIX_MASTER(RECEIPT_NO_PREFIX_CODE,RECEIPT_NO_PREFIX_TITLE,DONATION_CENTRE_CODE,ACTIVE) VALUES(" & ReceiptNoPrefixCode & ",'SET','" & company_code & "','Y')")
@@ -181,7 +192,6 @@ Public Class SettingsJobsTests
                                                                     End Sub)
                                 Forms.MDIEmailSmsSystem.TSMDefaultSoftwareSetting.PerformClick()
                             End Using
-                            AfterDialog()
                             Assert.True(Shown)
                             Assert.Equal("ESMSAS", ReturnSoftwareSetting("[Default Software]"))
                         End Sub)
@@ -203,7 +213,6 @@ Public Class SettingsJobsTests
                                                                   End Sub)
                                 Forms.OpticalMDI.TSPrinterSetting.PerformClick()
                             End Using
-                            AfterDialog()
                             Assert.Equal("LPT LPT1", Shown)
                             Dim Lines As String() = IO.File.ReadAllLines(SettingsFile)
                             Dim I As Integer = Array.IndexOf(Lines, "[OPTICAL RECEIPT PRINTER]")
