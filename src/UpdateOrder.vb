@@ -258,6 +258,7 @@ Public Class UpdateOrder
 
                     ' With no registration number, the row is matched only on the serial number,
                     ' trimmed, through @WHERE_SER_NO_OP.
+                    If ConOptical.State = ConnectionState.Closed Then ConOptical.Open()
                     If Trim(Txt_RegNo.Text) = "" Then
                         SQL = "UPDATE OPTICAL_SHOP SET REG_NO=@REG_NO,ORDER_NO=@ORDER_NO," & _
                         "OPTICALSHOP=@OPTICALSHOP,PATIENT_TYPE=@PATIENT_TYPE,ORDER_DATE=@ORDER_DATE,ORDER_TIME=@ORDER_TIME," & _
@@ -275,9 +276,8 @@ Public Class UpdateOrder
                         Call Updadte_StockLedgerRegNo()
                     End If
 
-                    ' As in the stock ledger update, ConOptical has to be open before
-                    ' ExecuteNonQuery runs. Fill above opens and closes a closed connection by
-                    ' itself.
+                    ' ConOptical was opened above for the stock ledger update and this one; Fill
+                    ' above opens and closes a closed connection by itself.
                     Dim cmd As SqlCommand = New SqlCommand
                     cmd.Connection = ConOptical
                     cmd.CommandText = SQL
@@ -345,6 +345,7 @@ Public Class UpdateOrder
                     ' The message appears only when exactly one row changed. Zero or several rows
                     ' give no feedback.
                     If cmd.ExecuteNonQuery = 1 Then MessageBox.Show("RECORD SUCCESSFULLY UPDATED", "UPDATE", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    ConOptical.Close()
                 End If
             End If
         End If
