@@ -354,10 +354,10 @@ Public Class UpdateOrder
     ''' <summary>
     ''' Links STOCK_LEDGER rows to the typed registration number, matching issue date to the order
     ''' date and the order number. Every matching row is changed, and the count is not checked. The
-    ''' statement is written into the shared SQL variable.
+    ''' statement is kept apart from the shared SQL variable, which holds the caller's update.
     ''' </summary>
     Private Sub Updadte_StockLedgerRegNo()
-        SQL = "UPDATE STOCK_LEDGER SET REG_SER_NO=@REG_SER_NO WHERE ISSUE_DATE=CONVERT(DATETIME,'" & DTP_OD.Value.Date.Year & "-" & DTP_OD.Value.Date.Month & "-" & DTP_OD.Value.Date.Day & " 12:00:00 AM',120) AND ORDER_NO='" & CInt(Trim(Txt_OrderNo.Text)) & "'"
+        Dim SQL As String = "UPDATE STOCK_LEDGER SET REG_SER_NO=@REG_SER_NO WHERE ISSUE_DATE=CONVERT(DATETIME,'" & DTP_OD.Value.Date.Year & "-" & DTP_OD.Value.Date.Month & "-" & DTP_OD.Value.Date.Day & " 12:00:00 AM',120) AND ORDER_NO='" & CInt(Trim(Txt_OrderNo.Text)) & "'"
         Dim cmd As SqlCommand
         cmd = New SqlCommand
         cmd.CommandText = SQL
