@@ -50,12 +50,12 @@ Public Module Module1
     Public GateWay As String
 
     ''' <summary>Runs SQL on con and returns the first column of the first row, or "" when there is no row.</summary>
-    Public Function ReturnQueryValue(ByVal con As SqlConnection) As Object
+    Public Function ReturnQueryValue(ByVal con As SqlConnection) As String
         Dim DT As New DataTable
         Dim ADP As New SqlDataAdapter(SQL, con)
         ADP.Fill(DT)
         If DT.Rows.Count = 0 OrElse IsDBNull(DT.Rows(0)(0)) Then Return ""
-        Return DT.Rows(0)(0)
+        Return DT.Rows(0)(0).ToString
     End Function
 
     ''' <summary>Fills DSGlobal anew with the rows of SQL on con.</summary>

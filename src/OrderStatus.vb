@@ -49,7 +49,7 @@ Public Class OrderStatus
         cmd.Parameters.AddWithValue("@ORDER_NO", Trim(TxtOrderNoPrepare.Text))
         ' The connection is opened only around this command; Fill opens and closes a closed
         ' connection by itself.
-        If ConOptical.State = ConnectionState.Closed Then ConOptical.Open()
+        ConOptical.Open()
         cmd.ExecuteNonQuery()
         ConOptical.Close()
         MessageBox.Show("Order Successfully Prepared !", "Prepare", MessageBoxButtons.OK, MessageBoxIcon.Information)

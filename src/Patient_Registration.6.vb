@@ -497,8 +497,9 @@ Partial Public Class Patient_Registration
     Private Sub CmbFitted_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbFitted.SelectedIndexChanged
         Try
             ' The shared connection may be closed between uses, so it is reopened before the
-            ' lookup.
-            If ConOptical.State = ConnectionState.Closed Then
+            ' lookup, and closed again after it when it was opened here.
+            Dim Opened As Boolean = ConOptical.State = ConnectionState.Closed
+            If Opened Then
                 ConOptical.Open()
             End If
 
@@ -507,6 +508,7 @@ Partial Public Class Patient_Registration
             Dim cmd As New SqlCommand(SASS, ConOptical)
             cmd.Parameters.AddWithValue("@FittedName", CmbFitted.Text)
             HSNCodeFitted = cmd.ExecuteScalar
+            If Opened Then ConOptical.Close()
             ' The price comes from the combo's bound value, and the tax is summed from the fitted
             ' rows in DSMaster table 1 for this name. If no row matches, the sum is empty.
             TxtFittedAmount.Text = CmbFitted.SelectedValue.ToString
@@ -522,7 +524,8 @@ Partial Public Class Patient_Registration
 
     Private Sub CmbFrame_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbFrame.SelectedIndexChanged
         Try
-            If ConOptical.State = ConnectionState.Closed Then
+            Dim Opened As Boolean = ConOptical.State = ConnectionState.Closed
+            If Opened Then
                 ConOptical.Open()
             End If
             Dim SASS As String
@@ -531,6 +534,7 @@ Partial Public Class Patient_Registration
             Dim cmd As New SqlCommand(SASS, ConOptical)
             cmd.Parameters.AddWithValue("@FrameName", CmbFrame.Text)
             HSNCodeFrame = cmd.ExecuteScalar
+            If Opened Then ConOptical.Close()
             TxtFrameAmount.Text = CmbFrame.SelectedValue.ToString
             ' Frame tax is read from DSMaster table 0, while fitted tax uses table 1. Any error in
             ' this handler leaves the earlier frame values in place.

@@ -217,8 +217,9 @@ Partial Public Class Patient_Registration
     End Sub
     Private Sub CmbGlass_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbGlass.SelectedIndexChanged
         Try
-            ' The shared connection is opened only when closed, and this method leaves it open.
-            If ConOptical.State = ConnectionState.Closed Then ConOptical.Open()
+            ' The shared connection is opened only when closed, and closed again when opened here.
+            Dim Opened As Boolean = ConOptical.State = ConnectionState.Closed
+            If Opened Then ConOptical.Open()
             Dim strSql As String
             ' The glass name is passed as a parameter, not joined into the SQL text.
             strSql = "Select HSNCode from Glass_Master where GLASS_NAME=@GlassName"
@@ -226,6 +227,7 @@ Partial Public Class Patient_Registration
             cmd2.Parameters.AddWithValue("@GlassName", CmbGlass.Text)
             ' ExecuteScalar gives Nothing when no glass row matches.
             HSNCodeGlass = cmd2.ExecuteScalar
+            If Opened Then ConOptical.Close()
             GET_GLASSAMOUNT_LEFTEYE()
             GET_GLASSAMOUNT_RIGHTEYE()
             TxtGlassTax.Text = CmbGlass.SelectedValue.ToString

@@ -31,7 +31,7 @@ Public Class RefractionVsBooked
         ' total row, which the code later expects at row 0.
         SQL = "SELECT T.OPTHALMIC_TECHNICIAN_NAME,COUNT(distinct a.MR_NO) AS TOTAL_REFRACTION,'0' AS REFRACTED ,'0' as TOTAL_BOOKING,'0' as BOOKED" _
               & vbCrLf & "                FROM GLASS_PRESCRIPTION_NO G,PATIENT_ADVICE_DETAIL A,OPTHALMIC_TECHNICIAN_MASTER T " _
-              & vbCrLf & "                WHERE G.SL_NO=A.SL_NO AND G.MR_NO=A.MR_NO AND T.OPTHALMIC_TECHNICIAN_CODE=G.OPTH_TECH_CODE And A.ADVICE_DATE BETWEEN @FromDate AND @ToDate GROUP BY T.OPTHALMIC_TECHNICIAN_NAME UNION All Select '---Grand Total','0','0','0','0' ORDER BY T.OPTHALMIC_TECHNICIAN_NAME"
+              & vbCrLf & "                WHERE G.SL_NO=A.SL_NO AND T.OPTHALMIC_TECHNICIAN_CODE=G.OPTH_TECH_CODE And A.ADVICE_DATE BETWEEN @FromDate AND @ToDate GROUP BY T.OPTHALMIC_TECHNICIAN_NAME UNION All Select '---Grand Total','0','0','0','0' ORDER BY T.OPTHALMIC_TECHNICIAN_NAME"
 
         Dim da As New SqlClient.SqlDataAdapter(SQL, ConSNC)
         ' .Date passes midnight of the chosen day, and BETWEEN includes both ends.
@@ -70,7 +70,7 @@ Public Class RefractionVsBooked
         ' are a subset of the grid's names.
         SQL = "SELECT T.OPTHALMIC_TECHNICIAN_NAME,COUNT(distinct o.REG_NO) AS TOTAL_DISPENCED" _
               & vbCrLf & "                FROM GLASS_PRESCRIPTION_NO G,PATIENT_ADVICE_DETAIL A,OPTHALMIC_TECHNICIAN_MASTER T,optical.dbo.OPTICAL_SHOP O" _
-              & vbCrLf & "                WHERE G.SL_NO=A.SL_NO AND G.MR_NO=A.MR_NO AND T.OPTHALMIC_TECHNICIAN_CODE=G.OPTH_TECH_CODE AND A.ADVICE_DATE BETWEEN @FromDate AND @ToDate and a.MR_NO=o.REG_NO GROUP BY T.OPTHALMIC_TECHNICIAN_NAME ORDER BY T.OPTHALMIC_TECHNICIAN_NAME"
+              & vbCrLf & "                WHERE G.SL_NO=A.SL_NO AND T.OPTHALMIC_TECHNICIAN_CODE=G.OPTH_TECH_CODE AND A.ADVICE_DATE BETWEEN @FromDate AND @ToDate and a.MR_NO=o.REG_NO GROUP BY T.OPTHALMIC_TECHNICIAN_NAME ORDER BY T.OPTHALMIC_TECHNICIAN_NAME"
 
         Dim da1 As New SqlClient.SqlDataAdapter(SQL, ConSNC)
         da1.SelectCommand.Parameters.AddWithValue("@FromDate", DTP1.Value.Date)

@@ -154,7 +154,7 @@ Public Class RefundOrder
                             CMD.Parameters.AddWithValue("@BALANCE_AMOUNT", 0).DbType = DbType.Double
                             CMD.Parameters.AddWithValue("@OD", "DELIVERY").DbType = DbType.String
                             CMD.Parameters.AddWithValue("@DELIVERY_DATE", Date.Today).DbType = DbType.DateTime
-                            If ConOptical.State = ConnectionState.Closed Then ConOptical.Open()
+                            ConOptical.Open()
                             Try
                                 CMD.ExecuteNonQuery()
 
@@ -510,7 +510,7 @@ Public Class RefundOrder
     Private Sub Btn_ReasonOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_ReasonOk.Click
         ' The connection is opened before Try. An Exit Sub inside Try still runs Finally, so it is
         ' closed when validation fails.
-        If ConOptical.State = ConnectionState.Closed Then ConOptical.Open()
+        ConOptical.Open()
         Try
             If Trim(Cmb_Reason.Text) = "" Then
                 MessageBox.Show("Please Select Reason", "Reason Must", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -658,7 +658,7 @@ Public Class RefundOrder
     Private Sub Button5_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         ' As in Btn_ReasonOk_Click, Finally closes this connection even when validation leaves
         ' through Exit Sub.
-        If ConOptical.State = ConnectionState.Closed Then ConOptical.Open()
+        ConOptical.Open()
         Try
             If Trim(Cmb_Reason.Text) = "" Then
                 MessageBox.Show("Please Select Reason", "Reason Must", MessageBoxButtons.OK, MessageBoxIcon.Information)

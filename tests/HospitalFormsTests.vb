@@ -28,16 +28,16 @@ Public Class HospitalFormsTests
 
     <Fact>
     Public Sub LoginEnablesTheMenusOfTheOperatorsRights()
-        TestDb.Exec(ConSNC, "DELETE FROM OPERATOR_MASTER WHERE OPERATOR_CODE='T601' DELETE FROM AUTHORITY_SETTING_EHMS WHERE USER_CODE='T601' " &
-            "INSERT INTO OPERATOR_MASTER(OPERATOR_CODE,OPERATOR_NAME,GROUP_CODE,OPERATOR_PASSWORD,ACTIVE) VALUES('T601','T6 NURSE','001','pw6','Y') " &
-            "INSERT INTO AUTHORITY_SETTING_EHMS(USER_CODE,AUTHORITY,MODULE) VALUES('T601','ROOM TRANSFER','WARD') " &
-            "INSERT INTO AUTHORITY_SETTING_EHMS(USER_CODE,AUTHORITY,MODULE) VALUES('T601','ADMISSION REPORTS','REPORT')")
+        TestDb.Exec(ConSNC, "DELETE FROM OPERATOR_MASTER WHERE OPERATOR_CODE='9601' DELETE FROM AUTHORITY_SETTING_EHMS WHERE USER_CODE='9601' " &
+            "INSERT INTO OPERATOR_MASTER(OPERATOR_CODE,OPERATOR_NAME,GROUP_CODE,OPERATOR_PASSWORD,ACTIVE) VALUES('9601','T6 NURSE','001','pw6','Y') " &
+            "INSERT INTO AUTHORITY_SETTING_EHMS(USER_CODE,AUTHORITY,MODULE) VALUES('9601','ROOM TRANSFER','WARD') " &
+            "INSERT INTO AUTHORITY_SETTING_EHMS(USER_CODE,AUTHORITY,MODULE) VALUES('9601','ADMISSION REPORTS','REPORT')")
         Open(Forms.LoginForm)
-        Forms.LoginForm.CmbUserName.SelectedValue = "T601"
+        Forms.LoginForm.CmbUserName.SelectedValue = "9601"
         Forms.LoginForm.TxtPassword.Text = "pw6"
         Forms.LoginForm.BtnLogin.PerformClick()
         Dim M As MDIEHMS = Forms.MDIEHMS
-        Assert.Equal("T601", USERCODE)
+        Assert.Equal("9601", USERCODE)
         Assert.Equal("T6 NURSE", M.TSUserName.Text)
         Assert.True(M.TSMIRoomTransfer.Enabled And M.ToolStripMenuItem3.Enabled And M.TSMLogout.Enabled)
         Assert.False(M.TSMSINewAdmission.Enabled Or M.TSBAdmission.Enabled Or M.TSMLogin.Enabled)
@@ -45,14 +45,14 @@ Public Class HospitalFormsTests
 
     <Fact>
     Public Sub LoginWithAWrongPasswordLeavesTheMenusShut()
-        TestDb.Exec(ConSNC, "DELETE FROM OPERATOR_MASTER WHERE OPERATOR_CODE='T602' DELETE FROM AUTHORITY_SETTING_EHMS WHERE USER_CODE='T602' " &
-            "INSERT INTO OPERATOR_MASTER(OPERATOR_CODE,OPERATOR_NAME,GROUP_CODE,OPERATOR_PASSWORD,ACTIVE) VALUES('T602','T6 CLERK','001','right','Y') " &
-            "INSERT INTO AUTHORITY_SETTING_EHMS(USER_CODE,AUTHORITY,MODULE) VALUES('T602','HOLD ROOM','WARD')")
+        TestDb.Exec(ConSNC, "DELETE FROM OPERATOR_MASTER WHERE OPERATOR_CODE='9602' DELETE FROM AUTHORITY_SETTING_EHMS WHERE USER_CODE='9602' " &
+            "INSERT INTO OPERATOR_MASTER(OPERATOR_CODE,OPERATOR_NAME,GROUP_CODE,OPERATOR_PASSWORD,ACTIVE) VALUES('9602','T6 CLERK','001','right','Y') " &
+            "INSERT INTO AUTHORITY_SETTING_EHMS(USER_CODE,AUTHORITY,MODULE) VALUES('9602','HOLD ROOM','WARD')")
         Forms.MDIEHMS.LogoutMenuSetting()
         USERCODE = ""
         Forms.LoginForm.Dispose()
         Open(Forms.LoginForm)
-        Forms.LoginForm.CmbUserName.SelectedValue = "T602"
+        Forms.LoginForm.CmbUserName.SelectedValue = "9602"
         Forms.LoginForm.TxtPassword.Text = "wrong"
         Using Answering(DialogResult.OK)
             Forms.LoginForm.BtnLogin.PerformClick()
@@ -164,9 +164,9 @@ Public Class HospitalFormsTests
     <Fact>
     Public Sub DischargeFreesTheRoomAndCountsForTheOperator()
         Admitted("T6MR6", "T6A6", "66")
-        TestDb.Exec(ConSNC, "DELETE FROM OPERATOR_MASTER WHERE OPERATOR_CODE='T606' DELETE FROM ENTRY_DETAIL_MASTER WHERE USER_CODE='T606' " &
-            "INSERT INTO OPERATOR_MASTER(OPERATOR_CODE,OPERATOR_NAME,GROUP_CODE,OPERATOR_PASSWORD,ACTIVE) VALUES('T606','T6 WARDEN','001','x','Y')")
-        USERCODE = "T606"
+        TestDb.Exec(ConSNC, "DELETE FROM OPERATOR_MASTER WHERE OPERATOR_CODE='9606' DELETE FROM ENTRY_DETAIL_MASTER WHERE USER_CODE='9606' " &
+            "INSERT INTO OPERATOR_MASTER(OPERATOR_CODE,OPERATOR_NAME,GROUP_CODE,OPERATOR_PASSWORD,ACTIVE) VALUES('9606','T6 WARDEN','001','x','Y')")
+        USERCODE = "9606"
         Dim Frm As DischargePatient = Forms.DischargePatient
         Open(Frm)
         Frm.TxtIPANo.Text = "T6A6"

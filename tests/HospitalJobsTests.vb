@@ -492,7 +492,7 @@ Public Class HospitalJobsTests
     End Sub
 
     ' Fails while Module1.ReturnQueryValue returns the field's own type: the form compares a group's numeric RECORD_CODE with "".
-    <Fact(Skip:="needs Module1.ReturnQueryValue to return text (report of branch t-hos1)")>
+    <Fact>
     Public Sub DischargeMedicineTemplateAddsASecondMedicineToTheGroupAndEditsIt()
         Exec(ConSNC, "DELETE FROM NEW_DISCHARGE_MEDICINE1 WHERE SURCAT='T96GROUP2' DELETE FROM EYE_DROPS WHERE DNAME IN ('T96 DROPS','T96 GEL') DELETE FROM DAYS_MASTER WHERE DAYS_COUNT IN (96,97) " &
             "INSERT INTO EYE_DROPS(DNAME,ACTIVE) VALUES('T96 DROPS','Y') INSERT INTO EYE_DROPS(DNAME,ACTIVE) VALUES('T96 GEL','Y') INSERT INTO DAYS_MASTER(DAYS_COUNT) VALUES(96) INSERT INTO DAYS_MASTER(DAYS_COUNT) VALUES(97) " &

@@ -47,7 +47,7 @@ Public Class OpticalFormsTests
     <Fact>
     Public Sub StockEntryMakesTheFirstBalanceThenAddsToIt()
         Shop("T5 STOCK")
-        Exec(ConOptical, "INSERT INTO FRAME_MASTER(FRAME_CODE,FRAME_NAME,FRAME_AMOUNT,ACTIVE) VALUES('T51','T5 FRAME',100,'Y')")
+        Exec(ConOptical, "INSERT INTO FRAME_MASTER(FRAME_CODE,FRAME_NAME,FRAME_AMOUNT,ACTIVE) VALUES('951','T5 FRAME',100,'Y')")
         Dim F As StockEntry = Open("StockRecieveToolStripMenuItem")
         Pick(F.CmbShop, "T5 STOCK") : Pick(F.CmbItem, "FRAME") : Pick(F.CmbArticle, "T5 FRAME")
         F.DTP1.Value = #3/2/2020#

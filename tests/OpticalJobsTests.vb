@@ -6,6 +6,8 @@ Public Class OpticalJobsTests
     ''' <summary>Order numbers count per order date, so each test books on a day of its own.</summary>
     Private ReadOnly Day As Date = #1/1/2001#.AddDays(New Random().Next(3650))
     Private ReadOnly Tag As String = "T95" & Guid.NewGuid.ToString("N").Substring(0, 5).ToUpper
+    ''' <summary>A number of this run, for the codes that the masters number by their largest numeric one.</summary>
+    Private ReadOnly Num As String = "95" & CLng("&H" & Tag.Substring(3))
 
     ''' <summary>A test that failed may have left the shared connection open.</summary>
     Public Sub New()
@@ -56,7 +58,7 @@ Public Class OpticalJobsTests
         Exec(ConSNC, "INSERT INTO STATE_MASTER(STATE_CODE,STATE_NAME) VALUES('" & Tag & "','T95 STATE') INSERT INTO DISTRICT_MASTER(DISTRICT_CODE,DISTRICT_NAME,STATE_CODE) VALUES('" & Tag & "','T95 DISTRICT','" & Tag & "') " &
              "INSERT INTO TALUK_MASTER(TALUK_CODE,TALUK_NAME,DISTRICT_CODE) VALUES('" & Tag & "','T95 TALUK " & Tag & "','" & Tag & "') " &
              "INSERT INTO PATIENT_REGISTRATION_MASTER(MR_NO,PATIENT_NAME,NEXT_OF_KIN,DATE_OF_BIRTH,SEX,DOOR,TALUK,STATE,POLICE_STATION) VALUES('" & Tag & "','T95 RAVI','T95 KIN','1980-06-01','M','T95 VILLAGE','" & Tag & "','" & Tag & "','9000000000')")
-        Exec(ConOptical, "INSERT INTO FITTED_MASTER(FITTED_CODE,FITTED_NAME,FITTED_AMOUNT,TAX_PERCENTAGE,GROUP_CODE,HSNCODE,ACTIVE) VALUES('" & Tag & "','" & Tag & " FITTED',150,0,'N','9004','Y') " &
+        Exec(ConOptical, "INSERT INTO FITTED_MASTER(FITTED_CODE,FITTED_NAME,FITTED_AMOUNT,TAX_PERCENTAGE,GROUP_CODE,HSNCODE,ACTIVE) VALUES('" & Num & "','" & Tag & " FITTED',150,0,'N','9004','Y') " &
              "INSERT INTO SALESMAN_MASTER(CODE,SALESMAN_NAME,ACTIVE) VALUES('" & Tag & "','" & Tag & " SALESMAN','Y') INSERT INTO STOCK_STATUS(SHOP_NAME,ITEM_NAME,ARTICLE_NAME,BALANCE) VALUES('MAIN','FITTED','" & Tag & " FITTED',5)")
         Dim F As Patient_Registration = Open("OrderBookingToolStripMenuItem")
         Assert.True(WaitFor(Function() F.CmbOpticalShop.Text = "MAIN"))
@@ -186,9 +188,9 @@ Public Class OpticalJobsTests
     <Fact>
     Public Sub GlassPrescriptionSavesTheCorrectedRefraction()
         Exec(ConSNC, "INSERT INTO PATIENT_REGISTRATION_MASTER(MR_NO,PATIENT_NAME,NEXT_OF_KIN,DATE_OF_BIRTH,SEX,DOOR,STREET_LOCALITY) VALUES('" & Tag & "','T95 MEENA','T95 KIN','1970-01-01','F','T95 VILLAGE','T95 STREET') " &
-             "INSERT INTO LOCATION_MASTER(LOCATION_CODE,LOCATION_NAME) VALUES('" & Tag & "','T95 UNIT') INSERT INTO OPERATOR_MASTER(OPERATOR_CODE,OPERATOR_NAME,ACTIVE) VALUES('" & Tag & "','T95 COUNSELOR','Y') " &
+             "INSERT INTO LOCATION_MASTER(LOCATION_CODE,LOCATION_NAME) VALUES('" & Tag & "','T95 UNIT') INSERT INTO OPERATOR_MASTER(OPERATOR_CODE,OPERATOR_NAME,ACTIVE) VALUES('" & Num & "','T95 COUNSELOR','Y') " &
              "INSERT INTO OPTHALMIC_TECHNICIAN_MASTER(OPTHALMIC_TECHNICIAN_CODE,OPTHALMIC_TECHNICIAN_NAME,ACTIVE) VALUES('" & Tag & "','" & Tag & " TECH','Y') " &
-             "INSERT INTO PATIENT_ADVICE_DETAIL(MR_NO,SL_NO,ADVICE_DATE,ADVICE_TYPE,COUNSELING_UNIT_CODE,COUNSELOR_CODE) VALUES('" & Tag & "',1,'" & Dt(Day) & "','95.31','" & Tag & "','" & Tag & "') " &
+             "INSERT INTO PATIENT_ADVICE_DETAIL(MR_NO,SL_NO,ADVICE_DATE,ADVICE_TYPE,COUNSELING_UNIT_CODE,COUNSELOR_CODE) VALUES('" & Tag & "',1,'" & Dt(Day) & "','95.31','" & Tag & "','" & Num & "') " &
              "INSERT INTO GLASS_PRESCRIPTION_NO(MR_NO,SL_NO,DRE_SPH,DLE_SPH,DRE_V,DLE_V,OPTH_TECH_CODE,PRINT_STATUS) VALUES('" & Tag & "',1,'+1.00','+1.25','6/9','6/9','" & Tag & "','N')")
         Dim F As GlassPrescription = Open("TSMGlassPrescription")
         F.TxtMRNo.Text = Tag
@@ -199,6 +201,20 @@ Public Class OpticalJobsTests
         Answering(DialogResult.OK, Sub() F.BtnSave.PerformClick())
         Assert.Equal("+2.00|+1.25|T95 BIFOCAL", Scalar(ConSNC, "SELECT DRE_SPH+'|'+DLE_SPH+'|'+INSTRUCTION FROM GLASS_PRESCRIPTION_NO WHERE MR_NO='" & Tag & "' AND SL_NO=1"))
         Assert.Equal("OMS|1|EDIT PRESCRIPTION", Scalar(ConSNC, "SELECT MODULE_CODE+'|'+USER_CODE+'|'+REMARK FROM ENTRY_DETAIL_MASTER WHERE MR_NO='" & Tag & "'"))
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub UpdateOrderWritesTheEditedFieldsOfTheFoundOrder()
+        Order(1, "ORDER")
+        Dim F As UpdateOrder = Open("UpdateOpticalRecordToolStripMenuItem")
+        F.Txt_RegNo.Text = Tag
+        F.Button2.PerformClick()
+        F.DGV.CurrentCell = F.DGV.Rows(0).Cells(0)
+        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.DGV, {New DataGridViewCellEventArgs(0, 0)})
+        F.Txt_PName.Text = "T95 CORRECTED" : F.Txt_PA.Text = "60"
+        Answering(DialogResult.Yes, Sub() F.Button3.PerformClick())
+        Assert.Equal("T95 CORRECTED|60.00|ORDER", Scalar(ConOptical, "SELECT PATIENT_NAME+'|'+CAST(PREPAID_AMOUNT AS VARCHAR)+'|'+OD FROM OPTICAL_SHOP WHERE REG_NO='" & Tag & "'"))
         F.Close()
     End Sub
 End Class

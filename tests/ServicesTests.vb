@@ -55,7 +55,7 @@ Public Class ServicesTests
         ' As the user does: the membership, then the sender account, then one member ticked.
         F.CmbMembership.SelectedIndex = F.CmbMembership.FindStringExact("GENERAL")
         Assert.Equal(Scalar(ConSydaraBen, "SELECT COUNT(*) FROM MEMBER_DETAIL WHERE EMAIL_ID<>'' AND MEMBERSHIP_CATEGORY_CODE=1").ToString, F.TotalEmail.Text)
-        F.CmbEmailFrom.SelectedIndex = F.CmbEmailFrom.Items.Count - 1
+        F.CmbEmailFrom.SelectedValue = Scalar(ConSydaraBen, "SELECT MAX(SL_NO) FROM EMAIL_ID_MASTER WHERE EMAIL_FROM='" & Account(0) & "' AND HOST='127.0.0.1' AND PORT='" & Port & "'")
         F.ReturnEmailDetail()
         Dim Row = F.DataGridView1.Rows.Cast(Of DataGridViewRow).Single(Function(R) Convert.ToString(R.Cells("EMAIL_ID").Value) = "m" & Tag & "@example.org")
         Row.Cells(0).Value = True

@@ -26,17 +26,6 @@ Public Class SettingsJobsTests
         Return Tm
     End Function
 
-    ''' <summary>
-    ''' Before and after each test, enables the main windows again as the program's Idle handler does
-    ''' under Mono once a modal form is gone (src/My/Application.Designer.vb): a dialog that disposes
-    ''' itself leaves them disabled.
-    ''' </summary>
-    Private Shared Sub EnableMainWindows()
-        For Each F As Form In Application.OpenForms.Cast(Of Form).Where(Function(Top) Top.MdiParent Is Nothing).ToList
-            F.Enabled = True
-        Next
-    End Sub
-
     Public Sub New()
         EnableMainWindows()
     End Sub
@@ -235,6 +224,7 @@ Public Class SettingsJobsTests
         Answering(DialogResult.OK, Sub() F.BtnConnect.PerformClick())
         Assert.DoesNotContain(Other, Listed())
         Dim Row As Integer = Listed().IndexOf(Code)
+        F.DataGridView1.CurrentCell = F.DataGridView1.Rows(Row).Cells(1)
         Raise(F.DataGridView1, "OnCellClick", New DataGridViewCellEventArgs(1, Row))
         F.Txt_OperatorName.Text = "SET EDITED " & Code
         F.Txt_Password.Text = "new4" : F.Txt_RePassword.Text = "new4"

@@ -42,9 +42,9 @@ Public Class SharedFormsTests
 
     <Fact>
     Public Sub ChangePasswordOfTheHospitalKeepsTheOldOneWhenTheOldIsWrong()
-        Exec(ConSNC, "DELETE FROM OPERATOR_MASTER WHERE OPERATOR_CODE='T82'")
-        Exec(ConSNC, "INSERT INTO OPERATOR_MASTER(OPERATOR_CODE,OPERATOR_NAME,GROUP_CODE,OPERATOR_PASSWORD,ACTIVE) VALUES('T82','Test Eighty Two','001','old82','Y')")
-        USERCODE = "T82"
+        Exec(ConSNC, "DELETE FROM OPERATOR_MASTER WHERE OPERATOR_CODE='9082'")
+        Exec(ConSNC, "INSERT INTO OPERATOR_MASTER(OPERATOR_CODE,OPERATOR_NAME,GROUP_CODE,OPERATOR_PASSWORD,ACTIVE) VALUES('9082','Test Eighty Two','001','old82','Y')")
+        USERCODE = "9082"
         Forms.MDIEHMS.Show()
         Forms.MDIEHMS.TSMChangePassword.Enabled = True
         Forms.MDIEHMS.TSMChangePassword.PerformClick()
@@ -52,11 +52,11 @@ Public Class SharedFormsTests
         F.TxtOldPassword.Text = "wrong" : F.TxtNewPassword.Text = "new82" : F.TxtConfirmPassword.Text = "new82"
         Using Answer(Of Form)(Nothing)
             F.BtnSave.PerformClick()
-            Assert.Equal("old82", Scalar(ConSNC, "SELECT OPERATOR_PASSWORD FROM OPERATOR_MASTER WHERE OPERATOR_CODE='T82'"))
+            Assert.Equal("old82", Scalar(ConSNC, "SELECT OPERATOR_PASSWORD FROM OPERATOR_MASTER WHERE OPERATOR_CODE='9082'"))
             F.TxtOldPassword.Text = "old82"
             F.BtnSave.PerformClick()
         End Using
-        Assert.Equal("new82", Scalar(ConSNC, "SELECT OPERATOR_PASSWORD FROM OPERATOR_MASTER WHERE OPERATOR_CODE='T82'"))
+        Assert.Equal("new82", Scalar(ConSNC, "SELECT OPERATOR_PASSWORD FROM OPERATOR_MASTER WHERE OPERATOR_CODE='9082'"))
     End Sub
 
     <Fact>
@@ -71,6 +71,7 @@ Public Class SharedFormsTests
                                       End Sub)
             Forms.MDIEmailSmsSystem.TSMProxySetting.PerformClick()
         End Using
+        EnableMainWindows()
         Assert.Equal({"On", "127.0.0.1", "3128", "proxyuser", "proxypass"}, {VarProxySetting, ProxyIP, CStr(ProxyPort), NetUserName, NetPassword})
         VarProxySetting = "" : NetLogin()
         Assert.Equal("On", VarProxySetting)

@@ -45,6 +45,16 @@ Public Module TestDb
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Enables the main windows again, as the program's Idle handler does under Mono once a modal
+    ''' form that disposed itself is gone (src/My/Application.Designer.vb).
+    ''' </summary>
+    Public Sub EnableMainWindows()
+        For Each F As Form In Application.OpenForms.Cast(Of Form).Where(Function(Top) Top.MdiParent Is Nothing).ToList
+            F.Enabled = True
+        Next
+    End Sub
+
     ''' <summary>Pumps the form's messages until the condition holds or the seconds run out.</summary>
     Public Function WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 10) As Boolean
         Dim Until As Date = Now.AddSeconds(seconds)

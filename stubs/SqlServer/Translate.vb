@@ -25,6 +25,8 @@ Friend Class Translator
     Public ReadOnly ParamNames As New List(Of String)
     ''' <summary>Names of the result columns given in the SELECT list (as SQL Server names them).</summary>
     Public ReadOnly OutputNames As New List(Of String)
+    ''' <summary>The text of each of those columns as written (upper case), to find an ORDER BY after UNION that repeats it.</summary>
+    Private ReadOnly OutputSources As New List(Of String)
     ''' <summary>Every column name and alias written in a SELECT list, by its lower-case form (for SELECT * over FROM (...)).</summary>
     Public ReadOnly WrittenNames As New Dictionary(Of String, String)
     ''' <summary>Tables named in the statement (lower case), to find the declared case of SELECT * columns.</summary>
@@ -44,7 +46,7 @@ Friend Class Translator
             Dim spec = Specs(q).FirstOrDefault()
             If spec IsNot Nothing Then
                 For Each se In spec.SelectElements.OfType(Of SelectScalarExpression)()
-                    TopElems.Add(se) : OutputNames.Add(OutName(se))
+                    TopElems.Add(se) : OutputNames.Add(OutName(se)) : OutputSources.Add(Source(se.Expression).ToUpperInvariant())
                 Next
             End If
             If q.OrderByClause IsNot Nothing Then
@@ -226,6 +228,7 @@ Friend Class Translator
                 If cr IsNot Nothing AndAlso cr.MultiPartIdentifier IsNot Nothing AndAlso (Union OrElse cr.MultiPartIdentifier.Count = 1) Then
                     Dim last = cr.MultiPartIdentifier.Identifiers.Last().Value
                     Dim hit = OutputNames.FirstOrDefault(Function(n) String.Equals(n, last, StringComparison.OrdinalIgnoreCase))
+                    If hit Is Nothing AndAlso Union AndAlso OutputSources.Contains(Source(cr).ToUpperInvariant()) Then hit = OutputNames(OutputSources.IndexOf(Source(cr).ToUpperInvariant()))
                     If hit IsNot Nothing Then Return Quote(hit) & Render(cr.LastTokenIndex + 1, o.LastTokenIndex)
                 End If
         End Select
