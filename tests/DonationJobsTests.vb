@@ -58,9 +58,6 @@ Public Class DonationJobsTests
         Return Forms.MDIEmailSmsSystem.ActiveMdiChild
     End Function
 
-    Private Sub Pick(ByVal cmb As ComboBox, ByVal text As String)
-        cmb.SelectedIndex = cmb.FindStringExact(text)
-    End Sub
 
     ''' <summary>Sydara as the MDI's New Donation opens it, with a donor of this test filled in.</summary>
     Private Function NewDonation(ByVal name As String, ByVal districtCode As Integer, ByVal receipt As String, ByVal day As Date) As Sydara

@@ -42,9 +42,6 @@ Public Class HospitalJobsTests
         Return Tm
     End Function
 
-    Private Sub Pick(ByVal cmb As ComboBox, ByVal text As String)
-        cmb.SelectedIndex = cmb.FindStringExact(text)
-    End Sub
 
     Private Sub DoubleClickRow(ByVal grid As DataGridView, ByVal col As String, ByVal value As String)
         Dim R As DataGridViewRow = grid.Rows.Cast(Of DataGridViewRow).First(Function(X) X.Cells(col).Value.ToString.Trim = value)

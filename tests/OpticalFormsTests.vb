@@ -12,10 +12,6 @@ Public Class OpticalFormsTests
         Return Forms.OpticalMDI.ActiveMdiChild
     End Function
 
-    Private Sub Pick(ByVal cmb As ComboBox, ByVal text As String)
-        cmb.SelectedIndex = cmb.FindStringExact(text)
-    End Sub
-
     ''' <summary>The form's control of that name (Friend members are not reached by late binding).</summary>
     Private Function Ctl(ByVal F As Form, ByVal name As String) As Object
         Return F.Controls.Find(name, True)(0)
@@ -115,12 +111,6 @@ Public Class OpticalFormsTests
         Dim Grid As DataGridView = Ctl(F, "DataGridView1")
         Assert.Contains(Grid.Rows.Cast(Of DataGridViewRow), Function(R) R.Cells(key).Value.ToString = "T5 " & table.Substring(0, 3))
         F.Close()
-    End Sub
-
-    Private Sub ClickRow(ByVal grid As DataGridView, ByVal col As String, ByVal value As String)
-        Dim R As DataGridViewRow = grid.Rows.Cast(Of DataGridViewRow).First(Function(X) X.Cells(col).Value.ToString = value)
-        grid.CurrentCell = R.Cells(0)
-        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(0, R.Index)})
     End Sub
 
     <Fact>

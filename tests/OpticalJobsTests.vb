@@ -29,9 +29,6 @@ Public Class OpticalJobsTests
         Return Forms.OpticalMDI.ActiveMdiChild
     End Function
 
-    Private Sub Pick(ByVal cmb As ComboBox, ByVal text As String)
-        cmb.SelectedIndex = cmb.FindStringExact(text)
-    End Sub
 
     Private Sub Enter(ByVal box As TextBox, ByVal text As String)
         box.Text = text

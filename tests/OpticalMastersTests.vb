@@ -28,12 +28,6 @@ Public Class OpticalMastersTests
         Return F.Controls.Find(name, True)(0)
     End Function
 
-    Private Sub ClickRow(ByVal grid As DataGridView, ByVal col As String, ByVal value As String)
-        Dim R As DataGridViewRow = grid.Rows.Cast(Of DataGridViewRow).First(Function(X) X.Cells(col).Value IsNot Nothing AndAlso X.Cells(col).Value.ToString.Trim = value)
-        grid.CurrentCell = R.Cells(0)
-        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(0, R.Index)})
-    End Sub
-
     Private Function Listed(ByVal grid As DataGridView, ByVal col As String) As String()
         Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) R.Cells(col).Value.ToString.Trim).ToArray
     End Function

@@ -12,9 +12,6 @@ Public Class OpticalReportsTests
         Return Forms.OpticalMDI.ActiveMdiChild
     End Function
 
-    Private Sub Pick(ByVal cmb As ComboBox, ByVal text As String)
-        cmb.SelectedIndex = cmb.FindStringExact(text)
-    End Sub
 
     ''' <summary>An active shop of that name whose orders of earlier runs are gone, with the operator OMSADMIN signed in.</summary>
     Private Sub Shop(ByVal name As String)

@@ -6,26 +6,6 @@ Public Class SettingsJobsTests
     Private Shared ReadOnly Rnd As New Random
     Private ReadOnly SettingsFile As String = IO.Path.Combine(Global.ITDepartment.My.Settings.SettingsLocation, "SISSettings.txt")
 
-    ''' <summary>
-    ''' While a modal window is up: runs act once on the first modal form of type T, and closes
-    ''' every message box. Stops when the test's Using block ends.
-    ''' </summary>
-    Private Function Answer(Of T As Form)(ByVal act As Action(Of T)) As IDisposable
-        Dim Tm As New Timer With {.Interval = 50}
-        AddHandler Tm.Tick, Sub()
-                                For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
-                                    If F.GetType.Name = "MessageBoxForm" Then
-                                        F.Close()
-                                    ElseIf TypeOf F Is T AndAlso F.Modal AndAlso act IsNot Nothing Then
-                                        Dim A = act : act = Nothing
-                                        F.BeginInvoke(Sub() A(F))
-                                    End If
-                                Next
-                            End Sub
-        Tm.Start()
-        Return Tm
-    End Function
-
     Public Sub New()
         EnableMainWindows()
     End Sub

@@ -2,27 +2,6 @@
 Public Class SharedFormsTests
     Private ReadOnly Forms As Global.ITDepartment.My.MyProject.MyForms = Global.ITDepartment.My.MyProject.Forms
 
-    ''' <summary>
-    ''' While a modal window is up: runs act once on the first modal form of type T, and closes
-    ''' every message box. Stops when the test's Using block ends.
-    ''' </summary>
-    Private Function Answer(Of T As Form)(ByVal act As Action(Of T)) As IDisposable
-        Dim Tm As New Timer With {.Interval = 50}
-        AddHandler Tm.Tick, Sub()
-                                For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
-                                    If F.GetType.Name = "MessageBoxForm" Then
-                                        F.Close()
-                                    ElseIf TypeOf F Is T AndAlso F.Modal AndAlso act IsNot Nothing Then
-                                        Dim A = act : act = Nothing
-                                        ' Run from the message loop, so this timer still ticks in its message boxes.
-                                        F.BeginInvoke(Sub() A(F))
-                                    End If
-                                Next
-                            End Sub
-        Tm.Start()
-        Return Tm
-    End Function
-
     <Fact>
     Public Sub ChangePasswordFromTheOpticalMenuSavesTheNewPassword()
         Exec(ConOptical, "DELETE FROM OPERATOR_MASTER WHERE OPERATOR_CODE='T81'")

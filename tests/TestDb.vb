@@ -55,6 +55,38 @@ Public Module TestDb
         Next
     End Sub
 
+    ''' <summary>
+    ''' While a modal window is up: runs act once on the first modal form of type T, and closes
+    ''' every message box. Stops when the test's Using block ends.
+    ''' </summary>
+    Public Function Answer(Of T As Form)(ByVal act As Action(Of T)) As IDisposable
+        Dim Tm As New Timer With {.Interval = 50}
+        AddHandler Tm.Tick, Sub()
+                                For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
+                                    If F.GetType.Name = "MessageBoxForm" Then
+                                        F.Close()
+                                    ElseIf TypeOf F Is T AndAlso F.Modal AndAlso act IsNot Nothing Then
+                                        Dim A = act : act = Nothing
+                                        ' Run from the message loop, so this timer still ticks in its message boxes.
+                                        F.BeginInvoke(Sub() A(F))
+                                    End If
+                                Next
+                            End Sub
+        Tm.Start()
+        Return Tm
+    End Function
+
+    Public Sub Pick(ByVal cmb As ComboBox, ByVal text As String)
+        cmb.SelectedIndex = cmb.FindStringExact(text)
+    End Sub
+
+    ''' <summary>Clicks the first row whose cell of col holds value, as the user does.</summary>
+    Public Sub ClickRow(ByVal grid As DataGridView, ByVal col As String, ByVal value As String)
+        Dim R As DataGridViewRow = grid.Rows.Cast(Of DataGridViewRow).First(Function(X) X.Cells(col).Value IsNot Nothing AndAlso X.Cells(col).Value.ToString.Trim = value)
+        grid.CurrentCell = R.Cells(0)
+        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(0, R.Index)})
+    End Sub
+
     ''' <summary>Pumps the form's messages until the condition holds or the seconds run out.</summary>
     Public Function WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 10) As Boolean
         Dim Until As Date = Now.AddSeconds(seconds)
