@@ -50,15 +50,7 @@ Public Class Company_Name_Master
         Cmd.Parameters.AddWithValue("@SHORTCUT", Trim(TxtShortcut.Text))
         Cmd.Parameters.AddWithValue("@MESSAGE_TITLE", Trim(TxtMessageTitle.Text))
         Cmd.Parameters.AddWithValue("@ACTIVE", CmbActive.Text)
-        ConSydaraBen.Open()
-        Try
-            Cmd.ExecuteNonQuery()
-        Catch ex As SqlException
-            MessageBox.Show("Company not saved: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        Finally
-            ConSydaraBen.Close()
-        End Try
+        If Not SaveRecord(Cmd, "Company") Then Exit Sub
         BtnClear_Click(Nothing, Nothing)
     End Sub
 

@@ -89,15 +89,7 @@ Public Class FeedbackEntry
         Cmd.Parameters.AddWithValue("@COSTLY", ChkCostly.Checked.ToString)
         Cmd.Parameters.AddWithValue("@OTHER", ChkOther.Checked.ToString)
         Cmd.Parameters.AddWithValue("@REASON", TxtReason.Text.Trim)
-        ConOptical.Open()
-        Try
-            Cmd.ExecuteNonQuery()
-        Catch ex As SqlException
-            MessageBox.Show("Feedback not saved: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        Finally
-            ConOptical.Close()
-        End Try
+        If Not SaveRecord(Cmd, "Feedback") Then Exit Sub
         MessageBox.Show("Feedback Successfully Saved", "Ok", MessageBoxButtons.OK, MessageBoxIcon.Information)
         BtnClear_Click(Nothing, Nothing)
     End Sub

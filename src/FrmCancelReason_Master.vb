@@ -49,15 +49,7 @@ Public Class FrmCancelReason_Master
         Cmd.Parameters.AddWithValue("@NAME", Trim(TxtName.Text))
         Cmd.Parameters.AddWithValue("@ACTIVE", CmbActive.Text)
         If Query.Contains("@OLD_NAME") Then Cmd.Parameters.AddWithValue("@OLD_NAME", OldName)
-        ConOptical.Open()
-        Try
-            Cmd.ExecuteNonQuery()
-        Catch ex As SqlException
-            MessageBox.Show("Cancel Reason not saved: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        Finally
-            ConOptical.Close()
-        End Try
+        If Not SaveRecord(Cmd, "Cancel Reason") Then Exit Sub
         BtnClear_Click(Nothing, Nothing)
     End Sub
 

@@ -46,15 +46,7 @@ Public Class Grade_Master
         Dim Cmd As New SqlCommand(Query, ConOptical)
         Cmd.Parameters.AddWithValue("@NAME", Trim(TxtName.Text))
         If Query.Contains("@OLD_NAME") Then Cmd.Parameters.AddWithValue("@OLD_NAME", OldName)
-        ConOptical.Open()
-        Try
-            Cmd.ExecuteNonQuery()
-        Catch ex As SqlException
-            MessageBox.Show("Grade not saved: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        Finally
-            ConOptical.Close()
-        End Try
+        If Not SaveRecord(Cmd, "Grade") Then Exit Sub
         BtnClear_Click(Nothing, Nothing)
     End Sub
 

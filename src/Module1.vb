@@ -76,6 +76,23 @@ Public Module Module1
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Runs a form's INSERT or UPDATE on its own connection, opened only for it. A row the table's
+    ''' key refuses is shown as "<What> not saved" and gives False, so the form keeps its fields.
+    ''' </summary>
+    Public Function SaveRecord(ByVal Cmd As SqlCommand, ByVal What As String) As Boolean
+        Cmd.Connection.Open()
+        Try
+            Cmd.ExecuteNonQuery()
+        Catch ex As SqlException
+            MessageBox.Show(What & " not saved: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return False
+        Finally
+            Cmd.Connection.Close()
+        End Try
+        Return True
+    End Function
+
     ''' <summary>The operator's optical shop: "ALL", one shop's name, or "" when he has none.</summary>
     Public Function ShopNameReturn() As String
         SQL = "SELECT SHOP_NAME FROM OPERATOR_SHOP_SETTING WHERE OPERATOR_CODE=@OPERATOR_CODE"

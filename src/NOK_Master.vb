@@ -48,15 +48,7 @@ Public Class NOK_Master
         Cmd.Parameters.AddWithValue("@NAME", Trim(TxtName.Text))
         Cmd.Parameters.AddWithValue("@ACTIVE", CmbActive.Text)
         If Query.Contains("@OLD_NAME") Then Cmd.Parameters.AddWithValue("@OLD_NAME", OldName)
-        ConSydaraBen.Open()
-        Try
-            Cmd.ExecuteNonQuery()
-        Catch ex As SqlException
-            MessageBox.Show("Next of Kin not saved: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        Finally
-            ConSydaraBen.Close()
-        End Try
+        If Not SaveRecord(Cmd, "Next of Kin") Then Exit Sub
         BtnClear_Click(Nothing, Nothing)
     End Sub
 

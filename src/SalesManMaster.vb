@@ -50,15 +50,7 @@ Public Class SalesManMaster
         Cmd.Parameters.AddWithValue("@NAME", Trim(TxtName.Text))
         Cmd.Parameters.AddWithValue("@ACTIVE", CmbActive.Text)
         If Query.Contains("@OLD_CODE") Then Cmd.Parameters.AddWithValue("@OLD_CODE", OldCode)
-        ConOptical.Open()
-        Try
-            Cmd.ExecuteNonQuery()
-        Catch ex As SqlException
-            MessageBox.Show("Sales Man Name not saved: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        Finally
-            ConOptical.Close()
-        End Try
+        If Not SaveRecord(Cmd, "Sales Man Name") Then Exit Sub
         BtnClear_Click(Nothing, Nothing)
     End Sub
 

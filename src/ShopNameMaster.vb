@@ -51,15 +51,7 @@ Public Class ShopNameMaster
         Cmd.Parameters.AddWithValue("@EXTRA", Trim(TxtExtra.Text))
         Cmd.Parameters.AddWithValue("@ACTIVE", CmbActive.Text)
         If Query.Contains("@OLD_NAME") Then Cmd.Parameters.AddWithValue("@OLD_NAME", OldName)
-        ConOptical.Open()
-        Try
-            Cmd.ExecuteNonQuery()
-        Catch ex As SqlException
-            MessageBox.Show("Shop Name not saved: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        Finally
-            ConOptical.Close()
-        End Try
+        If Not SaveRecord(Cmd, "Shop Name") Then Exit Sub
         BtnClear_Click(Nothing, Nothing)
     End Sub
 

@@ -48,15 +48,7 @@ Public Class SydaraRemarkMaster
         Cmd.Parameters.AddWithValue("@NAME", Trim(TxtName.Text))
         Cmd.Parameters.AddWithValue("@ACTIVE", CmbActive.Text)
         If Query.Contains("@OLD_NAME") Then Cmd.Parameters.AddWithValue("@OLD_NAME", OldName)
-        ConSydaraBen.Open()
-        Try
-            Cmd.ExecuteNonQuery()
-        Catch ex As SqlException
-            MessageBox.Show("Donation Remark not saved: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        Finally
-            ConSydaraBen.Close()
-        End Try
+        If Not SaveRecord(Cmd, "Donation Remark") Then Exit Sub
         BtnClear_Click(Nothing, Nothing)
     End Sub
 

@@ -15,8 +15,7 @@ Public Class HospitalJobsTests
             Forms.LoginForm.BtnLogin.PerformClick()
         End If
         Forms.MDIEHMS.Show()
-        ' What the program's Idle handler (My/Application.Designer.vb) does once a self-disposed dialog is gone.
-        Forms.MDIEHMS.Enabled = True
+        EnableMainWindows()
         item.PerformClick()
         Application.DoEvents()
         Return Forms.MDIEHMS.ActiveMdiChild
