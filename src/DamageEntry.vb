@@ -14,14 +14,7 @@ Public Class DamageEntry
         CmbShop.DataSource = DSGlobal.Tables(0)
         CmbItem.DisplayMember = "ITEM_NAME"
         CmbItem.DataSource = DSGlobal.Tables(1)
-        Dim ShopName As String = ShopNameReturn()
-        If ShopName = "" Then
-            Me.Enabled = False
-            MessageBox.Show("You are not Autherised for any Optical Shop", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        ElseIf ShopName <> "ALL" Then
-            CmbShop.SelectedIndex = CmbShop.FindStringExact(ShopName)
-            CmbShop.Enabled = False
-        End If
+        ApplyShopRight(Me, CmbShop)
         DamageGrid()
     End Sub
 

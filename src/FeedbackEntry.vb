@@ -19,14 +19,7 @@ Public Class FeedbackEntry
         CmbSalesMan.DisplayMember = "SALESMAN_NAME"
         CmbSalesMan.ValueMember = "CODE"
         CmbSalesMan.DataSource = DSGlobal.Tables(2)
-        Dim ShopName As String = ShopNameReturn()
-        If ShopName = "" Then
-            Me.Enabled = False
-            MessageBox.Show("You are not Autherised for any Optical Shop", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        ElseIf ShopName <> "ALL" Then
-            CmbShop.SelectedIndex = CmbShop.FindStringExact(ShopName)
-            CmbShop.Enabled = False
-        End If
+        ApplyShopRight(Me, CmbShop)
     End Sub
 
     ''' <summary>

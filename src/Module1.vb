@@ -104,6 +104,21 @@ Public Module Module1
         Return DT.Rows(0)("SHOP_NAME").ToString.Trim
     End Function
 
+    ''' <summary>
+    ''' The operator's shop right on a form, as Patient_Registration applies it: none disables the
+    ''' form, "ALL" leaves the shop list open, one shop fixes the list on it.
+    ''' </summary>
+    Public Sub ApplyShopRight(ByVal F As Form, ByVal CmbShop As ComboBox)
+        Dim ShopName As String = ShopNameReturn()
+        If ShopName = "" Then
+            F.Enabled = False
+            MessageBox.Show("You are not Autherised for any Optical Shop", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        ElseIf ShopName <> "ALL" Then
+            CmbShop.SelectedIndex = CmbShop.FindStringExact(ShopName)
+            CmbShop.Enabled = False
+        End If
+    End Sub
+
     ''' <summary>The ways a donation is paid, in the order the donation forms test by index.</summary>
     Public Sub ArrDonationViaLoad()
         Arr_Donation_VIA = {"Cash", "Cheque", "Draft"}

@@ -17,10 +17,7 @@ Public Class StockEntry
         Return "SELECT '' AS ARTICLE WHERE 1<>1"
     End Function
 
-    ''' <summary>
-    ''' Fills the shop and item lists. The operator's shop right applies as in Patient_Registration:
-    ''' none disables the form, "ALL" leaves the choice open, one shop fixes the combo on it.
-    ''' </summary>
+    ''' <summary>Fills the shop and item lists, and applies the operator's shop right.</summary>
     Private Sub StockEntry_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SQL = "SELECT SHOP_NAME FROM SHOP_MASTER WHERE ACTIVE='Y' ORDER BY SHOP_NAME SELECT ITEM_NAME FROM ITEM_MASTER WHERE ACTIVE='Y' ORDER BY ITEM_NAME"
         DSGlobalRowsLoad(ConOptical)
@@ -28,14 +25,7 @@ Public Class StockEntry
         CmbShop.DataSource = DSGlobal.Tables(0)
         CmbItem.DisplayMember = "ITEM_NAME"
         CmbItem.DataSource = DSGlobal.Tables(1)
-        Dim ShopName As String = ShopNameReturn()
-        If ShopName = "" Then
-            Me.Enabled = False
-            MessageBox.Show("You are not Autherised for any Optical Shop", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        ElseIf ShopName <> "ALL" Then
-            CmbShop.SelectedIndex = CmbShop.FindStringExact(ShopName)
-            CmbShop.Enabled = False
-        End If
+        ApplyShopRight(Me, CmbShop)
         StockGrid()
     End Sub
 
