@@ -21,11 +21,9 @@ Public Class MDIEHMS
     End Sub
 
     ''' <summary>
-    ''' Developer is closed explicitly before the main form closes. MDIEHMS_FormClosing also closes
-    ''' it, so it is closed whichever way the window is shut.
+    ''' MDIEHMS_FormClosing closes Developer, so it is closed whichever way the window is shut.
     ''' </summary>
     Private Sub TSM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSMExit.Click
-        Developer.Close()
         Me.Close()
     End Sub
 
@@ -200,7 +198,6 @@ Public Class MDIEHMS
     ''' This button has the same effect as the Exit menu item.
     ''' </summary>
     Private Sub TSExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSExit.Click
-        Developer.Close()
         Me.Close()
     End Sub
 

@@ -13,7 +13,6 @@ Public Class MDIEmailSmsSystem
     End Sub
 
     Private Sub TSM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSMExit.Click
-        Developer.Close()
         Me.Close()
     End Sub
 
@@ -103,7 +102,6 @@ Public Class MDIEmailSmsSystem
     End Sub
 
     Private Sub TSExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSExit.Click
-        Developer.Close()
         Me.Close()
     End Sub
 

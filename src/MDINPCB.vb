@@ -19,7 +19,6 @@ Public Class MDINPCB
     End Sub
 
     Private Sub TSLogout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSLogout.Click
-        Developer.Close()
         Me.Close()
     End Sub
 
