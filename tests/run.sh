@@ -14,6 +14,8 @@ fi
 bash stubs/SqlServer/start.sh --reset
 bash stubs/start.sh
 dotnet build tests/ITDepartment.Tests.vbproj -c Debug -nologo -v q
+# The desktop's opener and browser: its stand-in (stubs/Browser) first on PATH.
+export PATH=$PWD/stubs/Browser:$PATH
 # The runner runs in the tests' folder with their config as its own, without app domains: the
 # program's settings come from that config, and no domain unload finalizes the forms. The
 # settings that tests save go to a folder of this run's own.
