@@ -142,6 +142,119 @@ Public Class MREntry
     End Sub
 
     ''' <summary>
+    ''' Enter shows the patient and every medical record of his, newest visit first.
+    ''' </summary>
+    Private Sub TxtMrNo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtMrNo.KeyPress
+        If e.KeyChar = ChrW(13) Then GetPatientDetails()
+    End Sub
+
+    Private Sub GetPatientDetails()
+        Dim StrSQL As String
+        StrSQL = "Select P.PATIENT_NAME,P.NEXT_OF_KIN,DATEDIFF(YEAR,P.DATE_OF_BIRTH,GETDATE()) As AGE,P.SEX,P.DOOR+','+P.STREET_LOCALITY As ADDRESS,P.TOWN_CITY,P.BASE_UNIT,B.LOCATION_NAME As BASE_NAME,L.LOCATION_NAME As LAST_NAME," & _
+            "CONVERT(VARCHAR(11),P.LAST_VISIT_DATE,113) As LAST_VISIT From PATIENT_REGISTRATION_MASTER P Left Join LOCATION_MASTER B On B.LOCATION_CODE=P.BASE_UNIT Left Join LOCATION_MASTER L On L.LOCATION_CODE=P.LAST_UNIT_VISITED Where P.MR_NO=@MrNo "
+        ' The second SELECT gives the eight columns of DgvDetails in their order.
+        StrSQL = StrSQL & "Select CONVERT(VARCHAR(11),M.VISIT_DATE,113),M.ICD_CODE,I.ICD_DESCRIPTION,M.EYE,T.TYPE_DESCRIPTION,D.DOCTOR_NAME,Case When ISNULL(M.IPA_NO,'')='' Then 'OP' Else 'IP' End,L.LOCATION_NAME From MEDICAL_RECORD_DTL M " & _
+            "Left Join ICD_CODE_MASTER I On I.ICD_CODE=M.ICD_CODE And I.ICD_TYPE_CODE=M.ICD_TYPE_CODE Left Join TYPE_MASTER T On T.TYPE_CODE=M.ICD_TYPE_CODE Left Join DOCTOR_MASTER D On D.DOCTOR_CODE=M.DOCTOR_CODE " & _
+            "Left Join LOCATION_MASTER L On L.LOCATION_CODE=M.LOCATION_CODE Where M.MR_NO=@MrNo order by M.VISIT_DATE Desc,M.SYSDATE Desc"
+        Dim Provider As New SqlDataAdapter(StrSQL, ConSNC)
+        Provider.SelectCommand.Parameters.AddWithValue("@MrNo", TxtMrNo.Text.Trim())
+        Dim Dts As New DataSet
+        Provider.Fill(Dts)
+        If Dts.Tables(0).Rows.Count = 0 Then
+            MessageBox.Show("Record Not found !", "Enter Mr No. and Pres Enter Key", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            TxtMrNo.Focus()
+            Exit Sub
+        End If
+        With Dts.Tables(0).Rows(0)
+            TxtName.Text = .Item("PATIENT_NAME").ToString : TxtNextKin.Text = .Item("NEXT_OF_KIN").ToString
+            TxtAge.Text = .Item("AGE").ToString : TxtGender.Text = .Item("SEX").ToString
+            TxtAddress.Text = .Item("ADDRESS").ToString : TxtCity.Text = .Item("TOWN_CITY").ToString
+            TxtBaseUnit.Text = .Item("BASE_NAME").ToString : TxtLastUnit.Text = .Item("LAST_NAME").ToString
+            TxtLastVisit.Text = .Item("LAST_VISIT").ToString
+            baseunitcode = .Item("BASE_UNIT").ToString
+        End With
+        ' A new record's location starts at the patient's base unit.
+        CmbLocation.SelectedValue = baseunitcode
+        DgvDetails.Rows.Clear()
+        For Each Dr As DataRow In Dts.Tables(1).Rows
+            DgvDetails.Rows.Add(Dr.ItemArray)
+        Next
+        Provider.Dispose()
+        Dts.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Saves the chosen code for the visit date. A surgery (type T) of a patient who is admitted
+    ''' now is recorded against his current admission (IPA No.), which follow-up and tracking read.
+    ''' </summary>
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        If TxtName.Text.Trim = "" Then
+            MessageBox.Show("Blank Mr No. not allowed !", "Enter Mr No. and Pres Enter Key", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            TxtMrNo.Focus()
+            Exit Sub
+        ElseIf CmbICode.Text = "" Or CmbEye.Text = "" Or CmbLocation.Text = "" Or CmbDoctor.Text = "" Then
+            MessageBox.Show("Select Type, ICD Code, Location, Doctor and Eye !", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            CmbType.Focus()
+            Exit Sub
+        End If
+        chk = checkavailability()
+        If chk <> 1 Then
+            MessageBox.Show("Patient is not registered on this Visit Date !", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            DtpFUPVisit.Focus()
+            Exit Sub
+        End If
+        Dim Cmd As New SqlCommand("Insert Into MEDICAL_RECORD_DTL(VISIT_DATE,MR_NO,IPA_NO,ICD_CODE,ICD_TYPE_CODE,EYE,SYSDATE,LOCATION_CODE,DOCTOR_CODE) Select @VisitDate,@MrNo," & _
+            "(Select MAX(IPA_NO) From IP_ADMISSION Where MR_NO=@MrNo And DISCHARGE_STATUS='ADM' And @TypeCode='T'),@IcdCode,@TypeCode,@Eye,GETDATE(),@LocationCode,@DoctorCode", ConSNC)
+        Cmd.Parameters.AddWithValue("@VisitDate", DtpFUPVisit.Value.Date)
+        Cmd.Parameters.AddWithValue("@MrNo", TxtMrNo.Text.Trim())
+        Cmd.Parameters.AddWithValue("@TypeCode", CmbType.SelectedValue)
+        Cmd.Parameters.AddWithValue("@IcdCode", CmbICode.Text)
+        Cmd.Parameters.AddWithValue("@Eye", CmbEye.SelectedValue)
+        Cmd.Parameters.AddWithValue("@LocationCode", CmbLocation.SelectedValue)
+        Cmd.Parameters.AddWithValue("@DoctorCode", CmbDoctor.SelectedValue)
+        ConSNC.Open()
+        Cmd.ExecuteNonQuery()
+        ConSNC.Close()
+        Cmd.Dispose()
+        GetPatientDetails()
+        Button3_Click(sender, e)
+    End Sub
+
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        If DgvDetails.CurrentRow Is Nothing Then Exit Sub
+        If MessageBox.Show("Are you sure want to delete it?", "Confirmation!", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then Exit Sub
+        ' The row is found by the visit date as the grid shows it.
+        Dim Cmd As New SqlCommand("Delete From MEDICAL_RECORD_DTL Where MR_NO=@MrNo And CONVERT(VARCHAR(11),VISIT_DATE,113)=@VisitDate And ICD_CODE=@IcdCode And EYE=@Eye", ConSNC)
+        Cmd.Parameters.AddWithValue("@MrNo", TxtMrNo.Text.Trim())
+        Cmd.Parameters.AddWithValue("@VisitDate", DgvDetails.CurrentRow.Cells("ColVisitDate").Value.ToString)
+        Cmd.Parameters.AddWithValue("@IcdCode", DgvDetails.CurrentRow.Cells("ColCode").Value.ToString)
+        Cmd.Parameters.AddWithValue("@Eye", DgvDetails.CurrentRow.Cells("ColEye").Value.ToString)
+        ConSNC.Open()
+        Cmd.ExecuteNonQuery()
+        ConSNC.Close()
+        Cmd.Dispose()
+        GetPatientDetails()
+    End Sub
+
+    ''' <summary>
+    ''' Index 0 is each list's blank row.
+    ''' </summary>
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        CmbType.SelectedIndex = 0 : CmbEye.SelectedIndex = 0 : CmbDoctor.SelectedIndex = 0
+        CmbLocation.SelectedValue = baseunitcode
+    End Sub
+
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+        For Each Txt As TextBox In New TextBox() {TxtMrNo, TxtName, TxtNextKin, TxtAge, TxtGender, TxtAddress, TxtCity, TxtBaseUnit, TxtLastUnit, TxtLastVisit}
+            Txt.Clear()
+        Next
+        DgvDetails.Rows.Clear()
+        baseunitcode = ""
+        Button3_Click(sender, e)
+        TxtMrNo.Focus()
+    End Sub
+
+    ''' <summary>
     ''' Returns 1 if a registration row exists for this MR number on the picker's date. Otherwise it
     ''' returns -1, including after any error.
     ''' </summary>
