@@ -239,6 +239,7 @@ Partial Public Class AdmissionAndBilling
 
         CataractDetail.LblSurgery.Text = CmbAdmittedfor.Text.Trim
         CataractDetail.ShowDialog()
+        Me.Enabled = True
         AdmittedFor = False
 
     End Sub

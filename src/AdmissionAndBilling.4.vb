@@ -374,7 +374,7 @@ Partial Public Class AdmissionAndBilling
         TxtIDNo.Clear()
         CmbIDProof.Visible = True
         LblIDProof.Visible = True
-        CmbIDProof.SelectedValue = "1"
+        CmbIDProof.SelectedValue = 1
         CmbIDProof_SelectedIndexChanged(New Object(), New System.EventArgs())
         AadharRequired = False
         ' The form hides, and ShowDialog blocks until the next MR number entry closes.

@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Public Class CataractDetail
 
-    Sub CataractDetail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Sub CataractDetail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'PRG_START: LOAD TYPE OF CATARACT
         SQL = "SELECT CATARACT_TYPE FROM TYPE_OF_CATARACT_MASTER WHERE ACTIVE='Y' " & _
               "SELECT CODE,FUNDUS_TYPE FROM FUNDUS_MASTER WHERE ACTIVE='Y'"

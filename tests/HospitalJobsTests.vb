@@ -73,6 +73,22 @@ Public Class HospitalJobsTests
             "INSERT INTO CHARGE_DESCRIPTION(CODE,PACKAGE_AMOUNT,ACTIVE) VALUES(961,12000,'Y')")
     End Sub
 
+    '''<summary>Registers a new paying patient through New Pt's Registration; returns his MR No.</summary>
+    Private Function Register(ByVal Name As String) As String
+        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[EYE PATIENT REGISTRATION PRINTER]", {"PRINTER", "T96PRN"})
+        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[PROXY IP]", {"Proxy", "127.0.0.1"})
+        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[PROXY PORT]", {"Proxy", "3128"})
+        Dim F As NewPtsRegistration = Open(Forms.MDIEHMS.TSMNewPtsReg)
+        Pick(F.CmbPatientCategory, "GENERAL") : Pick(F.CmbPatientType, "GENERAL") : Pick(F.CmbBlock, "HOME BLOCK")
+        F.CmbIDProof.SelectedValue = 1
+        F.TxtPatientName.Text = Name : F.TxtNOK.Text = "T96 KIN"
+        F.DTPDOB.Value = Today.AddYears(-60)
+        F.TxtDoor.Text = "T96 DOOR" : F.TxtLocality.Text = "T96 STREET" : F.TxtTaluck.Text = "T96 TOWN"
+        Answering(DialogResult.OK, Sub() F.BtnSave.PerformClick())
+        F.Close()
+        Return Scalar(ConSNC, "SELECT MR_NO FROM PATIENT_REGISTRATION_MASTER WHERE PATIENT_NAME='" & Name & "'")
+    End Function
+
     <Fact>
     Public Sub ChargeListShowsTheHeadsAdmissionChargesWithTheRoomRate()
         ChargeHead()
@@ -502,6 +518,61 @@ Public Class HospitalJobsTests
         Pick(F.CmbDays, "97")
         Answering(DialogResult.Yes, Sub() F.BtnEdit.PerformClick())
         Assert.Equal("97", Scalar(ConSNC, "SELECT CAST(DAYS AS VARCHAR) FROM NEW_DISCHARGE_MEDICINE1 WHERE SURCAT='T96GROUP2' AND MEDICINE='T96 GEL'"))
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub MREntrySavesACodeForTheRegisteredPatientAndShowsItAgain()
+        Dim Name As String = "T96 RECORD " & Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
+        Dim MrNo As String = Register(Name)
+        Dim F As MREntry = Open(Forms.MDIEHMS.TsmMREntry)
+        F.TxtMrNo.Text = MrNo
+        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.TxtMrNo, {New KeyPressEventArgs(ChrW(13))})
+        Assert.Equal({Name, "T96 KIN", "60", "GENERAL OPD"}, {F.TxtName.Text, F.TxtNextKin.Text, F.TxtAge.Text, F.TxtBaseUnit.Text})
+        Pick(F.CmbType, "SURGERY") : Pick(F.CmbICode, "12.64") : Pick(F.CmbEye, "LEFT EYE") : Pick(F.CmbDoctor, "DUTY DOCTOR")
+        F.Button2.PerformClick()
+        Assert.Equal({"12.64", "TRABECULECTOMY", "LE", "SURGERY", "DUTY DOCTOR", "OP", "GENERAL OPD"}, Enumerable.Range(1, 7).Select(Function(I) F.DgvDetails.Rows(0).Cells(I).Value.ToString).ToArray)
+        Assert.Equal("12.64|T|LE|LC001|DC001|" & Today.ToString("yyyy-MM-dd"), Scalar(ConSNC, "SELECT ICD_CODE+'|'+ICD_TYPE_CODE+'|'+EYE+'|'+LOCATION_CODE+'|'+DOCTOR_CODE+'|'+CONVERT(VARCHAR(10),VISIT_DATE,120) FROM MEDICAL_RECORD_DTL WHERE MR_NO='" & MrNo & "'"))
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AdmissionAndBillingAdmitsACataractPatientOfTheMrNoPromptThroughCataractDetail()
+        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[EYE PATIENT ADMISSION PRINTER]", {"PRINTER", "T96PRN"})
+        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[BILLING RECEIPT PRINTER]", {"PRINTER", "T96PRN"})
+        Dim MrNo As String = Register("T96 ADMITTED " & Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper)
+        Exec(ConSNC, "UPDATE CURRENT_ROOM_STATUS SET OCCUPY_FLAG_CODE='OFC003',MR_NO=NULL WHERE ROOM_TYPE='GENERAL' AND ROOM_NO='1'")
+        Dim F As AdmissionAndBilling
+        Using Answer(Of AdmissionMrNoEntering)(DialogResult.Yes, Sub(P)
+                                                                     P.TxtMRNo.Text = MrNo
+                                                                     P.BtnOk.PerformClick()
+                                                                 End Sub)
+            F = Open(Forms.MDIEHMS.TSMSINewAdmission)
+        End Using
+        ' Cancel clears the form and asks for the MR No. again.
+        Using Answer(Of AdmissionMrNoEntering)(DialogResult.Yes, Sub(P)
+                                                                     P.TxtMRNo.Text = MrNo
+                                                                     P.BtnOk.PerformClick()
+                                                                 End Sub)
+            F.BtnCancel.PerformClick()
+        End Using
+        Using Answer(Of CataractDetail)(DialogResult.Yes, Sub(C)
+                                                             C.ChkTypeofCataract.SetItemChecked(C.ChkTypeofCataract.FindStringExact("MATURE"), True)
+                                                             C.MTxtK1.Text = "4400180" : C.MTxtK2.Text = "4450090" : C.MTxtAxialLength.Text = "2350" : C.MTxtBloodSugar.Text = "120"
+                                                             C.BtnOk.PerformClick()
+                                                         End Sub)
+            F.CmbAdmittedfor.SelectedValue = "13.71"
+            GetType(Control).GetMethod("OnGotFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.CmbAdmittedfor, {EventArgs.Empty})
+            GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.CmbAdmittedfor, {New KeyEventArgs(Keys.Enter)})
+        End Using
+        EnableMainWindows()
+        Pick(F.CmbEye, "LE") : Pick(F.CmbRoomType, "GENERAL") : Pick(F.CmbRoomNo, "1")
+        F.CmbIDProof.SelectedValue = 3 : F.TxtIDNo.Text = "123456789012"
+        Using Answer(Of AdmissionMrNoEntering)(DialogResult.Yes, Sub(P) P.BtnClose.PerformClick())
+            F.BtnSave.PerformClick()
+        End Using
+        Dim IpaNo As String = Scalar(ConSNC, "SELECT IPA_NO FROM IP_ADMISSION WHERE MR_NO='" & MrNo & "' AND SURGERY_CODE='13.71' AND EYE='LE' AND ROOM_NO='1' AND DISCHARGE_STATUS='ADM'")
+        Assert.Equal("44.50@090|2", Scalar(ConSNC, "SELECT K2_READING+'|'+T.CATARACT_TYPE_CODE FROM CATARACT_DETAIL_ADMISSION D,CATARACT_TYPE_DETAIL_ADMISSION T WHERE T.IPA_NO=D.IPA_NO AND D.IPA_NO='" & IpaNo & "'"))
         F.Close()
     End Sub
 End Class
