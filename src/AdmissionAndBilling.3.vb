@@ -239,6 +239,7 @@ Partial Public Class AdmissionAndBilling
 
         CataractDetail.LblSurgery.Text = CmbAdmittedfor.Text.Trim
         CataractDetail.ShowDialog()
+        ' Mono leaves this form disabled once CataractDetail hides itself.
         Me.Enabled = True
         AdmittedFor = False
 

@@ -327,7 +327,7 @@ Partial Class HoldRoom
         '
         Me.ColCheck.HeaderText = ""
         Me.ColCheck.Name = "ColCheck"
-        Me.ColCheck.Width = 5
+        Me.ColCheck.MinimumWidth = 20
         '
         'GroupBox2
         '

@@ -2,6 +2,8 @@ Imports System.Data.SqlClient
 Public Class HoldRoom
 
     Private Sub ChangePatientStatus_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' The tabs hide under the title band, so the pages start just below it whatever height the tabs take.
+        TabControl1.Top = Label1.Bottom + 1 - TabPage2.Top
         SQL = "SELECT ROOM_TYPE FROM ROOM_MASTER WHERE ACTIVE='Y' UNION ALL SELECT '--ALL--' ORDER BY ROOM_TYPE"
         Dim DaRoomType As New SqlDataAdapter(SQL, ConSNC)
         Dim DtRoomType As New DataTable

@@ -316,7 +316,7 @@ Partial Class ReceivePatient
         '
         Me.ColCheck.HeaderText = ""
         Me.ColCheck.Name = "ColCheck"
-        Me.ColCheck.Width = 5
+        Me.ColCheck.MinimumWidth = 20
         '
         'GroupBox2
         '

@@ -1,5 +1,7 @@
 Public Class ReceivePatient
     Private Sub ChangePatientStatus_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' The tabs hide under the title band, so the pages start just below it whatever height the tabs take.
+        TabControl1.Top = Label1.Bottom + 1 - TabPage2.Top
         ' Only room types that still have patients waiting are listed, plus the "--ALL--" choice.
         SQL = "SELECT DISTINCT I.ROOM_TYPE FROM IP_ADMISSION I,IN_PATIENT_DETAIL IPD WHERE I.DISCHARGE_STATUS='ADM' AND I.IPA_NO=IPD.IPA_NO AND IPD.RECEIVE_BY IS NULL UNION ALL SELECT '--ALL--' ORDER BY I.ROOM_TYPE"
         Dim dadroomtype As New SqlClient.SqlDataAdapter(SQL, ConSNC)

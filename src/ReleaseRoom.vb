@@ -5,6 +5,8 @@ Public Class ReleaseRoom
     ''' DataSource raises SelectedIndexChanged, which in turn loads the bed list.
     ''' </summary>
     Private Sub ChangePatientStatus_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' The tabs hide under the title band, so the pages start just below it whatever height the tabs take.
+        TabControl1.Top = Label1.Bottom + 1 - TabPage2.Top
         SQL = "SELECT DISTINCT C.ROOM_TYPE " + _
         "FROM CURRENT_ROOM_STATUS C,ROOM_MASTER R " + _
         "WHERE C.OCCUPY_FLAG_CODE='OFC002' AND C.ACTIVE='Y' AND R.ACTIVE='Y' AND R.ROOM_TYPE=C.ROOM_TYPE " + _

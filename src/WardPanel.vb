@@ -79,7 +79,7 @@ Public Class WardPanel
         For Each dr As DataRow In Dt.Rows
             ' Values must follow the grid column order. Active is checked only for "Y"; any other
             ' value shows unchecked.
-            DGVWardDetail.Rows.Add(dr("ROOM_TYPE").ToString.Trim, dr("ROOM_NO").ToString.Trim, dr("FLOOR_CODE").ToString.Trim, dr("TOILET_TYPE_CODE").ToString.Trim, dr("PATIENT_TYPE").ToString().Trim, dr("PACKAGE").ToString().Trim, dr("WARD_TYPE").ToString.Trim, If(dr("ACTIVE").ToString.Trim = "Y", 1, 0))
+            DGVWardDetail.Rows.Add(dr("ROOM_TYPE").ToString.Trim, dr("ROOM_NO").ToString.Trim, dr("FLOOR_CODE").ToString.Trim, dr("TOILET_TYPE_CODE").ToString.Trim, dr("PATIENT_TYPE").ToString().Trim, dr("PACKAGE").ToString().Trim, dr("WARD_TYPE").ToString.Trim, dr("ACTIVE").ToString.Trim = "Y")
         Next
         Dt = Nothing : Da = Nothing
         DGVWardDetail.Focus() : TabControl1.SelectedIndex = 1
@@ -134,7 +134,7 @@ Public Class WardPanel
                 Cmd.Parameters.AddWithValue("@PATIENT_TYPE", DR.Cells("ColPatientType").Value.ToString.Trim)
                 Cmd.Parameters.AddWithValue("@PACKAGE", DR.Cells("ColPackage").Value.ToString.Trim)
                 Cmd.Parameters.AddWithValue("@WARD_TYPE", DR.Cells("ColWardType").Value.ToString.Trim)
-                ' The cell holds the 1/0 loaded from ACTIVE, or the user's checkbox state.
+                ' The cell holds the True/False loaded from ACTIVE, or the user's checkbox state.
                 Cmd.Parameters.AddWithValue("@ACTIVE", If(CBool(DR.Cells("ColActive").Value), "Y", "N"))
                 Cmd.Parameters.AddWithValue("@ROOM_TYPE", DR.Cells("ColRoomType").Value.ToString.Trim)
                 Cmd.Parameters.AddWithValue("@ROOM_NO", DR.Cells("ColRoomNo").Value.ToString.Trim)
