@@ -272,7 +272,7 @@ Public Class BillingCashReport
             If bFirstPage Then
                 For Each GridCol As DataGridViewColumn In Me.DataGridView1.Columns
                     iTmpWidth = CInt(Math.Floor(CDbl(CDbl(GridCol.Width) / CDbl(iTotalWidth) * CDbl(iTotalWidth))))
-                    iHeaderHeight = CInt(e.Graphics.MeasureString(GridCol.HeaderText, GridCol.InheritedStyle.Font, iTmpWidth).Height) + 11
+                    iHeaderHeight = CInt(e.Graphics.MeasureString(GridCol.HeaderText, If(GridCol.InheritedStyle.Font, DataGridView1.DefaultCellStyle.Font), iTmpWidth).Height) + 11
                     ' Save width and height of headres
                     arrColumnlefts.Add(iLeftMargin)
                     arrColumnWidths.Add(iTmpWidth)

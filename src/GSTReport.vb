@@ -294,7 +294,7 @@ Public Class GSTReport
                     ' and a margin width of 664, the shop column gets 150 * 664 / 830 + 17 = 137.
                     headerwidth = (GridCol.Width) / iTotalWidth * iTotalWidth * (e.MarginBounds.Width) / iTotalWidth + 17
                     iHeaderHeight = e.Graphics.MeasureString(GridCol.HeaderText, _
-                       GridCol.InheritedStyle.Font, headerwidth).Height + 11
+                       If(GridCol.InheritedStyle.Font, DataGridView1.DefaultCellStyle.Font), headerwidth).Height + 11
                     ' Save width and height of headres
                     arrColumnlefts.Add(_leftMargin)
                     arrColumnWidths.Add(headerwidth)

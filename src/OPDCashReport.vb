@@ -205,7 +205,7 @@ Public Class OPDCashReport
 
                     ' Only the last column's measured height survives the loop and is used for
                     ' every header.
-                    iHeaderHeight = CInt(e.Graphics.MeasureString(GridCol.HeaderText, GridCol.InheritedStyle.Font, iTmpWidth).Height + 11)
+                    iHeaderHeight = CInt(e.Graphics.MeasureString(GridCol.HeaderText, If(GridCol.InheritedStyle.Font, DataGridView1.DefaultCellStyle.Font), iTmpWidth).Height + 11)
 
                     ' save width and height of headers
                     arrColumnlefts.Add(left)

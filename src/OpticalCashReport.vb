@@ -395,7 +395,7 @@ Public Class OpticalCashReport
                     ' + 17, about 181. The extra 17 per column makes the row wider than the
                     ' margin.
                     iTmpWidth = CInt(ccol.Width / iTotalWidth * iTotalWidth * e.MarginBounds.Width / iTotalWidth + 17)
-                    Dim sz As SizeF = e.Graphics.MeasureString(ccol.HeaderText, ccol.InheritedStyle.Font, iTmpWidth)
+                    Dim sz As SizeF = e.Graphics.MeasureString(ccol.HeaderText, If(ccol.InheritedStyle.Font, DataGridView1.DefaultCellStyle.Font), iTmpWidth)
                     ' Each column overwrites this value, so the header height follows the last
                     ' column's header text.
                     iHeaderHeight = CInt(sz.Height + 11)

@@ -265,7 +265,7 @@ Public Class PatientStatusReport
                     iTmpWidth = CType(Math.Floor(oColumn.Width / iTotalWidth * iTotalWidth * (e.MarginBounds.Width / iTotalWidth)), Integer)
                     ' Each pass overwrites iHeaderHeight, so the header row uses the height
                     ' measured for the last column, plus 11 for padding.
-                    iHeaderHeight = e.Graphics.MeasureString(oColumn.HeaderText, oColumn.InheritedStyle.Font, iTmpWidth).Height + 11
+                    iHeaderHeight = e.Graphics.MeasureString(oColumn.HeaderText, If(oColumn.InheritedStyle.Font, DataGridView1.DefaultCellStyle.Font), iTmpWidth).Height + 11
                     ' Save Width and Height of Headers 
                     arrColumnlefts.Add(iLeftMargin)
                     arrColumnWidths.Add(iTmpWidth)

@@ -281,7 +281,7 @@ Public Class SubsidyFreeReport
 					iTmpWidth = CInt(GridCol.Width / iTotalWidth * iTotalWidth * e.MarginBounds.Width / iTotalWidth)
 					' Only the last column's measured height is kept as the header height, with 11
 					' added for padding.
-					iHeaderHeight = CInt(e.Graphics.MeasureString(GridCol.HeaderText, GridCol.InheritedStyle.Font, iTmpWidth).Height + 11)
+					iHeaderHeight = CInt(e.Graphics.MeasureString(GridCol.HeaderText, If(GridCol.InheritedStyle.Font, DataGridView1.DefaultCellStyle.Font), iTmpWidth).Height + 11)
 					' Save width and height of headers
 					arrColumnlefts.Add(iLeftMargin)
 					arrColumnWidths.Add(iTmpWidth)
