@@ -259,6 +259,7 @@ Public Class GSTReport
 
     Private Sub BtnPrintPreview_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnPrintPreview.Click
         PrintPreviewDialog1.ShowDialog()
+        PrintDocument1.PrintController = New Printing.StandardPrintController ' Mono leaves the preview's controller on the document
     End Sub
     Dim R As Int32 = 0, Y As Int32 = 50, X As Int32 = 250
     Dim PageSize As Int32 = 1050

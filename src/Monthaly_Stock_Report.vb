@@ -544,6 +544,7 @@ LOOP5:
         ' Preview runs the same PrintPage handler, so it also advances and then resets R, Y and X.
         PrintPreviewDialog1.Document = PrintDocument1
         PrintPreviewDialog1.ShowDialog()
+        PrintDocument1.PrintController = New Printing.StandardPrintController ' Mono leaves the preview's controller on the document
     End Sub
     ''' <summary>
     ''' Called once per page. Each page repeats the title and column headers, then prints grid rows

@@ -156,6 +156,7 @@ Public Class OPDCashReport
     End Sub
     Private Sub BtnPrintPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrintPreview.Click
         PrintPreviewDialog1.ShowDialog()
+        PrintDocument1.PrintController = New Printing.StandardPrintController ' Mono leaves the preview's controller on the document
     End Sub
     Dim R As Integer = Nothing
     Dim Y As Integer = 50

@@ -349,6 +349,7 @@ Public Class PatientStatusReport
     Private Sub BtnPrintPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrintPreview.Click
         ' Preview uses the same PrintDocument, so BeginPrint and PrintPage run here as well.
         PrintPreviewDialog1.ShowDialog()
+        PrintDocument1.PrintController = New Printing.StandardPrintController ' Mono leaves the preview's controller on the document
     End Sub
 
     Private Sub BtnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrint.Click

@@ -7,7 +7,7 @@ need=""
 command -v mono >/dev/null || need="$need mono-complete"
 command -v xvfb-run >/dev/null || need="$need xvfb xauth"
 command -v openssl >/dev/null || need="$need openssl"
-command -v cupsd >/dev/null || need="$need cups-daemon"
+command -v cupsd >/dev/null && command -v gs >/dev/null || need="$need cups-daemon ghostscript"
 [ -x /usr/lib/postgresql/15/bin/pg_ctl ] || need="$need postgresql"
 if [ -n "$need" ]; then
   apt-get update -qq && DEBIAN_FRONTEND=noninteractive apt-get install -y -qq $need >/dev/null

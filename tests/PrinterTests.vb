@@ -1,0 +1,47 @@
+' A report printed through the printer stand-in (stubs/Printer: CUPS with one default queue that writes each job
+' to .run/printer/job-<id>.ps, started by stubs/start.sh), and the page read back from the printed file.
+Imports System.IO
+
+Public Class PrinterTests
+    Private ReadOnly Forms As Global.ITDepartment.My.MyProject.MyForms = Global.ITDepartment.My.MyProject.Forms
+    Private Shared ReadOnly Root As String = Path.GetFullPath(Path.Combine(Path.GetDirectoryName(GetType(PrinterTests).Assembly.Location), "..", "..", "..", ".."))
+    Private Shared ReadOnly Printed As String = Path.Combine(If(Environment.GetEnvironmentVariable("ITDEPT_RUN"), Path.Combine(Root, ".run")), "printer")
+
+    ''' <summary>The text of a printed PostScript page, as Ghostscript reads it.</summary>
+    Private Function PageText(ByVal file As String) As String
+        Dim P As Process = Process.Start(New ProcessStartInfo("gs", "-q -dNOPAUSE -dBATCH -sDEVICE=txtwrite -sOutputFile=- """ & file & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim Text As String = P.StandardOutput.ReadToEnd
+        P.WaitForExit()
+        Return Text
+    End Function
+
+    <Fact>
+    Public Sub CashReportPrintsItsPageThroughTheQueue()
+        Exec(ConOptical, "DELETE FROM SHOP_MASTER WHERE SHOP_NAME='P19 SHOP' INSERT INTO SHOP_MASTER(SHOP_NAME,SHOP_OWNER,ACTIVE) VALUES('P19 SHOP','P19','Y') " &
+             "DELETE FROM OPTICAL_SHOP WHERE OPTICALSHOP='P19 SHOP' INSERT INTO OPTICAL_SHOP(OPTICALSHOP,ORDER_DATE,ORDER_NO,DELIVERY_DATE,OD,ACTUAL_AMOUNT,TAX_AMOUNT,PREPAID_AMOUNT,D_BALANCE,O_USERCODE,D_USERCODE) " &
+             "VALUES('P19 SHOP','2048-03-01',94801,'2048-03-02','DELIVERY',1250,0,250,1000,'1','1')")
+        USERCODE = "1"
+        Forms.OpticalMDI.Show()
+        Dim M As ToolStripMenuItem = GetType(OpticalMDI).GetProperty("TSMCashReport", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Forms.OpticalMDI)
+        M.OwnerItem.Enabled = True : M.Enabled = True
+        M.PerformClick()
+        Dim F As OpticalCashReport = Forms.OpticalMDI.ActiveMdiChild
+        Pick(F.CmbOpticalShopName, "P19 SHOP")
+        F.DTP1.Value = #3/1/2048# : F.DTP2.Value = #3/31/2048#
+        F.BtnExecute.PerformClick()
+        Directory.CreateDirectory(Printed)
+        Dim Before As String() = Directory.GetFiles(Printed, "job-*.ps")
+        Using Answer(Of Form)(Sub(D) D.AcceptButton.PerformClick())
+            F.BtnPrint.PerformClick()
+        End Using
+        Dim Job As String = Nothing
+        Assert.True(WaitFor(Function()
+                                Job = Directory.GetFiles(Printed, "job-*.ps").Except(Before).FirstOrDefault
+                                Return Job IsNot Nothing
+                            End Function, 20))
+        Dim Page As String = PageText(Job)
+        Assert.Contains("Optical Cash Report, during the date:01/03/2048 To: 31/03/2048", Page)
+        Assert.Contains("Rs. One Thousand Two Hundred Fifty Only", Page)
+        F.Close()
+    End Sub
+End Class
