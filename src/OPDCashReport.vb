@@ -156,6 +156,7 @@ Public Class OPDCashReport
     End Sub
     Private Sub BtnPrintPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrintPreview.Click
         PrintPreviewDialog1.ShowDialog()
+        PrintDocument1.PrintController = New Printing.StandardPrintController ' Mono leaves the preview's controller on the document
     End Sub
     Dim R As Integer = Nothing
     Dim Y As Integer = 50
@@ -205,7 +206,7 @@ Public Class OPDCashReport
 
                     ' Only the last column's measured height survives the loop and is used for
                     ' every header.
-                    iHeaderHeight = CInt(e.Graphics.MeasureString(GridCol.HeaderText, GridCol.InheritedStyle.Font, iTmpWidth).Height + 11)
+                    iHeaderHeight = CInt(e.Graphics.MeasureString(GridCol.HeaderText, If(GridCol.InheritedStyle.Font, DataGridView1.DefaultCellStyle.Font), iTmpWidth).Height + 11)
 
                     ' save width and height of headers
                     arrColumnlefts.Add(left)
