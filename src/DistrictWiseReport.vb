@@ -173,8 +173,8 @@ Public Class DistrictWiseReport
 
         Dim J As Integer
         Dim total As Double
-        ' Sums every row except the last. After the loop J equals Rows.Count - 1, so the total is
-        ' written into the last row.
+        ' Sums every row except the last (the new row). After the loop J equals Rows.Count - 1, where
+        ' the total row added to the table comes.
         For J = 0 To DataGridView1.Rows.Count() - 2
 
             ' Trim returns a string; with Option Strict Off it is converted to a number for the
@@ -183,11 +183,9 @@ Public Class DistrictWiseReport
 
         Next
 
-        DataGridView1.CurrentCell = DataGridView1.Rows(J).Cells("AMOUNT")
-        DataGridView1.Rows(J).Cells("AMOUNT").Value = total
-        DataGridView1.Rows(J).Cells("RECIEPT_NO").Value = "    Total  -"
+        DataGridView1.DataSource.Tables("DONATION_DB").Rows.Add(Nothing, Nothing, "    Total  -", total)
         DataGridView1.Rows(J).DefaultCellStyle.ForeColor = Color.Blue
-        DataGridView1.Rows(DataGridView1.Rows.Count - 1).DefaultCellStyle.BackColor = Color.CadetBlue
+        DataGridView1.Rows(J).DefaultCellStyle.BackColor = Color.CadetBlue
         Lbl_TA.Text = 0
 
         Lbl_TA.Text = total
