@@ -93,7 +93,7 @@ Partial Class FittedMaster
         Me.DataGridView1.Location = New System.Drawing.Point(15, 210)
         Me.DataGridView1.Name = "DataGridView1"
         Me.DataGridView1.ReadOnly = True
-        Me.DataGridView1.RowTemplate.Height = 17
+        Me.DataGridView1.RowTemplate.Height = 22
         Me.DataGridView1.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.DataGridView1.Size = New System.Drawing.Size(756, 262)
         Me.DataGridView1.TabIndex = 8

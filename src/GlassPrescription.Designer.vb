@@ -280,6 +280,7 @@ Partial Class GlassPrescription
         Me.GVPatientDetail.Name = "GVPatientDetail"
         Me.GVPatientDetail.ReadOnly = True
         Me.GVPatientDetail.RowHeadersVisible = False
+        Me.GVPatientDetail.RowTemplate.Height = 24
         Me.GVPatientDetail.ScrollBars = System.Windows.Forms.ScrollBars.None
         Me.GVPatientDetail.Size = New System.Drawing.Size(708, 49)
         Me.GVPatientDetail.TabIndex = 0

@@ -238,7 +238,7 @@ Partial Class MenuAuthoritySetting
         Me.DGVAuthoritySetting.GridColor = System.Drawing.Color.Silver
         Me.DGVAuthoritySetting.Location = New System.Drawing.Point(3, 16)
         Me.DGVAuthoritySetting.Name = "DGVAuthoritySetting"
-        Me.DGVAuthoritySetting.RowTemplate.Height = 20
+        Me.DGVAuthoritySetting.RowTemplate.Height = 22
         Me.DGVAuthoritySetting.Size = New System.Drawing.Size(559, 304)
         Me.DGVAuthoritySetting.TabIndex = 4
         '

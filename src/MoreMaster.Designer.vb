@@ -142,7 +142,7 @@ Partial Class MoreMaster
         Me.DGV_DISTRICT.Location = New System.Drawing.Point(2, 210)
         Me.DGV_DISTRICT.Name = "DGV_DISTRICT"
         Me.DGV_DISTRICT.ReadOnly = True
-        Me.DGV_DISTRICT.RowTemplate.Height = 17
+        Me.DGV_DISTRICT.RowTemplate.Height = 22
         Me.DGV_DISTRICT.Size = New System.Drawing.Size(712, 284)
         Me.DGV_DISTRICT.TabIndex = 3
         '

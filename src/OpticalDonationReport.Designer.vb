@@ -298,7 +298,7 @@ Partial Class OpticalDonationReport
         DataGridViewCellStyle3.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.DataGridView1.RowHeadersDefaultCellStyle = DataGridViewCellStyle3
         Me.DataGridView1.RowHeadersWidth = 10
-        Me.DataGridView1.RowTemplate.Height = 17
+        Me.DataGridView1.RowTemplate.Height = 20
         Me.DataGridView1.Size = New System.Drawing.Size(876, 538)
         Me.DataGridView1.TabIndex = 0
         Me.DataGridView1.TabStop = False

@@ -317,7 +317,7 @@ Partial Class PrintingSlip
         Me.DGVPrintSlip.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DGVPrintSlip.Location = New System.Drawing.Point(3, 18)
         Me.DGVPrintSlip.Name = "DGVPrintSlip"
-        Me.DGVPrintSlip.RowTemplate.Height = 17
+        Me.DGVPrintSlip.RowTemplate.Height = 20
         Me.DGVPrintSlip.RowTemplate.ReadOnly = True
         Me.DGVPrintSlip.Size = New System.Drawing.Size(842, 403)
         Me.DGVPrintSlip.TabIndex = 0
