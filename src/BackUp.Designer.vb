@@ -348,7 +348,7 @@ Partial Class BackUp
     '
     Me.AcceptButton = Me.BtnConnect
     Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-    Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+    Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
     Me.ClientSize = New System.Drawing.Size(720, 529)
     Me.Controls.Add(Me.LblDate)
     Me.Controls.Add(Me.GrbServerConnection)
