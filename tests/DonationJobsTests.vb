@@ -135,7 +135,7 @@ Public Class DonationJobsTests
     End Sub
 
     <Fact>
-    Public Sub DistrictWiseReportTotalsTheDistrictsDonationsInTheRange()
+    Public Sub DistrictWiseReportTotalsTheDistrictsDonationsInTheRangeOnEveryExecute()
         UseCodes()
         Dim Code = District("DIST " & Tag, "STATE " & Tag)
         Dim Other = District("OTHER " & Tag, "STATE " & Tag)
@@ -150,27 +150,11 @@ Public Class DonationJobsTests
         F.Cmb_District.SelectedValue = Code
         Assert.Equal("STATE " & Tag & ",INDIA", F.LblStateCountry.Text)
         F.DTP1.Value = #4/1/2033# : F.DTP2.Value = #4/30/2033#
-        F.Btn_Donate.PerformClick()
-        Assert.Equal(350D, CDec(F.Lbl_TA.Text))
-        F.Close()
-    End Sub
-
-    <Fact>
-    Public Sub DistrictWiseReportGivesTheSameRowsAndTotalOnALaterExecute()
-        UseCodes()
-        Dim Code = District("DIST " & Tag, "STATE " & Tag)
-        Dim Other = District("OTHER " & Tag, "STATE " & Tag)
-        Donor(Tag & "A", "A", Code) : Donor(Tag & "B", "B", Other)
-        Donation(Tag & "A", 10711, "2033-04-01", 100)
-        Donation(Tag & "A", 10712, "2033-04-02", 250)
-        Donation(Tag & "B", 10713, "2033-04-02", 400)
-        Dim F As DistrictWiseReport = OpenDonation(Forms.AddressBookMDI.DistrictWiseReportToolStripMenuItem)
-        F.DTP1.Value = #4/1/2033# : F.DTP2.Value = #4/30/2033#
         For Each Run In {Code, Other, Code}
             F.Cmb_District.SelectedValue = Run
             F.Btn_Donate.PerformClick()
             Dim Rows = F.DataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) R.Cells("RECIEPT_NO").Value & "=" & R.Cells("AMOUNT").Value).ToArray
-            Assert.Equal(If(Run = Code, {"10711=100", "10712=250", "    Total  -=350"}, {"10713=400", "    Total  -=400"}), Rows)
+            Assert.Equal(If(Run = Code, {"10701=100", "10702=250", "    Total  -=350"}, {"10704=400", "    Total  -=400"}), Rows)
             Assert.Equal(If(Run = Code, 350D, 400D), CDec(F.Lbl_TA.Text))
         Next
         F.Close()
