@@ -211,16 +211,16 @@ Partial Public Class Patient_Registration
         DA.SelectCommand.CommandTimeout = 0  '0= No Time Limit 300=Default
         DA.Fill(DSMaster)
 
-        CmbFrame.DataSource = DSMaster.Tables(I)
         ' With the amount as ValueMember, SelectedValue gives the price of the chosen frame, not
         ' its name.
         CmbFrame.ValueMember = "FRAME_AMOUNT"
         CmbFrame.DisplayMember = "FRAME_NAME"
+        CmbFrame.DataSource = DSMaster.Tables(I)
 
         I += 1
-        CmbFitted.DataSource = DSMaster.Tables(I)
         CmbFitted.ValueMember = "FITTED_AMOUNT"
         CmbFitted.DisplayMember = "FITTED_NAME"
+        CmbFitted.DataSource = DSMaster.Tables(I)
 
         I += 1
         CmbOtherCharge.DisplayMember = "CHARGE_TYPE"

@@ -62,8 +62,6 @@ Public Class OpticalJobsTests
         Pick(F.CmbPatientType, "OPD")
         Enter(F.Txt_RegNo, Tag)
         Assert.Equal("T95 RAVI|T95 TALUK " & Tag & "|T95 DISTRICT", F.Txt_PName.Text & "|" & F.CmbTaluk.Text & "|" & F.CmbDistrict.Text)
-        ' Mono raised the frame list's SelectedIndexChanged before its DisplayMember was set (README), leaving its tax blank: choose the blank frame again.
-        F.CmbFrame.SelectedIndex = -1 : F.CmbFrame.SelectedIndex = 0
         Pick(F.Cmb_fitted, "Yes") : Pick(F.CmbFitted, Tag & " FITTED") : Pick(F.CmbPaymentCategory, "PAID") : Pick(F.CmbSalesMan, Tag & " SALESMAN")
         For Each Vision In {F.CmbREDisVision, F.CmbRENearVision, F.CmbLEDisVision, F.CmbLENearVision}
             Vision.Text = "6/6"
