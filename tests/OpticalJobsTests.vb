@@ -98,9 +98,8 @@ Public Class OpticalJobsTests
         Order(1, "ORDER", amount:=100)
         Dim F As Delevary = Open("DeliveryToolStripMenuItem")
         F.DTP1.Value = Day
-        ' Mono's binding shows a midnight date without its time, shorter than the 11 characters the form cuts: it says so and goes on.
         Answering(DialogResult.OK, Sub() Enter(F.TXTONO, "1"))
-        Assert.Equal("T95 PATIENT|ORDER", F.TxtPatientName.Text & "|" & F.TxtStatus.Text)
+        Assert.Equal("T95 PATIENT|ORDER|10:00:00", F.TxtPatientName.Text & "|" & F.TxtStatus.Text & "|" & F.TXTOT.Text.Trim)
         Answering(DialogResult.Yes, Sub() F.Btn_Save.PerformClick())
         Assert.Equal("DELIVERY|80.00|0.00|1|" & Dt(Date.Today), Scalar(ConOptical, "SELECT OD+'|'+CAST(D_BALANCE AS VARCHAR)+'|'+CAST(BALANCE_AMOUNT AS VARCHAR)+'|'+D_USERCODE+'|'+CONVERT(VARCHAR(10),DELIVERY_DATE,120) FROM OPTICAL_SHOP WHERE ORDER_NO=1 AND ORDER_DATE='" & Dt(Day) & "'"))
         Assert.True(CInt(Scalar(ConOptical, "SELECT REC_NO FROM OPTICAL_SHOP WHERE ORDER_NO=1 AND ORDER_DATE='" & Dt(Day) & "'")) > 0)
