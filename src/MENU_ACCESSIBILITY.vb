@@ -60,6 +60,7 @@ Public Class MENU_ACCESSIBILITY
             Button5.Enabled = True
             DataGridView1.ReadOnly = False
             DataGridView1.Columns(0).ReadOnly = True
+            DataGridView1.Columns(1).ReadOnly = False
             ' The grid always gets exactly eight rows in this fixed order, and Button5_Click reads
             ' the rows back by index 0 to 7. Reordering here needs the same change in the
             ' parameters there.
@@ -75,16 +76,16 @@ Public Class MENU_ACCESSIBILITY
             DataGridView1.Rows(5).Cells("MODULES").Value = "FEEDBACK TAKING"
             DataGridView1.Rows(6).Cells("MODULES").Value = "PRINT SLIP"
             DataGridView1.Rows(7).Cells("MODULES").Value = "RETURN STOCK"
-            ' Flags are stored as trimmed text, so a loaded cell holds a string like "false". A
-            ' box the user ticks holds a Boolean, and Trim turns it into "True" when saving.
-            DataGridView1.Rows(0).Cells("ACCESSIBILITY").Value = Trim(MyDataSet.Tables("OPTICAL_AUTHORITY_MASTER").Rows(0).Item("ORDER_BOOKING"))
-            DataGridView1.Rows(1).Cells("ACCESSIBILITY").Value = Trim(MyDataSet.Tables("OPTICAL_AUTHORITY_MASTER").Rows(0).Item("DELIVERY"))
-            DataGridView1.Rows(2).Cells("ACCESSIBILITY").Value = Trim(MyDataSet.Tables("OPTICAL_AUTHORITY_MASTER").Rows(0).Item("ORDER_STATUS"))
-            DataGridView1.Rows(3).Cells("ACCESSIBILITY").Value = Trim(MyDataSet.Tables("OPTICAL_AUTHORITY_MASTER").Rows(0).Item("STOCK_RECEIVE"))
-            DataGridView1.Rows(4).Cells("ACCESSIBILITY").Value = Trim(MyDataSet.Tables("OPTICAL_AUTHORITY_MASTER").Rows(0).Item("DAMAGE_ENTRY"))
-            DataGridView1.Rows(5).Cells("ACCESSIBILITY").Value = Trim(MyDataSet.Tables("OPTICAL_AUTHORITY_MASTER").Rows(0).Item("FEEDBACK_TAKING"))
-            DataGridView1.Rows(6).Cells("ACCESSIBILITY").Value = Trim(MyDataSet.Tables("OPTICAL_AUTHORITY_MASTER").Rows(0).Item("PRINT_SLIP"))
-            DataGridView1.Rows(7).Cells("ACCESSIBILITY").Value = Trim(MyDataSet.Tables("OPTICAL_AUTHORITY_MASTER").Rows(0).Item("RETURN_STOCK"))
+            ' Flags are stored as text such as "false"; the cells take them as Booleans, which
+            ' Trim turns into "True" or "False" when saving.
+            DataGridView1.Rows(0).Cells("ACCESSIBILITY").Value = CBool(Trim(MyDataSet.Tables("OPTICAL_AUTHORITY_MASTER").Rows(0).Item("ORDER_BOOKING")))
+            DataGridView1.Rows(1).Cells("ACCESSIBILITY").Value = CBool(Trim(MyDataSet.Tables("OPTICAL_AUTHORITY_MASTER").Rows(0).Item("DELIVERY")))
+            DataGridView1.Rows(2).Cells("ACCESSIBILITY").Value = CBool(Trim(MyDataSet.Tables("OPTICAL_AUTHORITY_MASTER").Rows(0).Item("ORDER_STATUS")))
+            DataGridView1.Rows(3).Cells("ACCESSIBILITY").Value = CBool(Trim(MyDataSet.Tables("OPTICAL_AUTHORITY_MASTER").Rows(0).Item("STOCK_RECEIVE")))
+            DataGridView1.Rows(4).Cells("ACCESSIBILITY").Value = CBool(Trim(MyDataSet.Tables("OPTICAL_AUTHORITY_MASTER").Rows(0).Item("DAMAGE_ENTRY")))
+            DataGridView1.Rows(5).Cells("ACCESSIBILITY").Value = CBool(Trim(MyDataSet.Tables("OPTICAL_AUTHORITY_MASTER").Rows(0).Item("FEEDBACK_TAKING")))
+            DataGridView1.Rows(6).Cells("ACCESSIBILITY").Value = CBool(Trim(MyDataSet.Tables("OPTICAL_AUTHORITY_MASTER").Rows(0).Item("PRINT_SLIP")))
+            DataGridView1.Rows(7).Cells("ACCESSIBILITY").Value = CBool(Trim(MyDataSet.Tables("OPTICAL_AUTHORITY_MASTER").Rows(0).Item("RETURN_STOCK")))
             SQL = "SELECT SHOP_NAME FROM OPERATOR_SHOP_SETTING WHERE OPERATOR_CODE=(SELECT OPERATOR_CODE FROM OPERATOR_MASTER WHERE OPERATOR_NAME=@OPERATOR_NAME)"
             ' Clear empties the authority table's rows, and the shop query fills a separate table
             ' in the same DataSet.

@@ -224,10 +224,26 @@ Public Class SettingsJobsTests
         F.Cmb_OperatorName.SelectedIndex = F.Cmb_OperatorName.FindStringExact(Name)
         Answering(DialogResult.Yes, Sub() F.Button3.PerformClick())
         Assert.Equal(8, F.DataGridView1.Rows.Count)
-        F.DataGridView1.Rows(0).Cells("ACCESSIBILITY").Value = True
+        ' The user clicks ORDER BOOKING's box, then Apply (the focus leaving the grid ends its edit).
+        Dim Box As Drawing.Rectangle = F.DataGridView1.GetCellDisplayRectangle(1, 0, False)
+        Dim At As New MouseEventArgs(MouseButtons.Left, 1, Box.X + Box.Width \ 2, Box.Y + Box.Height \ 2, 0)
+        F.DataGridView1.Focus()
+        Raise(F.DataGridView1, "OnMouseDown", At) : Raise(F.DataGridView1, "OnMouseUp", At) : Raise(F.DataGridView1, "OnMouseClick", At)
         F.CmbOpticalShop.SelectedIndex = F.CmbOpticalShop.FindStringExact("ALL")
+        F.Button5.Focus()
         Answering(DialogResult.Yes, Sub() F.Button5.PerformClick())
         F.Close()
-        Assert.Equal("True|false|ALL", Scalar(ConOptical, "SELECT A.ORDER_BOOKING + '|' + A.DELIVERY + '|' + S.SHOP_NAME FROM OPTICAL_AUTHORITY_MASTER A INNER JOIN OPERATOR_SHOP_SETTING S ON S.OPERATOR_CODE=A.OPERATOR_CODE WHERE A.OPERATOR_CODE='" & Code & "'"))
+        Assert.Equal("True|False|ALL", Scalar(ConOptical, "SELECT A.ORDER_BOOKING + '|' + A.DELIVERY + '|' + S.SHOP_NAME FROM OPTICAL_AUTHORITY_MASTER A INNER JOIN OPERATOR_SHOP_SETTING S ON S.OPERATOR_CODE=A.OPERATOR_CODE WHERE A.OPERATOR_CODE='" & Code & "'"))
+        Dim M As OpticalMDI = Forms.OpticalMDI
+        M.TSMLogout.Enabled = True : M.TSMLogout.PerformClick()
+        Using Answer(Of Login)(Sub(L)
+                                   Pick(L, Name)
+                                   L.Txt_Password.Text = "pw5"
+                                   L.Button3.PerformClick()
+                               End Sub)
+            M.TSMLogin.PerformClick()
+        End Using
+        Assert.Equal({True, False}, {M.OrderBookingToolStripMenuItem.Enabled, M.DeliveryToolStripMenuItem.Enabled})
+        M.TSMLogout.PerformClick()
     End Sub
 End Class
