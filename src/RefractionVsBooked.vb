@@ -201,7 +201,7 @@ Public Class RefractionVsBooked
 
     Private Sub releaseObject(ByVal obj As Object)
         Try
-            System.Runtime.InteropServices.Marshal.ReleaseComObject(obj)
+            If System.Runtime.InteropServices.Marshal.IsComObject(obj) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(obj)
             obj = Nothing
         Catch ex As Exception
             obj = Nothing
