@@ -130,7 +130,6 @@ Partial Class GlassMaster
         NudTaxPercentage.Name = "NudTaxPercentage"
         NudTaxPercentage.Size = New System.Drawing.Size(120, 27)
         NudTaxPercentage.TabIndex = 3
-        NudTaxPercentage.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'Label5
         '

@@ -89,7 +89,7 @@ Public Class GlassMaster
                 .CommandType = CommandType.Text
                 .Parameters.AddWithValue("@GLASS_CODE", Trim(Txt_GlassCode.Text))
                 .Parameters.AddWithValue("@GLASS_NAME", Trim(Txt_GlassName.Text))
-                .Parameters.AddWithValue("@TAX_PERCENTAGE", NudTaxPercentage.Value.ToString)
+                .Parameters.AddWithValue("@TAX_PERCENTAGE", NudTaxPercentage.Text)
                 .Parameters.AddWithValue("@ACTIVE", Cmb_Active.Text)
                 .Parameters.AddWithValue("@HSNCODE", Trim(TXTHSNCODE.Text))
                 ' The form is reset and the grid reloaded only when exactly one row was inserted.
@@ -179,7 +179,7 @@ Public Class GlassMaster
         comm.CommandText = SQL
         comm.CommandType = CommandType.Text
         comm.Parameters.AddWithValue("@GLASS_NAME", Trim(Txt_GlassName.Text))
-        comm.Parameters.AddWithValue("@TAX_PERCENTAGE", NudTaxPercentage.Value.ToString)
+        comm.Parameters.AddWithValue("@TAX_PERCENTAGE", NudTaxPercentage.Text)
         comm.Parameters.AddWithValue("@ACTIVE", Cmb_Active.Text)
         comm.Parameters.AddWithValue("@HSNCODE", Trim(TXTHSNCODE.Text))
         comm.Parameters.AddWithValue("@GLASS_CODE", Trim(Txt_GlassCode.Text))
