@@ -315,6 +315,15 @@ Public Class RefundOrder
         End If
     End Sub
 
+    ''' <summary>
+    ''' Mono validates every box of the form when it closes, and a binding that DATABINDINGCLEAR
+    ''' removed still checks its box: after a refund or cancel the emptied amount boxes refuse, and
+    ''' the form would stay open. As under .NET, the form closes.
+    ''' </summary>
+    Private Sub RefundOrder_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        e.Cancel = False
+    End Sub
+
     Private Sub Button4_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button4.LostFocus
         OrderCancel.Focus()
     End Sub
