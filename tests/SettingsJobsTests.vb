@@ -32,6 +32,18 @@ Public Class SettingsJobsTests
         ctl.GetType.GetMethod(onEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType}, Nothing).Invoke(ctl, {e})
     End Sub
 
+    ''' <summary>Logs out of OpticalMDI and signs the operator in through its Login item.</summary>
+    Private Sub SignIn(ByVal M As OpticalMDI, ByVal name As String, ByVal password As String)
+        M.TSMLogout.Enabled = True : M.TSMLogout.PerformClick()
+        Using Answer(Of Login)(Sub(F)
+                                   Pick(F, name)
+                                   F.Txt_Password.Text = password
+                                   F.Button3.PerformClick()
+                               End Sub)
+            M.TSMLogin.PerformClick()
+        End Using
+    End Sub
+
     Private Function Tag() As String
         Return Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
     End Function
@@ -53,14 +65,7 @@ Public Class SettingsJobsTests
         Exec(ConOptical, "INSERT INTO OPTICAL_AUTHORITY_MASTER VALUES('" & Code & "','True','false','false','false','false','false','false','false')")
         Dim M As OpticalMDI = Forms.OpticalMDI
         M.Show()
-        M.TSMLogout.Enabled = True : M.TSMLogout.PerformClick()
-        Using Answer(Of Login)(Sub(F)
-                                   Pick(F, Name)
-                                   F.Txt_Password.Text = "pw1"
-                                   F.Button3.PerformClick()
-                               End Sub)
-            M.TSMLogin.PerformClick()
-        End Using
+        SignIn(M, Name, "pw1")
         Assert.Equal(Code, USERCODE)
         Assert.Equal(Name, M.ToolStripStatusLabel2.Text)
         Assert.Equal({True, False, True, False}, {M.OrderBookingToolStripMenuItem.Enabled, M.DeliveryToolStripMenuItem.Enabled, M.TSMMaster.Enabled, M.TSMLogin.Enabled})
@@ -235,14 +240,7 @@ Public Class SettingsJobsTests
         F.Close()
         Assert.Equal("True|False|ALL", Scalar(ConOptical, "SELECT A.ORDER_BOOKING + '|' + A.DELIVERY + '|' + S.SHOP_NAME FROM OPTICAL_AUTHORITY_MASTER A INNER JOIN OPERATOR_SHOP_SETTING S ON S.OPERATOR_CODE=A.OPERATOR_CODE WHERE A.OPERATOR_CODE='" & Code & "'"))
         Dim M As OpticalMDI = Forms.OpticalMDI
-        M.TSMLogout.Enabled = True : M.TSMLogout.PerformClick()
-        Using Answer(Of Login)(Sub(L)
-                                   Pick(L, Name)
-                                   L.Txt_Password.Text = "pw5"
-                                   L.Button3.PerformClick()
-                               End Sub)
-            M.TSMLogin.PerformClick()
-        End Using
+        SignIn(M, Name, "pw5")
         Assert.Equal({True, False}, {M.OrderBookingToolStripMenuItem.Enabled, M.DeliveryToolStripMenuItem.Enabled})
         M.TSMLogout.PerformClick()
     End Sub
