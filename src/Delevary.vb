@@ -119,6 +119,15 @@ Public Class Delevary
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Mono validates every bound box when the form closes (.NET the active control only), and
+    ''' after a save BINDINGCLEAR has emptied the amount boxes, which refuse: the form closes all
+    ''' the same, as under .NET.
+    ''' </summary>
+    Private Sub Delevary_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        e.Cancel = False
+    End Sub
+
     Private Sub Button3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button3.Click
         Me.Close()
     End Sub

@@ -316,9 +316,9 @@ Public Class RefundOrder
     End Sub
 
     ''' <summary>
-    ''' Mono validates every box of the form when it closes, and a binding that DATABINDINGCLEAR
-    ''' removed still checks its box: after a refund or cancel the emptied amount boxes refuse, and
-    ''' the form would stay open. As under .NET, the form closes.
+    ''' Mono validates every box when the form closes (.NET the active control only), and a
+    ''' binding that DATABINDINGCLEAR removed still checks its box: after a refund or cancel the
+    ''' emptied amount boxes refuse. The form closes all the same, as under .NET.
     ''' </summary>
     Private Sub RefundOrder_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         e.Cancel = False
