@@ -68,8 +68,8 @@ Public Class Delevary
             TXTAA.DataBindings.Add("TEXT", DV, "ACTUAL_AMOUNT")
             TXTAUTH.DataBindings.Add("TEXT", DV, "AUTHORITY")
             TXTBA.DataBindings.Add("TEXT", DV, "BALANCE_AMOUNT")
-            TXTDD.DataBindings.Add("TEXT", DV, "DELIVERY_DATE")
-            TXTDT.DataBindings.Add("TEXT", DV, "DELIVERY_TIME")
+            TXTDD.DataBindings.Add("TEXT", DV, "DELIVERY_DATE", True, DataSourceUpdateMode.OnValidation, Nothing, "G")
+            TXTDT.DataBindings.Add("TEXT", DV, "DELIVERY_TIME", True, DataSourceUpdateMode.OnValidation, Nothing, "G")
             TXTFN.DataBindings.Add("TEXT", DV, "NEXT_OF_KIN")
             TXTFA.DataBindings.Add("TEXT", DV, "FRAME_AMOUNT")
             TxtFittedAmount.DataBindings.Add("TEXT", DV, "FITTED_AMOUNT")
@@ -78,8 +78,8 @@ Public Class Delevary
             TXTFT.DataBindings.Add("TEXT", DV, "FRAME_TYPE")
             TXTGA.DataBindings.Add("TEXT", DV, "GLASS_AMOUNT")
             TXTGT.DataBindings.Add("TEXT", DV, "GLASS_TYPE")
-            TXTOD.DataBindings.Add("TEXT", DV, "ORDER_DATE")
-            TXTOT.DataBindings.Add("TEXT", DV, "ORDER_TIME")
+            TXTOD.DataBindings.Add("TEXT", DV, "ORDER_DATE", True, DataSourceUpdateMode.OnValidation, Nothing, "G")
+            TXTOT.DataBindings.Add("TEXT", DV, "ORDER_TIME", True, DataSourceUpdateMode.OnValidation, Nothing, "G")
             TXTPA.DataBindings.Add("TEXT", DV, "PREPAID_AMOUNT")
             TXTPT.DataBindings.Add("TEXT", DV, "PATIENT_TYPE")
             TXTR.DataBindings.Add("TEXT", DV, "REMARK")
@@ -117,6 +117,15 @@ Public Class Delevary
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Mono validates every bound box when the form closes (.NET the active control only), and
+    ''' after a save BINDINGCLEAR has emptied the amount boxes, which refuse: the form closes all
+    ''' the same, as under .NET.
+    ''' </summary>
+    Private Sub Delevary_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        e.Cancel = False
     End Sub
 
     Private Sub Button3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button3.Click

@@ -67,8 +67,8 @@ Public Class RefundOrder
             Txt_SerNo.DataBindings.Add("TEXT", DV, "SER_NO_OP")
             TXTAUTH.DataBindings.Add("TEXT", DV, "AUTHORITY")
             TXTBA.DataBindings.Add("TEXT", DV, "BALANCE_AMOUNT")
-            TXTDD.DataBindings.Add("TEXT", DV, "DELIVERY_DATE")
-            TXTDT.DataBindings.Add("TEXT", DV, "DELIVERY_TIME")
+            TXTDD.DataBindings.Add("TEXT", DV, "DELIVERY_DATE", True, DataSourceUpdateMode.OnValidation, Nothing, "G")
+            TXTDT.DataBindings.Add("TEXT", DV, "DELIVERY_TIME", True, DataSourceUpdateMode.OnValidation, Nothing, "G")
             TXTFN.DataBindings.Add("TEXT", DV, "NEXT_OF_KIN")
             TXTFA.DataBindings.Add("TEXT", DV, "FRAME_AMOUNT")
             TXTFFA.DataBindings.Add("TEXT", DV, "FITTED_AMOUNT")
@@ -77,8 +77,8 @@ Public Class RefundOrder
             TXTFT.DataBindings.Add("TEXT", DV, "FRAME_TYPE")
             TXTGA.DataBindings.Add("TEXT", DV, "GLASS_AMOUNT")
             TXTGT.DataBindings.Add("TEXT", DV, "GLASS_TYPE")
-            TXTOD.DataBindings.Add("TEXT", DV, "ORDER_DATE")
-            TXTOT.DataBindings.Add("TEXT", DV, "ORDER_TIME")
+            TXTOD.DataBindings.Add("TEXT", DV, "ORDER_DATE", True, DataSourceUpdateMode.OnValidation, Nothing, "G")
+            TXTOT.DataBindings.Add("TEXT", DV, "ORDER_TIME", True, DataSourceUpdateMode.OnValidation, Nothing, "G")
             TXTPA.DataBindings.Add("TEXT", DV, "PREPAID_AMOUNT")
             TXTPT.DataBindings.Add("TEXT", DV, "PATIENT_TYPE")
             TXTR.DataBindings.Add("TEXT", DV, "REMARK")
@@ -313,6 +313,15 @@ Public Class RefundOrder
             End Try
 
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Mono validates every box when the form closes (.NET the active control only), and a
+    ''' binding that DATABINDINGCLEAR removed still checks its box: after a refund or cancel the
+    ''' emptied amount boxes refuse. The form closes all the same, as under .NET.
+    ''' </summary>
+    Private Sub RefundOrder_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        e.Cancel = False
     End Sub
 
     Private Sub Button4_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button4.LostFocus

@@ -32,6 +32,18 @@ Public Class SettingsJobsTests
         ctl.GetType.GetMethod(onEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType}, Nothing).Invoke(ctl, {e})
     End Sub
 
+    ''' <summary>Logs out of OpticalMDI and signs the operator in through its Login item.</summary>
+    Private Sub SignIn(ByVal M As OpticalMDI, ByVal name As String, ByVal password As String)
+        M.TSMLogout.Enabled = True : M.TSMLogout.PerformClick()
+        Using Answer(Of Login)(Sub(F)
+                                   Pick(F, name)
+                                   F.Txt_Password.Text = password
+                                   F.Button3.PerformClick()
+                               End Sub)
+            M.TSMLogin.PerformClick()
+        End Using
+    End Sub
+
     Private Function Tag() As String
         Return Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
     End Function
@@ -53,14 +65,7 @@ Public Class SettingsJobsTests
         Exec(ConOptical, "INSERT INTO OPTICAL_AUTHORITY_MASTER VALUES('" & Code & "','True','false','false','false','false','false','false','false')")
         Dim M As OpticalMDI = Forms.OpticalMDI
         M.Show()
-        M.TSMLogout.Enabled = True : M.TSMLogout.PerformClick()
-        Using Answer(Of Login)(Sub(F)
-                                   Pick(F, Name)
-                                   F.Txt_Password.Text = "pw1"
-                                   F.Button3.PerformClick()
-                               End Sub)
-            M.TSMLogin.PerformClick()
-        End Using
+        SignIn(M, Name, "pw1")
         Assert.Equal(Code, USERCODE)
         Assert.Equal(Name, M.ToolStripStatusLabel2.Text)
         Assert.Equal({True, False, True, False}, {M.OrderBookingToolStripMenuItem.Enabled, M.DeliveryToolStripMenuItem.Enabled, M.TSMMaster.Enabled, M.TSMLogin.Enabled})
@@ -224,10 +229,19 @@ Public Class SettingsJobsTests
         F.Cmb_OperatorName.SelectedIndex = F.Cmb_OperatorName.FindStringExact(Name)
         Answering(DialogResult.Yes, Sub() F.Button3.PerformClick())
         Assert.Equal(8, F.DataGridView1.Rows.Count)
-        F.DataGridView1.Rows(0).Cells("ACCESSIBILITY").Value = True
+        ' The user clicks ORDER BOOKING's box, then Apply (the focus leaving the grid ends its edit).
+        Dim Box As Drawing.Rectangle = F.DataGridView1.GetCellDisplayRectangle(1, 0, False)
+        Dim At As New MouseEventArgs(MouseButtons.Left, 1, Box.X + Box.Width \ 2, Box.Y + Box.Height \ 2, 0)
+        F.DataGridView1.Focus()
+        Raise(F.DataGridView1, "OnMouseDown", At) : Raise(F.DataGridView1, "OnMouseUp", At) : Raise(F.DataGridView1, "OnMouseClick", At)
         F.CmbOpticalShop.SelectedIndex = F.CmbOpticalShop.FindStringExact("ALL")
+        F.Button5.Focus()
         Answering(DialogResult.Yes, Sub() F.Button5.PerformClick())
         F.Close()
-        Assert.Equal("True|false|ALL", Scalar(ConOptical, "SELECT A.ORDER_BOOKING + '|' + A.DELIVERY + '|' + S.SHOP_NAME FROM OPTICAL_AUTHORITY_MASTER A INNER JOIN OPERATOR_SHOP_SETTING S ON S.OPERATOR_CODE=A.OPERATOR_CODE WHERE A.OPERATOR_CODE='" & Code & "'"))
+        Assert.Equal("True|False|ALL", Scalar(ConOptical, "SELECT A.ORDER_BOOKING + '|' + A.DELIVERY + '|' + S.SHOP_NAME FROM OPTICAL_AUTHORITY_MASTER A INNER JOIN OPERATOR_SHOP_SETTING S ON S.OPERATOR_CODE=A.OPERATOR_CODE WHERE A.OPERATOR_CODE='" & Code & "'"))
+        Dim M As OpticalMDI = Forms.OpticalMDI
+        SignIn(M, Name, "pw5")
+        Assert.Equal({True, False}, {M.OrderBookingToolStripMenuItem.Enabled, M.DeliveryToolStripMenuItem.Enabled})
+        M.TSMLogout.PerformClick()
     End Sub
 End Class
