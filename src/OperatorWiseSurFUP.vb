@@ -166,7 +166,7 @@ Public Class OperatorWiseSurFUP
 
     Private Sub releaseObject(ByVal obj As Object)
         Try
-            Runtime.InteropServices.Marshal.ReleaseComObject(obj)
+            If Runtime.InteropServices.Marshal.IsComObject(obj) Then Runtime.InteropServices.Marshal.ReleaseComObject(obj)
             obj = Nothing
         Catch ex As Exception
             obj = Nothing
