@@ -101,18 +101,21 @@ Public Class EmailMessanger
     Sub DeleteRows()
         Dim Efficient, Loops As Integer
         ' The loop runs Count - 1 times from index 0, leaving only the placeholder row, which
-        ' cannot be removed.
+        ' cannot be removed. Each row is deleted from the bound table, as Mono's grid removes no
+        ' bound row itself.
         Loops = DataGridView1.Rows.Count - 2
         For Efficient = 0 To Loops
-            DataGridView1.Rows.RemoveAt(0)
+            DataGridView1.Rows(0).DataBoundItem.Delete()
         Next
         Efficient = 0
     End Sub
     Private Sub TSMRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSMRemove.Click
         Try
             ' This fails when there is no current row or when it is the placeholder. The empty
-            ' Catch ignores that.
-            DataGridView1.Rows.RemoveAt(DataGridView1.CurrentRow.Index)
+            ' Catch ignores that. The row is deleted from the bound table, its edit ended first, as
+            ' Mono's grid removes no bound row itself and would put the edit into the next row.
+            DataGridView1.EndEdit()
+            DataGridView1.CurrentRow.DataBoundItem.Delete()
         Catch ex As Exception
         End Try
     End Sub

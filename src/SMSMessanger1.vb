@@ -326,7 +326,7 @@ Sucess:
     Sub DeleteRows()
         Dim Rowindex As Integer
         For Rowindex = 0 To DGVContact.Rows.Count - 2
-            DGVContact.Rows.RemoveAt(0)
+            DGVContact.Rows(0).DataBoundItem.Delete()
         Next
         Rowindex = Nothing
     End Sub
@@ -346,8 +346,11 @@ Sucess:
                 Exit Sub
             End If
 
+            ' Rows are deleted from the bound table, the edit ended first (Mono's grid removes no
+            ' bound row itself and would put the edit into the next row).
+            DGVContact.EndEdit()
             For Each objrows As DataGridViewRow In DGVContact.SelectedRows
-                DGVContact.Rows.RemoveAt(DGVContact.CurrentRow.Index)
+                DGVContact.CurrentRow.DataBoundItem.Delete()
             Next
 
         Catch ex As Exception

@@ -71,6 +71,31 @@ Public Class ServicesTests
         F.Close()
     End Sub
     <Fact>
+    Public Sub RemoveRowTakesTheClickedMemberOutOfEmailMessangersList()
+        Dim Tag = Guid.NewGuid.ToString("N").Substring(0, 8)
+        For Each Name In {"Keep", "Drop"}
+            Exec(ConSydaraBen, "INSERT INTO MEMBER_DETAIL (MEMBER_NAME_TITLE,MEMBER_NAME,MEMBER_SURNAME,MEMBERSHIP_CATEGORY_CODE,EMAIL_ID) VALUES ('Mr.','" & Name & Tag & "','Tester',1,'" & Name & Tag & "@example.org')")
+        Next
+        Dim Forms = Global.ITDepartment.My.MyProject.Forms
+        Forms.MDIEmailSmsSystem.Show()
+        Forms.MDIEmailSmsSystem.TSMEmailMessanger.Enabled = True
+        Forms.MDIEmailSmsSystem.TSMEmailMessanger.PerformClick()
+        Dim F As EmailMessanger = Forms.EmailMessanger
+        WaitFor(Function() F.CmbEmailFrom.Items.Count > 0)
+        Pick(F.CmbMembership, "GENERAL")
+        Dim Rows = F.DataGridView1.Rows.Count
+        ClickRow(F.DataGridView1, "EMAIL_ID", "Drop" & Tag & "@example.org")
+        F.TSMRemove.PerformClick()
+
+        Dim Left = F.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(R) Convert.ToString(R.Cells("EMAIL_ID").Value)).ToList
+        Assert.Equal(Rows - 1, Left.Count)
+        Assert.DoesNotContain("Drop" & Tag & "@example.org", Left)
+        ' A click into the grid afterwards counts the ticked rows as before.
+        ClickRow(F.DataGridView1, "EMAIL_ID", "Keep" & Tag & "@example.org")
+        Assert.Equal("0", F.LblSelectedMail.Text)
+        F.Close()
+    End Sub
+    <Fact>
     Public Sub BackupFromTheEmailAndSmsWindowWritesTheDatabaseToTheChosenFolder()
         Dim Folder = "E:\TestBackup" & Guid.NewGuid.ToString("N").Substring(0, 8)
         Dim Forms = Global.ITDepartment.My.MyProject.Forms
