@@ -37,7 +37,6 @@ Public Class GenerateDataSheet
         ' Refresh makes the processing indicator appear before the long queries start.
         MDINPCB.TSMIProcessing.Visible = True : MDINPCB.ToolStrip.Refresh()
 
-        If Me.CmbSurgeryType.Text.Trim = "Cataract" Or Me.CmbSurgeryType.Text.Trim = "IOL" Or Me.CmbSurgeryType.Text.Trim = "Phaco" Then
             SQL = "SELECT * FROM(
             SELECT P.MR_NO,M.IPA_NO,P.PATIENT_NAME,P.NEXT_OF_KIN,P.SEX,DATEDIFF(YEAR,P.DATE_OF_BIRTH,M.VISIT_DATE) AS AGE,
             P.POLICE_STATION AS MOB_NO,P.DOOR+','+T.TALUK_NAME+','+D.DISTRICT_NAME+','+S.STATE_NAME AS ADDRESS,
@@ -60,7 +59,7 @@ Public Class GenerateDataSheet
             AND P.DISTRICT=D.DISTRICT_CODE AND P.TALUK=T.TALUK_CODE AND P.STATE=S.STATE_CODE 
             AND PM.IPA_NO=M.IPA_NO AND RV.SENILE=C.PRE_OP AND LV.SENILE=C.PRE_OP1
             AND M.VISIT_DATE BETWEEN '" & Me.DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND '" & Me.DTP2.Value.Date.ToString("MM/dd/yyyy") & "' "
-            ' "Cataract" maps to the group code CAT; IOL and Phaco are used as written.
+            ' "Cataract" maps to the group code CAT; the other types are used as written.
             SQL &= "AND I.GROUP_CODE='" & IIf(Me.CmbSurgeryType.Text.Trim = "Cataract", "CAT", Me.CmbSurgeryType.Text.Trim) & "' "
             ' CODE 0 is the "--- ALL ---" row added on load and means no project filter. The
             ' filter value is the project's display text, not its code.
@@ -74,7 +73,6 @@ Public Class GenerateDataSheet
             ElseIf Me.CmbPatientType.Text = "Single Camp" Then
                 SQL &= "AND M.CAMP_CODE=@CAMP_CODE "
             End If
-        End If
         ' Wrapping the query as S lets the WHERE test the FEES_PAID alias. Fees paid are receipts
         ' minus refunds, so a fully refunded patient counts as Free.
         SQL &= ")S "

@@ -101,6 +101,27 @@ Public Class SharedFormsTests
     End Sub
 
     <Fact>
+    Public Sub DataSheetForGlaucomaListsThePatientOperatedForIt()
+        ' A patient registered, admitted with a vision the admission lists, and operated today with
+        ' the seed's glaucoma surgery, as the registration, admission and medical record forms write them.
+        Dim Tag = Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
+        Dim MrNo = "T18" & Tag, IpaNo = "T18A" & Tag
+        Exec(ConSNC, "INSERT INTO PATIENT_REGISTRATION_MASTER(MR_NO,PATIENT_NAME,NEXT_OF_KIN,DATE_OF_BIRTH,SEX,DOOR,TALUK,DISTRICT,STATE) VALUES('" & MrNo & "','GLAUCOMA " & Tag & "','KIN','1960-01-01','F','7','TK01','DT01','ST01') " &
+            "INSERT INTO IP_ADMISSION(IPA_NO,MR_NO,ADMISSION_DATE,PATIENT_TYPE) VALUES('" & IpaNo & "','" & MrNo & "',GETDATE(),1) " &
+            "INSERT INTO CLINICAL_DETAIL(MR_NO,IPA_NO,PRE_OP,PRE_OP1) VALUES('" & MrNo & "','" & IpaNo & "','6/60','6/60') " &
+            "INSERT INTO MEDICAL_RECORD_DTL(VISIT_DATE,MR_NO,IPA_NO,ICD_CODE,ICD_TYPE_CODE,EYE,CAMP_CODE) VALUES('" & Today.ToString("yyyy-MM-dd") & "','" & MrNo & "','" & IpaNo & "','12.64','T','RE','')")
+        Forms.MDINPCB.Show()
+        Forms.MDINPCB.TSMIDataSheet.PerformClick()
+        Dim F As GenerateDataSheet = Forms.GenerateDataSheet
+        Pick(F.CmbSurgeryType, "Glaucoma")
+        F.DTP1.Value = Today.AddDays(-1) : F.DTP2.Value = Today
+        F.BtnGenerateReport.PerformClick()
+        Dim Row = F.DataGridView1.Rows.Cast(Of DataGridViewRow).Single(Function(R) Convert.ToString(R.Cells("MR_NO").Value).Trim = MrNo)
+        Assert.Equal({"GLAUCOMA " & Tag, "Glaucoma", "General"}, {Row.Cells("PATIENT_NAME").Value.ToString.Trim, Row.Cells("TYPE_OF_OPERATION").Value.ToString.Trim, Row.Cells("CATEGORY").Value.ToString})
+        F.Close()
+    End Sub
+
+    <Fact>
     Public Sub SoftwareUpdateShowsTheNewestVersionAboveThisOne()
         Exec(ConSydaraBen, "DELETE FROM SOFTWARE_UPDATE_DETAIL WHERE SOFTWARE_CODE='ESAS'")
         Exec(ConSydaraBen, "INSERT INTO SOFTWARE_UPDATE_DETAIL(SOFTWARE_CODE,VERSION,UPDATE_DESCRIPTION,DOWNLOAD_LOCATION) VALUES" &
