@@ -3,8 +3,9 @@ Imports System.Drawing.Printing
 
 
 ''' <summary>
-''' Prints the HeadWiseReport grid only when FormName is "HeadWiseReport". R, X and Y are fields so
-''' the row position carries from one PrintPage call to the next.
+''' Prints the HeadWiseReport grid when FormName is "HeadWiseReport", and ReportHeadWise's when it is
+''' "ReportHeadWise". R, X and Y are fields so the row position carries from one PrintPage call to
+''' the next.
 ''' </summary>
 Public Class PrintMaster
     Dim R As Integer = 0
@@ -16,6 +17,10 @@ Public Class PrintMaster
     Public SubTitle As String = ""
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        ' The grid and filters printed: ReportHeadWise's when it prints, else HeadWiseReport's.
+        Dim Grid As DataGridView = If(FormName = "ReportHeadWise", ReportHeadWise.DataGridView1, HeadWiseReport.DataGridView1)
+        Dim Head As ComboBox = If(FormName = "ReportHeadWise", ReportHeadWise.CmbDonationHead, HeadWiseReport.CmbDonationHead)
+        Dim DonateFor As ComboBox = If(FormName = "ReportHeadWise", ReportHeadWise.CmbDonatefor, HeadWiseReport.CmbDonatefor)
         Try
             SQL = "SELECT COMPANY_NAME FROM COMPANY_NAME_MASTER WHERE COMPANY_CODE='" & company_code & "'"
             ' Any PageSize other than 1050 draws the name 150 units further right.
@@ -32,15 +37,15 @@ Public Class PrintMaster
 
             'Data head name
             Dim SerchString As String = ""
-            If FormName = "HeadWiseReport" Then
-                If HeadWiseReport.CmbDonationHead.Text.Trim <> "" Then
-                    SerchString = "Donation Head :" + HeadWiseReport.CmbDonationHead.Text.Trim
+            If FormName = "HeadWiseReport" Or FormName = "ReportHeadWise" Then
+                If Head.Text.Trim <> "" Then
+                    SerchString = "Donation Head :" + Head.Text.Trim
                 End If
-                If HeadWiseReport.CmbDonatefor.Text.Trim <> "" Then
-                    SerchString = SerchString + " Donate For :" + HeadWiseReport.CmbDonatefor.Text.Trim
+                If DonateFor.Text.Trim <> "" Then
+                    SerchString = SerchString + " Donate For :" + DonateFor.Text.Trim
                 End If
                 ' Y moves down only when a filter line is drawn.
-                If HeadWiseReport.CmbDonatefor.Text.Trim <> "" Or HeadWiseReport.CmbDonationHead.Text.Trim <> "" Then
+                If DonateFor.Text.Trim <> "" Or Head.Text.Trim <> "" Then
                     e.Graphics.DrawString(SerchString, HeadingFont, Brushes.Black, 10, Y)
                     Y += 30
                     X -= 225
@@ -52,11 +57,11 @@ Public Class PrintMaster
             Dim i As Integer = 0
 
             'Printing row heading
-            If FormName = "HeadWiseReport" Then
-                X = HeadWiseReport.DataGridView1.RowHeadersWidth
-                For i = 0 To HeadWiseReport.DataGridView1.Columns.Count - 1
-                    e.Graphics.DrawString(HeadWiseReport.DataGridView1.Columns(i).HeaderText, TextFont, Brushes.Black, X, Y)
-                    X += HeadWiseReport.DataGridView1.Columns(i).Width
+            If FormName = "HeadWiseReport" Or FormName = "ReportHeadWise" Then
+                X = Grid.RowHeadersWidth
+                For i = 0 To Grid.Columns.Count - 1
+                    e.Graphics.DrawString(Grid.Columns(i).HeaderText, TextFont, Brushes.Black, X, Y)
+                    X += Grid.Columns(i).Width
                 Next
             End If
 
@@ -64,33 +69,33 @@ Public Class PrintMaster
             e.Graphics.DrawString("-------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------", TextFont, Brushes.Black, 10, Y)
             Y += 20
 
-            If FormName = "HeadWiseReport" Then
-                While R <= HeadWiseReport.DataGridView1.Rows.Count - 1
-                    X = HeadWiseReport.DataGridView1.RowHeadersWidth
+            If FormName = "HeadWiseReport" Or FormName = "ReportHeadWise" Then
+                While R <= Grid.Rows.Count - 1
+                    X = Grid.RowHeadersWidth
 
                     Dim j As Integer = 0
-                    While j <= HeadWiseReport.DataGridView1.Columns.Count - 1
-                        If HeadWiseReport.DataGridView1.Columns(j).Name = "AMOUNT" Then
+                    While j <= Grid.Columns.Count - 1
+                        If Grid.Columns(j).Name = "AMOUNT" Then
                             Dim k As Integer = 0
                             Dim a As Int16 = 0
                             Dim s As String = ""
                             ' Pads the amount to ten characters. For "1500", six underscores shift
                             ' X by 30, so amounts end at one edge. Values of ten or more
                             ' characters get no padding.
-                            k = 10 - Len(Trim(CStr(HeadWiseReport.DataGridView1.Rows(R).Cells(j).Value)))
+                            k = 10 - Len(Trim(CStr(Grid.Rows(R).Cells(j).Value)))
                             Dim one As Int16 = k - 1
                             For a = 0 To one
                                 s = s + "_"
                             Next
                             e.Graphics.DrawString(s, TextFont, Brushes.White, X, Y)
                             X += Len(s) * 5
-                            e.Graphics.DrawString(CStr(HeadWiseReport.DataGridView1.Rows(R).Cells(j).Value), TextFont, Brushes.Black, X, Y)
+                            e.Graphics.DrawString(CStr(Grid.Rows(R).Cells(j).Value), TextFont, Brushes.Black, X, Y)
 
                             X -= Len(s) * 5
                         Else
-                            e.Graphics.DrawString(CStr(HeadWiseReport.DataGridView1.Rows(R).Cells(j).Value), TextFont, Brushes.Black, X, Y)
+                            e.Graphics.DrawString(CStr(Grid.Rows(R).Cells(j).Value), TextFont, Brushes.Black, X, Y)
                         End If
-                        X += HeadWiseReport.DataGridView1.Columns(j).Width
+                        X += Grid.Columns(j).Width
 
                         j += 1
                     End While
@@ -109,9 +114,9 @@ Public Class PrintMaster
                 e.Graphics.DrawString("-------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------", TextFont, Brushes.Black, 10, Y - 30)
                 Y -= 15
                 X = 0
-                If FormName = "HeadWiseReport" Then
-                    For i = 0 To HeadWiseReport.DataGridView1.Columns.Count - 2
-                        X += HeadWiseReport.DataGridView1.Columns(i).Width
+                If FormName = "HeadWiseReport" Or FormName = "ReportHeadWise" Then
+                    For i = 0 To Grid.Columns.Count - 2
+                        X += Grid.Columns(i).Width
                     Next
                 End If
 

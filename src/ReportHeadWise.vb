@@ -340,7 +340,24 @@ Public Class ReportHeadWise
         End Try
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        Dim PageSetup As New PageSetupDialog
+        PageSetup.Document = PrintMaster.PrintDocument1
+        PageSetup.ShowDialog()
+        PrintMaster.PageSize = If(PrintMaster.PrintDocument1.DefaultPageSettings.Landscape, 790, 1050)
+    End Sub
 
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        PrintMaster.SubTitle = "Donation Received During The Date " & DTP1.Value.Date & " To " & DTP2.Value.Date
+        FormName = "ReportHeadWise"
+        PrintMaster.PrintPreviewDialog1.ShowDialog()
+    End Sub
+
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+        If PrintMaster.PrintDialog1.ShowDialog() = DialogResult.OK Then
+            PrintMaster.SubTitle = "Donation Received During The Date " & DTP1.Value.Date & " To " & DTP2.Value.Date
+            FormName = "ReportHeadWise"
+            PrintMaster.PrintDocument1.Print()
+        End If
     End Sub
 End Class
