@@ -222,8 +222,10 @@ Partial Public Class Sydara
             Dim mysqlcommand As New DataSet
             Dim mysqladapter As SqlDataAdapter
             mysqladapter = New SqlDataAdapter(SQL, ConSydaraBen)
-            ' Looks up by the combo's SelectedValue, not its text. With no selected value,
+            ' Looks up by the combo's SelectedValue, not its text. Mono's combo box selects no item
+            ' for a typed name, so the item of that name is selected. With no selected value,
             ' ToString throws and the Catch clears the district.
+            If Cmb_District.SelectedValue Is Nothing Then Cmb_District.SelectedIndex = Cmb_District.FindStringExact(Cmb_District.Text)
             mysqladapter.SelectCommand.Parameters.AddWithValue("@DISTRICT_CODE", Cmb_District.SelectedValue.ToString)
             mysqladapter.Fill(mysqlcommand, "DISTRICT_MASTER")
             ' Rows(0) throws when the code has no row; that also ends in the Catch.
