@@ -99,23 +99,23 @@ Public Class EmailMessanger
         DeleteRows()
     End Sub
     Sub DeleteRows()
-        Dim Efficient, Loops As Integer
-        ' The loop runs Count - 1 times from index 0, leaving only the placeholder row, which
-        ' cannot be removed. Each row is deleted from the bound table, as Mono's grid removes no
-        ' bound row itself.
-        Loops = DataGridView1.Rows.Count - 2
-        For Efficient = 0 To Loops
-            DataGridView1.Rows(0).DataBoundItem.Delete()
-        Next
-        Efficient = 0
+        ' Every row of the bound table is deleted, leaving only the placeholder row, as Mono's grid
+        ' removes no bound row itself; the grid leaves its current row first (see TSMRemove_Click).
+        DataGridView1.CurrentCell = Nothing
+        Dim View As DataView = CType(DataGridView1.BindingContext(DataGridView1.DataSource), CurrencyManager).List
+        While View.Count > 0
+            View(0).Delete()
+        End While
     End Sub
     Private Sub TSMRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSMRemove.Click
         Try
             ' This fails when there is no current row or when it is the placeholder. The empty
-            ' Catch ignores that. The row is deleted from the bound table, its edit ended first, as
-            ' Mono's grid removes no bound row itself and would put the edit into the next row.
-            DataGridView1.EndEdit()
-            DataGridView1.CurrentRow.DataBoundItem.Delete()
+            ' Catch ignores that. The row is deleted from the bound table, as Mono's grid removes no
+            ' bound row itself; the grid leaves the row first, else Mono puts the edit into the next
+            ' row, or starts a new row when the current cell falls on the placeholder.
+            Dim Row As Object = DataGridView1.CurrentRow.DataBoundItem
+            DataGridView1.CurrentCell = Nothing
+            Row.Delete()
         Catch ex As Exception
         End Try
     End Sub

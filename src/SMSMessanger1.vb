@@ -324,11 +324,15 @@ Sucess:
     End Sub
 
     Sub DeleteRows()
-        Dim Rowindex As Integer
-        For Rowindex = 0 To DGVContact.Rows.Count - 2
-            DGVContact.Rows(0).DataBoundItem.Delete()
-        Next
-        Rowindex = Nothing
+        ' Every row of the bound table is deleted, as Mono's grid removes no bound row itself; the
+        ' grid leaves its current row first (see RemoveRowToolStripMenuItem_Click). Under Mono the
+        ' grid is still unbound until a membership is picked.
+        If DGVContact.DataSource Is Nothing Then Exit Sub
+        DGVContact.CurrentCell = Nothing
+        Dim View As DataView = CType(DGVContact.BindingContext(DGVContact.DataSource), CurrencyManager).List
+        While View.Count > 0
+            View(0).Delete()
+        End While
     End Sub
 
     Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
@@ -346,11 +350,13 @@ Sucess:
                 Exit Sub
             End If
 
-            ' Rows are deleted from the bound table, the edit ended first (Mono's grid removes no
-            ' bound row itself and would put the edit into the next row).
-            DGVContact.EndEdit()
-            For Each objrows As DataGridViewRow In DGVContact.SelectedRows
-                DGVContact.CurrentRow.DataBoundItem.Delete()
+            ' The selected rows are deleted from the bound table, as Mono's grid removes no bound row
+            ' itself; the grid leaves its current row first, else Mono puts the edit into the next
+            ' row, or starts a new row when the current cell falls on the placeholder.
+            Dim SelectedRows As DataGridViewSelectedRowCollection = DGVContact.SelectedRows
+            DGVContact.CurrentCell = Nothing
+            For Each objrows As DataGridViewRow In SelectedRows
+                objrows.DataBoundItem.Delete()
             Next
 
         Catch ex As Exception
