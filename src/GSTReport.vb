@@ -259,6 +259,7 @@ Public Class GSTReport
 
     Private Sub BtnPrintPreview_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnPrintPreview.Click
         PrintPreviewDialog1.ShowDialog()
+        PrintDocument1.PrintController = New Printing.StandardPrintController ' Mono leaves the preview's controller on the document
     End Sub
     Dim R As Int32 = 0, Y As Int32 = 50, X As Int32 = 250
     Dim PageSize As Int32 = 1050
@@ -294,7 +295,7 @@ Public Class GSTReport
                     ' and a margin width of 664, the shop column gets 150 * 664 / 830 + 17 = 137.
                     headerwidth = (GridCol.Width) / iTotalWidth * iTotalWidth * (e.MarginBounds.Width) / iTotalWidth + 17
                     iHeaderHeight = e.Graphics.MeasureString(GridCol.HeaderText, _
-                       GridCol.InheritedStyle.Font, headerwidth).Height + 11
+                       If(GridCol.InheritedStyle.Font, DataGridView1.DefaultCellStyle.Font), headerwidth).Height + 11
                     ' Save width and height of headres
                     arrColumnlefts.Add(_leftMargin)
                     arrColumnWidths.Add(headerwidth)

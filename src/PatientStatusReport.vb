@@ -265,7 +265,7 @@ Public Class PatientStatusReport
                     iTmpWidth = CType(Math.Floor(oColumn.Width / iTotalWidth * iTotalWidth * (e.MarginBounds.Width / iTotalWidth)), Integer)
                     ' Each pass overwrites iHeaderHeight, so the header row uses the height
                     ' measured for the last column, plus 11 for padding.
-                    iHeaderHeight = e.Graphics.MeasureString(oColumn.HeaderText, oColumn.InheritedStyle.Font, iTmpWidth).Height + 11
+                    iHeaderHeight = e.Graphics.MeasureString(oColumn.HeaderText, If(oColumn.InheritedStyle.Font, DataGridView1.DefaultCellStyle.Font), iTmpWidth).Height + 11
                     ' Save Width and Height of Headers 
                     arrColumnlefts.Add(iLeftMargin)
                     arrColumnWidths.Add(iTmpWidth)
@@ -349,6 +349,7 @@ Public Class PatientStatusReport
     Private Sub BtnPrintPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrintPreview.Click
         ' Preview uses the same PrintDocument, so BeginPrint and PrintPage run here as well.
         PrintPreviewDialog1.ShowDialog()
+        PrintDocument1.PrintController = New Printing.StandardPrintController ' Mono leaves the preview's controller on the document
     End Sub
 
     Private Sub BtnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrint.Click

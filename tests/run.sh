@@ -7,6 +7,7 @@ need=""
 command -v mono >/dev/null || need="$need mono-complete"
 command -v xvfb-run >/dev/null || need="$need xvfb xauth"
 command -v openssl >/dev/null || need="$need openssl"
+command -v cupsd >/dev/null && command -v gs >/dev/null || need="$need cups-daemon ghostscript"
 [ -x /usr/lib/postgresql/15/bin/pg_ctl ] || need="$need postgresql"
 if [ -n "$need" ]; then
   apt-get update -qq && DEBIAN_FRONTEND=noninteractive apt-get install -y -qq $need >/dev/null
@@ -14,6 +15,8 @@ fi
 bash stubs/SqlServer/start.sh --reset
 bash stubs/start.sh
 dotnet build tests/ITDepartment.Tests.vbproj -c Debug -nologo -v q
+# The desktop's opener and browser: its stand-in (stubs/Browser) first on PATH.
+export PATH=$PWD/stubs/Browser:$PATH
 # The runner runs in the tests' folder with their config as its own, without app domains: the
 # program's settings come from that config, and no domain unload finalizes the forms. The
 # settings that tests save go to a folder of this run's own.
