@@ -12,8 +12,9 @@ Public Class RoomTransfer
         Dim Da As New SqlDataAdapter(SQL, ConSNC)
         Dim Dt As New DataTable
         Da.Fill(Dt)
-        CmbRoomType.DataSource = Dt
+        ' The display member comes first: binding selects the first type, whose rooms are then listed.
         CmbRoomType.DisplayMember = "ROOM_TYPE"
+        CmbRoomType.DataSource = Dt
         Da = Nothing
     End Sub
 

@@ -1,5 +1,5 @@
 ' Jobs that a new installation runs on db/'s seed rows alone, each opened from its main window's menu:
-' the lists they read come from the seed, the rows they make from the forms.
+' the lists they read come from the seed. Names and MR numbers carry a tag of each test's own.
 Public Class NewInstallationTests
     Private ReadOnly Forms As Global.ITDepartment.My.MyProject.MyForms = Global.ITDepartment.My.MyProject.Forms
     Private ReadOnly Tag As String = Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
@@ -7,6 +7,27 @@ Public Class NewInstallationTests
     Public Sub New()
         EnableMainWindows()
     End Sub
+
+    ''' <summary>Raises a control's event as the user's action does (its handlers are private).</summary>
+    Private Sub Raise(ByVal ctl As Control, ByVal onEvent As String, ByVal e As EventArgs)
+        ctl.GetType.GetMethod(onEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType}, Nothing).Invoke(ctl, {e})
+    End Sub
+
+    ''' <summary>EHMSADMIN signs in on LoginForm and MDIEHMS is shown.</summary>
+    Private Sub SignIn()
+        Forms.LoginForm.Show()
+        Forms.LoginForm.CmbUserName.SelectedValue = "1"
+        Forms.LoginForm.TxtPassword.Text = "admin"
+        Forms.LoginForm.BtnLogin.PerformClick()
+        Forms.MDIEHMS.Show()
+    End Sub
+
+    ''' <summary>A registered patient of the home block; returns the MR No.</summary>
+    Private Function Patient() As String
+        Exec(ConSNC, "INSERT INTO PATIENT_REGISTRATION_MASTER(MR_NO,PATIENT_NAME,NEXT_OF_KIN,DATE_OF_BIRTH,SEX,DOOR,TOWN_CITY,TALUK,DISTRICT,STATE) " &
+            "VALUES('NI" & Tag & "','NI PATIENT','S/O KIN','1970-06-01','M','12','PUNE','TK01','DT01','ST01')")
+        Return "NI" & Tag
+    End Function
 
     <Fact>
     Public Sub DonationOperatorMasterListsAndAddsTheOperatorsOfItsGroup()
@@ -26,17 +47,11 @@ Public Class NewInstallationTests
     End Sub
 
     <Fact>
-    Public Sub AdmissionBillsTheChargeOfTheSeedWithItsAmount()
+    Public Sub AdmissionBillsTheChargeOfTheSeedToTheCorporate()
         SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[EYE PATIENT ADMISSION PRINTER]", {"PRINTER", "NIPRN"})
         SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[BILLING RECEIPT PRINTER]", {"PRINTER", "NIPRN"})
-        Dim MrNo As String = "NI" & Tag
-        Exec(ConSNC, "INSERT INTO PATIENT_REGISTRATION_MASTER(MR_NO,PATIENT_NAME,NEXT_OF_KIN,DATE_OF_BIRTH,SEX,DOOR,TOWN_CITY,TALUK,DISTRICT,STATE) " &
-            "VALUES('" & MrNo & "','NI PATIENT','S/O KIN','1970-06-01','M','12','PUNE','TK01','DT01','ST01')")
-        Forms.LoginForm.Show()
-        Forms.LoginForm.CmbUserName.SelectedValue = "1"
-        Forms.LoginForm.TxtPassword.Text = "admin"
-        Forms.LoginForm.BtnLogin.PerformClick()
-        Forms.MDIEHMS.Show()
+        Dim MrNo As String = Patient()
+        SignIn()
         Using Answer(Of AdmissionMrNoEntering)(Sub(D)
                                                    D.TxtMRNo.Text = MrNo
                                                    D.BtnOk.PerformClick()
@@ -44,7 +59,6 @@ Public Class NewInstallationTests
             Forms.MDIEHMS.TSMSINewAdmission.PerformClick()
         End Using
         Dim F As AdmissionAndBilling = Forms.AdmissionAndBilling
-        Dim Raise = Sub(C As Control, OnEvent As String, E As EventArgs) C.GetType.GetMethod(OnEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {E.GetType}, Nothing).Invoke(C, {E})
         F.CmbAdmittedfor.SelectedValue = "95.31"
         Raise(F.CmbAdmittedfor, "OnLeave", EventArgs.Empty)
         F.CmbEye.Text = "RE"
@@ -54,6 +68,11 @@ Public Class NewInstallationTests
         F.CmbIDProof.SelectedValue = 1
         F.CmbChargeType.SelectedValue = 3
         Raise(F.CmbChargeType, "OnKeyUp", New KeyEventArgs(Keys.Enter))
+        F.CmbPaymentMode.SelectedValue = "PC006"
+        Using Answer(Of CorporateDetailMaster)(Sub(C) C.BtnOk.PerformClick())
+            Raise(F.CmbPaymentMode, "OnLeave", EventArgs.Empty)
+        End Using
+        EnableMainWindows()
         Using Answer(Of AdmissionMrNoEntering)(Sub(D) D.BtnClose.PerformClick())
             Try
                 F.BtnSave.PerformClick()
@@ -62,7 +81,49 @@ Public Class NewInstallationTests
                 ' does not match to the numeric codes (mended in AdmissionAndBilling.4.vb on branch hospital).
             End Try
         End Using
-        Assert.Equal("BED CHARGE|500|PC001", Scalar(ConSNC, "SELECT T.CHARGE_TYPE+'|'+CAST(CAST(C.AMOUNT AS INT) AS VARCHAR)+'|'+C.PAYMENT_MODE FROM CASH_DETAIL_MASTER C,CHARGE_TYPE_MASTER T WHERE T.CODE=C.CHARGE_TYPE_CODE AND C.MR_NO='" & MrNo & "'"))
-        Assert.Equal(500, CInt(Scalar(ConSNC, "SELECT FEES_PAID FROM CASH_PAID WHERE MODULE_CODE='MOD4' AND MR_NO='" & MrNo & "'")))
+        Assert.Equal("BED CHARGE|500|PC006", Scalar(ConSNC, "SELECT T.CHARGE_TYPE+'|'+CAST(CAST(C.AMOUNT AS INT) AS VARCHAR)+'|'+C.PAYMENT_MODE FROM CASH_DETAIL_MASTER C,CHARGE_TYPE_MASTER T WHERE T.CODE=C.CHARGE_TYPE_CODE AND C.MR_NO='" & MrNo & "'"))
+        Assert.Equal("CP001|500", Scalar(ConSNC, "SELECT CORPORATE_CODE+'|'+CAST(CAST(TOTAL_AMOUNT AS INT) AS VARCHAR) FROM CORPORATE_PAYMENT_DETAIL WHERE MR_NO='" & MrNo & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub RoomTransferMovesTheAdmittedPatientToAnotherRoomOfTheSeed()
+        Dim MrNo As String = Patient()
+        Dim Room As String = Scalar(ConSNC, "SELECT MIN(ROOM_NO) FROM CURRENT_ROOM_STATUS WHERE ROOM_TYPE='GENERAL' AND OCCUPY_FLAG_CODE='OFC003'")
+        Exec(ConSNC, "INSERT INTO IP_ADMISSION(IPA_NO,MR_NO,ADMISSION_DATE,ROOM_TYPE,ROOM_NO,DISCHARGE_STATUS) VALUES('" & MrNo & "','" & MrNo & "',GETDATE(),'GENERAL','" & Room & "','ADM') " &
+            "UPDATE CURRENT_ROOM_STATUS SET OCCUPY_FLAG_CODE='OFC001',MR_NO='" & MrNo & "',OCCUPIED_DATE=GETDATE() WHERE ROOM_TYPE='GENERAL' AND ROOM_NO='" & Room & "'")
+        SignIn()
+        Forms.MDIEHMS.TSMIRoomTransfer.PerformClick()
+        Dim F As RoomTransfer = Forms.RoomTransfer
+        F.TxtIPANo.Text = MrNo
+        F.BtnSearch.PerformClick()
+        F.CmbRoomNo.SelectedIndex = 0
+        Dim NewRoom As String = F.CmbRoomNo.Text
+        Answering(DialogResult.Yes, Sub() F.BtnTransfer.PerformClick())
+        Assert.NotEqual(Room, NewRoom)
+        Assert.Equal(NewRoom, Scalar(ConSNC, "SELECT ROOM_NO FROM IP_ADMISSION WHERE IPA_NO='" & MrNo & "'"))
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub RegistrationInTheProjectBlockRecordsTheVillageOfTheProject()
+        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[EYE PATIENT REGISTRATION PRINTER]", {"PRINTER", "NIPRN"})
+        SignIn()
+        Forms.MDIEHMS.TSMNewPtsReg.PerformClick()
+        Dim F As NewPtsRegistration = Forms.NewPtsRegistration
+        Pick(F.CmbPatientCategory, "GENERAL") : Pick(F.CmbPatientType, "GENERAL") : Pick(F.CmbBlock, "PROJECT BLOCK")
+        Using Answer(Of ProjectDetail)(Sub(P)
+                                           P.CmbVillage.SelectedIndex = 0
+                                           P.BtnOk.PerformClick()
+                                       End Sub)
+            Raise(F.CmbBlock, "OnLeave", EventArgs.Empty)
+        End Using
+        EnableMainWindows()
+        F.CmbIDProof.SelectedValue = 1
+        F.TxtPatientName.Text = "NI PROJECT " & Tag : F.TxtNOK.Text = "S/O KIN"
+        F.DTPDOB.Value = Today.AddYears(-40)
+        F.TxtDoor.Text = "12" : F.TxtLocality.Text = "MAIN ROAD" : F.TxtTaluck.Text = "TOWN"
+        Answering(DialogResult.OK, Sub() F.BtnSave.PerformClick())
+        Assert.Equal("VL001|PR001", Scalar(ConSNC, "SELECT D.VILLAGE_CODE+'|'+D.PROJECT_CODE FROM PROJECT_DETAIL_MASTER D,PATIENT_REGISTRATION_MASTER P WHERE D.MR_NO=P.MR_NO AND P.PATIENT_NAME='NI PROJECT " & Tag & "'"))
+        F.Close()
     End Sub
 End Class
