@@ -46,8 +46,6 @@ Partial Public Class AdmissionAndBilling
             MixPaymentMode.ShowDialog()
 
         End If
-        ' Mono leaves this form disabled once the dialog above disposes or hides itself.
-        Me.Enabled = True
 
     End Sub
 

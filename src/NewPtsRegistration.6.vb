@@ -139,8 +139,6 @@ Partial Public Class NewPtsRegistration
                 LblVillage.Visible = True
                 TxtVillage.Visible = True
                 ProjectDetail.ShowDialog()
-                ' Mono leaves this form disabled once ProjectDetail disposes itself.
-                Me.Enabled = True
             Else
                 LblVillage.Visible = False
                 TxtVillage.Visible = False

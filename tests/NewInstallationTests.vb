@@ -13,6 +13,19 @@ Public Class NewInstallationTests
         ctl.GetType.GetMethod(onEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType}, Nothing).Invoke(ctl, {e})
     End Sub
 
+    ''' <summary>
+    ''' Runs act with the program's Idle handler (added at its start) raised as its message loop
+    ''' does once a dialog is gone.
+    ''' </summary>
+    Private Sub WithIdle(ByVal act As Action)
+        Dim App = Type.GetType("ITDepartment.My.MyProject, ITDepartment").GetProperty("Application", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
+        Dim Idle = CType([Delegate].CreateDelegate(GetType(EventHandler), App, "EnableAfterModal"), EventHandler)
+        AddHandler Application.Idle, Idle
+        act()
+        Application.RaiseIdle(EventArgs.Empty)
+        RemoveHandler Application.Idle, Idle
+    End Sub
+
     ''' <summary>EHMSADMIN signs in on LoginForm and MDIEHMS is shown.</summary>
     Private Sub SignIn()
         Forms.LoginForm.Show()
@@ -47,7 +60,7 @@ Public Class NewInstallationTests
     End Sub
 
     <Fact>
-    Public Sub AdmissionBillsTheChargeOfTheSeedToTheCorporate()
+    Public Sub AdmissionBillsTheChargeOfTheSeedPartlyInCashPartlyToTheCorporate()
         SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[EYE PATIENT ADMISSION PRINTER]", {"PRINTER", "NIPRN"})
         SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[BILLING RECEIPT PRINTER]", {"PRINTER", "NIPRN"})
         Dim MrNo As String = Patient()
@@ -68,21 +81,25 @@ Public Class NewInstallationTests
         F.CmbIDProof.SelectedValue = 1
         F.CmbChargeType.SelectedValue = 3
         Raise(F.CmbChargeType, "OnKeyUp", New KeyEventArgs(Keys.Enter))
-        F.CmbPaymentMode.SelectedValue = "PC006"
-        Using Answer(Of CorporateDetailMaster)(Sub(C) C.BtnOk.PerformClick())
-            Raise(F.CmbPaymentMode, "OnLeave", EventArgs.Empty)
-        End Using
-        EnableMainWindows()
+        F.CmbPaymentMode.SelectedValue = "PC008"
+        WithIdle(Sub()
+                     Using Mix = Answer(Of MixPaymentMode)(Sub(M)
+                                                               M.CmbPaymentMode1.SelectedValue = "PC001"
+                                                               M.CmbPaymentMode2.SelectedValue = "PC006"
+                                                               M.BtnContinue.PerformClick()
+                                                               M.NudAmount1.Value = 200
+                                                               Raise(M.NudAmount1, "OnLeave", EventArgs.Empty)
+                                                               M.BtnOk.PerformClick()
+                                                           End Sub), Corporate = Answer(Of CorporateDetailMaster)(Sub(C) C.BtnOk.PerformClick())
+                         Raise(F.CmbPaymentMode, "OnLeave", EventArgs.Empty)
+                     End Using
+                 End Sub)
         Using Answer(Of AdmissionMrNoEntering)(Sub(D) D.BtnClose.PerformClick())
-            Try
-                F.BtnSave.PerformClick()
-            Catch ex As NullReferenceException When ex.StackTrace.Contains("ClearData")
-                ' After the save, ClearData selects ID proof 1 by the text "1", which Mono's combo box
-                ' does not match to the numeric codes (mended in AdmissionAndBilling.4.vb on branch hospital).
-            End Try
+            F.BtnSave.PerformClick()
         End Using
-        Assert.Equal("BED CHARGE|500|PC006", Scalar(ConSNC, "SELECT T.CHARGE_TYPE+'|'+CAST(CAST(C.AMOUNT AS INT) AS VARCHAR)+'|'+C.PAYMENT_MODE FROM CASH_DETAIL_MASTER C,CHARGE_TYPE_MASTER T WHERE T.CODE=C.CHARGE_TYPE_CODE AND C.MR_NO='" & MrNo & "'"))
-        Assert.Equal("CP001|500", Scalar(ConSNC, "SELECT CORPORATE_CODE+'|'+CAST(CAST(TOTAL_AMOUNT AS INT) AS VARCHAR) FROM CORPORATE_PAYMENT_DETAIL WHERE MR_NO='" & MrNo & "'"))
+        Assert.Equal("BED CHARGE|500|PC008", Scalar(ConSNC, "SELECT T.CHARGE_TYPE+'|'+CAST(CAST(C.AMOUNT AS INT) AS VARCHAR)+'|'+C.PAYMENT_MODE FROM CASH_DETAIL_MASTER C,CHARGE_TYPE_MASTER T WHERE T.CODE=C.CHARGE_TYPE_CODE AND C.MR_NO='" & MrNo & "'"))
+        Assert.Equal("PC001|200|PC006|300|CP001", Scalar(ConSNC, "SELECT M.FIRST_PAYMENT_MODE+'|'+CAST(CAST(M.FIRST_MODE_AMOUNT AS INT) AS VARCHAR)+'|'+M.SECOND_PAYMENT_MODE+'|'+CAST(CAST(M.SECOND_MODE_AMOUNT AS INT) AS VARCHAR)+'|'+C.CORPORATE_CODE " &
+            "FROM MIX_PAYMENT_MODE_DETAIL M,CORPORATE_PAYMENT_DETAIL C WHERE C.RECEIPT_NO=M.RECEIPT_NO AND M.MR_NO='" & MrNo & "'"))
     End Sub
 
     <Fact>
@@ -111,13 +128,14 @@ Public Class NewInstallationTests
         Forms.MDIEHMS.TSMNewPtsReg.PerformClick()
         Dim F As NewPtsRegistration = Forms.NewPtsRegistration
         Pick(F.CmbPatientCategory, "GENERAL") : Pick(F.CmbPatientType, "GENERAL") : Pick(F.CmbBlock, "PROJECT BLOCK")
-        Using Answer(Of ProjectDetail)(Sub(P)
-                                           P.CmbVillage.SelectedIndex = 0
-                                           P.BtnOk.PerformClick()
-                                       End Sub)
-            Raise(F.CmbBlock, "OnLeave", EventArgs.Empty)
-        End Using
-        EnableMainWindows()
+        WithIdle(Sub()
+                     Using Answer(Of ProjectDetail)(Sub(P)
+                                                        P.CmbVillage.SelectedIndex = 0
+                                                        P.BtnOk.PerformClick()
+                                                    End Sub)
+                         Raise(F.CmbBlock, "OnLeave", EventArgs.Empty)
+                     End Using
+                 End Sub)
         F.CmbIDProof.SelectedValue = 1
         F.TxtPatientName.Text = "NI PROJECT " & Tag : F.TxtNOK.Text = "S/O KIN"
         F.DTPDOB.Value = Today.AddYears(-40)
