@@ -35,10 +35,11 @@ Public Class NewInstallationTests
         Forms.MDIEHMS.Show()
     End Sub
 
-    ''' <summary>A registered patient of the home block; returns the MR No.</summary>
-    Private Function Patient() As String
+    ''' <summary>A registered patient of the home block admitted (his IPA No. is his MR No.) to the room given; returns the MR No.</summary>
+    Private Function Admitted(ByVal room As String) As String
         Exec(ConSNC, "INSERT INTO PATIENT_REGISTRATION_MASTER(MR_NO,PATIENT_NAME,NEXT_OF_KIN,DATE_OF_BIRTH,SEX,DOOR,TOWN_CITY,TALUK,DISTRICT,STATE) " &
-            "VALUES('NI" & Tag & "','NI PATIENT','S/O KIN','1970-06-01','M','12','PUNE','TK01','DT01','ST01')")
+            "VALUES('NI" & Tag & "','NI PATIENT','S/O KIN','1970-06-01','M','12','PUNE','TK01','DT01','ST01') " &
+            "INSERT INTO IP_ADMISSION(IPA_NO,MR_NO,ADMISSION_DATE,ROOM_TYPE,ROOM_NO,DISCHARGE_STATUS) VALUES('NI" & Tag & "','NI" & Tag & "',GETDATE(),'GENERAL','" & room & "','ADM')")
         Return "NI" & Tag
     End Function
 
@@ -60,10 +61,10 @@ Public Class NewInstallationTests
     End Sub
 
     <Fact>
-    Public Sub AdmissionBillsTheChargeOfTheSeedPartlyInCashPartlyToTheCorporate()
+    Public Sub AdmissionAndBillingBillsTheAdmittedPatientTheSeedsChargePartlyInCashPartlyToTheCorporate()
         SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[EYE PATIENT ADMISSION PRINTER]", {"PRINTER", "NIPRN"})
         SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[BILLING RECEIPT PRINTER]", {"PRINTER", "NIPRN"})
-        Dim MrNo As String = Patient()
+        Dim MrNo As String = Admitted("")
         SignIn()
         Using Answer(Of AdmissionMrNoEntering)(Sub(D)
                                                    D.TxtMRNo.Text = MrNo
@@ -72,13 +73,6 @@ Public Class NewInstallationTests
             Forms.MDIEHMS.TSMSINewAdmission.PerformClick()
         End Using
         Dim F As AdmissionAndBilling = Forms.AdmissionAndBilling
-        F.CmbAdmittedfor.SelectedValue = "95.31"
-        Raise(F.CmbAdmittedfor, "OnLeave", EventArgs.Empty)
-        F.CmbEye.Text = "RE"
-        Pick(F.CmbRoomType, "GENERAL")
-        Raise(F.CmbRoomType, "OnLeave", EventArgs.Empty)
-        F.CmbRoomNo.SelectedIndex = 0
-        F.CmbIDProof.SelectedValue = 1
         F.CmbChargeType.SelectedValue = 3
         Raise(F.CmbChargeType, "OnKeyUp", New KeyEventArgs(Keys.Enter))
         F.CmbPaymentMode.SelectedValue = "PC008"
@@ -104,10 +98,9 @@ Public Class NewInstallationTests
 
     <Fact>
     Public Sub RoomTransferMovesTheAdmittedPatientToAnotherRoomOfTheSeed()
-        Dim MrNo As String = Patient()
         Dim Room As String = Scalar(ConSNC, "SELECT MIN(ROOM_NO) FROM CURRENT_ROOM_STATUS WHERE ROOM_TYPE='GENERAL' AND OCCUPY_FLAG_CODE='OFC003'")
-        Exec(ConSNC, "INSERT INTO IP_ADMISSION(IPA_NO,MR_NO,ADMISSION_DATE,ROOM_TYPE,ROOM_NO,DISCHARGE_STATUS) VALUES('" & MrNo & "','" & MrNo & "',GETDATE(),'GENERAL','" & Room & "','ADM') " &
-            "UPDATE CURRENT_ROOM_STATUS SET OCCUPY_FLAG_CODE='OFC001',MR_NO='" & MrNo & "',OCCUPIED_DATE=GETDATE() WHERE ROOM_TYPE='GENERAL' AND ROOM_NO='" & Room & "'")
+        Dim MrNo As String = Admitted(Room)
+        Exec(ConSNC, "UPDATE CURRENT_ROOM_STATUS SET OCCUPY_FLAG_CODE='OFC001',MR_NO='" & MrNo & "',OCCUPIED_DATE=GETDATE() WHERE ROOM_TYPE='GENERAL' AND ROOM_NO='" & Room & "'")
         SignIn()
         Forms.MDIEHMS.TSMIRoomTransfer.PerformClick()
         Dim F As RoomTransfer = Forms.RoomTransfer
