@@ -1,0 +1,140 @@
+' Jobs that a new installation runs on db/'s seed rows alone, each opened from its main window's menu:
+' the lists they read come from the seed. Names and MR numbers carry a tag of each test's own.
+Public Class NewInstallationTests
+    Private ReadOnly Forms As Global.ITDepartment.My.MyProject.MyForms = Global.ITDepartment.My.MyProject.Forms
+    Private ReadOnly Tag As String = Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
+
+    Public Sub New()
+        EnableMainWindows()
+    End Sub
+
+    ''' <summary>Raises a control's event as the user's action does (its handlers are private).</summary>
+    Private Sub Raise(ByVal ctl As Control, ByVal onEvent As String, ByVal e As EventArgs)
+        ctl.GetType.GetMethod(onEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType}, Nothing).Invoke(ctl, {e})
+    End Sub
+
+    ''' <summary>
+    ''' Runs act with the program's Idle handler (added at its start) raised as its message loop
+    ''' does once a dialog is gone.
+    ''' </summary>
+    Private Sub WithIdle(ByVal act As Action)
+        Dim App = Type.GetType("ITDepartment.My.MyProject, ITDepartment").GetProperty("Application", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
+        Dim Idle = CType([Delegate].CreateDelegate(GetType(EventHandler), App, "EnableAfterModal"), EventHandler)
+        AddHandler Application.Idle, Idle
+        act()
+        Application.RaiseIdle(EventArgs.Empty)
+        RemoveHandler Application.Idle, Idle
+    End Sub
+
+    ''' <summary>EHMSADMIN signs in on LoginForm and MDIEHMS is shown.</summary>
+    Private Sub SignIn()
+        Forms.LoginForm.Show()
+        Forms.LoginForm.CmbUserName.SelectedValue = "1"
+        Forms.LoginForm.TxtPassword.Text = "admin"
+        Forms.LoginForm.BtnLogin.PerformClick()
+        Forms.MDIEHMS.Show()
+    End Sub
+
+    ''' <summary>A registered patient of the home block admitted (his IPA No. is his MR No.) to the room given; returns the MR No.</summary>
+    Private Function Admitted(ByVal room As String) As String
+        Exec(ConSNC, "INSERT INTO PATIENT_REGISTRATION_MASTER(MR_NO,PATIENT_NAME,NEXT_OF_KIN,DATE_OF_BIRTH,SEX,DOOR,TOWN_CITY,TALUK,DISTRICT,STATE) " &
+            "VALUES('NI" & Tag & "','NI PATIENT','S/O KIN','1970-06-01','M','12','PUNE','TK01','DT01','ST01') " &
+            "INSERT INTO IP_ADMISSION(IPA_NO,MR_NO,ADMISSION_DATE,ROOM_TYPE,ROOM_NO,DISCHARGE_STATUS) VALUES('NI" & Tag & "','NI" & Tag & "',GETDATE(),'GENERAL','" & room & "','ADM')")
+        Return "NI" & Tag
+    End Function
+
+    <Fact>
+    Public Sub DonationOperatorMasterListsAndAddsTheOperatorsOfItsGroup()
+        company_code = "1" : DonationCentreCode = "1" : ReceiptNoPrefixCode = "10"
+        Forms.AddressBookMDI.Show()
+        Forms.AddressBookMDI.MasterToolStripMenuItem.Enabled = True
+        Forms.AddressBookMDI.TSMOperatorMaster.PerformClick()
+        Dim F As Operator_Master = Forms.Operator_Master
+        Dim Listed = Function() F.DataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) R.Cells("OPERATOR_NAME").Value.ToString.Trim).ToList
+        Assert.Contains("DONATIONUSER", Listed())
+        F.Txt_OperatorName.Text = "CLERK " & Tag
+        F.Txt_Password.Text = "pw" : F.Txt_RePassword.Text = "pw"
+        Answering(DialogResult.Yes, Sub() F.Button2.PerformClick())
+        Assert.Contains("CLERK " & Tag, Listed())
+        Assert.Equal("G", Scalar(ConOptical, "SELECT GROUP_CODE FROM OPERATOR_MASTER WHERE OPERATOR_NAME='CLERK " & Tag & "'"))
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AdmissionAndBillingBillsTheAdmittedPatientTheSeedsChargePartlyInCashPartlyToTheCorporate()
+        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[EYE PATIENT ADMISSION PRINTER]", {"PRINTER", "NIPRN"})
+        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[BILLING RECEIPT PRINTER]", {"PRINTER", "NIPRN"})
+        Dim MrNo As String = Admitted("")
+        SignIn()
+        Using Answer(Of AdmissionMrNoEntering)(Sub(D)
+                                                   D.TxtMRNo.Text = MrNo
+                                                   D.BtnOk.PerformClick()
+                                               End Sub)
+            Forms.MDIEHMS.TSMSINewAdmission.PerformClick()
+        End Using
+        Dim F As AdmissionAndBilling = Forms.AdmissionAndBilling
+        F.CmbChargeType.SelectedValue = 3
+        Raise(F.CmbChargeType, "OnKeyUp", New KeyEventArgs(Keys.Enter))
+        F.CmbPaymentMode.SelectedValue = "PC008"
+        WithIdle(Sub()
+                     Using Mix = Answer(Of MixPaymentMode)(Sub(M)
+                                                               M.CmbPaymentMode1.SelectedValue = "PC001"
+                                                               M.CmbPaymentMode2.SelectedValue = "PC006"
+                                                               M.BtnContinue.PerformClick()
+                                                               M.NudAmount1.Value = 200
+                                                               Raise(M.NudAmount1, "OnLeave", EventArgs.Empty)
+                                                               M.BtnOk.PerformClick()
+                                                           End Sub), Corporate = Answer(Of CorporateDetailMaster)(Sub(C) C.BtnOk.PerformClick())
+                         Raise(F.CmbPaymentMode, "OnLeave", EventArgs.Empty)
+                     End Using
+                 End Sub)
+        Using Answer(Of AdmissionMrNoEntering)(Sub(D) D.BtnClose.PerformClick())
+            F.BtnSave.PerformClick()
+        End Using
+        Assert.Equal("BED CHARGE|500|PC008", Scalar(ConSNC, "SELECT T.CHARGE_TYPE+'|'+CAST(CAST(C.AMOUNT AS INT) AS VARCHAR)+'|'+C.PAYMENT_MODE FROM CASH_DETAIL_MASTER C,CHARGE_TYPE_MASTER T WHERE T.CODE=C.CHARGE_TYPE_CODE AND C.MR_NO='" & MrNo & "'"))
+        Assert.Equal("PC001|200|PC006|300|CP001", Scalar(ConSNC, "SELECT M.FIRST_PAYMENT_MODE+'|'+CAST(CAST(M.FIRST_MODE_AMOUNT AS INT) AS VARCHAR)+'|'+M.SECOND_PAYMENT_MODE+'|'+CAST(CAST(M.SECOND_MODE_AMOUNT AS INT) AS VARCHAR)+'|'+C.CORPORATE_CODE " &
+            "FROM MIX_PAYMENT_MODE_DETAIL M,CORPORATE_PAYMENT_DETAIL C WHERE C.RECEIPT_NO=M.RECEIPT_NO AND M.MR_NO='" & MrNo & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub RoomTransferMovesTheAdmittedPatientToAnotherRoomOfTheSeed()
+        Dim Room As String = Scalar(ConSNC, "SELECT MIN(ROOM_NO) FROM CURRENT_ROOM_STATUS WHERE ROOM_TYPE='GENERAL' AND OCCUPY_FLAG_CODE='OFC003'")
+        Dim MrNo As String = Admitted(Room)
+        Exec(ConSNC, "UPDATE CURRENT_ROOM_STATUS SET OCCUPY_FLAG_CODE='OFC001',MR_NO='" & MrNo & "',OCCUPIED_DATE=GETDATE() WHERE ROOM_TYPE='GENERAL' AND ROOM_NO='" & Room & "'")
+        SignIn()
+        Forms.MDIEHMS.TSMIRoomTransfer.PerformClick()
+        Dim F As RoomTransfer = Forms.RoomTransfer
+        F.TxtIPANo.Text = MrNo
+        F.BtnSearch.PerformClick()
+        F.CmbRoomNo.SelectedIndex = 0
+        Dim NewRoom As String = F.CmbRoomNo.Text
+        Answering(DialogResult.Yes, Sub() F.BtnTransfer.PerformClick())
+        Assert.NotEqual(Room, NewRoom)
+        Assert.Equal(NewRoom, Scalar(ConSNC, "SELECT ROOM_NO FROM IP_ADMISSION WHERE IPA_NO='" & MrNo & "'"))
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub RegistrationInTheProjectBlockRecordsTheVillageOfTheProject()
+        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[EYE PATIENT REGISTRATION PRINTER]", {"PRINTER", "NIPRN"})
+        SignIn()
+        Forms.MDIEHMS.TSMNewPtsReg.PerformClick()
+        Dim F As NewPtsRegistration = Forms.NewPtsRegistration
+        Pick(F.CmbPatientCategory, "GENERAL") : Pick(F.CmbPatientType, "GENERAL") : Pick(F.CmbBlock, "PROJECT BLOCK")
+        WithIdle(Sub()
+                     Using Answer(Of ProjectDetail)(Sub(P)
+                                                        P.CmbVillage.SelectedIndex = 0
+                                                        P.BtnOk.PerformClick()
+                                                    End Sub)
+                         Raise(F.CmbBlock, "OnLeave", EventArgs.Empty)
+                     End Using
+                 End Sub)
+        F.CmbIDProof.SelectedValue = 1
+        F.TxtPatientName.Text = "NI PROJECT " & Tag : F.TxtNOK.Text = "S/O KIN"
+        F.DTPDOB.Value = Today.AddYears(-40)
+        F.TxtDoor.Text = "12" : F.TxtLocality.Text = "MAIN ROAD" : F.TxtTaluck.Text = "TOWN"
+        Answering(DialogResult.OK, Sub() F.BtnSave.PerformClick())
+        Assert.Equal("VL001|PR001", Scalar(ConSNC, "SELECT D.VILLAGE_CODE+'|'+D.PROJECT_CODE FROM PROJECT_DETAIL_MASTER D,PATIENT_REGISTRATION_MASTER P WHERE D.MR_NO=P.MR_NO AND P.PATIENT_NAME='NI PROJECT " & Tag & "'"))
+        F.Close()
+    End Sub
+End Class
