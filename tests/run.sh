@@ -27,10 +27,15 @@ rm -rf appdata
 # Each test class runs in a process of its own, as the program would start afresh: the forms'
 # default instances and the module's globals are not handed from one class to the next. All
 # run on one virtual display.
-export XDG_DATA_HOME=$PWD/appdata LANG=en_GB.UTF-8 LC_ALL=en_GB.UTF-8 MONO_IOMAP=all
+# libgdiplus may abort the runner while it frees fonts at exit, after the results are written:
+# Mono's crash reporter, which can hang there, is off (no-gdb-backtrace), and a class that exits
+# so counts by its results file (no failure, no error).
+export XDG_DATA_HOME=$PWD/appdata LANG=en_GB.UTF-8 LC_ALL=en_GB.UTF-8 MONO_IOMAP=all MONO_DEBUG=no-gdb-backtrace
 classes=$(grep -l "<Fact>\|<Theory>" ../../../*.vb | xargs -n1 basename | sed 's/\.vb$//' | tr '\n' ' ')
+rm -f results-*.xml
 xvfb-run -a -s "-screen 0 1280x1024x24" bash -c 'failed=0
 for class in '"$classes"'; do
-  mono xunit.console.exe ITDepartment.Tests.dll -parallel none -noshadow -noappdomain -verbose -class "ITDepartment.Tests.$class" || failed=1
+  timeout -k 10 900 mono xunit.console.exe ITDepartment.Tests.dll -parallel none -noshadow -noappdomain -verbose -class "ITDepartment.Tests.$class" -xml "results-$class.xml" ||
+    { [ -s "results-$class.xml" ] && ! grep -o " \(failed\|errors\)=\"[0-9]*\"" "results-$class.xml" | grep -qv "=\"0\""; } || failed=1
 done
 exit $failed'
