@@ -239,8 +239,6 @@ Partial Public Class AdmissionAndBilling
 
         CataractDetail.LblSurgery.Text = CmbAdmittedfor.Text.Trim
         CataractDetail.ShowDialog()
-        ' Mono leaves this form disabled once CataractDetail hides itself.
-        Me.Enabled = True
         AdmittedFor = False
 
     End Sub

@@ -127,8 +127,6 @@ Public Class PatientDetail
 #Region "Link Surgery Detail Enable"
     Private Sub LblLnkSurgeryDetail_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LblLnkSurgeryDetail.LinkClicked
         SurgeryDetail.ShowDialog()
-        ' Mono leaves this dialog disabled once SurgeryDetail disposes itself.
-        Me.Enabled = True
     End Sub
 #End Region
 

@@ -144,16 +144,12 @@ Public Class DonationJobsTests
         Group()
         Dim F = NewDonation("KNOWN " & Tag, District("DIST " & Tag, "STATE " & Tag), "504", #3/8/2033#)
         Answering(DialogResult.Yes, Sub() F.BtnRegister_Donation.PerformClick())
-        Dim App = Type.GetType("ITDepartment.My.MyProject, ITDepartment").GetProperty("Application", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
-        Dim Idle = CType([Delegate].CreateDelegate(GetType(EventHandler), App, "EnableAfterModal"), EventHandler)
-        AddHandler Application.Idle, Idle
         F.Txt_FName.Text = "KNOWN " & Tag
-        Using Answer(Of DonarDetail)(Sub(D) D.BtnOk.PerformClick())
-            GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Txt_FName, {New KeyPressEventArgs(ChrW(13))})
-        End Using
-        ' The program's message loop raises Idle once the dialog is gone.
-        Application.RaiseIdle(EventArgs.Empty)
-        RemoveHandler Application.Idle, Idle
+        WithIdle(Sub()
+                     Using Answer(Of DonarDetail)(Sub(D) D.BtnOk.PerformClick())
+                         GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Txt_FName, {New KeyPressEventArgs(ChrW(13))})
+                     End Using
+                 End Sub)
         Assert.Equal(Scalar(ConSydaraBen, "SELECT ID_NO FROM SYDARA_DB WHERE NAME='KNOWN " & Tag & "'"), F.LBL_ID.Text)
         Assert.True(F.Enabled)
         Assert.True(F.DTP_DonDate.Focus())

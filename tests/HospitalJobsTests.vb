@@ -556,15 +556,17 @@ Public Class HospitalJobsTests
                                                                  End Sub)
             F.BtnCancel.PerformClick()
         End Using
-        Using Answer(Of CataractDetail)(DialogResult.Yes, Sub(C)
-                                                             C.ChkTypeofCataract.SetItemChecked(C.ChkTypeofCataract.FindStringExact("MATURE"), True)
-                                                             C.MTxtK1.Text = "4400180" : C.MTxtK2.Text = "4450090" : C.MTxtAxialLength.Text = "2350" : C.MTxtBloodSugar.Text = "120"
-                                                             C.BtnOk.PerformClick()
-                                                         End Sub)
-            F.CmbAdmittedfor.SelectedValue = "13.71"
-            GetType(Control).GetMethod("OnGotFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.CmbAdmittedfor, {EventArgs.Empty})
-            GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.CmbAdmittedfor, {New KeyEventArgs(Keys.Enter)})
-        End Using
+        WithIdle(Sub()
+                     Using Answer(Of CataractDetail)(DialogResult.Yes, Sub(C)
+                                                                          C.ChkTypeofCataract.SetItemChecked(C.ChkTypeofCataract.FindStringExact("MATURE"), True)
+                                                                          C.MTxtK1.Text = "4400180" : C.MTxtK2.Text = "4450090" : C.MTxtAxialLength.Text = "2350" : C.MTxtBloodSugar.Text = "120"
+                                                                          C.BtnOk.PerformClick()
+                                                                      End Sub)
+                         F.CmbAdmittedfor.SelectedValue = "13.71"
+                         GetType(Control).GetMethod("OnGotFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.CmbAdmittedfor, {EventArgs.Empty})
+                         GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.CmbAdmittedfor, {New KeyEventArgs(Keys.Enter)})
+                     End Using
+                 End Sub)
         EnableMainWindows()
         Pick(F.CmbEye, "LE") : Pick(F.CmbRoomType, "GENERAL") : Pick(F.CmbRoomNo, "1")
         F.CmbIDProof.SelectedValue = 3 : F.TxtIDNo.Text = "123456789012"

@@ -13,19 +13,6 @@ Public Class NewInstallationTests
         ctl.GetType.GetMethod(onEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType}, Nothing).Invoke(ctl, {e})
     End Sub
 
-    ''' <summary>
-    ''' Runs act with the program's Idle handler (added at its start) raised as its message loop
-    ''' does once a dialog is gone.
-    ''' </summary>
-    Private Sub WithIdle(ByVal act As Action)
-        Dim App = Type.GetType("ITDepartment.My.MyProject, ITDepartment").GetProperty("Application", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
-        Dim Idle = CType([Delegate].CreateDelegate(GetType(EventHandler), App, "EnableAfterModal"), EventHandler)
-        AddHandler Application.Idle, Idle
-        act()
-        Application.RaiseIdle(EventArgs.Empty)
-        RemoveHandler Application.Idle, Idle
-    End Sub
-
     ''' <summary>EHMSADMIN signs in on LoginForm and MDIEHMS is shown.</summary>
     Private Sub SignIn()
         Forms.LoginForm.Show()

@@ -56,6 +56,19 @@ Public Module TestDb
     End Sub
 
     ''' <summary>
+    ''' Runs act with the program's Idle handler (added at its start) raised as its message loop
+    ''' does once a dialog is gone.
+    ''' </summary>
+    Public Sub WithIdle(ByVal act As Action)
+        Dim App = Type.GetType("ITDepartment.My.MyProject, ITDepartment").GetProperty("Application", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
+        Dim Idle = CType([Delegate].CreateDelegate(GetType(EventHandler), App, "EnableAfterModal"), EventHandler)
+        AddHandler Application.Idle, Idle
+        act()
+        Application.RaiseIdle(EventArgs.Empty)
+        RemoveHandler Application.Idle, Idle
+    End Sub
+
+    ''' <summary>
     ''' While a modal window is up: runs act once on the first modal form of type T, and closes
     ''' every message box. Stops when the test's Using block ends.
     ''' </summary>
