@@ -201,12 +201,12 @@ Public Class BillingCashReport
     Private Sub BtnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrint.Click
         If PrintDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            PrintDocument1.PrintController = New PrinterPageController
             PrintDocument1.Print()
         End If
     End Sub
     Private Sub BtnPrintPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrintPreview.Click
         PrintPreviewDialog1.ShowDialog()
-        PrintDocument1.PrintController = New Printing.StandardPrintController ' Mono leaves the preview's controller on the document
     End Sub
 
     Private PageSize As Integer = 1050
@@ -305,11 +305,11 @@ Public Class BillingCashReport
                             CInt(arrColumnWidths(iCount)), iHeaderHeight))
                             If GridCol.Name = "ColChargeHead" Then
                                 e.Graphics.DrawString(GridCol.HeaderText, Me.DataGridView1.ColumnHeadersDefaultCellStyle.Font, _
-                                New SolidBrush(GridCol.InheritedStyle.ForeColor), New RectangleF(CInt(arrColumnlefts(iCount)), iTopMargin, _
+                                New SolidBrush(If(GridCol.InheritedStyle.ForeColor.IsEmpty, DataGridView1.DefaultCellStyle.ForeColor, GridCol.InheritedStyle.ForeColor)), New RectangleF(CInt(arrColumnlefts(iCount)), iTopMargin, _
                                 CInt(arrColumnWidths(iCount)), iHeaderHeight), strformat)
                             Else
                                 e.Graphics.DrawString(GridCol.HeaderText, Me.DataGridView1.ColumnHeadersDefaultCellStyle.Font, _
-                                New SolidBrush(GridCol.InheritedStyle.ForeColor), New RectangleF(CInt(arrColumnlefts(iCount)), iTopMargin, _
+                                New SolidBrush(If(GridCol.InheritedStyle.ForeColor.IsEmpty, DataGridView1.DefaultCellStyle.ForeColor, GridCol.InheritedStyle.ForeColor)), New RectangleF(CInt(arrColumnlefts(iCount)), iTopMargin, _
                                 CInt(arrColumnWidths(iCount)), iHeaderHeight), strformatAmount)
                             End If
                             iCount += 1

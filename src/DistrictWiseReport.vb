@@ -195,6 +195,7 @@ Public Class DistrictWiseReport
 
         If PrintDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            PrintDocument1.PrintController = New PrinterPageController
             PrintDocument1.Print()
         End If
 

@@ -19,6 +19,7 @@ Public Class FreeOpticalDetail
     Private Sub Btn_Print_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Print.Click
         If PrintDialog1.ShowDialog = DialogResult.OK Then
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            PrintDocument1.PrintController = New PrinterPageController
             PrintDocument1.Print()
 
         End If
@@ -30,7 +31,6 @@ Public Class FreeOpticalDetail
         ' Preview and Print share PrintDocument1 and the same page counters.
         PrintPreviewDialog1.Document = PrintDocument1
         PrintPreviewDialog1.ShowDialog()
-        PrintDocument1.PrintController = New Printing.StandardPrintController ' Mono leaves the preview's controller on the document
     End Sub
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage

@@ -253,13 +253,13 @@ Public Class GSTReport
     Private Sub BtnPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnPrint.Click
         If PrintDialog1.ShowDialog = DialogResult.OK Then
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            PrintDocument1.PrintController = New PrinterPageController
             PrintDocument1.Print()
         End If
     End Sub
 
     Private Sub BtnPrintPreview_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnPrintPreview.Click
         PrintPreviewDialog1.ShowDialog()
-        PrintDocument1.PrintController = New Printing.StandardPrintController ' Mono leaves the preview's controller on the document
     End Sub
     Dim R As Int32 = 0, Y As Int32 = 50, X As Int32 = 250
     Dim PageSize As Int32 = 1050
@@ -328,7 +328,7 @@ Public Class GSTReport
                         e.Graphics.DrawRectangle(Pens.Black, _
                                       New Rectangle(arrColumnlefts(count), _topMargin, arrColumnWidths(count), iHeaderHeight))
                         e.Graphics.DrawString(GridCol.HeaderText, DataGridView1.ColumnHeadersDefaultCellStyle.Font, _
-                            New SolidBrush(GridCol.InheritedStyle.ForeColor), _
+                            New SolidBrush(If(GridCol.InheritedStyle.ForeColor.IsEmpty, DataGridView1.DefaultCellStyle.ForeColor, GridCol.InheritedStyle.ForeColor)), _
                             New RectangleF(arrColumnlefts(count), _topMargin, arrColumnWidths(count), iHeaderHeight), strformatAmount)
                         count += 1
                     Next

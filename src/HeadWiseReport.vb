@@ -126,6 +126,7 @@ Public Class HeadWiseReport
         If PrintMaster.PrintDialog1.ShowDialog() = DialogResult.OK Then
             PrintMaster.SubTitle = "Donation Received During The Date " & DTP1.Value.Date & " To " & DTP2.Value.Date
             FormName = "HeadWiseReport"
+            PrintMaster.PrintDocument1.PrintController = New PrinterPageController
             PrintMaster.PrintDocument1.Print()
         End If
     End Sub

@@ -537,6 +537,7 @@ LOOP5:
         ' Prints to the printer picked in the dialog; cancelling prints nothing.
         If (PrintDialog1.ShowDialog() = DialogResult.OK) Then
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            PrintDocument1.PrintController = New PrinterPageController
             PrintDocument1.Print()
         End If
     End Sub
@@ -544,7 +545,6 @@ LOOP5:
         ' Preview runs the same PrintPage handler, so it also advances and then resets R, Y and X.
         PrintPreviewDialog1.Document = PrintDocument1
         PrintPreviewDialog1.ShowDialog()
-        PrintDocument1.PrintController = New Printing.StandardPrintController ' Mono leaves the preview's controller on the document
     End Sub
     ''' <summary>
     ''' Called once per page. Each page repeats the title and column headers, then prints grid rows

@@ -151,12 +151,12 @@ Public Class OPDCashReport
         If PrintDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' Printing uses the printer picked in the dialog.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            PrintDocument1.PrintController = New PrinterPageController
             PrintDocument1.Print()
         End If
     End Sub
     Private Sub BtnPrintPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrintPreview.Click
         PrintPreviewDialog1.ShowDialog()
-        PrintDocument1.PrintController = New Printing.StandardPrintController ' Mono leaves the preview's controller on the document
     End Sub
     Dim R As Integer = Nothing
     Dim Y As Integer = 50
@@ -237,9 +237,9 @@ Public Class OPDCashReport
 
                             e.Graphics.DrawRectangle(Pens.Black, New Rectangle(CInt(arrColumnlefts(iCount1)), top, CInt(arrColumnWidths(iCount1)), iHeaderHeight))
                             If GridCol.Name = "ColOPDCategory" Then
-                                e.Graphics.DrawString(GridCol.HeaderText, Me.DataGridView1.ColumnHeadersDefaultCellStyle.Font, New SolidBrush(GridCol.InheritedStyle.ForeColor), New RectangleF(CSng(arrColumnlefts(iCount1)), top, CSng(arrColumnWidths(iCount1)), iHeaderHeight), strformat)
+                                e.Graphics.DrawString(GridCol.HeaderText, Me.DataGridView1.ColumnHeadersDefaultCellStyle.Font, New SolidBrush(If(GridCol.InheritedStyle.ForeColor.IsEmpty, DataGridView1.DefaultCellStyle.ForeColor, GridCol.InheritedStyle.ForeColor)), New RectangleF(CSng(arrColumnlefts(iCount1)), top, CSng(arrColumnWidths(iCount1)), iHeaderHeight), strformat)
                             Else
-                                e.Graphics.DrawString(GridCol.HeaderText, Me.DataGridView1.ColumnHeadersDefaultCellStyle.Font, New SolidBrush(GridCol.InheritedStyle.ForeColor), New RectangleF(CSng(arrColumnlefts(iCount1)), top, CSng(arrColumnWidths(iCount1)), iHeaderHeight), strformatAmount)
+                                e.Graphics.DrawString(GridCol.HeaderText, Me.DataGridView1.ColumnHeadersDefaultCellStyle.Font, New SolidBrush(If(GridCol.InheritedStyle.ForeColor.IsEmpty, DataGridView1.DefaultCellStyle.ForeColor, GridCol.InheritedStyle.ForeColor)), New RectangleF(CSng(arrColumnlefts(iCount1)), top, CSng(arrColumnWidths(iCount1)), iHeaderHeight), strformatAmount)
                             End If
 
                             iCount1 += 1

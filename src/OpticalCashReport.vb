@@ -318,12 +318,12 @@ Public Class OpticalCashReport
 
     Private Sub BtnPrintPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrintPreview.Click
         PrintPreviewDialog1.ShowDialog()
-        PrintDocument1.PrintController = New Printing.StandardPrintController ' Mono leaves the preview's controller on the document
     End Sub
 
     Private Sub BtnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrint.Click
         If PrintDialog1.ShowDialog() = DialogResult.OK Then
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            PrintDocument1.PrintController = New PrinterPageController
             PrintDocument1.Print()
         End If
     End Sub
@@ -430,7 +430,7 @@ Public Class OpticalCashReport
                         For Each ccolH As DataGridViewColumn In DataGridView1.Columns
                             e.Graphics.FillRectangle(New SolidBrush(Drawing.Color.LightGray), New Rectangle(arrColumnlefts(iCount), iTopMargin, arrColumnWidths(iCount), iHeaderHeight))
                             e.Graphics.DrawRectangle(Pens.Black, New Rectangle(arrColumnlefts(iCount), iTopMargin, arrColumnWidths(iCount), iHeaderHeight))
-                            e.Graphics.DrawString(ccolH.HeaderText, DataGridView1.ColumnHeadersDefaultCellStyle.Font, New SolidBrush(ccolH.InheritedStyle.ForeColor), New RectangleF(arrColumnlefts(iCount), iTopMargin, arrColumnWidths(iCount), iHeaderHeight), strformatAmount)
+                            e.Graphics.DrawString(ccolH.HeaderText, DataGridView1.ColumnHeadersDefaultCellStyle.Font, New SolidBrush(If(ccolH.InheritedStyle.ForeColor.IsEmpty, DataGridView1.DefaultCellStyle.ForeColor, ccolH.InheritedStyle.ForeColor)), New RectangleF(arrColumnlefts(iCount), iTopMargin, arrColumnWidths(iCount), iHeaderHeight), strformatAmount)
                             iCount += 1
                         Next
                         bNewPage = False

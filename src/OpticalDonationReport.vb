@@ -62,7 +62,6 @@ Public Class OpticalDonationReport
         PrintDocument1.PrinterSettings.DefaultPageSettings.Margins.Right = 5
         PrintPreviewDialog1.Document = PrintDocument1
         PrintPreviewDialog1.ShowDialog()
-        PrintDocument1.PrintController = New Printing.StandardPrintController ' Mono leaves the preview's controller on the document
     End Sub
     ''' <summary>
     ''' R keeps the next row to print across PrintPage calls, so each page continues where the last
@@ -184,6 +183,7 @@ Public Class OpticalDonationReport
         PrintDocument1.PrinterSettings.DefaultPageSettings.Margins.Right = 5
         If PD.ShowDialog() = Windows.Forms.DialogResult.OK Then
             PrintDocument1.PrinterSettings = PD.PrinterSettings
+            PrintDocument1.PrintController = New PrinterPageController
             PrintDocument1.Print()
         End If
     End Sub

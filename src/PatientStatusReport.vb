@@ -297,7 +297,7 @@ Public Class PatientStatusReport
                             For Each oColumn As DataGridViewColumn In DataGridView1.Columns
                                 e.Graphics.FillRectangle(New SolidBrush(Drawing.Color.LightGray), New Rectangle(arrColumnlefts(iCount), iTmpTopMargin, arrColumnWidths(iCount), iHeaderHeight))
                                 e.Graphics.DrawRectangle(Pens.Black, New Rectangle(arrColumnlefts(iCount), iTmpTopMargin, arrColumnWidths(iCount), iHeaderHeight))
-                                e.Graphics.DrawString(oColumn.HeaderText, DataGridView1.ColumnHeadersDefaultCellStyle.Font, New SolidBrush(oColumn.InheritedStyle.ForeColor), New RectangleF(arrColumnlefts(iCount), iTmpTopMargin, arrColumnWidths(iCount), iHeaderHeight), strformat)
+                                e.Graphics.DrawString(oColumn.HeaderText, DataGridView1.ColumnHeadersDefaultCellStyle.Font, New SolidBrush(If(oColumn.InheritedStyle.ForeColor.IsEmpty, DataGridView1.DefaultCellStyle.ForeColor, oColumn.InheritedStyle.ForeColor)), New RectangleF(arrColumnlefts(iCount), iTmpTopMargin, arrColumnWidths(iCount), iHeaderHeight), strformat)
 
                                 iCount += 1
                             Next
@@ -349,13 +349,13 @@ Public Class PatientStatusReport
     Private Sub BtnPrintPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrintPreview.Click
         ' Preview uses the same PrintDocument, so BeginPrint and PrintPage run here as well.
         PrintPreviewDialog1.ShowDialog()
-        PrintDocument1.PrintController = New Printing.StandardPrintController ' Mono leaves the preview's controller on the document
     End Sub
 
     Private Sub BtnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrint.Click
         If PrintDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' Copies the chosen printer onto the document before printing.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            PrintDocument1.PrintController = New PrinterPageController
             PrintDocument1.Print()
         End If
     End Sub

@@ -214,13 +214,13 @@ Public Class SubsidyFreeReport
 	Private Sub BtnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrint.Click
 		If PrintDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
 			Me.PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+			PrintDocument1.PrintController = New PrinterPageController
 			PrintDocument1.Print()
 		End If
 	End Sub
 
 	Private Sub BtnPrintPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrintPreview.Click
 		PrintPreviewDialog1.ShowDialog()
-		PrintDocument1.PrintController = New Printing.StandardPrintController ' Mono leaves the preview's controller on the document
 	End Sub
 
 	''' <summary>
@@ -311,7 +311,7 @@ Public Class SubsidyFreeReport
 							' Draw column headers
 							e.Graphics.FillRectangle(New SolidBrush(System.Drawing.Color.LightGray), New Rectangle(arrColumnlefts(iCount), iTopMargin, arrColumnWidths(iCount), iHeaderHeight))
 							e.Graphics.DrawRectangle(Pens.Black, New Rectangle(arrColumnlefts(iCount), iTopMargin, arrColumnWidths(iCount), iHeaderHeight))
-							e.Graphics.DrawString(GridCol.HeaderText, DataGridView1.ColumnHeadersDefaultCellStyle.Font, New SolidBrush(GridCol.InheritedStyle.ForeColor), New RectangleF(arrColumnlefts(iCount), iTopMargin, arrColumnWidths(iCount), iHeaderHeight), strformat)
+							e.Graphics.DrawString(GridCol.HeaderText, DataGridView1.ColumnHeadersDefaultCellStyle.Font, New SolidBrush(If(GridCol.InheritedStyle.ForeColor.IsEmpty, DataGridView1.DefaultCellStyle.ForeColor, GridCol.InheritedStyle.ForeColor)), New RectangleF(arrColumnlefts(iCount), iTopMargin, arrColumnWidths(iCount), iHeaderHeight), strformat)
 							iCount += 1
 						Next
 						bNewPage = False

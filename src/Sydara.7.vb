@@ -91,6 +91,7 @@ Partial Public Class Sydara
 
         If Me.PrintDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             Me.PrintDocument1.PrinterSettings = Me.PrintDialog1.PrinterSettings
+            Me.PrintDocument1.PrintController = New PrinterPageController
             Me.PrintDocument1.Print()
         End If
 
@@ -274,6 +275,7 @@ Partial Public Class Sydara
         ' printing.
         If Me.PrintDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             Me.PrintDocument1.PrinterSettings = Me.PrintDialog1.PrinterSettings
+            Me.PrintDocument1.PrintController = New PrinterPageController
             Me.PrintDocument1.Print()
         End If
     End Sub

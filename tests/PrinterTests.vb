@@ -42,6 +42,8 @@ Public Class PrinterTests
         Dim Page As String = PageText(Job)
         Assert.Contains("Optical Cash Report, during the date:01/03/2048 To: 31/03/2048", Page)
         Assert.Contains("Rs. One Thousand Two Hundred Fifty Only", Page)
+        Assert.Matches("Optical Shop *Sale Amount", Page)
+        Assert.Matches("P19 SHOP +1250", Page)
         F.Close()
     End Sub
 End Class
