@@ -46,4 +46,28 @@ Public Class PrinterTests
         Assert.Matches("P19 SHOP +1250", Page)
         F.Close()
     End Sub
+
+    <Fact>
+    Public Sub SubsidyFreeReportPreviewsItsLandscapePage()
+        Forms.MDIEHMS.Show()
+        Forms.LoginForm.Show()
+        Forms.LoginForm.CmbUserName.SelectedValue = "1"
+        Forms.LoginForm.TxtPassword.Text = "admin"
+        Forms.LoginForm.BtnLogin.PerformClick()
+        Forms.MDIEHMS.TSMSubsidyFreeReport.PerformClick()
+        Dim F As SubsidyFreeReport = Forms.MDIEHMS.ActiveMdiChild
+        F.BtnGenerateReport.PerformClick()
+        Dim Pages As Drawing.Printing.PreviewPageInfo() = Nothing
+        Using Answer(Of PrintPreviewDialog)(Sub(D)
+                                                WaitFor(Function()
+                                                            Pages = GetType(PrintPreviewControl).GetField("page_infos", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(D.PrintPreviewControl)
+                                                            Return Pages IsNot Nothing
+                                                        End Function)
+                                                D.Close()
+                                            End Sub)
+            F.BtnPrintPreview.PerformClick()
+        End Using
+        Assert.True(Pages(0).PhysicalSize.Width > Pages(0).PhysicalSize.Height)
+        F.Close()
+    End Sub
 End Class
