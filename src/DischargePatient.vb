@@ -21,6 +21,10 @@ Public Class DischargePatient
         CmbFollowupPlace.DisplayMember = "FOLLOWUP_PLACE"
         CmbFollowupPlace.ValueMember = "PLACE_CODE"
         Da = Nothing
+        ' Mono's preview window has a ToolBar whose print button prints nothing: it prints here.
+        For Each Bar As ToolBar In PrintPreviewDialog1.Controls.OfType(Of ToolBar)()
+            AddHandler Bar.ButtonClick, AddressOf PreviewBar_ButtonClick
+        Next
     End Sub
 
     Private Sub BtnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClose.Click
@@ -97,6 +101,13 @@ Public Class DischargePatient
             Exit Sub
         End If
         PrintPreviewDialog1.ShowDialog()
+    End Sub
+
+    Private Sub PreviewBar_ButtonClick(ByVal sender As Object, ByVal e As ToolBarButtonClickEventArgs)
+        If e.Button Is CType(sender, ToolBar).Buttons(0) Then
+            PrintDocument1.PrintController = New Printing.StandardPrintController ' not the preview's
+            PrintDocument1.Print()
+        End If
     End Sub
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage

@@ -15,6 +15,19 @@ Public Class PrinterTests
         Return Text
     End Function
 
+    ''' <summary>Runs act and gives the text of the job that it printed.</summary>
+    Private Function PrintedPage(ByVal act As Action) As String
+        Directory.CreateDirectory(Printed)
+        Dim Before As String() = Directory.GetFiles(Printed, "job-*.ps")
+        act()
+        Dim Job As String = Nothing
+        Assert.True(WaitFor(Function()
+                                Job = Directory.GetFiles(Printed, "job-*.ps").Except(Before).FirstOrDefault
+                                Return Job IsNot Nothing
+                            End Function, 20))
+        Return PageText(Job)
+    End Function
+
     <Fact>
     Public Sub CashReportPrintsItsPageThroughTheQueue()
         Exec(ConOptical, "DELETE FROM SHOP_MASTER WHERE SHOP_NAME='P19 SHOP' INSERT INTO SHOP_MASTER(SHOP_NAME,SHOP_OWNER,ACTIVE) VALUES('P19 SHOP','P19','Y') " &
@@ -29,19 +42,41 @@ Public Class PrinterTests
         Pick(F.CmbOpticalShopName, "P19 SHOP")
         F.DTP1.Value = #3/1/2048# : F.DTP2.Value = #3/31/2048#
         F.BtnExecute.PerformClick()
-        Directory.CreateDirectory(Printed)
-        Dim Before As String() = Directory.GetFiles(Printed, "job-*.ps")
-        Using Answer(Of Form)(Sub(D) D.AcceptButton.PerformClick())
-            F.BtnPrint.PerformClick()
-        End Using
-        Dim Job As String = Nothing
-        Assert.True(WaitFor(Function()
-                                Job = Directory.GetFiles(Printed, "job-*.ps").Except(Before).FirstOrDefault
-                                Return Job IsNot Nothing
-                            End Function, 20))
-        Dim Page As String = PageText(Job)
+        Dim Page As String = PrintedPage(Sub()
+                                             Using Answer(Of Form)(Sub(D) D.AcceptButton.PerformClick())
+                                                 F.BtnPrint.PerformClick()
+                                             End Using
+                                         End Sub)
         Assert.Contains("Optical Cash Report, during the date:01/03/2048 To: 31/03/2048", Page)
         Assert.Contains("Rs. One Thousand Two Hundred Fifty Only", Page)
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub DischargeCardPrintsFromThePreviewWindowsPrintButton()
+        Exec(ConSNC, "DELETE FROM PATIENT_REGISTRATION_MASTER WHERE MR_NO='P19MR1' DELETE FROM IP_ADMISSION WHERE IPA_NO='P19A1' " &
+             "INSERT INTO PATIENT_REGISTRATION_MASTER(MR_NO,PATIENT_NAME,NEXT_OF_KIN,DATE_OF_BIRTH,SEX) VALUES('P19MR1','P19 PATIENT','P19 KIN','1970-06-01','M') " &
+             "INSERT INTO IP_ADMISSION(IPA_NO,MR_NO,ADMISSION_DATE,ROOM_TYPE,ROOM_NO,DISCHARGE_STATUS) VALUES('P19A1','P19MR1',GETDATE(),'P19 WARD','1','ADM')")
+        USERCODE = "1"
+        Forms.MDIEHMS.Show()
+        Dim M As ToolStripMenuItem = Forms.MDIEHMS.TSMIDischargePatient
+        M.OwnerItem.Enabled = True : M.Enabled = True
+        M.PerformClick()
+        Dim F As DischargePatient = Forms.MDIEHMS.ActiveMdiChild
+        F.TxtIPANo.Text = "P19A1"
+        F.BtnSearch.PerformClick()
+        ' Mono's preview window has a ToolBar; its first button is the printer.
+        Dim Page As String = PrintedPage(Sub()
+                                             Using Answer(Of PrintPreviewDialog)(Sub(D)
+                                                                                     Dim Bar As ToolBar = D.Controls.OfType(Of ToolBar).First
+                                                                                     GetType(ToolBar).GetMethod("OnButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Bar, {New ToolBarButtonClickEventArgs(Bar.Buttons(0))})
+                                                                                     D.Close()
+                                                                                 End Sub)
+                                                 F.BtnPrint.PerformClick()
+                                             End Using
+                                         End Sub)
+        Assert.Contains("DISCHARGE CARD", Page)
+        Assert.Contains("Name: P19 PATIENT  P19 KIN", Page)
         F.Close()
     End Sub
 End Class
