@@ -205,6 +205,7 @@ Public Class BillingCashReport
         End If
     End Sub
     Private Sub BtnPrintPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrintPreview.Click
+        PrintDocument1.PrintController = New Printing.StandardPrintController ' Mono's preview prints through the controller Mono's print dialog leaves on the document
         PrintPreviewDialog1.ShowDialog()
         PrintDocument1.PrintController = New Printing.StandardPrintController ' Mono leaves the preview's controller on the document
     End Sub

@@ -44,4 +44,31 @@ Public Class PrinterTests
         Assert.Contains("Rs. One Thousand Two Hundred Fifty Only", Page)
         F.Close()
     End Sub
+
+    <Fact>
+    Public Sub BillingCashReportPreviewsItsPageAfterAPrint()
+        Forms.LoginForm.Show()
+        Forms.LoginForm.CmbUserName.SelectedValue = "1"
+        Forms.LoginForm.TxtPassword.Text = "admin"
+        Forms.LoginForm.BtnLogin.PerformClick()
+        Forms.MDIEHMS.Show()
+        Forms.MDIEHMS.ToolStripMenuItem1.PerformClick()
+        Dim F As BillingCashReport = Forms.MDIEHMS.ActiveMdiChild
+        F.BtnGenerateReport.PerformClick()
+        Using Answer(Of Form)(Sub(D) D.AcceptButton.PerformClick())
+            F.BtnPrint.PerformClick()
+        End Using
+        Dim Pages As Array = Nothing
+        Using Answer(Of PrintPreviewDialog)(Sub(D)
+                                                WaitFor(Function()
+                                                            Pages = GetType(PrintPreviewControl).GetField("page_infos", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(D.PrintPreviewControl)
+                                                            Return Pages IsNot Nothing
+                                                        End Function)
+                                                D.Close()
+                                            End Sub)
+            F.BtnPrintPreview.PerformClick()
+        End Using
+        Assert.Equal(1, Pages.Length)
+        F.Close()
+    End Sub
 End Class
