@@ -183,7 +183,7 @@ Public Class DistrictWiseReport
 
         Next
 
-        DataGridView1.DataSource.Tables("DONATION_DB").Rows.Add(Nothing, Nothing, "    Total  -", total)
+        DataGridView1.DataSource.Tables("DONATION_DB").Rows.Add("", "", "    Total  -", total, "")
         DataGridView1.Rows(J).DefaultCellStyle.ForeColor = Color.Blue
         DataGridView1.Rows(J).DefaultCellStyle.BackColor = Color.CadetBlue
         Lbl_TA.Text = 0
@@ -204,6 +204,7 @@ Public Class DistrictWiseReport
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         PrintPreviewDialog1.Document = PrintDocument1
         PrintPreviewDialog1.ShowDialog()
+        PrintDocument1.PrintController = New Printing.StandardPrintController ' Mono leaves the preview's controller on the document
     End Sub
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage

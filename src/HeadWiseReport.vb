@@ -91,15 +91,16 @@ Public Class HeadWiseReport
         If CmbDonatefor.Text.Trim = "" Then
             DataGridView1.Columns("DONATE_FOR").Width = 150
         End If
-        DataGridView1.CurrentCell = DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells("AMOUNT")
-        DataGridView1.Rows(DataGridView1.Rows.Count - 1).DefaultCellStyle.BackColor = Color.Gray
-        DataGridView1.Rows(DataGridView1.Rows.Count - 1).DefaultCellStyle.ForeColor = Color.Blue
-        DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells("DONATOR_NAME").Style.Alignment = DataGridViewContentAlignment.MiddleRight
-        DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells("DONATOR_NAME").Value = "TOTAL AMOUNT:"
-        DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells("AMOUNT").Value = ds.Tables("DONATION").Compute("SUM(AMOUNT)", "").ToString.Trim
+        ' The total row is the table's, above the grid's new row: Mono's grid keeps no value written into its new row.
+        Dim Total As DataRow = ds.Tables("DONATION").Rows.Add()
+        Total("DONATOR_NAME") = "TOTAL AMOUNT:"
+        Total("AMOUNT") = ds.Tables("DONATION").Compute("SUM(AMOUNT)", "")
+        DataGridView1.Rows(DataGridView1.Rows.Count - 2).DefaultCellStyle.BackColor = Color.Gray
+        DataGridView1.Rows(DataGridView1.Rows.Count - 2).DefaultCellStyle.ForeColor = Color.Blue
+        DataGridView1.Rows(DataGridView1.Rows.Count - 2).Cells("DONATOR_NAME").Style.Alignment = DataGridViewContentAlignment.MiddleRight
         ' On an empty result, SUM gives DBNull, so the total label shows an empty string rather
         ' than 0.
-        TSLTotalAmount.Text = ds.Tables("DONATION").Compute("SUM(AMOUNT)", "").ToString.Trim
+        TSLTotalAmount.Text = Total("AMOUNT").ToString.Trim
         CMDSydaraBen = Nothing
         ds = Nothing
         GroupBox1.Visible = False
@@ -119,7 +120,9 @@ Public Class HeadWiseReport
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
         PrintMaster.SubTitle = "Donation Received During The Date " & DTP1.Value.Date & " To " & DTP2.Value.Date
         FormName = "HeadWiseReport"
+        PrintMaster.PrintDocument1.PrintController = New Printing.StandardPrintController ' Mono's preview prints through the controller Mono's print dialog leaves on the document
         PrintMaster.PrintPreviewDialog1.ShowDialog()
+        PrintMaster.PrintDocument1.PrintController = New Printing.StandardPrintController ' Mono leaves the preview's controller on the document
     End Sub
 
     Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click

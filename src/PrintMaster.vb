@@ -82,18 +82,18 @@ Public Class PrintMaster
                             ' Pads the amount to ten characters. For "1500", six underscores shift
                             ' X by 30, so amounts end at one edge. Values of ten or more
                             ' characters get no padding.
-                            k = 10 - Len(Trim(CStr(Grid.Rows(R).Cells(j).Value)))
+                            k = 10 - Len(Trim(Grid.Rows(R).Cells(j).Value & ""))
                             Dim one As Int16 = k - 1
                             For a = 0 To one
                                 s = s + "_"
                             Next
                             e.Graphics.DrawString(s, TextFont, Brushes.White, X, Y)
                             X += Len(s) * 5
-                            e.Graphics.DrawString(CStr(Grid.Rows(R).Cells(j).Value), TextFont, Brushes.Black, X, Y)
+                            e.Graphics.DrawString(Grid.Rows(R).Cells(j).Value & "", TextFont, Brushes.Black, X, Y)
 
                             X -= Len(s) * 5
                         Else
-                            e.Graphics.DrawString(CStr(Grid.Rows(R).Cells(j).Value), TextFont, Brushes.Black, X, Y)
+                            e.Graphics.DrawString(Grid.Rows(R).Cells(j).Value & "", TextFont, Brushes.Black, X, Y)
                         End If
                         X += Grid.Columns(j).Width
 

@@ -15,6 +15,36 @@ Public Class PrinterTests
         Return Text
     End Function
 
+    ''' <summary>Runs print, answering its print dialog with OK, and returns the job it wrote (Nothing if none came).</summary>
+    Private Function PrintedJob(ByVal print As Action) As String
+        Directory.CreateDirectory(Printed)
+        Dim Before As String() = Directory.GetFiles(Printed, "job-*.ps")
+        Using Answer(Of Form)(Sub(D) D.AcceptButton.PerformClick())
+            print()
+        End Using
+        Dim Job As String = Nothing
+        WaitFor(Function()
+                    Job = Directory.GetFiles(Printed, "job-*.ps").Except(Before).FirstOrDefault
+                    Return Job IsNot Nothing
+                End Function, 20)
+        Return Job
+    End Function
+
+    ''' <summary>Runs preview and returns the number of pages its preview dialog shows.</summary>
+    Private Function PreviewPages(ByVal preview As Action) As Integer
+        Dim Pages As Array = Nothing
+        Using Answer(Of PrintPreviewDialog)(Sub(D)
+                                                WaitFor(Function()
+                                                            Pages = GetType(PrintPreviewControl).GetField("page_infos", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(D.PrintPreviewControl)
+                                                            Return Pages IsNot Nothing
+                                                        End Function)
+                                                D.Close()
+                                            End Sub)
+            preview()
+        End Using
+        Return Pages.Length
+    End Function
+
     <Fact>
     Public Sub CashReportPrintsItsPageThroughTheQueue()
         Exec(ConOptical, "DELETE FROM SHOP_MASTER WHERE SHOP_NAME='P19 SHOP' INSERT INTO SHOP_MASTER(SHOP_NAME,SHOP_OWNER,ACTIVE) VALUES('P19 SHOP','P19','Y') " &
@@ -58,17 +88,46 @@ Public Class PrinterTests
         Using Answer(Of Form)(Sub(D) D.AcceptButton.PerformClick())
             F.BtnPrint.PerformClick()
         End Using
-        Dim Pages As Array = Nothing
-        Using Answer(Of PrintPreviewDialog)(Sub(D)
-                                                WaitFor(Function()
-                                                            Pages = GetType(PrintPreviewControl).GetField("page_infos", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(D.PrintPreviewControl)
-                                                            Return Pages IsNot Nothing
-                                                        End Function)
-                                                D.Close()
-                                            End Sub)
-            F.BtnPrintPreview.PerformClick()
-        End Using
-        Assert.Equal(1, Pages.Length)
+        Assert.Equal(1, PreviewPages(Sub() F.BtnPrintPreview.PerformClick()))
+        F.Close()
+    End Sub
+
+    ' A donation of the seed's company, centre and district on a day of its own.
+    Private Sub Donation()
+        company_code = "1" : DonationCentreCode = "1" : ReceiptNoPrefixCode = "10"
+        Exec(ConSydaraBen, "DELETE FROM SYDARA_DB WHERE ID_NO='P19' DELETE FROM DONATION_DB WHERE ID_NO='P19' " &
+             "INSERT INTO SYDARA_DB(ID_NO,REG_DATE,NAME,DISTRICT,GROUP_TYPE,MOB_NO1) VALUES('P19','2048-04-01','P19 DONOR',1,'GENERAL','9000000001') " &
+             "INSERT INTO DONATION_DB(ID_NO,DONATION_DATE,RECIEPT_NO,DONATOR_NAME,DONATE_TO,DONATION_HEAD,AMOUNT,DONATION_VIA,DONATION_CENTRE,COMPANY_CODE) " &
+             "VALUES('P19','2048-04-01',94802,'P19 DONOR','GENERAL','GENERAL',750,'Cash','1','1')")
+        Forms.AddressBookMDI.Show()
+    End Sub
+
+    <Fact>
+    Public Sub DistrictWiseReportPrintsItsTotalThenPreviewsAndPrintsAgain()
+        Donation()
+        Forms.AddressBookMDI.DistrictWiseReportToolStripMenuItem.PerformClick()
+        Dim F As DistrictWiseReport = Forms.AddressBookMDI.ActiveMdiChild
+        F.Cmb_District.SelectedValue = 1
+        F.DTP1.Value = #4/1/2048# : F.DTP2.Value = #4/1/2048#
+        F.Btn_Donate.PerformClick()
+        Dim Page As String = PageText(PrintedJob(Sub() F.Button6.PerformClick()))
+        Assert.Contains("Total  -", Page)
+        Assert.Contains("Total Amount :    750", Page)
+        Assert.Equal(1, PreviewPages(Sub() F.Button4.PerformClick()))
+        Assert.NotNull(PrintedJob(Sub() F.Button6.PerformClick()))
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub HeadWiseReportPrintsItsTotalThenPreviewsAndPrintsAgain()
+        Donation()
+        Forms.AddressBookMDI.TSMHWR.PerformClick()
+        Dim F As HeadWiseReport = Forms.AddressBookMDI.ActiveMdiChild
+        F.DTP1.Value = #4/1/2048# : F.DTP2.Value = #4/1/2048#
+        F.TSMExecute.PerformClick()
+        Assert.Contains("TOTAL AMOUNT:", PageText(PrintedJob(Sub() F.ToolStripButton4.PerformClick())))
+        Assert.Equal(1, PreviewPages(Sub() F.ToolStripButton3.PerformClick()))
+        Assert.NotNull(PrintedJob(Sub() F.ToolStripButton4.PerformClick()))
         F.Close()
     End Sub
 End Class
