@@ -84,12 +84,23 @@ Public Class PrinterTests
         Forms.MDIEHMS.Show()
         Forms.MDIEHMS.ToolStripMenuItem1.PerformClick()
         Dim F As BillingCashReport = Forms.MDIEHMS.ActiveMdiChild
+        F.DTP1.Value = #5/1/2048# : F.DTP2.Value = #5/1/2048#
         F.BtnGenerateReport.PerformClick()
         Using Answer(Of Form)(Sub(D) D.AcceptButton.PerformClick())
             F.BtnPrint.PerformClick()
         End Using
         Assert.Equal(1, PreviewPages(Sub() F.BtnPrintPreview.PerformClick()))
         F.Close()
+    End Sub
+
+    ''' <summary>The page that print writes holds the texts; then preview shows its page and print writes again.</summary>
+    Private Sub PrintsThenPreviewsAndPrintsAgain(ByVal print As Action, ByVal preview As Action, ByVal ParamArray texts As String())
+        Dim Page As String = PageText(PrintedJob(print))
+        For Each T As String In texts
+            Assert.Contains(T, Page)
+        Next
+        Assert.Equal(1, PreviewPages(preview))
+        Assert.NotNull(PrintedJob(print))
     End Sub
 
     ' A donation of the seed's company, centre and district on a day of its own.
@@ -110,11 +121,7 @@ Public Class PrinterTests
         F.Cmb_District.SelectedValue = 1
         F.DTP1.Value = #4/1/2048# : F.DTP2.Value = #4/1/2048#
         F.Btn_Donate.PerformClick()
-        Dim Page As String = PageText(PrintedJob(Sub() F.Button6.PerformClick()))
-        Assert.Contains("Total  -", Page)
-        Assert.Contains("Total Amount :    750", Page)
-        Assert.Equal(1, PreviewPages(Sub() F.Button4.PerformClick()))
-        Assert.NotNull(PrintedJob(Sub() F.Button6.PerformClick()))
+        PrintsThenPreviewsAndPrintsAgain(Sub() F.Button6.PerformClick(), Sub() F.Button4.PerformClick(), "Total  -", "Total Amount :    750")
         F.Close()
     End Sub
 
@@ -125,9 +132,7 @@ Public Class PrinterTests
         Dim F As HeadWiseReport = Forms.AddressBookMDI.ActiveMdiChild
         F.DTP1.Value = #4/1/2048# : F.DTP2.Value = #4/1/2048#
         F.TSMExecute.PerformClick()
-        Assert.Contains("TOTAL AMOUNT:", PageText(PrintedJob(Sub() F.ToolStripButton4.PerformClick())))
-        Assert.Equal(1, PreviewPages(Sub() F.ToolStripButton3.PerformClick()))
-        Assert.NotNull(PrintedJob(Sub() F.ToolStripButton4.PerformClick()))
+        PrintsThenPreviewsAndPrintsAgain(Sub() F.ToolStripButton4.PerformClick(), Sub() F.ToolStripButton3.PerformClick(), "TOTAL AMOUNT:")
         F.Close()
     End Sub
 End Class
