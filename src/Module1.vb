@@ -223,13 +223,13 @@ Public Module Module1
         ExcelPrg.Quit()
     End Sub
 
-    ''' <summary>The amount in words for receipts, in the Indian system: "Rs. One Lakh Twenty Only".</summary>
+    ''' <summary>The amount in words for receipts, in the Indian system: "Rs. One Lakh Twenty Only"; a report's negative net: "Rs. Minus Four Hundred Only".</summary>
     Public Function AmtInWord(ByVal Amount As Decimal) As String
-        Dim Rupees As Long = Math.Truncate(Amount)
-        Dim Paise As Integer = Math.Round((Amount - Rupees) * 100)
+        Dim Rupees As Long = Math.Truncate(Math.Abs(Amount))
+        Dim Paise As Integer = Math.Round((Math.Abs(Amount) - Rupees) * 100)
         Dim Words As String = If(Rupees = 0, "Zero", NumberInWords(Rupees))
         If Paise > 0 Then Words &= " and Paise " & NumberInWords(Paise)
-        Return "Rs. " & Words & " Only"
+        Return "Rs. " & If(Amount < 0, "Minus ", "") & Words & " Only"
     End Function
 
     Private Function NumberInWords(ByVal N As Long) As String

@@ -75,8 +75,8 @@ Public Class PrinterTests
         F.Close()
     End Sub
 
-    <Fact>
-    Public Sub BillingCashReportPreviewsItsPageAfterAPrint()
+    ''' <summary>The Billing Cash Report of the day, as EHMSADMIN opens it from MDIEHMS and generates it.</summary>
+    Private Function BillingCashReportOf(ByVal day As Date) As BillingCashReport
         Forms.LoginForm.Show()
         Forms.LoginForm.CmbUserName.SelectedValue = "1"
         Forms.LoginForm.TxtPassword.Text = "admin"
@@ -84,12 +84,27 @@ Public Class PrinterTests
         Forms.MDIEHMS.Show()
         Forms.MDIEHMS.ToolStripMenuItem1.PerformClick()
         Dim F As BillingCashReport = Forms.MDIEHMS.ActiveMdiChild
-        F.DTP1.Value = #5/1/2048# : F.DTP2.Value = #5/1/2048#
+        F.DTP1.Value = day : F.DTP2.Value = day
         F.BtnGenerateReport.PerformClick()
+        Return F
+    End Function
+
+    <Fact>
+    Public Sub BillingCashReportPreviewsItsPageAfterAPrint()
+        Dim F As BillingCashReport = BillingCashReportOf(#5/1/2048#)
         Using Answer(Of Form)(Sub(D) D.AcceptButton.PerformClick())
             F.BtnPrint.PerformClick()
         End Using
         Assert.Equal(1, PreviewPages(Sub() F.BtnPrintPreview.PerformClick()))
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub BillingCashReportPrintsTheNegativeNetOfADayOfRefundsInWords()
+        Exec(ConSNC, "DELETE FROM BILL_STATUS_MASTER WHERE RECEIPT_NO='P19R' INSERT INTO BILL_STATUS_MASTER(RECEIPT_NO,MR_NO,TOTAL_AMOUNT,REFUND_AMOUNT,REFUND_HEAD_CODE,DATE,CASHIER_CODE,BILL_MODE,REFUND_MODE) " &
+             "VALUES('P19R','P19',1000,400,1,'2048-06-01 15:00','1','REFUND','PC001')")
+        Dim F As BillingCashReport = BillingCashReportOf(#6/1/2048#)
+        Assert.Contains("Rs. Minus Four Hundred Only", PageText(PrintedJob(Sub() F.BtnPrint.PerformClick())))
         F.Close()
     End Sub
 
