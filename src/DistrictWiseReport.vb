@@ -183,7 +183,7 @@ Public Class DistrictWiseReport
 
         Next
 
-        DataGridView1.DataSource.Tables("DONATION_DB").Rows.Add(Nothing, Nothing, "    Total  -", total)
+        DataGridView1.DataSource.Tables("DONATION_DB").Rows.Add("", "", "    Total  -", total, "")
         DataGridView1.Rows(J).DefaultCellStyle.ForeColor = Color.Blue
         DataGridView1.Rows(J).DefaultCellStyle.BackColor = Color.CadetBlue
         Lbl_TA.Text = 0

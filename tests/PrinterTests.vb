@@ -15,17 +15,34 @@ Public Class PrinterTests
         Return Text
     End Function
 
-    ''' <summary>Runs act and gives the text of the job that it printed.</summary>
-    Private Function PrintedPage(ByVal act As Action) As String
+    ''' <summary>Runs print, answering a print dialog with OK, and returns the job it wrote (Nothing if none came).</summary>
+    Private Function PrintedJob(ByVal print As Action) As String
         Directory.CreateDirectory(Printed)
         Dim Before As String() = Directory.GetFiles(Printed, "job-*.ps")
-        act()
+        Using Answer(Of Form)(Sub(D) D.AcceptButton?.PerformClick())
+            print()
+        End Using
         Dim Job As String = Nothing
-        Assert.True(WaitFor(Function()
-                                Job = Directory.GetFiles(Printed, "job-*.ps").Except(Before).FirstOrDefault
-                                Return Job IsNot Nothing
-                            End Function, 20))
-        Return PageText(Job)
+        WaitFor(Function()
+                    Job = Directory.GetFiles(Printed, "job-*.ps").Except(Before).FirstOrDefault
+                    Return Job IsNot Nothing
+                End Function, 20)
+        Return Job
+    End Function
+
+    ''' <summary>Runs preview and returns the number of pages its preview dialog shows.</summary>
+    Private Function PreviewPages(ByVal preview As Action) As Integer
+        Dim Pages As Array = Nothing
+        Using Answer(Of PrintPreviewDialog)(Sub(D)
+                                                WaitFor(Function()
+                                                            Pages = GetType(PrintPreviewControl).GetField("page_infos", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(D.PrintPreviewControl)
+                                                            Return Pages IsNot Nothing
+                                                        End Function)
+                                                D.Close()
+                                            End Sub)
+            preview()
+        End Using
+        Return Pages.Length
     End Function
 
     <Fact>
@@ -42,11 +59,7 @@ Public Class PrinterTests
         Pick(F.CmbOpticalShopName, "P19 SHOP")
         F.DTP1.Value = #3/1/2048# : F.DTP2.Value = #3/31/2048#
         F.BtnExecute.PerformClick()
-        Dim Page As String = PrintedPage(Sub()
-                                             Using Answer(Of Form)(Sub(D) D.AcceptButton.PerformClick())
-                                                 F.BtnPrint.PerformClick()
-                                             End Using
-                                         End Sub)
+        Dim Page As String = PageText(PrintedJob(Sub() F.BtnPrint.PerformClick()))
         Assert.Contains("Optical Cash Report, during the date:01/03/2048 To: 31/03/2048", Page)
         Assert.Contains("Rs. One Thousand Two Hundred Fifty Only", Page)
         Assert.Matches("Optical Shop *Sale Amount", Page)
@@ -68,7 +81,7 @@ Public Class PrinterTests
         F.TxtIPANo.Text = "P19A1"
         F.BtnSearch.PerformClick()
         ' Mono's preview window has a ToolBar; its first button is the printer.
-        Dim Page As String = PrintedPage(Sub()
+        Dim Page As String = PageText(PrintedJob(Sub()
                                              Using Answer(Of PrintPreviewDialog)(Sub(D)
                                                                                      Dim Bar As ToolBar = D.Controls.OfType(Of ToolBar).First
                                                                                      GetType(ToolBar).GetMethod("OnButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Bar, {New ToolBarButtonClickEventArgs(Bar.Buttons(0))})
@@ -76,7 +89,7 @@ Public Class PrinterTests
                                                                                  End Sub)
                                                  F.BtnPrint.PerformClick()
                                              End Using
-                                         End Sub)
+                                         End Sub))
         Assert.Contains("DISCHARGE CARD", Page)
         Assert.Contains("Name: P19 PATIENT  P19 KIN", Page)
         F.Close()
@@ -103,6 +116,82 @@ Public Class PrinterTests
             F.BtnPrintPreview.PerformClick()
         End Using
         Assert.True(Pages(0).PhysicalSize.Width > Pages(0).PhysicalSize.Height)
+        F.Close()
+    End Sub
+
+    ''' <summary>The Billing Cash Report of the day, as EHMSADMIN opens it from MDIEHMS and generates it.</summary>
+    Private Function BillingCashReportOf(ByVal day As Date) As BillingCashReport
+        Forms.LoginForm.Show()
+        Forms.LoginForm.CmbUserName.SelectedValue = "1"
+        Forms.LoginForm.TxtPassword.Text = "admin"
+        Forms.LoginForm.BtnLogin.PerformClick()
+        Forms.MDIEHMS.Show()
+        Forms.MDIEHMS.ToolStripMenuItem1.PerformClick()
+        Dim F As BillingCashReport = Forms.MDIEHMS.ActiveMdiChild
+        F.DTP1.Value = day : F.DTP2.Value = day
+        F.BtnGenerateReport.PerformClick()
+        Return F
+    End Function
+
+    <Fact>
+    Public Sub BillingCashReportPreviewsItsPageAfterAPrint()
+        Dim F As BillingCashReport = BillingCashReportOf(#5/1/2048#)
+        Using Answer(Of Form)(Sub(D) D.AcceptButton.PerformClick())
+            F.BtnPrint.PerformClick()
+        End Using
+        Assert.Equal(1, PreviewPages(Sub() F.BtnPrintPreview.PerformClick()))
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub BillingCashReportPrintsTheNegativeNetOfADayOfRefundsInWords()
+        Exec(ConSNC, "DELETE FROM BILL_STATUS_MASTER WHERE RECEIPT_NO='P19R' INSERT INTO BILL_STATUS_MASTER(RECEIPT_NO,MR_NO,TOTAL_AMOUNT,REFUND_AMOUNT,REFUND_HEAD_CODE,DATE,CASHIER_CODE,BILL_MODE,REFUND_MODE) " &
+             "VALUES('P19R','P19',1000,400,1,'2048-06-01 15:00','1','REFUND','PC001')")
+        Dim F As BillingCashReport = BillingCashReportOf(#6/1/2048#)
+        Assert.Contains("Rs. Minus Four Hundred Only", PageText(PrintedJob(Sub() F.BtnPrint.PerformClick())))
+        F.Close()
+    End Sub
+
+    ''' <summary>The page that print writes holds the texts; then preview shows its page and print writes again.</summary>
+    Private Sub PrintsThenPreviewsAndPrintsAgain(ByVal print As Action, ByVal preview As Action, ByVal ParamArray texts As String())
+        Dim Page As String = PageText(PrintedJob(print))
+        For Each T As String In texts
+            Assert.Contains(T, Page)
+        Next
+        Assert.Equal(1, PreviewPages(preview))
+        Assert.NotNull(PrintedJob(print))
+    End Sub
+
+    ' A donation of the seed's company, centre and district on a day of its own.
+    Private Sub Donation()
+        company_code = "1" : DonationCentreCode = "1" : ReceiptNoPrefixCode = "10"
+        Exec(ConSydaraBen, "DELETE FROM SYDARA_DB WHERE ID_NO='P19' DELETE FROM DONATION_DB WHERE ID_NO='P19' " &
+             "INSERT INTO SYDARA_DB(ID_NO,REG_DATE,NAME,DISTRICT,GROUP_TYPE,MOB_NO1) VALUES('P19','2048-04-01','P19 DONOR',1,'GENERAL','9000000001') " &
+             "INSERT INTO DONATION_DB(ID_NO,DONATION_DATE,RECIEPT_NO,DONATOR_NAME,DONATE_TO,DONATION_HEAD,AMOUNT,DONATION_VIA,DONATION_CENTRE,COMPANY_CODE) " &
+             "VALUES('P19','2048-04-01',94802,'P19 DONOR','GENERAL','GENERAL',750,'Cash','1','1')")
+        Forms.AddressBookMDI.Show()
+    End Sub
+
+    <Fact>
+    Public Sub DistrictWiseReportPrintsItsTotalThenPreviewsAndPrintsAgain()
+        Donation()
+        Forms.AddressBookMDI.DistrictWiseReportToolStripMenuItem.PerformClick()
+        Dim F As DistrictWiseReport = Forms.AddressBookMDI.ActiveMdiChild
+        F.Cmb_District.SelectedValue = 1
+        F.DTP1.Value = #4/1/2048# : F.DTP2.Value = #4/1/2048#
+        F.Btn_Donate.PerformClick()
+        PrintsThenPreviewsAndPrintsAgain(Sub() F.Button6.PerformClick(), Sub() F.Button4.PerformClick(), "Total  -", "Total Amount :    750")
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub HeadWiseReportPrintsItsTotalThenPreviewsAndPrintsAgain()
+        Donation()
+        Forms.AddressBookMDI.TSMHWR.PerformClick()
+        Dim F As HeadWiseReport = Forms.AddressBookMDI.ActiveMdiChild
+        F.DTP1.Value = #4/1/2048# : F.DTP2.Value = #4/1/2048#
+        F.TSMExecute.PerformClick()
+        PrintsThenPreviewsAndPrintsAgain(Sub() F.ToolStripButton4.PerformClick(), Sub() F.ToolStripButton3.PerformClick(), "TOTAL AMOUNT:")
         F.Close()
     End Sub
 End Class
