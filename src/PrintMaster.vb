@@ -16,6 +16,11 @@ Public Class PrintMaster
     Public PageSize As Integer = 1050
     Public SubTitle As String = ""
 
+    Private Sub PrintDocument1_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintDocument1.QueryPageSettings
+        ' Mono's preview draws a page on its paper standing upright, so the preview's landscape page is the paper turned
+        If PrintDocument1.PrintController.IsPreview And e.PageSettings.Landscape Then e.PageSettings.PaperSize = New Printing.PaperSize(e.PageSettings.PaperSize.PaperName, e.PageSettings.PaperSize.Height, e.PageSettings.PaperSize.Width) : e.PageSettings.Landscape = False
+    End Sub
+
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         ' The grid and filters printed: ReportHeadWise's when it prints, else HeadWiseReport's.
         Dim Grid As DataGridView = If(FormName = "ReportHeadWise", ReportHeadWise.DataGridView1, HeadWiseReport.DataGridView1)

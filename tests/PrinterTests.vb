@@ -30,9 +30,9 @@ Public Class PrinterTests
         Return Job
     End Function
 
-    ''' <summary>Runs preview and returns the number of pages its preview dialog shows.</summary>
-    Private Function PreviewPages(ByVal preview As Action) As Integer
-        Dim Pages As Array = Nothing
+    ''' <summary>Runs preview and returns the pages its preview dialog shows.</summary>
+    Private Function PreviewPages(ByVal preview As Action) As Drawing.Printing.PreviewPageInfo()
+        Dim Pages As Drawing.Printing.PreviewPageInfo() = Nothing
         Using Answer(Of PrintPreviewDialog)(Sub(D)
                                                 WaitFor(Function()
                                                             Pages = GetType(PrintPreviewControl).GetField("page_infos", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(D.PrintPreviewControl)
@@ -42,7 +42,7 @@ Public Class PrinterTests
                                             End Sub)
             preview()
         End Using
-        Return Pages.Length
+        Return Pages
     End Function
 
     <Fact>
@@ -105,16 +105,7 @@ Public Class PrinterTests
         Forms.MDIEHMS.TSMSubsidyFreeReport.PerformClick()
         Dim F As SubsidyFreeReport = Forms.MDIEHMS.ActiveMdiChild
         F.BtnGenerateReport.PerformClick()
-        Dim Pages As Drawing.Printing.PreviewPageInfo() = Nothing
-        Using Answer(Of PrintPreviewDialog)(Sub(D)
-                                                WaitFor(Function()
-                                                            Pages = GetType(PrintPreviewControl).GetField("page_infos", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(D.PrintPreviewControl)
-                                                            Return Pages IsNot Nothing
-                                                        End Function)
-                                                D.Close()
-                                            End Sub)
-            F.BtnPrintPreview.PerformClick()
-        End Using
+        Dim Pages As Drawing.Printing.PreviewPageInfo() = PreviewPages(Sub() F.BtnPrintPreview.PerformClick())
         Assert.True(Pages(0).PhysicalSize.Width > Pages(0).PhysicalSize.Height)
         F.Close()
     End Sub
@@ -139,7 +130,7 @@ Public Class PrinterTests
         Using Answer(Of Form)(Sub(D) D.AcceptButton.PerformClick())
             F.BtnPrint.PerformClick()
         End Using
-        Assert.Equal(1, PreviewPages(Sub() F.BtnPrintPreview.PerformClick()))
+        Assert.Equal(1, PreviewPages(Sub() F.BtnPrintPreview.PerformClick()).Length)
         F.Close()
     End Sub
 
@@ -158,7 +149,7 @@ Public Class PrinterTests
         For Each T As String In texts
             Assert.Contains(T, Page)
         Next
-        Assert.Equal(1, PreviewPages(preview))
+        Assert.Equal(1, PreviewPages(preview).Length)
         Assert.NotNull(PrintedJob(print))
     End Sub
 
@@ -192,6 +183,11 @@ Public Class PrinterTests
         F.DTP1.Value = #4/1/2048# : F.DTP2.Value = #4/1/2048#
         F.TSMExecute.PerformClick()
         PrintsThenPreviewsAndPrintsAgain(Sub() F.ToolStripButton4.PerformClick(), Sub() F.ToolStripButton3.PerformClick(), "TOTAL AMOUNT:")
+        ' Landscape, set by a click on the page type box, previews a page wider than tall.
+        F.CmbPageType.SelectedIndex = 0
+        F.CmbPageType.PerformClick()
+        Dim Page As Drawing.Printing.PreviewPageInfo = PreviewPages(Sub() F.ToolStripButton3.PerformClick())(0)
+        Assert.True(Page.PhysicalSize.Width > Page.PhysicalSize.Height)
         F.Close()
     End Sub
 End Class
