@@ -84,6 +84,30 @@ Public Class NewInstallationTests
     End Sub
 
     <Fact>
+    Public Sub AdmissionAndBillingSavesAFreeBillWithNoSubsidyHead()
+        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[EYE PATIENT ADMISSION PRINTER]", {"PRINTER", "NIPRN"})
+        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[BILLING RECEIPT PRINTER]", {"PRINTER", "NIPRN"})
+        Dim MrNo As String = Admitted("")
+        SignIn()
+        Using Answer(Of AdmissionMrNoEntering)(Sub(D)
+                                                   D.TxtMRNo.Text = MrNo
+                                                   D.BtnOk.PerformClick()
+                                               End Sub)
+            Forms.MDIEHMS.TSMSINewAdmission.PerformClick()
+        End Using
+        Dim F As AdmissionAndBilling = Forms.AdmissionAndBilling
+        F.CmbChargeType.SelectedValue = 3
+        Raise(F.CmbChargeType, "OnKeyUp", New KeyEventArgs(Keys.Enter))
+        Pick(F.CmbPaymentType, "FREE")
+        F.CmbAuthority.SelectedValue = 1
+        F.ChkWithoutAadhar.Checked = True
+        Using Answer(Of AdmissionMrNoEntering)(Sub(D) D.BtnClose.PerformClick())
+            F.BtnSave.PerformClick()
+        End Using
+        Assert.Equal("CATC002|500|0|1", Scalar(ConSNC, "SELECT CATEGORY_CODE+'|'+CAST(CAST(TOTAL_AMOUNT AS INT) AS VARCHAR)+'|'+CAST(SUBSIDY_HEAD AS VARCHAR)+'|'+CAST(AUTHORITY_CODE AS VARCHAR) FROM CASH_PAYMENT_DETAIL WHERE MR_NO='" & MrNo & "'"))
+    End Sub
+
+    <Fact>
     Public Sub RoomTransferMovesTheAdmittedPatientToAnotherRoomOfTheSeed()
         Dim Room As String = Scalar(ConSNC, "SELECT MIN(ROOM_NO) FROM CURRENT_ROOM_STATUS WHERE ROOM_TYPE='GENERAL' AND OCCUPY_FLAG_CODE='OFC003'")
         Dim MrNo As String = Admitted(Room)

@@ -270,6 +270,8 @@ Public Class Session
             If Vars.TryGetValue(n, v) Then
             ElseIf Params.TryGetValue(n, p) Then
                 v = p.Value : typeName = If(p.SqlTypeName, "").ToLowerInvariant()
+            ElseIf n.EndsWith("'") Then
+                v = n.Trim("N"c, "'"c)   ' a blank literal (Translator): read as the type it is stored into
             Else
                 cmd.Dispose()
                 Throw New StandInSqlException("Must declare the scalar variable """ & n & """.", 137)

@@ -20,6 +20,9 @@ Friend Class Translator
     Private ReadOnly TopElems As New HashSet(Of TSqlFragment)
     Private ReadOnly TopOrder As New HashSet(Of TSqlFragment)
     Private ReadOnly Casts As New Dictionary(Of TSqlFragment, String)
+    ''' <summary>Blank string literals that INSERT VALUES or UPDATE SET stores (token indexes): sent as parameters, which
+    ''' the session reads as the column's type does in SQL Server ('' is 0 for a number).</summary>
+    Private ReadOnly Blanks As New HashSet(Of Integer)
     Private ReadOnly Union As Boolean
     ''' <summary>Variable/parameter names in the order of $1, $2, ... (one per use)</summary>
     Public ReadOnly ParamNames As New List(Of String)
@@ -88,6 +91,10 @@ Friend Class Translator
 
     Public Overrides Sub Visit(node As TSqlFragment)
         If IsSpecial(node) Then AddSpecial(node)
+        Dim stored As IEnumerable(Of ScalarExpression) = {}
+        If TypeOf node Is RowValue Then stored = CType(node, RowValue).ColumnValues
+        If TypeOf node Is AssignmentSetClause Then stored = {CType(node, AssignmentSetClause).NewValue}
+        For Each l In stored.OfType(Of StringLiteral)().Where(Function(x) x.Value.Trim() = "") : Blanks.Add(l.FirstTokenIndex) : Next
         If TypeOf node Is NamedTableReference Then Tables.Add(CType(node, NamedTableReference).SchemaObject.BaseIdentifier.Value.ToLowerInvariant())
         If TypeOf node Is SelectScalarExpression Then
             Dim n = OutName(CType(node, SelectScalarExpression))
@@ -161,6 +168,7 @@ Friend Class Translator
 
     Private Function Tok(i As Integer) As String
         Dim t = Toks(i)
+        If Blanks.Contains(i) Then ParamNames.Add(t.Text) : Return "$" & ParamNames.Count
         Select Case t.TokenType
             Case TSqlTokenType.SingleLineComment, TSqlTokenType.MultilineComment : Return " "
             Case TSqlTokenType.EndOfFile : Return ""
