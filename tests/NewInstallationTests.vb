@@ -104,6 +104,7 @@ Public Class NewInstallationTests
         Using Answer(Of AdmissionMrNoEntering)(Sub(D) D.BtnClose.PerformClick())
             F.BtnSave.PerformClick()
         End Using
+        F.Close()
         Assert.Equal("CATC002|500|0|1", Scalar(ConSNC, "SELECT CATEGORY_CODE+'|'+CAST(CAST(TOTAL_AMOUNT AS INT) AS VARCHAR)+'|'+CAST(SUBSIDY_HEAD AS VARCHAR)+'|'+CAST(AUTHORITY_CODE AS VARCHAR) FROM CASH_PAYMENT_DETAIL WHERE MR_NO='" & MrNo & "'"))
     End Sub
 
