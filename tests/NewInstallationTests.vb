@@ -30,6 +30,23 @@ Public Class NewInstallationTests
         Return "NI" & Tag
     End Function
 
+    ''' <summary>Admission and Billing of the admitted patient opened from MDIEHMS, with the seed's bed charge put in its grid.</summary>
+    Private Function Billing(ByVal MrNo As String) As AdmissionAndBilling
+        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[EYE PATIENT ADMISSION PRINTER]", {"PRINTER", "NIPRN"})
+        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[BILLING RECEIPT PRINTER]", {"PRINTER", "NIPRN"})
+        SignIn()
+        Using Answer(Of AdmissionMrNoEntering)(Sub(D)
+                                                   D.TxtMRNo.Text = MrNo
+                                                   D.BtnOk.PerformClick()
+                                               End Sub)
+            Forms.MDIEHMS.TSMSINewAdmission.PerformClick()
+        End Using
+        Dim F As AdmissionAndBilling = Forms.AdmissionAndBilling
+        F.CmbChargeType.SelectedValue = 3
+        Raise(F.CmbChargeType, "OnKeyUp", New KeyEventArgs(Keys.Enter))
+        Return F
+    End Function
+
     <Fact>
     Public Sub DonationOperatorMasterListsAndAddsTheOperatorsOfItsGroup()
         company_code = "1" : DonationCentreCode = "1" : ReceiptNoPrefixCode = "10"
@@ -49,19 +66,8 @@ Public Class NewInstallationTests
 
     <Fact>
     Public Sub AdmissionAndBillingBillsTheAdmittedPatientTheSeedsChargePartlyInCashPartlyToTheCorporate()
-        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[EYE PATIENT ADMISSION PRINTER]", {"PRINTER", "NIPRN"})
-        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[BILLING RECEIPT PRINTER]", {"PRINTER", "NIPRN"})
         Dim MrNo As String = Admitted("")
-        SignIn()
-        Using Answer(Of AdmissionMrNoEntering)(Sub(D)
-                                                   D.TxtMRNo.Text = MrNo
-                                                   D.BtnOk.PerformClick()
-                                               End Sub)
-            Forms.MDIEHMS.TSMSINewAdmission.PerformClick()
-        End Using
-        Dim F As AdmissionAndBilling = Forms.AdmissionAndBilling
-        F.CmbChargeType.SelectedValue = 3
-        Raise(F.CmbChargeType, "OnKeyUp", New KeyEventArgs(Keys.Enter))
+        Dim F As AdmissionAndBilling = Billing(MrNo)
         F.CmbPaymentMode.SelectedValue = "PC008"
         WithIdle(Sub()
                      Using Mix = Answer(Of MixPaymentMode)(Sub(M)
@@ -85,19 +91,8 @@ Public Class NewInstallationTests
 
     <Fact>
     Public Sub AdmissionAndBillingSavesAFreeBillWithNoSubsidyHead()
-        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[EYE PATIENT ADMISSION PRINTER]", {"PRINTER", "NIPRN"})
-        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[BILLING RECEIPT PRINTER]", {"PRINTER", "NIPRN"})
         Dim MrNo As String = Admitted("")
-        SignIn()
-        Using Answer(Of AdmissionMrNoEntering)(Sub(D)
-                                                   D.TxtMRNo.Text = MrNo
-                                                   D.BtnOk.PerformClick()
-                                               End Sub)
-            Forms.MDIEHMS.TSMSINewAdmission.PerformClick()
-        End Using
-        Dim F As AdmissionAndBilling = Forms.AdmissionAndBilling
-        F.CmbChargeType.SelectedValue = 3
-        Raise(F.CmbChargeType, "OnKeyUp", New KeyEventArgs(Keys.Enter))
+        Dim F As AdmissionAndBilling = Billing(MrNo)
         Pick(F.CmbPaymentType, "FREE")
         F.CmbAuthority.SelectedValue = 1
         F.ChkWithoutAadhar.Checked = True
