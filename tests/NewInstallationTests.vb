@@ -30,6 +30,23 @@ Public Class NewInstallationTests
         Return "NI" & Tag
     End Function
 
+    ''' <summary>Admission and Billing of the admitted patient opened from MDIEHMS, with the seed's bed charge put in its grid.</summary>
+    Private Function Billing(ByVal MrNo As String) As AdmissionAndBilling
+        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[EYE PATIENT ADMISSION PRINTER]", {"PRINTER", "NIPRN"})
+        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[BILLING RECEIPT PRINTER]", {"PRINTER", "NIPRN"})
+        SignIn()
+        Using Answer(Of AdmissionMrNoEntering)(Sub(D)
+                                                   D.TxtMRNo.Text = MrNo
+                                                   D.BtnOk.PerformClick()
+                                               End Sub)
+            Forms.MDIEHMS.TSMSINewAdmission.PerformClick()
+        End Using
+        Dim F As AdmissionAndBilling = Forms.AdmissionAndBilling
+        F.CmbChargeType.SelectedValue = 3
+        Raise(F.CmbChargeType, "OnKeyUp", New KeyEventArgs(Keys.Enter))
+        Return F
+    End Function
+
     <Fact>
     Public Sub DonationOperatorMasterListsAndAddsTheOperatorsOfItsGroup()
         company_code = "1" : DonationCentreCode = "1" : ReceiptNoPrefixCode = "10"
@@ -49,19 +66,8 @@ Public Class NewInstallationTests
 
     <Fact>
     Public Sub AdmissionAndBillingBillsTheAdmittedPatientTheSeedsChargePartlyInCashPartlyToTheCorporate()
-        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[EYE PATIENT ADMISSION PRINTER]", {"PRINTER", "NIPRN"})
-        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[BILLING RECEIPT PRINTER]", {"PRINTER", "NIPRN"})
         Dim MrNo As String = Admitted("")
-        SignIn()
-        Using Answer(Of AdmissionMrNoEntering)(Sub(D)
-                                                   D.TxtMRNo.Text = MrNo
-                                                   D.BtnOk.PerformClick()
-                                               End Sub)
-            Forms.MDIEHMS.TSMSINewAdmission.PerformClick()
-        End Using
-        Dim F As AdmissionAndBilling = Forms.AdmissionAndBilling
-        F.CmbChargeType.SelectedValue = 3
-        Raise(F.CmbChargeType, "OnKeyUp", New KeyEventArgs(Keys.Enter))
+        Dim F As AdmissionAndBilling = Billing(MrNo)
         F.CmbPaymentMode.SelectedValue = "PC008"
         WithIdle(Sub()
                      Using Mix = Answer(Of MixPaymentMode)(Sub(M)
@@ -81,6 +87,20 @@ Public Class NewInstallationTests
         Assert.Equal("BED CHARGE|500|PC008", Scalar(ConSNC, "SELECT T.CHARGE_TYPE+'|'+CAST(CAST(C.AMOUNT AS INT) AS VARCHAR)+'|'+C.PAYMENT_MODE FROM CASH_DETAIL_MASTER C,CHARGE_TYPE_MASTER T WHERE T.CODE=C.CHARGE_TYPE_CODE AND C.MR_NO='" & MrNo & "'"))
         Assert.Equal("PC001|200|PC006|300|CP001", Scalar(ConSNC, "SELECT M.FIRST_PAYMENT_MODE+'|'+CAST(CAST(M.FIRST_MODE_AMOUNT AS INT) AS VARCHAR)+'|'+M.SECOND_PAYMENT_MODE+'|'+CAST(CAST(M.SECOND_MODE_AMOUNT AS INT) AS VARCHAR)+'|'+C.CORPORATE_CODE " &
             "FROM MIX_PAYMENT_MODE_DETAIL M,CORPORATE_PAYMENT_DETAIL C WHERE C.RECEIPT_NO=M.RECEIPT_NO AND M.MR_NO='" & MrNo & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub AdmissionAndBillingSavesAFreeBillWithNoSubsidyHead()
+        Dim MrNo As String = Admitted("")
+        Dim F As AdmissionAndBilling = Billing(MrNo)
+        Pick(F.CmbPaymentType, "FREE")
+        F.CmbAuthority.SelectedValue = 1
+        F.ChkWithoutAadhar.Checked = True
+        Using Answer(Of AdmissionMrNoEntering)(Sub(D) D.BtnClose.PerformClick())
+            F.BtnSave.PerformClick()
+        End Using
+        F.Close()
+        Assert.Equal("CATC002|500|0|1", Scalar(ConSNC, "SELECT CATEGORY_CODE+'|'+CAST(CAST(TOTAL_AMOUNT AS INT) AS VARCHAR)+'|'+CAST(SUBSIDY_HEAD AS VARCHAR)+'|'+CAST(AUTHORITY_CODE AS VARCHAR) FROM CASH_PAYMENT_DETAIL WHERE MR_NO='" & MrNo & "'"))
     End Sub
 
     <Fact>
