@@ -223,6 +223,17 @@ Public Module Module1
         ExcelPrg.Quit()
     End Sub
 
+    ''' <summary>
+    ''' Mono's preview draws a page on its paper standing upright, so in a preview a landscape page is
+    ''' its paper turned. Printing is left as it is.
+    ''' </summary>
+    Public Sub TurnLandscapePaperInPreview(ByVal document As Printing.PrintDocument, ByVal e As Printing.QueryPageSettingsEventArgs)
+        If document.PrintController.IsPreview And e.PageSettings.Landscape Then
+            e.PageSettings.PaperSize = New Printing.PaperSize(e.PageSettings.PaperSize.PaperName, e.PageSettings.PaperSize.Height, e.PageSettings.PaperSize.Width)
+            e.PageSettings.Landscape = False
+        End If
+    End Sub
+
     ''' <summary>The amount in words for receipts, in the Indian system: "Rs. One Lakh Twenty Only"; a report's negative net: "Rs. Minus Four Hundred Only".</summary>
     Public Function AmtInWord(ByVal Amount As Decimal) As String
         Dim Rupees As Long = Math.Truncate(Math.Abs(Amount))

@@ -256,8 +256,7 @@ Public Class SubsidyFreeReport
 	End Sub
 
 	Private Sub PrintDocument1_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintDocument1.QueryPageSettings
-		' Mono's preview draws a page on its paper standing upright, so the preview's landscape page is the paper turned
-		If PrintDocument1.PrintController.IsPreview Then e.PageSettings.PaperSize = New Printing.PaperSize(e.PageSettings.PaperSize.PaperName, e.PageSettings.PaperSize.Height, e.PageSettings.PaperSize.Width) : e.PageSettings.Landscape = False
+		TurnLandscapePaperInPreview(PrintDocument1, e)
 	End Sub
 
 	Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
