@@ -98,10 +98,7 @@ Public Class PrinterTests
     <Fact>
     Public Sub SubsidyFreeReportPreviewsItsLandscapePage()
         Forms.MDIEHMS.Show()
-        Forms.LoginForm.Show()
-        Forms.LoginForm.CmbUserName.SelectedValue = "1"
-        Forms.LoginForm.TxtPassword.Text = "admin"
-        Forms.LoginForm.BtnLogin.PerformClick()
+        SignIn()
         Forms.MDIEHMS.TSMSubsidyFreeReport.PerformClick()
         Dim F As SubsidyFreeReport = Forms.MDIEHMS.ActiveMdiChild
         F.BtnGenerateReport.PerformClick()
@@ -110,12 +107,17 @@ Public Class PrinterTests
         F.Close()
     End Sub
 
-    ''' <summary>The Billing Cash Report of the day, as EHMSADMIN opens it from MDIEHMS and generates it.</summary>
-    Private Function BillingCashReportOf(ByVal day As Date) As BillingCashReport
+    ''' <summary>Signs in as EHMSADMIN.</summary>
+    Private Sub SignIn()
         Forms.LoginForm.Show()
         Forms.LoginForm.CmbUserName.SelectedValue = "1"
         Forms.LoginForm.TxtPassword.Text = "admin"
         Forms.LoginForm.BtnLogin.PerformClick()
+    End Sub
+
+    ''' <summary>The Billing Cash Report of the day, as EHMSADMIN opens it from MDIEHMS and generates it.</summary>
+    Private Function BillingCashReportOf(ByVal day As Date) As BillingCashReport
+        SignIn()
         Forms.MDIEHMS.Show()
         Forms.MDIEHMS.ToolStripMenuItem1.PerformClick()
         Dim F As BillingCashReport = Forms.MDIEHMS.ActiveMdiChild
@@ -127,9 +129,7 @@ Public Class PrinterTests
     <Fact>
     Public Sub BillingCashReportPreviewsItsPageAfterAPrint()
         Dim F As BillingCashReport = BillingCashReportOf(#5/1/2048#)
-        Using Answer(Of Form)(Sub(D) D.AcceptButton.PerformClick())
-            F.BtnPrint.PerformClick()
-        End Using
+        PrintedJob(Sub() F.BtnPrint.PerformClick())
         Assert.Equal(1, PreviewPages(Sub() F.BtnPrintPreview.PerformClick()).Length)
         F.Close()
     End Sub
