@@ -47,6 +47,40 @@ Public Class NewInstallationTests
         Return F
     End Function
 
+    ''' <summary>The admitted patient's bed charge saved through Admission and Billing as a FREE bill; returns his MR No.</summary>
+    Private Function FreeBill() As String
+        Dim MrNo As String = Admitted("")
+        Dim F As AdmissionAndBilling = Billing(MrNo)
+        Pick(F.CmbPaymentType, "FREE")
+        F.CmbAuthority.SelectedValue = 1
+        F.ChkWithoutAadhar.Checked = True
+        Using Answer(Of AdmissionMrNoEntering)(Sub(D) D.BtnClose.PerformClick())
+            F.BtnSave.PerformClick()
+        End Using
+        F.Close()
+        Return MrNo
+    End Function
+
+    ''' <summary>New Pt's Registration opened from MDIEHMS, the GENERAL category and the patient type and block given picked.</summary>
+    Private Function Registration(ByVal type As String, ByVal block As String) As NewPtsRegistration
+        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[EYE PATIENT REGISTRATION PRINTER]", {"PRINTER", "NIPRN"})
+        SignIn()
+        Forms.MDIEHMS.TSMNewPtsReg.PerformClick()
+        Dim F As NewPtsRegistration = Forms.NewPtsRegistration
+        Pick(F.CmbPatientCategory, "GENERAL") : Pick(F.CmbPatientType, type) : Pick(F.CmbBlock, block)
+        Return F
+    End Function
+
+    ''' <summary>The patient named typed into the registration, saved, and the form closed.</summary>
+    Private Sub Register(ByVal F As NewPtsRegistration, ByVal name As String)
+        F.CmbIDProof.SelectedValue = 1
+        F.TxtPatientName.Text = name : F.TxtNOK.Text = "S/O KIN"
+        F.DTPDOB.Value = Today.AddYears(-40)
+        F.TxtDoor.Text = "12" : F.TxtLocality.Text = "MAIN ROAD" : F.TxtTaluck.Text = "TOWN"
+        Answering(DialogResult.OK, Sub() F.BtnSave.PerformClick())
+        F.Close()
+    End Sub
+
     <Fact>
     Public Sub DonationOperatorMasterListsAndAddsTheOperatorsOfItsGroup()
         company_code = "1" : DonationCentreCode = "1" : ReceiptNoPrefixCode = "10"
@@ -91,15 +125,7 @@ Public Class NewInstallationTests
 
     <Fact>
     Public Sub AdmissionAndBillingSavesAFreeBillWithNoSubsidyHead()
-        Dim MrNo As String = Admitted("")
-        Dim F As AdmissionAndBilling = Billing(MrNo)
-        Pick(F.CmbPaymentType, "FREE")
-        F.CmbAuthority.SelectedValue = 1
-        F.ChkWithoutAadhar.Checked = True
-        Using Answer(Of AdmissionMrNoEntering)(Sub(D) D.BtnClose.PerformClick())
-            F.BtnSave.PerformClick()
-        End Using
-        F.Close()
+        Dim MrNo As String = FreeBill()
         Assert.Equal("CATC002|500|0|1", Scalar(ConSNC, "SELECT CATEGORY_CODE+'|'+CAST(CAST(TOTAL_AMOUNT AS INT) AS VARCHAR)+'|'+CAST(SUBSIDY_HEAD AS VARCHAR)+'|'+CAST(AUTHORITY_CODE AS VARCHAR) FROM CASH_PAYMENT_DETAIL WHERE MR_NO='" & MrNo & "'"))
     End Sub
 
@@ -123,11 +149,7 @@ Public Class NewInstallationTests
 
     <Fact>
     Public Sub RegistrationInTheProjectBlockRecordsTheVillageOfTheProject()
-        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[EYE PATIENT REGISTRATION PRINTER]", {"PRINTER", "NIPRN"})
-        SignIn()
-        Forms.MDIEHMS.TSMNewPtsReg.PerformClick()
-        Dim F As NewPtsRegistration = Forms.NewPtsRegistration
-        Pick(F.CmbPatientCategory, "GENERAL") : Pick(F.CmbPatientType, "GENERAL") : Pick(F.CmbBlock, "PROJECT BLOCK")
+        Dim F As NewPtsRegistration = Registration("GENERAL", "PROJECT BLOCK")
         WithIdle(Sub()
                      Using Answer(Of ProjectDetail)(Sub(P)
                                                         P.CmbVillage.SelectedIndex = 0
@@ -136,12 +158,35 @@ Public Class NewInstallationTests
                          Raise(F.CmbBlock, "OnLeave", EventArgs.Empty)
                      End Using
                  End Sub)
-        F.CmbIDProof.SelectedValue = 1
-        F.TxtPatientName.Text = "NI PROJECT " & Tag : F.TxtNOK.Text = "S/O KIN"
-        F.DTPDOB.Value = Today.AddYears(-40)
-        F.TxtDoor.Text = "12" : F.TxtLocality.Text = "MAIN ROAD" : F.TxtTaluck.Text = "TOWN"
-        Answering(DialogResult.OK, Sub() F.BtnSave.PerformClick())
+        Register(F, "NI PROJECT " & Tag)
         Assert.Equal("VL001|PR001", Scalar(ConSNC, "SELECT D.VILLAGE_CODE+'|'+D.PROJECT_CODE FROM PROJECT_DETAIL_MASTER D,PATIENT_REGISTRATION_MASTER P WHERE D.MR_NO=P.MR_NO AND P.PATIENT_NAME='NI PROJECT " & Tag & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub BillCategorywiseReportListsTheFreeBillUnderAllAndUnderFree()
+        Dim MrNo As String = FreeBill()
+        Forms.MDIEHMS.ToolStripMenuItem6.PerformClick()
+        Dim F As BillCategorywiseReport = Forms.BillCategorywiseReport
+        Dim Modes = Function(type As String)
+                        Pick(F.CmbPaymentType, type)
+                        F.BtnGenerateReport.PerformClick()
+                        Return F.DataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(R) R.Cells("MR_NO").Value.ToString = MrNo).Select(Function(R) R.Cells("PAYMENT_MODE").Value.ToString).ToArray
+                    End Function
+        Assert.Equal({"FREE"}, Modes("--- ALL ---"))
+        Assert.Equal({"FREE"}, Modes("FREE"))
+        Assert.Equal(-1, F.CmbPaymentMode.FindStringExact("FREE"))
+        F.RdbRefundDetail.Checked = True
+        Assert.Equal(-1, F.CmbPaymentMode.FindStringExact("FREE"))
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AdmissionAndBillingShowsTheCampCodeOfAPatientRegisteredAtTheSeedsCamp()
+        Dim R As NewPtsRegistration = Registration("CAMP", "HOME BLOCK")
+        R.BtnOk.PerformClick()
+        Register(R, "NI CAMP " & Tag)
+        Dim F As AdmissionAndBilling = Billing(Scalar(ConSNC, "SELECT MR_NO FROM PATIENT_REGISTRATION_MASTER WHERE PATIENT_NAME='NI CAMP " & Tag & "'"))
+        Assert.Equal("CMP001", F.DGVPatientDetail.Rows(0).Cells("ColCampCode").Value)
         F.Close()
     End Sub
 End Class
