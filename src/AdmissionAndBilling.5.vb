@@ -150,8 +150,9 @@ Partial Public Class AdmissionAndBilling
     End Sub
 
     Private Sub CmbAdmittedfor_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CmbAdmittedfor.KeyDown
-        ' Enter runs the same check as leaving the box, without moving focus.
-        If e.KeyCode = Keys.Enter Then CmbAdmittedfor_Leave(New Object, New EventArgs)
+        ' Enter runs the same check as leaving the box, without moving focus. Its key press is
+        ' suppressed: under Mono a character reaching the box's text drops the picked diagnosis.
+        If e.KeyCode = Keys.Enter Then e.SuppressKeyPress = True : CmbAdmittedfor_Leave(New Object, New EventArgs)
     End Sub
 
     Private Sub Label7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label7.Click
