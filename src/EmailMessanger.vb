@@ -41,6 +41,11 @@ Public Class EmailMessanger
         End If
         Dim DS As New DataSet
         DA.Fill(DS, "RECORDS")
+        ' Typing into the rows that Mono's grid adds leaves it editing a new row, and a new binding
+        ' then keeps the grid's last row without the bound columns: the grid is unbound and that
+        ' edit cancelled first.
+        DataGridView1.DataSource = Nothing
+        DataGridView1.CancelEdit()
         DataGridView1.DataSource = DS.Tables("RECORDS")
         DS = Nothing
         DA = Nothing

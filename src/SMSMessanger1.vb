@@ -435,6 +435,11 @@ Sucess:
             Dim DS_REPRT_M As New DataSet
 
             ADP_REPORT_M.Fill(DS_REPRT_M, "REPORT")
+            ' Typing into the rows that Mono's grid adds leaves it editing a new row, and a new
+            ' binding then keeps the grid's last row without the bound columns: the grid is unbound
+            ' and that edit cancelled first.
+            DGVContact.DataSource = Nothing
+            DGVContact.CancelEdit()
             DGVContact.DataSource = DS_REPRT_M.Tables("REPORT")
             DS_REPRT_M = Nothing
             ADP_REPORT_M = Nothing

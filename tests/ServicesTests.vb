@@ -96,6 +96,31 @@ Public Class ServicesTests
         F.Close()
     End Sub
     <Fact>
+    Public Sub EmailMessangerListsAnotherMembershipAfterAValueTypedIntoAManualRow()
+        Dim Tag = Guid.NewGuid.ToString("N").Substring(0, 8)
+        Exec(ConSydaraBen, "INSERT INTO MEMBER_DETAIL (MEMBER_NAME_TITLE,MEMBER_NAME,MEMBER_SURNAME,MEMBERSHIP_CATEGORY_CODE,EMAIL_ID) VALUES ('Mr.','Typed','Tester',1,'t" & Tag & "@example.org')")
+        Dim Forms = Global.ITDepartment.My.MyProject.Forms
+        Forms.MDIEmailSmsSystem.Show()
+        Forms.MDIEmailSmsSystem.TSMEmailMessanger.Enabled = True
+        Forms.MDIEmailSmsSystem.TSMEmailMessanger.PerformClick()
+        Dim F As EmailMessanger = Forms.EmailMessanger
+        WaitFor(Function() F.CmbMembership.Items.Count > 0)
+        Pick(F.CmbMembership, "GENERAL")
+        ' Enter Detail Manualy, a click into the new row (Mono's grid adds rows), then a value typed
+        ' into the first of them, its edit still open.
+        F.DeleteRows()
+        Dim G = F.DataGridView1
+        G.CurrentCell = G.Rows(0).Cells("EMAIL_ID")
+        G.CurrentCell = G.Rows(0).Cells("EMAIL_ID")
+        G.BeginEdit(True)
+        G.EditingControl.Text = "typed@example.org"
+
+        Pick(F.CmbMembership, "--ALL--")
+        Assert.Contains("t" & Tag & "@example.org", G.Rows.Cast(Of DataGridViewRow).Select(Function(R) Convert.ToString(R.Cells("EMAIL_ID").Value)))
+        Assert.Equal(Scalar(ConSydaraBen, "SELECT COUNT(*) FROM MEMBER_DETAIL M,GROUP_MASTER G WHERE M.EMAIL_ID<>'' AND M.MEMBERSHIP_CATEGORY_CODE=G.GROUP_CODE").ToString, F.TotalEmail.Text)
+        F.Close()
+    End Sub
+    <Fact>
     Public Sub BackupFromTheEmailAndSmsWindowWritesTheDatabaseToTheChosenFolder()
         Dim Folder = "E:\TestBackup" & Guid.NewGuid.ToString("N").Substring(0, 8)
         Dim Forms = Global.ITDepartment.My.MyProject.Forms
