@@ -4,6 +4,11 @@ Public Class GlassAmountMaster
     Private DT As New DataTable
 
     Private Sub GlassAmountMaster_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Mono's grid, bound to a table, adds the table's new row when its current cell enters the
+        ' grid's own new row, then cancels it or adds a second one as the cell moves on (a typed row
+        ' was lost or ended the program, an empty one was saved), so new records are typed into an
+        ' empty row of the table instead.
+        DataGridView1.AllowUserToAddRows = False
         SQL = "SELECT GLASS_NAME FROM GLASS_MASTER WHERE ACTIVE='Y'"
         DSGlobalRowsLoad(ConOptical)
         ' This text must match the literal tested before filtering, or "all" would be sent as a
@@ -35,6 +40,14 @@ Public Class GlassAmountMaster
         End Try
     End Sub
 
+    Private Sub DataGridView1_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellEndEdit
+        ' The empty last row, once typed into, is a new record for Save, and a new empty row follows it.
+        If e.RowIndex < DT.DefaultView.Count - 1 Then Exit Sub
+        DT.DefaultView(e.RowIndex).Row.AcceptChanges()
+        DT.DefaultView(e.RowIndex).Row.SetAdded()
+        DT.Rows.Add().AcceptChanges()
+    End Sub
+
     Private Sub GlassAmountMaster_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         Me.WindowState = FormWindowState.Maximized
     End Sub
@@ -55,6 +68,9 @@ Public Class GlassAmountMaster
         ADP.Fill(DT)
         DataGridView1.DataSource = DT
         LblTotalRecord.Text = "Total Records : " & DT.Rows.Count
+        ' The empty row to type a new record into (see Load), unchanged, so Save sends it only once
+        ' typed into.
+        DT.Rows.Add().AcceptChanges()
         ' These names must match the query's columns, or the lookup fails at run time.
         DataGridView1.Columns("SNO").Width = 40
         DataGridView1.Columns("GLASS_TYPE").Width = 150

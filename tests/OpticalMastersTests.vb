@@ -28,6 +28,15 @@ Public Class OpticalMastersTests
         Return F.Controls.Find(name, True)(0)
     End Function
 
+    ''' <summary>Types the values into the grid's last row from its first cell on, with a Tab after each (an empty value only tabs on).</summary>
+    Private Sub TypeRow(ByVal grid As DataGridView, ByVal ParamArray values() As String)
+        grid.CurrentCell = grid.Rows(grid.Rows.Count - 1).Cells(0)
+        For Each V As String In values
+            If V <> "" Then grid.BeginEdit(True) : grid.EditingControl.Text = V
+            GetType(DataGridView).GetMethod("ProcessDialogKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {Keys.Tab})
+        Next
+    End Sub
+
     Private Function Listed(ByVal grid As DataGridView, ByVal col As String) As String()
         Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) R.Cells(col).Value.ToString.Trim).ToArray
     End Function
@@ -118,5 +127,27 @@ Public Class OpticalMastersTests
         Answering(DialogResult.Yes, Sub() F.BtnSave.PerformClick())
         Assert.Equal("100.00|130.00", Scalar(ConOptical, "SELECT CAST((SELECT SPH_UNIFOCAL_AMOUNT FROM SPHCYL_MASTER WHERE SNO=" & Sno & ") AS VARCHAR)+'|'+CAST((SELECT SPH_UNIFOCAL_AMOUNT FROM SPHCYL_MASTER WHERE SNO=" & Sno + 1 & ") AS VARCHAR)"))
         F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub GlassAmountMasterSavesRowsTypedIntoItsGridForGlassPrescription()
+        Dim Sno As Integer = CInt(Scalar(ConOptical, "SELECT COALESCE(MAX(SNO),0) FROM SPHCYL_MASTER")) + 1
+        Exec(ConOptical, "INSERT INTO GLASS_MASTER(GLASS_CODE,GLASS_NAME,TAX_PERCENTAGE,HSNCODE,ACTIVE) VALUES('N" & Tag & "','T9 NEW " & Tag & "',0,'','Y')")
+        Dim F As GlassAmountMaster = Open("TSMGLASSAMOUNTMASTER")
+        ' A row typed while the type has none, then one typed with the saved row shown.
+        For Each Sph As String In {"-9.75", "-9.50"}
+            F.CmbGlassType.SelectedIndex = 0
+            F.CmbGlassType.SelectedItem = "T9 NEW " & Tag
+            TypeRow(F.DataGridView1, CStr(Sno), "T9 NEW " & Tag, Sph, "", "", "150", "", "", "", "", "", "Y")
+            Answering(DialogResult.Yes, Sub() F.BtnSave.PerformClick())
+            Sno += 1
+        Next
+        Assert.Equal(2, CInt(Scalar(ConOptical, "SELECT COUNT(*) FROM SPHCYL_MASTER WHERE GLASS_TYPE='T9 NEW " & Tag & "' AND SPH_NO IN ('-9.75','-9.50') AND SPH_UNIFOCAL_AMOUNT=150")))
+        F.Close()
+        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[GLASS PRESCRIPTION PRINTER]", {"PRINTER", "T9PRN"})
+        Dim P As GlassPrescription = Open("TSMGlassPrescription")
+        Assert.Contains("-9.75", P.CmbDRESph.Items.Cast(Of String))
+        Assert.Contains("-9.50", P.CmbDRESph.Items.Cast(Of String))
+        P.Close()
     End Sub
 End Class
