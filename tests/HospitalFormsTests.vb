@@ -312,36 +312,4 @@ Public Class HospitalFormsTests
         Assert.Contains("Net Charge : Rs.     250", Slip)
         Frm.Dispose()
     End Sub
-
-    <Fact>
-    Public Sub AdmissionAndBillingSavesTheDiagnosisPickedFromItsListAndEntered()
-        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[EYE PATIENT ADMISSION PRINTER]", {"PRINTER", "T6PRN"})
-        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[BILLING RECEIPT PRINTER]", {"PRINTER", "T6PRN"})
-        Dim MrNo As String = "T6" & Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
-        Patient(MrNo, "T6 PICKED")
-        Forms.LoginForm.Show()
-        Forms.LoginForm.CmbUserName.SelectedValue = "1" : Forms.LoginForm.TxtPassword.Text = "admin"
-        Forms.LoginForm.BtnLogin.PerformClick()
-        Using Answer(Of AdmissionMrNoEntering)(Sub(D)
-                                                   D.TxtMRNo.Text = MrNo
-                                                   D.BtnOk.PerformClick()
-                                               End Sub)
-            Forms.MDIEHMS.TSMSINewAdmission.PerformClick()
-        End Using
-        Dim F As AdmissionAndBilling = Forms.AdmissionAndBilling
-        ' A click in the list sets the index; Enter comes to the box as Mono's loop hands it: the key, then its character.
-        Pick(F.CmbAdmittedfor, "SPECTACLES DISPENSED")
-        For Each Msg As Integer In {&H100, &H102}
-            GetType(ComboBox).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.CmbAdmittedfor, {Message.Create(F.CmbAdmittedfor.Handle, Msg, New IntPtr(13), IntPtr.Zero)})
-        Next
-        Pick(F.CmbEye, "RE") : Pick(F.CmbRoomType, "GENERAL")
-        GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.CmbRoomType, {EventArgs.Empty})
-        F.CmbRoomNo.SelectedIndex = 0
-        F.CmbIDProof.SelectedValue = 3 : F.TxtIDNo.Text = "123456789012"
-        Using Answer(Of AdmissionMrNoEntering)(Sub(D) D.BtnClose.PerformClick())
-            F.BtnSave.PerformClick()
-        End Using
-        Assert.Equal("95.31|RE|GENERAL", TestDb.Scalar(ConSNC, "SELECT SURGERY_CODE+'|'+EYE+'|'+ROOM_TYPE FROM IP_ADMISSION WHERE MR_NO='" & MrNo & "'"))
-        F.Close()
-    End Sub
 End Class

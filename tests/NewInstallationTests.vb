@@ -189,4 +189,25 @@ Public Class NewInstallationTests
         Assert.Equal("CMP001", F.DGVPatientDetail.Rows(0).Cells("ColCampCode").Value)
         F.Close()
     End Sub
+
+    <Fact>
+    Public Sub AdmissionAndBillingSavesTheDiagnosisPickedFromItsListAndEntered()
+        Register(Registration("GENERAL", "HOME BLOCK"), "NI PICKED " & Tag)
+        Dim MrNo As String = Scalar(ConSNC, "SELECT MR_NO FROM PATIENT_REGISTRATION_MASTER WHERE PATIENT_NAME='NI PICKED " & Tag & "'")
+        Dim F As AdmissionAndBilling = Billing(MrNo)
+        ' A click in the list sets the index; Enter comes to the box as Mono's loop hands it: the key, then its character.
+        Pick(F.CmbAdmittedfor, "SPECTACLES DISPENSED")
+        For Each Msg As Integer In {&H100, &H102}
+            GetType(ComboBox).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.CmbAdmittedfor, {Message.Create(F.CmbAdmittedfor.Handle, Msg, New IntPtr(13), IntPtr.Zero)})
+        Next
+        Pick(F.CmbEye, "RE") : Pick(F.CmbRoomType, "GENERAL")
+        Raise(F.CmbRoomType, "OnLeave", EventArgs.Empty)
+        F.CmbRoomNo.SelectedIndex = 0
+        F.CmbIDProof.SelectedValue = 3 : F.TxtIDNo.Text = "123456789012"
+        Using Answer(Of AdmissionMrNoEntering)(Sub(D) D.BtnClose.PerformClick())
+            F.BtnSave.PerformClick()
+        End Using
+        Assert.Equal("95.31|RE|GENERAL", Scalar(ConSNC, "SELECT SURGERY_CODE+'|'+EYE+'|'+ROOM_TYPE FROM IP_ADMISSION WHERE MR_NO='" & MrNo & "'"))
+        F.Close()
+    End Sub
 End Class
