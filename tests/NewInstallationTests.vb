@@ -209,5 +209,7 @@ Public Class NewInstallationTests
         End Using
         Assert.Equal("95.31|RE|GENERAL", Scalar(ConSNC, "SELECT SURGERY_CODE+'|'+EYE+'|'+ROOM_TYPE FROM IP_ADMISSION WHERE MR_NO='" & MrNo & "'"))
         F.Close()
+        ' The seed's room is free again for the room transfer.
+        Exec(ConSNC, "UPDATE CURRENT_ROOM_STATUS SET OCCUPY_FLAG_CODE='OFC003',MR_NO=NULL WHERE MR_NO='" & MrNo & "'")
     End Sub
 End Class
