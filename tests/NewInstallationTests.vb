@@ -8,20 +8,6 @@ Public Class NewInstallationTests
         EnableMainWindows()
     End Sub
 
-    ''' <summary>Raises a control's event as the user's action does (its handlers are private).</summary>
-    Private Sub Raise(ByVal ctl As Control, ByVal onEvent As String, ByVal e As EventArgs)
-        ctl.GetType.GetMethod(onEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType}, Nothing).Invoke(ctl, {e})
-    End Sub
-
-    ''' <summary>EHMSADMIN signs in on LoginForm and MDIEHMS is shown.</summary>
-    Private Sub SignIn()
-        Forms.LoginForm.Show()
-        Forms.LoginForm.CmbUserName.SelectedValue = "1"
-        Forms.LoginForm.TxtPassword.Text = "admin"
-        Forms.LoginForm.BtnLogin.PerformClick()
-        Forms.MDIEHMS.Show()
-    End Sub
-
     ''' <summary>A registered patient of the home block admitted (his IPA No. is his MR No.) to the room given; returns the MR No.</summary>
     Private Function Admitted(ByVal room As String) As String
         Exec(ConSNC, "INSERT INTO PATIENT_REGISTRATION_MASTER(MR_NO,PATIENT_NAME,NEXT_OF_KIN,DATE_OF_BIRTH,SEX,DOOR,TOWN_CITY,TALUK,DISTRICT,STATE) " &

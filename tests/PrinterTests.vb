@@ -97,7 +97,6 @@ Public Class PrinterTests
 
     <Fact>
     Public Sub SubsidyFreeReportPreviewsItsLandscapePage()
-        Forms.MDIEHMS.Show()
         SignIn()
         Forms.MDIEHMS.TSMSubsidyFreeReport.PerformClick()
         Dim F As SubsidyFreeReport = Forms.MDIEHMS.ActiveMdiChild
@@ -107,18 +106,9 @@ Public Class PrinterTests
         F.Close()
     End Sub
 
-    ''' <summary>Signs in as EHMSADMIN.</summary>
-    Private Sub SignIn()
-        Forms.LoginForm.Show()
-        Forms.LoginForm.CmbUserName.SelectedValue = "1"
-        Forms.LoginForm.TxtPassword.Text = "admin"
-        Forms.LoginForm.BtnLogin.PerformClick()
-    End Sub
-
     ''' <summary>The Billing Cash Report of the day, as EHMSADMIN opens it from MDIEHMS and generates it.</summary>
     Private Function BillingCashReportOf(ByVal day As Date) As BillingCashReport
         SignIn()
-        Forms.MDIEHMS.Show()
         Forms.MDIEHMS.ToolStripMenuItem1.PerformClick()
         Dim F As BillingCashReport = Forms.MDIEHMS.ActiveMdiChild
         F.DTP1.Value = day : F.DTP2.Value = day

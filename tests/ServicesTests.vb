@@ -11,6 +11,16 @@ Public Class ServicesTests
         Return IO.File.ReadAllLines(Path.Combine(Root, "stubs", file)).First(Function(L) L.StartsWith(name & "=")).Substring(name.Length + 1).Trim
     End Function
 
+    ''' <summary>Email Messanger opened from MDIEmailSmsSystem's menu, once its lists are filled.</summary>
+    Private Shared Function OpenEmailMessanger() As EmailMessanger
+        Dim Forms = Global.ITDepartment.My.MyProject.Forms
+        Forms.MDIEmailSmsSystem.Show()
+        Forms.MDIEmailSmsSystem.TSMEmailMessanger.Enabled = True
+        Forms.MDIEmailSmsSystem.TSMEmailMessanger.PerformClick()
+        WaitFor(Function() Forms.EmailMessanger.CmbEmailFrom.Items.Count > 0)
+        Return Forms.EmailMessanger
+    End Function
+
     <Fact>
     Public Sub SmsGoesOutThroughTheProxyAndItsStatusComesBack()
         Dim S = "SmsGateway/SmsGateway.conf"
@@ -76,12 +86,7 @@ Public Class ServicesTests
         For Each Name In {"Keep", "Drop"}
             Exec(ConSydaraBen, "INSERT INTO MEMBER_DETAIL (MEMBER_NAME_TITLE,MEMBER_NAME,MEMBER_SURNAME,MEMBERSHIP_CATEGORY_CODE,EMAIL_ID) VALUES ('Mr.','" & Name & Tag & "','Tester',1,'" & Name & Tag & "@example.org')")
         Next
-        Dim Forms = Global.ITDepartment.My.MyProject.Forms
-        Forms.MDIEmailSmsSystem.Show()
-        Forms.MDIEmailSmsSystem.TSMEmailMessanger.Enabled = True
-        Forms.MDIEmailSmsSystem.TSMEmailMessanger.PerformClick()
-        Dim F As EmailMessanger = Forms.EmailMessanger
-        WaitFor(Function() F.CmbEmailFrom.Items.Count > 0)
+        Dim F As EmailMessanger = OpenEmailMessanger()
         Pick(F.CmbMembership, "GENERAL")
         Dim Rows = F.DataGridView1.Rows.Count
         ClickRow(F.DataGridView1, "EMAIL_ID", "Drop" & Tag & "@example.org")
@@ -99,12 +104,7 @@ Public Class ServicesTests
     Public Sub EmailMessangerListsAnotherMembershipAfterAValueTypedIntoAManualRow()
         Dim Tag = Guid.NewGuid.ToString("N").Substring(0, 8)
         Exec(ConSydaraBen, "INSERT INTO MEMBER_DETAIL (MEMBER_NAME_TITLE,MEMBER_NAME,MEMBER_SURNAME,MEMBERSHIP_CATEGORY_CODE,EMAIL_ID) VALUES ('Mr.','Typed','Tester',1,'t" & Tag & "@example.org')")
-        Dim Forms = Global.ITDepartment.My.MyProject.Forms
-        Forms.MDIEmailSmsSystem.Show()
-        Forms.MDIEmailSmsSystem.TSMEmailMessanger.Enabled = True
-        Forms.MDIEmailSmsSystem.TSMEmailMessanger.PerformClick()
-        Dim F As EmailMessanger = Forms.EmailMessanger
-        WaitFor(Function() F.CmbMembership.Items.Count > 0)
+        Dim F As EmailMessanger = OpenEmailMessanger()
         Pick(F.CmbMembership, "GENERAL")
         ' Enter Detail Manualy, a click into the new row (Mono's grid adds rows), then a value typed
         ' into the first of them, its edit still open.

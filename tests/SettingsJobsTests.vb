@@ -27,11 +27,6 @@ Public Class SettingsJobsTests
         Users.SelectedIndex = Users.FindStringExact(name)
     End Sub
 
-    ''' <summary>Raises a control's event as the user's click does (its handlers are private).</summary>
-    Private Sub Raise(ByVal ctl As Control, ByVal onEvent As String, ByVal e As EventArgs)
-        ctl.GetType.GetMethod(onEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType}, Nothing).Invoke(ctl, {e})
-    End Sub
-
     ''' <summary>Logs out of OpticalMDI and signs the operator in through its Login item.</summary>
     Private Sub SignIn(ByVal M As OpticalMDI, ByVal name As String, ByVal password As String)
         M.TSMLogout.Enabled = True : M.TSMLogout.PerformClick()

@@ -89,6 +89,21 @@ Public Module TestDb
         Return Tm
     End Function
 
+    ''' <summary>Raises a control's event as the user's action does (its handlers are private).</summary>
+    Public Sub Raise(ByVal ctl As Control, ByVal onEvent As String, ByVal e As EventArgs)
+        ctl.GetType.GetMethod(onEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType}, Nothing).Invoke(ctl, {e})
+    End Sub
+
+    ''' <summary>EHMSADMIN signs in on LoginForm and MDIEHMS is shown.</summary>
+    Public Sub SignIn()
+        Dim Forms = Global.ITDepartment.My.MyProject.Forms
+        Forms.LoginForm.Show()
+        Forms.LoginForm.CmbUserName.SelectedValue = "1"
+        Forms.LoginForm.TxtPassword.Text = "admin"
+        Forms.LoginForm.BtnLogin.PerformClick()
+        Forms.MDIEHMS.Show()
+    End Sub
+
     Public Sub Pick(ByVal cmb As ComboBox, ByVal text As String)
         cmb.SelectedIndex = cmb.FindStringExact(text)
     End Sub
