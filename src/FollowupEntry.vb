@@ -730,6 +730,13 @@ Public Class FollowupEntry
             Exit Sub
         End If
     End Sub
+    ''' <summary>
+    ''' Mono's read-only grid takes Tab to the next cell without raising KeyDown unless Tab is an
+    ''' input key, so Tab is marked one here for DgvSurgery_KeyDown.
+    ''' </summary>
+    Private Sub DgvSurgery_PreviewKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.PreviewKeyDownEventArgs) Handles DgvSurgery.PreviewKeyDown
+        If e.KeyCode = Keys.Tab Then e.IsInputKey = True
+    End Sub
     Private Sub DgvCompDetail_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DgvCompDetail.KeyDown
         If e.KeyValue = Keys.Tab Then
             ChkGlass.Focus()

@@ -421,25 +421,27 @@ Public Class HospitalJobsTests
     <Fact>
     Public Sub FollowupEntryRefusesASecondFollowupOnTheSameDay()
         Patient("T96MR8", "T96 REVIEWED")
-        Exec(ConSNC, "DELETE FROM IP_ADMISSION WHERE IPA_NO='T96A8' DELETE FROM MEDICAL_RECORD_DTL WHERE MR_NO='T96MR8' DELETE FROM MR_FOLLOWUP_HDR WHERE MR_NO='T96MR8' " &
+        Exec(ConSNC, "DELETE FROM IP_ADMISSION WHERE IPA_NO='T96A8' DELETE FROM MEDICAL_RECORD_DTL WHERE MR_NO='T96MR8' DELETE FROM MR_FOLLOWUP_HDR WHERE MR_NO='T96MR8' DELETE FROM OT_SURGERY_HDR WHERE SURGERY_NO=9608 " &
             "DELETE FROM PATIENT_REGISTRATION_DETAIL WHERE MR_NO='T96MR8' DELETE FROM ICD_CODE_MASTER WHERE ICD_CODE='T96S' " &
             "INSERT INTO ICD_CODE_MASTER(ICD_CODE,ICD_TYPE_CODE,ICD_DESCRIPTION) VALUES('T96S','T','T96 PHACO') " &
             "INSERT INTO IP_ADMISSION(IPA_NO,MR_NO,ADMISSION_DATE,DISCHARGE_STATUS) VALUES('T96A8','T96MR8','2026-02-10','DIS') " &
             "INSERT INTO MEDICAL_RECORD_DTL(VISIT_DATE,MR_NO,IPA_NO,ICD_CODE,ICD_TYPE_CODE,EYE) VALUES('2026-02-11','T96MR8','T96A8','T96S','T','LE') " &
-            "INSERT INTO PATIENT_REGISTRATION_DETAIL(MR_NO,VISIT_DATE,CATEGORY_CODE) VALUES('T96MR8','" & Today.ToString("yyyy-MM-dd") & "','CATC001') " &
-            "INSERT INTO MR_FOLLOWUP_HDR(OPNO,MR_NO,IPA_NO,VISITDATE) VALUES('T96OP8','T96MR8','T96A8','" & Today.ToString("yyyy-MM-dd") & "')")
+            "INSERT INTO OT_SURGERY_HDR(SURGERY_NO,MR_NO,IPA_NO) VALUES(9608,'T96MR8','T96A8') " &
+            "INSERT INTO PATIENT_REGISTRATION_DETAIL(MR_NO,VISIT_DATE,CATEGORY_CODE) VALUES('T96MR8','" & Today.ToString("yyyy-MM-dd") & "','CATC001')")
         Dim F As FollowupEntry = Open(Forms.MDIEHMS.TsmFUPEntry)
         F.BtnNew.PerformClick()
-        F.TxtMrNo.Text = "T96MR8"
-        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.TxtMrNo, {New KeyPressEventArgs(ChrW(13))})
-        Assert.Equal("T96 REVIEWED", F.TxtName.Text)
-        Answering(DialogResult.OK, Sub() GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.DgvSurgery, {New KeyEventArgs(Keys.Tab)}))
-        Assert.Equal({"", "", False}, {F.TxtMrNo.Text, F.TxtName.Text, F.BtnSave.Enabled})
-        Exec(ConSNC, "DELETE FROM MR_FOLLOWUP_HDR WHERE MR_NO='T96MR8'")
-        F.TxtMrNo.Text = "T96MR8"
-        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.TxtMrNo, {New KeyPressEventArgs(ChrW(13))})
-        Answering(DialogResult.OK, Sub() GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.DgvSurgery, {New KeyEventArgs(Keys.Tab)}))
-        Assert.Equal({"T96MR8", "T96 REVIEWED", True}, {F.TxtMrNo.Text, F.TxtName.Text, F.BtnSave.Enabled})
+        For Entry As Integer = 1 To 2
+            F.TxtMrNo.Text = "T96MR8"
+            GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.TxtMrNo, {New KeyPressEventArgs(ChrW(13))})
+            Assert.Equal("T96 REVIEWED", F.TxtName.Text)
+            ' Tab comes to the grid as Mono's loop hands a key: PreProcessControlMessage, then the window unless that took it.
+            Dim M As Message = Message.Create(F.DgvSurgery.Handle, &H100, New IntPtr(Keys.Tab), IntPtr.Zero)
+            Answering(DialogResult.OK, Sub()
+                                           If F.DgvSurgery.PreProcessControlMessage(M) <> PreProcessControlState.MessageProcessed Then GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.DgvSurgery, {M})
+                                           F.BtnSave.PerformClick()
+                                       End Sub)
+        Next
+        Assert.Equal(1, CInt(Scalar(ConSNC, "SELECT COUNT(*) FROM MR_FOLLOWUP_HDR WHERE MR_NO='T96MR8'")))
         F.Close()
     End Sub
 
