@@ -79,7 +79,7 @@ Public Class HospitalJobsTests
         SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[PROXY IP]", {"Proxy", "127.0.0.1"})
         SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[PROXY PORT]", {"Proxy", "3128"})
         Dim F As NewPtsRegistration = Open(Forms.MDIEHMS.TSMNewPtsReg)
-        Pick(F.CmbPatientCategory, "GENERAL") : Pick(F.CmbPatientType, "GENERAL") : Pick(F.CmbBlock, "HOME BLOCK")
+        Pick(F.CmbPatientCategory, "FULL PAYMENT") : Pick(F.CmbPatientType, "GENERAL") : Pick(F.CmbBlock, "HOME BLOCK")
         F.CmbIDProof.SelectedValue = 1
         F.TxtPatientName.Text = Name : F.TxtNOK.Text = "T96 KIN"
         F.DTPDOB.Value = Today.AddYears(-60)
@@ -291,7 +291,7 @@ Public Class HospitalJobsTests
     End Sub
 
     <Theory>
-    <InlineData("GENERAL", "P", 100, "RECPT")>
+    <InlineData("FULL PAYMENT", "P", 100, "RECPT")>
     <InlineData("FREE", "F", 0, "HPA")>
     Public Sub NewRegistrationSavesThePatientWithTheCategorysNumberAndFee(ByVal category As String, ByVal prefix As String, ByVal fee As Integer, ByVal transaction As String)
         SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[EYE PATIENT REGISTRATION PRINTER]", {"PRINTER", "T96PRN"})
@@ -404,7 +404,7 @@ Public Class HospitalJobsTests
         SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[PROXY PORT]", {"Proxy", "3128"})
         Dim Name As String = "T96 ZERO " & Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
         Dim F As NewPtsRegistration = Open(Forms.MDIEHMS.TSMNewPtsReg)
-        Pick(F.CmbPatientCategory, "GENERAL") : Pick(F.CmbPatientType, "GENERAL") : Pick(F.CmbBlock, "HOME BLOCK")
+        Pick(F.CmbPatientCategory, "FULL PAYMENT") : Pick(F.CmbPatientType, "GENERAL") : Pick(F.CmbBlock, "HOME BLOCK")
         F.CmbIDProof.SelectedValue = 1
         F.TxtPatientName.Text = Name : F.TxtNOK.Text = "T96 KIN"
         F.DTPDOB.Value = Today.AddYears(-30)
@@ -488,7 +488,7 @@ Public Class HospitalJobsTests
             "INSERT INTO REFERRAL_MASTER(REFERRAL_CODE,REFERRAL_NAME) VALUES('T96RF','T96 CLINIC') INSERT INTO DOCTOR_MASTER(DOCTOR_CODE,DOCTOR_NAME,ACTIVE) VALUES('T96D','T96 DOCTOR','Y')")
         Dim Name As String = "T96 REFERRED " & Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
         Dim F As NewPtsRegistration = Open(Forms.MDIEHMS.TSMNewPtsReg)
-        Pick(F.CmbPatientCategory, "GENERAL") : Pick(F.CmbPatientType, "GENERAL") : Pick(F.CmbBlock, "HOME BLOCK")
+        Pick(F.CmbPatientCategory, "FULL PAYMENT") : Pick(F.CmbPatientType, "GENERAL") : Pick(F.CmbBlock, "HOME BLOCK")
         F.CmbIDProof.SelectedValue = 1
         F.RDBReferral.Checked = True
         F.TxtReferenceNo.Text = "T96REF1" : F.DTPReferDate.Value = #3/4/2026#

@@ -33,8 +33,9 @@ Public Class NewInstallationTests
         Return F
     End Function
 
-    ''' <summary>The admitted patient's bed charge saved through Admission and Billing as a FREE bill; returns his MR No.</summary>
-    Private Function FreeBill() As String
+    ''' <summary>The admitted patient's bed charge saved through Admission and Billing as a FREE bill; returns his MR No.
+    ''' With keep, the form is not closed, so his next bill is made in it.</summary>
+    Private Function FreeBill(Optional ByVal keep As Boolean = False) As String
         Dim MrNo As String = Admitted("")
         Dim F As AdmissionAndBilling = Billing(MrNo)
         Pick(F.CmbPaymentType, "FREE")
@@ -43,17 +44,17 @@ Public Class NewInstallationTests
         Using Answer(Of AdmissionMrNoEntering)(Sub(D) D.BtnClose.PerformClick())
             F.BtnSave.PerformClick()
         End Using
-        F.Close()
+        If Not keep Then F.Close()
         Return MrNo
     End Function
 
-    ''' <summary>New Pt's Registration opened from MDIEHMS, the GENERAL category and the patient type and block given picked.</summary>
+    ''' <summary>New Pt's Registration opened from MDIEHMS, the FULL PAYMENT category (CATC001) and the patient type and block given picked.</summary>
     Private Function Registration(ByVal type As String, ByVal block As String) As NewPtsRegistration
         SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[EYE PATIENT REGISTRATION PRINTER]", {"PRINTER", "NIPRN"})
         SignIn()
         Forms.MDIEHMS.TSMNewPtsReg.PerformClick()
         Dim F As NewPtsRegistration = Forms.NewPtsRegistration
-        Pick(F.CmbPatientCategory, "GENERAL") : Pick(F.CmbPatientType, type) : Pick(F.CmbBlock, block)
+        Pick(F.CmbPatientCategory, "FULL PAYMENT") : Pick(F.CmbPatientType, type) : Pick(F.CmbBlock, block)
         Return F
     End Function
 
@@ -113,6 +114,27 @@ Public Class NewInstallationTests
     Public Sub AdmissionAndBillingSavesAFreeBillWithNoSubsidyHead()
         Dim MrNo As String = FreeBill()
         Assert.Equal("CATC002|500|0|1", Scalar(ConSNC, "SELECT CATEGORY_CODE+'|'+CAST(CAST(TOTAL_AMOUNT AS INT) AS VARCHAR)+'|'+CAST(SUBSIDY_HEAD AS VARCHAR)+'|'+CAST(AUTHORITY_CODE AS VARCHAR) FROM CASH_PAYMENT_DETAIL WHERE MR_NO='" & MrNo & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub AdmissionAndBillingShowsThePayModeAgainAndBillsByCardAfterAFreeBill()
+        Dim MrNo As String = FreeBill(True)
+        Dim F As AdmissionAndBilling = Billing(MrNo)
+        Assert.True(F.CmbPaymentMode.Visible)
+        F.CmbPaymentMode.SelectedValue = "PC002"
+        WithIdle(Sub()
+                     Using Answer(Of CreditCardDetailMaster)(Sub(C)
+                                                                 C.TxtTransactionID.Text = "TID" & Tag
+                                                                 C.BtnOk.PerformClick()
+                                                             End Sub)
+                         Raise(F.CmbPaymentMode, "OnLeave", EventArgs.Empty)
+                     End Using
+                 End Sub)
+        Using Answer(Of AdmissionMrNoEntering)(Sub(D) D.BtnClose.PerformClick())
+            F.BtnSave.PerformClick()
+        End Using
+        Assert.Equal("TID" & Tag, Scalar(ConSNC, "SELECT TID FROM CREDIT_CARD_PAYMENT_DETAIL WHERE MR_NO='" & MrNo & "'"))
+        F.Close()
     End Sub
 
     <Fact>
