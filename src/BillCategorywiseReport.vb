@@ -137,13 +137,13 @@ Public Class BillCategorywiseReport
                     ' the column order the query produced for this type and mode choice.
                     DS.Tables(0).Rows.Add("", "", "", "", "Total : ", TotAmt, "", "", TotSubsidyAmt)
                 Else
-                    DS.Tables(0).Rows.Add("", "", "", "", "Total : ", TotAmt, "", TotSubsidyAmt)
+                    DS.Tables(0).Rows.Add("", "", "", "", "Total : ", TotAmt, "", "", TotSubsidyAmt)
                 End If
             ElseIf CmbPaymentType.SelectedValue.ToString.Trim = "CATC003" Then
                 If CmbPaymentMode.SelectedValue.ToString.Trim = "ALL" Then
                     DS.Tables(0).Rows.Add("", "", "", "", "Total : ", TotAmt, "", TotSubsidyAmt)
                 Else
-                    DS.Tables(0).Rows.Add("", "", "", "", "Total : ", TotAmt, TotSubsidyAmt)
+                    DS.Tables(0).Rows.Add("", "", "", "", "Total : ", TotAmt, "", TotSubsidyAmt)
                 End If
             Else
                 DS.Tables(0).Rows.Add("", "", "", "", "Total : ", TotAmt)
