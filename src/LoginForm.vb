@@ -80,7 +80,12 @@ Public Class LoginForm
                         For Each Item As ToolStripItem In .TSMAdmissionReport.DropDownItems
                             Item.Enabled = True
                         Next
-                    Case "REGISTRATION SMS SERVICE", "PROXY SERVER SETTING" : .TSMMasterSetting.Enabled = True
+                    Case "REGISTRATION SMS SERVICE"
+                        .TSMMasterSetting.Enabled = True
+                        .TSMSMSService.Enabled = True
+                    Case "PROXY SERVER SETTING"
+                        .TSMMasterSetting.Enabled = True
+                        .TSMProxySetting.Enabled = True
                     Case "DEFAULT SOFTWARE SETTING" : .TSMDefaultSoftwareSetting.Enabled = True
                     Case "USER ACCOUNT MASTER" : .TSMUserMaster.Enabled = True
                     Case "USER AUTHORITY SETTING" : .TSMMenuAuthoritySetting.Enabled = True

@@ -69,6 +69,10 @@ Public Class MDIEHMS
         TSMNewPtsReg.Enabled = False
         TSMMenuAuthoritySetting.Enabled = False
         TSMMasterSetting.Enabled = False
+        TSMSMSService.Enabled = False
+        TSMProxySetting.Enabled = False
+        TsmMREntry.Enabled = False
+        TsmFUPEntry.Enabled = False
         TSMDataBaseSetting.Enabled = False
         TSMUpdatePtsRegistration.Enabled = False
         TSMBackUp.Enabled = False

@@ -170,6 +170,29 @@ Public Class HospitalJobsTests
         F.Close()
     End Sub
 
+    ''' <summary>Ticks or unticks one of EHMSADMIN's rights in Tools > User Authority Setting.</summary>
+    Private Sub SetRight(ByVal authority As String, ByVal ticked As Boolean)
+        Dim F As MenuAuthoritySetting = Open(Forms.MDIEHMS.TSMMenuAuthoritySetting)
+        F.CmbUserName.SelectedValue = "1"
+        F.BtnSubmit.PerformClick()
+        F.DGVAuthoritySetting.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells("ColAuthority").Value.ToString = authority).Cells(0).Value = ticked
+        Answering(DialogResult.Yes, Sub() F.BtnApply.PerformClick())
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub LogoutShutsTheRightsItemsAndEachMasterSettingRightGivesItsOwnItem()
+        SetRight("PROXY SERVER SETTING", False)
+        Dim M As MDIEHMS = Forms.MDIEHMS
+        M.TSMLogout.PerformClick()
+        Dim Shut As Boolean = Not (M.TsmMREntry.Enabled Or M.TsmFUPEntry.Enabled Or M.TSMSMSService.Enabled Or M.TSMProxySetting.Enabled)
+        SignIn()
+        Dim Given As Boolean() = {M.TSMSMSService.Enabled, M.TSMProxySetting.Enabled}
+        SetRight("PROXY SERVER SETTING", True)
+        Assert.True(Shut)
+        Assert.Equal({True, False}, Given)
+    End Sub
+
     <Fact>
     Public Sub FollowupPlaceMasterAddsThePlaceWithItsDays()
         Dim Place As String = "T96 PLACE " & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
