@@ -51,11 +51,12 @@ Public Class MDIEHMS
     ''' </summary>
     Private Sub TSMLogin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSMLogin.Click
         CloseChildrenforms()
-        ' LoginForm is the default form instance; disposing it first makes the next reference
-        ' build a new form, so every login starts from empty fields instead of the last user's
-        ' entries.
-        LoginForm.Dispose()
+        ' LoginForm is the default form instance; it closes itself, which only hides a dialog, so
+        ' it is disposed here: the next reference builds a new form, so every login starts from
+        ' empty fields instead of the last user's entries, and no hidden form is left to the
+        ' finalizer at exit.
         LoginForm.ShowDialog()
+        LoginForm.Dispose()
     End Sub
 
     ''' <summary>
@@ -231,8 +232,8 @@ Public Class MDIEHMS
 
     Private Sub TSLogin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSLogin.Click
         CloseChildrenforms()
-        LoginForm.Dispose()
         LoginForm.ShowDialog()
+        LoginForm.Dispose()
     End Sub
 
     Private Sub AboutTSM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutTSM.Click

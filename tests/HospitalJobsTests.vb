@@ -194,6 +194,22 @@ Public Class HospitalJobsTests
     End Sub
 
     <Fact>
+    Public Sub LoginFromTheMenuDisposesTheLoginForm()
+        Dim M As MDIEHMS = Forms.MDIEHMS
+        Open(M.TSMLogout)
+        Dim Dialog As LoginForm = Nothing
+        Using Answer(Of LoginForm)(DialogResult.OK, Sub(F)
+                                                         Dialog = F
+                                                         F.CmbUserName.SelectedValue = "1"
+                                                         F.TxtPassword.Text = "admin"
+                                                         F.BtnLogin.PerformClick()
+                                                     End Sub)
+            M.TSMLogin.PerformClick()
+        End Using
+        Assert.True(Dialog.IsDisposed)
+    End Sub
+
+    <Fact>
     Public Sub FollowupPlaceMasterAddsThePlaceWithItsDays()
         Dim Place As String = "T96 PLACE " & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
         Exec(ConSNC, "DELETE FROM REV_FOLLOWUP_PLACE WHERE FOLLOWUP_PLACE LIKE 'T96 PLACE%'")
