@@ -15,6 +15,11 @@ Public Class EmailMessanger
 
     Private Sub EmailMessanger_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         Me.WindowState = FormWindowState.Maximized
+        ' Mono's grid, bound to a table, adds the table's new row when its current cell enters the
+        ' grid's own new row, then cancels it or adds a second one as the cell moves on (a typed
+        ' address was lost or ended the program), so addresses are typed into an empty last row of
+        ' the table instead, which the Rows.Count - 2 loops skip as they skipped the new row.
+        DataGridView1.AllowUserToAddRows = False
         ' The extra row supplies the "--ALL--" entry. MemberDetail matches that exact text to drop
         ' the group filter, so both places must change together.
         SQL = "SELECT GROUP_CODE,GROUP_TYPE FROM GROUP_MASTER WHERE ACTIVE='Y' UNION ALL SELECT 0,'--ALL--' ORDER BY GROUP_TYPE"
@@ -41,11 +46,8 @@ Public Class EmailMessanger
         End If
         Dim DS As New DataSet
         DA.Fill(DS, "RECORDS")
-        ' Typing into the rows that Mono's grid adds leaves it editing a new row, and a new binding
-        ' then keeps the grid's last row without the bound columns: the grid is unbound and that
-        ' edit cancelled first.
-        DataGridView1.DataSource = Nothing
-        DataGridView1.CancelEdit()
+        ' The empty row to type an address into (see EmailMessanger_Shown).
+        DS.Tables("RECORDS").Rows.Add()
         DataGridView1.DataSource = DS.Tables("RECORDS")
         DS = Nothing
         DA = Nothing
@@ -58,7 +60,7 @@ Public Class EmailMessanger
     End Sub
     Sub AllSelectDeselect(ByVal Flag As Boolean)
         Dim Efficient As Integer
-        ' The last grid row is the new-row placeholder, so the loop stops one short of it.
+        ' The last grid row is the empty row to type into, so the loop stops one short of it.
         ' Rows.Count - 1 elsewhere is the real row count for the same reason.
         For Efficient = 0 To DataGridView1.Rows.Count - 2
             DataGridView1.Rows(Efficient).Cells(0).Value = Flag
@@ -96,6 +98,11 @@ Public Class EmailMessanger
         Efficient = 0
     End Sub
 
+    Private Sub DataGridView1_CellBeginEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles DataGridView1.CellBeginEdit
+        ' The empty last row, once typed into, is followed by a new empty row, which Tab moves to.
+        If e.RowIndex = DataGridView1.Rows.Count - 1 Then DataGridView1.Rows(e.RowIndex).DataBoundItem.Row.Table.Rows.Add()
+    End Sub
+
     Private Sub DataGridView1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataGridView1.MouseUp
         SelectedCount()
     End Sub
@@ -104,20 +111,20 @@ Public Class EmailMessanger
         DeleteRows()
     End Sub
     Sub DeleteRows()
-        ' Every row of the bound table is deleted, leaving only the placeholder row, as Mono's grid
-        ' removes no bound row itself; the grid leaves its current row first (see TSMRemove_Click).
+        ' Every row of the bound table but the empty last one is deleted, as Mono's grid removes no
+        ' bound row itself; the grid leaves its current row first (see TSMRemove_Click).
         DataGridView1.CurrentCell = Nothing
         Dim View As DataView = CType(DataGridView1.BindingContext(DataGridView1.DataSource), CurrencyManager).List
-        While View.Count > 0
+        While View.Count > 1
             View(0).Delete()
         End While
     End Sub
     Private Sub TSMRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSMRemove.Click
         Try
-            ' This fails when there is no current row or when it is the placeholder. The empty
-            ' Catch ignores that. The row is deleted from the bound table, as Mono's grid removes no
-            ' bound row itself; the grid leaves the row first, else Mono puts the edit into the next
-            ' row, or starts a new row when the current cell falls on the placeholder.
+            ' This fails when there is no current row. The empty Catch ignores that. The empty last
+            ' row stays. The row is deleted from the bound table, as Mono's grid removes no bound row
+            ' itself; the grid leaves the row first, else Mono puts the edit into the next row.
+            If DataGridView1.CurrentRow.Index = DataGridView1.Rows.Count - 1 Then Exit Sub
             Dim Row As Object = DataGridView1.CurrentRow.DataBoundItem
             DataGridView1.CurrentCell = Nothing
             Row.Delete()
@@ -217,6 +224,8 @@ Public Class EmailMessanger
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
+        ' The empty row to type an address into (see EmailMessanger_Shown).
+        dsbook.Tables(0).Rows.Add()
         DataGridView1.DataSource = dsbook.Tables(0).DefaultView
         GrpSheetName.Visible = False
     End Sub

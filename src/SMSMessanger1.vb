@@ -14,6 +14,11 @@ Public Class SMSMessanger1
 
     Private Sub SendMessage_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
+        ' Mono's grid, bound to a table, adds the table's new row when its current cell enters the
+        ' grid's own new row, then cancels it or adds a second one as the cell moves on (a typed
+        ' number was lost or ended the program), so numbers are typed into an empty last row of the
+        ' table instead, which the RowCount - 2 loops skip as they skipped the new row.
+        DGVContact.AllowUserToAddRows = False
         Call GroupType()
         Call NetLogin()
         proxy = New WebProxy(ProxyIP, ProxyPort)
@@ -314,6 +319,8 @@ Sucess:
             MessageBox.Show(ex.Message)
         End Try
 
+        ' The empty row to type a number into (see SendMessage_Load).
+        ds_contact.Tables(0).Rows.Add()
         DGVContact.DataSource = ds_contact.Tables(0).DefaultView
         GrpSheetName.Visible = False
 
@@ -324,13 +331,14 @@ Sucess:
     End Sub
 
     Sub DeleteRows()
-        ' Every row of the bound table is deleted, as Mono's grid removes no bound row itself; the
-        ' grid leaves its current row first (see RemoveRowToolStripMenuItem_Click). Under Mono the
-        ' grid is still unbound until a membership is picked.
+        ' Every row of the bound table but the empty last one is deleted, as Mono's grid removes no
+        ' bound row itself; the grid leaves its current row first (see
+        ' RemoveRowToolStripMenuItem_Click). Under Mono the grid is still unbound until a membership
+        ' is picked.
         If DGVContact.DataSource Is Nothing Then Exit Sub
         DGVContact.CurrentCell = Nothing
         Dim View As DataView = CType(DGVContact.BindingContext(DGVContact.DataSource), CurrencyManager).List
-        While View.Count > 0
+        While View.Count > 1
             View(0).Delete()
         End While
     End Sub
@@ -350,13 +358,13 @@ Sucess:
                 Exit Sub
             End If
 
-            ' The selected rows are deleted from the bound table, as Mono's grid removes no bound row
-            ' itself; the grid leaves its current row first, else Mono puts the edit into the next
-            ' row, or starts a new row when the current cell falls on the placeholder.
+            ' The selected rows but the empty last one are deleted from the bound table, as Mono's
+            ' grid removes no bound row itself; the grid leaves its current row first, else Mono puts
+            ' the edit into the next row.
             Dim SelectedRows As DataGridViewSelectedRowCollection = DGVContact.SelectedRows
             DGVContact.CurrentCell = Nothing
             For Each objrows As DataGridViewRow In SelectedRows
-                objrows.DataBoundItem.Delete()
+                If objrows.Index < DGVContact.Rows.Count - 1 Then objrows.DataBoundItem.Delete()
             Next
 
         Catch ex As Exception
@@ -376,6 +384,11 @@ Sucess:
         LblSelectedContacts.Text = Record
         i = Nothing
 
+    End Sub
+
+    Private Sub DGVContact_CellBeginEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles DGVContact.CellBeginEdit
+        ' The empty last row, once typed into, is followed by a new empty row, which Tab moves to.
+        If e.RowIndex = DGVContact.Rows.Count - 1 Then DGVContact.Rows(e.RowIndex).DataBoundItem.Row.Table.Rows.Add()
     End Sub
 
     Private Sub DGVContact_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DGVContact.KeyUp
@@ -435,11 +448,8 @@ Sucess:
             Dim DS_REPRT_M As New DataSet
 
             ADP_REPORT_M.Fill(DS_REPRT_M, "REPORT")
-            ' Typing into the rows that Mono's grid adds leaves it editing a new row, and a new
-            ' binding then keeps the grid's last row without the bound columns: the grid is unbound
-            ' and that edit cancelled first.
-            DGVContact.DataSource = Nothing
-            DGVContact.CancelEdit()
+            ' The empty row to type a number into (see SendMessage_Load).
+            DS_REPRT_M.Tables("REPORT").Rows.Add()
             DGVContact.DataSource = DS_REPRT_M.Tables("REPORT")
             DS_REPRT_M = Nothing
             ADP_REPORT_M = Nothing

@@ -17,8 +17,24 @@ Public Class ServicesTests
         Forms.MDIEmailSmsSystem.Show()
         Forms.MDIEmailSmsSystem.TSMEmailMessanger.Enabled = True
         Forms.MDIEmailSmsSystem.TSMEmailMessanger.PerformClick()
-        WaitFor(Function() Forms.EmailMessanger.CmbEmailFrom.Items.Count > 0)
+        WaitFor(Function() Forms.EmailMessanger.CmbMembership.Items.Count > 0)
         Return Forms.EmailMessanger
+    End Function
+
+    ''' <summary>The mail stand-in's account, added to the sender list as Email Sender Master does, picked as Email Messanger's sender; its address.</summary>
+    Private Shared Function PickMailSender(ByVal F As EmailMessanger) As String
+        Dim Account = Conf("MailServer/MailServer.conf", "account").Split(" "c)
+        Dim Port = Conf("MailServer/MailServer.conf", "port")
+        Exec(ConSydaraBen, "INSERT INTO EMAIL_ID_MASTER (EMAIL_FROM,SENDER_NAME,PASS,PORT,HOST,ACTIVE) VALUES ('" & Account(0) & "','Eye Hospital','" & Account(1) & "','" & Port & "','127.0.0.1','Y')")
+        F.EmailDetail()
+        F.CmbEmailFrom.SelectedValue = Scalar(ConSydaraBen, "SELECT MAX(SL_NO) FROM EMAIL_ID_MASTER WHERE EMAIL_FROM='" & Account(0) & "' AND HOST='127.0.0.1' AND PORT='" & Port & "'")
+        F.ReturnEmailDetail()
+        Return Account(0)
+    End Function
+
+    ''' <summary>The mails that the mail stand-in stored with this subject.</summary>
+    Private Shared Function MailsWithSubject(ByVal subject As String) As List(Of String)
+        Return Directory.GetFiles(Path.Combine(RunFolder, "mail")).Select(AddressOf File.ReadAllText).Where(Function(M) M.Contains("Subject: " & subject)).ToList
     End Function
 
     <Fact>
@@ -54,19 +70,15 @@ Public Class ServicesTests
 
     <Fact>
     Public Sub MailToAMemberGoesFromEmailMessangerToTheMailServer()
-        Dim Account = Conf("MailServer/MailServer.conf", "account").Split(" "c)
-        Dim Port = Conf("MailServer/MailServer.conf", "port")
         Dim Tag = Guid.NewGuid.ToString("N").Substring(0, 8)
-        Exec(ConSydaraBen, "INSERT INTO EMAIL_ID_MASTER (EMAIL_FROM,SENDER_NAME,PASS,PORT,HOST,ACTIVE) VALUES ('" & Account(0) & "','Eye Hospital','" & Account(1) & "','" & Port & "','127.0.0.1','Y')")
         Exec(ConSydaraBen, "INSERT INTO MEMBER_DETAIL (MEMBER_NAME_TITLE,MEMBER_NAME,MEMBER_SURNAME,MEMBERSHIP_CATEGORY_CODE,EMAIL_ID) VALUES ('Mr.','Mail','Tester',1,'m" & Tag & "@example.org')")
         Dim F As New EmailMessanger
         F.Show()
-        WaitFor(Function() F.CmbEmailFrom.Items.Count > 0)
+        WaitFor(Function() F.CmbMembership.Items.Count > 0)
         ' As the user does: the membership, then the sender account, then one member ticked.
         F.CmbMembership.SelectedIndex = F.CmbMembership.FindStringExact("GENERAL")
         Assert.Equal(Scalar(ConSydaraBen, "SELECT COUNT(*) FROM MEMBER_DETAIL WHERE EMAIL_ID<>'' AND MEMBERSHIP_CATEGORY_CODE=1").ToString, F.TotalEmail.Text)
-        F.CmbEmailFrom.SelectedValue = Scalar(ConSydaraBen, "SELECT MAX(SL_NO) FROM EMAIL_ID_MASTER WHERE EMAIL_FROM='" & Account(0) & "' AND HOST='127.0.0.1' AND PORT='" & Port & "'")
-        F.ReturnEmailDetail()
+        Dim Sender = PickMailSender(F)
         Dim Row = F.DataGridView1.Rows.Cast(Of DataGridViewRow).Single(Function(R) Convert.ToString(R.Cells("EMAIL_ID").Value) = "m" & Tag & "@example.org")
         Row.Cells(0).Value = True
         F.TxtSubject.Text = "Eye camp " & Tag
@@ -74,9 +86,9 @@ Public Class ServicesTests
         F.ChkTitle.Checked = True : F.ChkMemberName.Checked = True
 
         Answering(DialogResult.Yes, Sub() F.BtnSend.PerformClick())
-        Dim Mail = Directory.GetFiles(Path.Combine(RunFolder, "mail")).Select(AddressOf File.ReadAllText).Single(Function(M) M.Contains("Subject: Eye camp " & Tag))
+        Dim Mail = MailsWithSubject("Eye camp " & Tag).Single
         Assert.Contains("X-Envelope-To: m" & Tag & "@example.org", Mail)
-        Assert.Contains("From: ""Eye Hospital"" <" & Account(0) & ">", Mail)
+        Assert.Contains("From: ""Eye Hospital"" <" & Sender & ">", Mail)
         Assert.Contains("<b>Dear</b> Mr. Mail See you there.", Mail)
         F.Close()
     End Sub
@@ -118,6 +130,32 @@ Public Class ServicesTests
         Pick(F.CmbMembership, "--ALL--")
         Assert.Contains("t" & Tag & "@example.org", G.Rows.Cast(Of DataGridViewRow).Select(Function(R) Convert.ToString(R.Cells("EMAIL_ID").Value)))
         Assert.Equal(Scalar(ConSydaraBen, "SELECT COUNT(*) FROM MEMBER_DETAIL M,GROUP_MASTER G WHERE M.EMAIL_ID<>'' AND M.MEMBERSHIP_CATEGORY_CODE=G.GROUP_CODE").ToString, F.TotalEmail.Text)
+        F.Close()
+    End Sub
+    <Fact>
+    Public Sub EmailMessangerSendsAddressesTypedIntoTheNewRowUnderListedMembers()
+        Dim Tag = Guid.NewGuid.ToString("N").Substring(0, 8)
+        Exec(ConSydaraBen, "INSERT INTO MEMBER_DETAIL (MEMBER_NAME_TITLE,MEMBER_NAME,MEMBER_SURNAME,MEMBERSHIP_CATEGORY_CODE,EMAIL_ID) VALUES ('Mr.','Listed','Tester',1,'l" & Tag & "@example.org')")
+        Dim F As EmailMessanger = OpenEmailMessanger()
+        PickMailSender(F)
+        Pick(F.CmbMembership, "GENERAL")
+        ' Two addresses typed into the grid's last row under the listed members, each left with Tab.
+        Dim G = F.DataGridView1
+        Dim Typed = {"a" & Tag & "@example.org", "b" & Tag & "@example.org"}
+        For Each Address In Typed
+            G.CurrentCell = G.Rows(G.Rows.Count - 1).Cells("EMAIL_ID")
+            G.BeginEdit(True)
+            G.EditingControl.Text = Address
+            GetType(DataGridView).GetMethod("ProcessDialogKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(G, {Keys.Tab})
+        Next
+        F.ChkSelectAll.Checked = True
+        F.TxtSubject.Text = "Typed " & Tag
+
+        Answering(DialogResult.Yes, Sub() F.BtnSend.PerformClick())
+        Dim Mails = MailsWithSubject("Typed " & Tag)
+        For Each Address In Typed.Concat({"l" & Tag & "@example.org"})
+            Assert.Contains(Mails, Function(M) M.Contains("X-Envelope-To: " & Address & vbCrLf))
+        Next
         F.Close()
     End Sub
     <Fact>
