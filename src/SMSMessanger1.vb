@@ -223,6 +223,7 @@ Sucess:
 
             srdr = New StreamReader(wkrs.GetResponseStream)
             msgTitle = (srdr.ReadLine)
+            wkrs.Close()
             If msgTitle.Substring(0, 16) <> "Transaction ID: " Then
                 TxtMessageSendFailed.Text &= vbNewLine & DGVContact.Rows(i).Cells("CELL_NO").Value.ToString & "    " & msgTitle
                 Return "Error"

@@ -37,8 +37,8 @@ Public Class ServicesTests
         Return Directory.GetFiles(Path.Combine(RunFolder, "mail")).Select(AddressOf File.ReadAllText).Where(Function(M) M.Contains("Subject: " & subject)).ToList
     End Function
 
-    <Fact>
-    Public Sub SmsGoesOutThroughTheProxyAndItsStatusComesBack()
+    ''' <summary>The SMS gateway stand-in's login and its proxy written to the settings file, as the README says.</summary>
+    Private Shared Sub SmsSettings()
         Dim S = "SmsGateway/SmsGateway.conf"
         Dim Values As New Dictionary(Of String, String) From {
             {"[PROXY SETTING]", "On"}, {"[PROXY IP]", "127.0.0.1"}, {"[PROXY PORT]", Conf(S, "port")},
@@ -47,6 +47,11 @@ Public Class ServicesTests
         For Each KV In Values
             SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, KV.Key, {"SMS", KV.Value})
         Next
+    End Sub
+
+    <Fact>
+    Public Sub SmsGoesOutThroughTheProxyAndItsStatusComesBack()
+        SmsSettings()
         NetLogin()
         USERCODE = "T90"
         Dim F As New SendMessage
@@ -156,6 +161,37 @@ Public Class ServicesTests
         For Each Address In Typed.Concat({"l" & Tag & "@example.org"})
             Assert.Contains(Mails, Function(M) M.Contains("X-Envelope-To: " & Address & vbCrLf))
         Next
+        F.Close()
+    End Sub
+    <Fact>
+    Public Sub SmsMessangerSendsEveryNumberTypedIntoItsList()
+        SmsSettings()
+        Dim Forms = Global.ITDepartment.My.MyProject.Forms
+        Forms.MDIEmailSmsSystem.Show()
+        Forms.MDIEmailSmsSystem.TSMSMSMessanger.Enabled = True
+        Forms.MDIEmailSmsSystem.TSMSMSMessanger.PerformClick()
+        Dim F = Forms.SMSMessanger1
+        Pick(F.CmbMembership, "GENERAL")
+        ' Three numbers typed into the list's last row, each left with Tab: the gateway is asked once a number.
+        Dim G = F.DGVContact
+        Dim Tag = New Random().Next(10000000, 99999999).ToString
+        Dim Typed = {"97" & Tag, "98" & Tag, "99" & Tag}
+        For Each Number In Typed
+            G.CurrentCell = G.Rows(G.Rows.Count - 1).Cells("CELL_NO")
+            G.BeginEdit(True)
+            G.EditingControl.Text = Number
+            GetType(DataGridView).GetMethod("ProcessDialogKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(G, {Keys.Tab})
+        Next
+        F.ChkSelectAll.Checked = False
+        For Each R As DataGridViewRow In G.Rows
+            R.Cells(0).Value = Typed.Contains(Convert.ToString(R.Cells("CELL_NO").Value))
+        Next
+        F.TxtMessageTitle.Text = "EYEHSP"
+        F.TxtSMS.Text = "Camp " & Tag
+
+        Answering(DialogResult.Yes, Sub() F.BtnSend.PerformClick())
+        Dim Sent = File.ReadAllLines(Path.Combine(RunFolder, "sms", "messages.tsv")).Select(Function(L) L.Split(vbTab)).Where(Function(R) R(6) = "Camp " & Tag)
+        Assert.Equal(Typed.Select(Function(N) "91" & N), Sent.Select(Function(R) R(3)))
         F.Close()
     End Sub
     <Fact>
