@@ -49,6 +49,16 @@ Public Class ServicesTests
         Next
     End Sub
 
+    ''' <summary>Each value typed into the column's cell of the grid's last row, then Tab.</summary>
+    Private Shared Sub TypeIntoLastRow(ByVal G As DataGridView, ByVal column As String, ByVal values As String())
+        For Each Value In values
+            G.CurrentCell = G.Rows(G.Rows.Count - 1).Cells(column)
+            G.BeginEdit(True)
+            G.EditingControl.Text = Value
+            GetType(DataGridView).GetMethod("ProcessDialogKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(G, {Keys.Tab})
+        Next
+    End Sub
+
     <Fact>
     Public Sub SmsGoesOutThroughTheProxyAndItsStatusComesBack()
         SmsSettings()
@@ -147,12 +157,7 @@ Public Class ServicesTests
         ' Two addresses typed into the grid's last row under the listed members, each left with Tab.
         Dim G = F.DataGridView1
         Dim Typed = {"a" & Tag & "@example.org", "b" & Tag & "@example.org"}
-        For Each Address In Typed
-            G.CurrentCell = G.Rows(G.Rows.Count - 1).Cells("EMAIL_ID")
-            G.BeginEdit(True)
-            G.EditingControl.Text = Address
-            GetType(DataGridView).GetMethod("ProcessDialogKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(G, {Keys.Tab})
-        Next
+        TypeIntoLastRow(G, "EMAIL_ID", Typed)
         F.ChkSelectAll.Checked = True
         F.TxtSubject.Text = "Typed " & Tag
 
@@ -176,12 +181,7 @@ Public Class ServicesTests
         Dim G = F.DGVContact
         Dim Tag = New Random().Next(10000000, 99999999).ToString
         Dim Typed = {"97" & Tag, "98" & Tag, "99" & Tag}
-        For Each Number In Typed
-            G.CurrentCell = G.Rows(G.Rows.Count - 1).Cells("CELL_NO")
-            G.BeginEdit(True)
-            G.EditingControl.Text = Number
-            GetType(DataGridView).GetMethod("ProcessDialogKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(G, {Keys.Tab})
-        Next
+        TypeIntoLastRow(G, "CELL_NO", Typed)
         F.ChkSelectAll.Checked = False
         For Each R As DataGridViewRow In G.Rows
             R.Cells(0).Value = Typed.Contains(Convert.ToString(R.Cells("CELL_NO").Value))
