@@ -132,19 +132,11 @@ Public Class BillCategorywiseReport
                 TotAmt = TotAmt + DRow.Item("BILL_AMT")
             Next
             If CmbPaymentType.SelectedValue.ToString.Trim = "ALL" Then
-                If CmbPaymentMode.SelectedValue.ToString.Trim = "ALL" Then
-                    ' Rows.Add fills columns by position. Each value's place must therefore match
-                    ' the column order the query produced for this type and mode choice.
-                    DS.Tables(0).Rows.Add("", "", "", "", "Total : ", TotAmt, "", "", TotSubsidyAmt)
-                Else
-                    DS.Tables(0).Rows.Add("", "", "", "", "Total : ", TotAmt, "", "", TotSubsidyAmt)
-                End If
+                ' Rows.Add fills columns by position. Each value's place must therefore match
+                ' the column order the query produced for this type, with any mode picked.
+                DS.Tables(0).Rows.Add("", "", "", "", "Total : ", TotAmt, "", "", TotSubsidyAmt)
             ElseIf CmbPaymentType.SelectedValue.ToString.Trim = "CATC003" Then
-                If CmbPaymentMode.SelectedValue.ToString.Trim = "ALL" Then
-                    DS.Tables(0).Rows.Add("", "", "", "", "Total : ", TotAmt, "", TotSubsidyAmt)
-                Else
-                    DS.Tables(0).Rows.Add("", "", "", "", "Total : ", TotAmt, "", TotSubsidyAmt)
-                End If
+                DS.Tables(0).Rows.Add("", "", "", "", "Total : ", TotAmt, "", TotSubsidyAmt)
             Else
                 DS.Tables(0).Rows.Add("", "", "", "", "Total : ", TotAmt)
             End If
