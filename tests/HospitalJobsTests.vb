@@ -80,12 +80,7 @@ Public Class HospitalJobsTests
         SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[PROXY PORT]", {"Proxy", "3128"})
         Dim F As NewPtsRegistration = Open(Forms.MDIEHMS.TSMNewPtsReg)
         Pick(F.CmbPatientCategory, "FULL PAYMENT") : Pick(F.CmbPatientType, "GENERAL") : Pick(F.CmbBlock, "HOME BLOCK")
-        F.CmbIDProof.SelectedValue = 1
-        F.TxtPatientName.Text = Name : F.TxtNOK.Text = "T96 KIN"
-        F.DTPDOB.Value = Today.AddYears(-60)
-        F.TxtDoor.Text = "T96 DOOR" : F.TxtLocality.Text = "T96 STREET" : F.TxtTaluck.Text = "T96 TOWN"
-        Answering(DialogResult.OK, Sub() F.BtnSave.PerformClick())
-        F.Close()
+        RegisterPatient(F, Name)
         Return Scalar(ConSNC, "SELECT MR_NO FROM PATIENT_REGISTRATION_MASTER WHERE PATIENT_NAME='" & Name & "'")
     End Function
 

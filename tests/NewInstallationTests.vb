@@ -58,16 +58,6 @@ Public Class NewInstallationTests
         Return F
     End Function
 
-    ''' <summary>The patient named typed into the registration, saved, and the form closed.</summary>
-    Private Sub Register(ByVal F As NewPtsRegistration, ByVal name As String)
-        F.CmbIDProof.SelectedValue = 1
-        F.TxtPatientName.Text = name : F.TxtNOK.Text = "S/O KIN"
-        F.DTPDOB.Value = Today.AddYears(-40)
-        F.TxtDoor.Text = "12" : F.TxtLocality.Text = "MAIN ROAD" : F.TxtTaluck.Text = "TOWN"
-        Answering(DialogResult.OK, Sub() F.BtnSave.PerformClick())
-        F.Close()
-    End Sub
-
     <Fact>
     Public Sub DonationOperatorMasterListsAndAddsTheOperatorsOfItsGroup()
         company_code = "1" : DonationCentreCode = "1" : ReceiptNoPrefixCode = "10"
@@ -166,7 +156,7 @@ Public Class NewInstallationTests
                          Raise(F.CmbBlock, "OnLeave", EventArgs.Empty)
                      End Using
                  End Sub)
-        Register(F, "NI PROJECT " & Tag)
+        RegisterPatient(F, "NI PROJECT " & Tag)
         Assert.Equal("VL001|PR001", Scalar(ConSNC, "SELECT D.VILLAGE_CODE+'|'+D.PROJECT_CODE FROM PROJECT_DETAIL_MASTER D,PATIENT_REGISTRATION_MASTER P WHERE D.MR_NO=P.MR_NO AND P.PATIENT_NAME='NI PROJECT " & Tag & "'"))
     End Sub
 
@@ -192,7 +182,7 @@ Public Class NewInstallationTests
     Public Sub AdmissionAndBillingShowsTheCampCodeOfAPatientRegisteredAtTheSeedsCamp()
         Dim R As NewPtsRegistration = Registration("CAMP", "HOME BLOCK")
         R.BtnOk.PerformClick()
-        Register(R, "NI CAMP " & Tag)
+        RegisterPatient(R, "NI CAMP " & Tag)
         Dim F As AdmissionAndBilling = Billing(Scalar(ConSNC, "SELECT MR_NO FROM PATIENT_REGISTRATION_MASTER WHERE PATIENT_NAME='NI CAMP " & Tag & "'"))
         Assert.Equal("CMP001", F.DGVPatientDetail.Rows(0).Cells("ColCampCode").Value)
         F.Close()
@@ -200,7 +190,7 @@ Public Class NewInstallationTests
 
     <Fact>
     Public Sub AdmissionAndBillingSavesTheDiagnosisPickedFromItsListAndEntered()
-        Register(Registration("GENERAL", "HOME BLOCK"), "NI PICKED " & Tag)
+        RegisterPatient(Registration("GENERAL", "HOME BLOCK"), "NI PICKED " & Tag)
         Dim MrNo As String = Scalar(ConSNC, "SELECT MR_NO FROM PATIENT_REGISTRATION_MASTER WHERE PATIENT_NAME='NI PICKED " & Tag & "'")
         Dim F As AdmissionAndBilling = Billing(MrNo)
         ' A click in the list sets the index; Enter comes to the box as Mono's loop hands it: the key, then its character.

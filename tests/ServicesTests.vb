@@ -32,6 +32,20 @@ Public Class ServicesTests
         Return Account(0)
     End Function
 
+    ''' <summary>Mr. name Tester, with this e-mail address, enrolled as GENERAL member in Add New Person.</summary>
+    Private Shared Sub AddMember(ByVal name As String, ByVal address As String)
+        Dim Forms = Global.ITDepartment.My.MyProject.Forms
+        Forms.MDIEmailSmsSystem.Show()
+        Forms.MDIEmailSmsSystem.TSMAddNewPerson.OwnerItem.Enabled = True
+        Forms.MDIEmailSmsSystem.TSMAddNewPerson.Enabled = True
+        Forms.MDIEmailSmsSystem.TSMAddNewPerson.PerformClick()
+        Dim F As AddNewPerson = Forms.AddNewPerson
+        Pick(F.CmbMemberTitle, "Mr.") : Pick(F.CmbMembershipCategory, "GENERAL")
+        F.TxtMemberName.Text = name : F.TxtMemberSurname.Text = "Tester" : F.TxtEmailID.Text = address
+        Answering(DialogResult.Yes, Sub() F.BtnEnroll.PerformClick())
+        F.Close()
+    End Sub
+
     ''' <summary>The mails that the mail stand-in stored with this subject.</summary>
     Private Shared Function MailsWithSubject(ByVal subject As String) As List(Of String)
         Return Directory.GetFiles(Path.Combine(RunFolder, "mail")).Select(AddressOf File.ReadAllText).Where(Function(M) M.Contains("Subject: " & subject)).ToList
@@ -86,7 +100,7 @@ Public Class ServicesTests
     <Fact>
     Public Sub MailToAMemberGoesFromEmailMessangerToTheMailServer()
         Dim Tag = Guid.NewGuid.ToString("N").Substring(0, 8)
-        Exec(ConSydaraBen, "INSERT INTO MEMBER_DETAIL (MEMBER_NAME_TITLE,MEMBER_NAME,MEMBER_SURNAME,MEMBERSHIP_CATEGORY_CODE,EMAIL_ID) VALUES ('Mr.','Mail','Tester',1,'m" & Tag & "@example.org')")
+        AddMember("Mail", "m" & Tag & "@example.org")
         Dim F As New EmailMessanger
         F.Show()
         WaitFor(Function() F.CmbMembership.Items.Count > 0)
@@ -111,7 +125,7 @@ Public Class ServicesTests
     Public Sub RemoveRowTakesTheClickedMemberOutOfEmailMessangersList()
         Dim Tag = Guid.NewGuid.ToString("N").Substring(0, 8)
         For Each Name In {"Keep", "Drop"}
-            Exec(ConSydaraBen, "INSERT INTO MEMBER_DETAIL (MEMBER_NAME_TITLE,MEMBER_NAME,MEMBER_SURNAME,MEMBERSHIP_CATEGORY_CODE,EMAIL_ID) VALUES ('Mr.','" & Name & Tag & "','Tester',1,'" & Name & Tag & "@example.org')")
+            AddMember(Name & Tag, Name & Tag & "@example.org")
         Next
         Dim F As EmailMessanger = OpenEmailMessanger()
         Pick(F.CmbMembership, "GENERAL")
@@ -130,7 +144,7 @@ Public Class ServicesTests
     <Fact>
     Public Sub EmailMessangerListsAnotherMembershipAfterAValueTypedIntoAManualRow()
         Dim Tag = Guid.NewGuid.ToString("N").Substring(0, 8)
-        Exec(ConSydaraBen, "INSERT INTO MEMBER_DETAIL (MEMBER_NAME_TITLE,MEMBER_NAME,MEMBER_SURNAME,MEMBERSHIP_CATEGORY_CODE,EMAIL_ID) VALUES ('Mr.','Typed','Tester',1,'t" & Tag & "@example.org')")
+        AddMember("Typed", "t" & Tag & "@example.org")
         Dim F As EmailMessanger = OpenEmailMessanger()
         Pick(F.CmbMembership, "GENERAL")
         ' Enter Detail Manualy, a click into the new row (Mono's grid adds rows), then a value typed
@@ -150,7 +164,7 @@ Public Class ServicesTests
     <Fact>
     Public Sub EmailMessangerSendsAddressesTypedIntoTheNewRowUnderListedMembers()
         Dim Tag = Guid.NewGuid.ToString("N").Substring(0, 8)
-        Exec(ConSydaraBen, "INSERT INTO MEMBER_DETAIL (MEMBER_NAME_TITLE,MEMBER_NAME,MEMBER_SURNAME,MEMBERSHIP_CATEGORY_CODE,EMAIL_ID) VALUES ('Mr.','Listed','Tester',1,'l" & Tag & "@example.org')")
+        AddMember("Listed", "l" & Tag & "@example.org")
         Dim F As EmailMessanger = OpenEmailMessanger()
         PickMailSender(F)
         Pick(F.CmbMembership, "GENERAL")

@@ -38,6 +38,16 @@ Public Module TestDb
         Return Tm
     End Function
 
+    ''' <summary>The patient named, sixty years old, typed into the registration, saved, and the form closed.</summary>
+    Public Sub RegisterPatient(ByVal F As NewPtsRegistration, ByVal name As String)
+        F.CmbIDProof.SelectedValue = 1
+        F.TxtPatientName.Text = name : F.TxtNOK.Text = "T96 KIN"
+        F.DTPDOB.Value = Today.AddYears(-60)
+        F.TxtDoor.Text = "T96 DOOR" : F.TxtLocality.Text = "T96 STREET" : F.TxtTaluck.Text = "T96 TOWN"
+        Answering(DialogResult.OK, Sub() F.BtnSave.PerformClick())
+        F.Close()
+    End Sub
+
     ''' <summary>Runs action, answering its message boxes with result.</summary>
     Public Sub Answering(ByVal result As DialogResult, ByVal action As Action)
         Using Answering(result)
