@@ -147,8 +147,8 @@ Public Class ServicesTests
         AddMember("Typed", "t" & Tag & "@example.org")
         Dim F As EmailMessanger = OpenEmailMessanger()
         Pick(F.CmbMembership, "GENERAL")
-        ' Enter Detail Manualy, a click into the new row (Mono's grid adds rows), then a value typed
-        ' into the first of them, its edit still open.
+        ' Enter Detail Manualy, a click into the empty row left, then a value typed into it, its
+        ' edit still open.
         F.DeleteRows()
         Dim G = F.DataGridView1
         G.CurrentCell = G.Rows(0).Cells("EMAIL_ID")
