@@ -8,6 +8,7 @@ Imports System.IO
 Public Class AdmissionAndBillingReprint
     Dim Receipt As DataTable
     Dim Subsidy As Double
+    Dim Free As Boolean
 
     Private Sub BtnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClose.Click
         Me.Dispose()
@@ -36,10 +37,11 @@ Public Class AdmissionAndBillingReprint
             Exit Sub
         End If
         Subsidy = If(IsDBNull(Ds.Tables(1).Rows(0)(0)), 0, CDbl(Ds.Tables(1).Rows(0)(0)))
+        Free = Receipt.Rows(0)("CATEGORY").ToString.Trim = "FREE"
         LblPatient.Text = Receipt.Rows(0)("MR_NO").ToString.Trim & "  " & Receipt.Rows(0)("PATIENT_NAME").ToString.Trim & "  " & _
                           CDate(Receipt.Rows(0)("DATE")).ToString("dd/MM/yyyy") & "  " & Receipt.Rows(0)("CATEGORY").ToString.Trim
         DataGridView1.DataSource = New DataView(Receipt).ToTable(False, "CHARGE_TYPE", "AMOUNT", "PAYMENT_MODE")
-        LblTotal.Text = "Total: Rs. " & TotalAmount() & "   Subsidy: Rs. " & Subsidy & "   Net: Rs. " & TotalAmount() - Subsidy & "  "
+        LblTotal.Text = "Total: Rs. " & TotalAmount() & "   Subsidy: Rs. " & Subsidy & "   Net: Rs. " & NetAmount() & "  "
         If Receipt.Rows(0)("BILL_STATUS").ToString.Trim = "CANCEL" Then
             LblPatient.Text &= "  (CANCELLED BILL)"
         Else
@@ -51,6 +53,11 @@ Public Class AdmissionAndBillingReprint
         For Each DR As DataRow In Receipt.Rows
             TotalAmount += CDbl(DR("AMOUNT"))
         Next
+    End Function
+
+    ''' <summary>What the patient paid: nothing on a FREE bill, which stores no subsidy, else the total less the subsidy.</summary>
+    Private Function NetAmount() As Double
+        Return If(Free, 0, TotalAmount() - Subsidy)
     End Function
 
     Private Sub BtnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrint.Click
@@ -82,12 +89,10 @@ Public Class AdmissionAndBillingReprint
         Next
         SW.WriteLine("----------------------------------------------")
         SW.WriteLine(Space(20) & "Total Charge : Rs. " & TotalAmount().ToString.PadLeft(7))
-        If Subsidy <> 0 Then
-            SW.WriteLine(Space(19) & "Subsidy Amount: Rs. " & Subsidy.ToString.PadLeft(7))
-            SW.WriteLine(Space(22) & "Net Charge : Rs. " & (TotalAmount() - Subsidy).ToString.PadLeft(7))
-        End If
+        If Subsidy <> 0 Then SW.WriteLine(Space(19) & "Subsidy Amount: Rs. " & Subsidy.ToString.PadLeft(7))
+        If Subsidy <> 0 OrElse Free Then SW.WriteLine(Space(22) & "Net Charge : Rs. " & NetAmount().ToString.PadLeft(7))
         SW.WriteLine("----------------------------------------------")
-        SW.WriteLine(AmtInWord(TotalAmount() - Subsidy))
+        SW.WriteLine(AmtInWord(NetAmount()))
         SW.WriteLine("Payment Mode: " & DR("PAYMENT_MODE").ToString.Trim)
         SW.WriteLine("Operator    : " & MDIEHMS.TSUserName.Text.Trim)
         SW.Close()

@@ -34,6 +34,7 @@ Public Class MDIEmailSmsSystem
         ' Set before ShowDialog so Login can read it while it is open.
         OPERATOR_GROUP_CODE = "S"
         Login.ShowDialog()
+        Login.Dispose()
     End Sub
 
     ''' <summary>
@@ -122,6 +123,7 @@ Public Class MDIEmailSmsSystem
     Private Sub TSLogin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSLogin.Click
         OPERATOR_GROUP_CODE = "S"
         Login.ShowDialog()
+        Login.Dispose()
     End Sub
 
     Private Sub AboutTSM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutTSM.Click

@@ -285,10 +285,11 @@ Public Class OpticalMDI
     Private Sub TSMLogin_Click(sender As System.Object, e As System.EventArgs) Handles TSMLogin.Click
         Call CloseChildrenforms()
         OPERATOR_GROUP_CODE = "O"
-        ' Disposing the default instance makes the next reference create a new Login form, so the
-        ' dialog starts with fresh fields. ShowDialog blocks until it is closed.
-        Login.Dispose()
+        ' Login closes itself, which only hides a dialog, so it is disposed once ShowDialog returns:
+        ' the next reference creates a new Login form with fresh fields, and no hidden form is left
+        ' to the finalizer at exit.
         Login.ShowDialog()
+        Login.Dispose()
 
     End Sub
     Private Sub TSMLogout_Click(sender As System.Object, e As System.EventArgs) Handles TSMLogout.Click
@@ -409,8 +410,8 @@ Public Class OpticalMDI
         ' This must match TSMLogin_Click: it closes the children, sets the group code, then shows
         ' a fresh modal Login.
         OPERATOR_GROUP_CODE = "O"
-        Login.Dispose()
         Login.ShowDialog()
+        Login.Dispose()
     End Sub
 
     Private Sub TSBackup_Click(sender As System.Object, e As System.EventArgs) Handles TSBackup.Click

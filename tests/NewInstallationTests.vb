@@ -107,6 +107,28 @@ Public Class NewInstallationTests
     End Sub
 
     <Fact>
+    Public Sub DuplicateReceiptOfAFreeBillShowsAndPrintsANetOfNothing()
+        Dim MrNo As String = FreeBill()
+        Dim ReceiptNo As String = Scalar(ConSNC, "SELECT RECEIPT_NO FROM CASH_PAYMENT_DETAIL WHERE MR_NO='" & MrNo & "'").ToString
+        Dim SlipFile As String = ".\" & Scalar(ConSNC, "SELECT CONTROL_VALUE FROM FRONT_END_CONTROL_PARAMETERS WHERE FEPCONTROL_CODE='BFN'").ToString & ".txt"
+        IO.File.Delete(SlipFile)
+        Dim Shown As String = Nothing
+        Using Answer(Of AdmissionAndBillingReprint)(Sub(F)
+                                                        F.TxtReceiptNo.Text = ReceiptNo
+                                                        F.BtnSearch.PerformClick()
+                                                        Shown = F.LblTotal.Text
+                                                        F.BtnPrint.PerformClick()
+                                                        F.BtnClose.PerformClick()
+                                                    End Sub)
+            Forms.MDIEHMS.TSMReprint.PerformClick()
+        End Using
+        Assert.Equal("Total: Rs. 500   Subsidy: Rs. 0   Net: Rs. 0", Shown.Trim)
+        Dim Slip As String = IO.File.ReadAllText(SlipFile)
+        Assert.Contains("Net Charge : Rs.       0", Slip)
+        Assert.Contains("Rs. Zero Only", Slip)
+    End Sub
+
+    <Fact>
     Public Sub AdmissionAndBillingShowsThePayModeAgainAndBillsByCardAfterAFreeBill()
         Dim MrNo As String = FreeBill(True)
         Dim F As AdmissionAndBilling = Billing(MrNo)

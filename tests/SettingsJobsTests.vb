@@ -91,6 +91,30 @@ Public Class SettingsJobsTests
     End Sub
 
     <Fact>
+    Public Sub OpticalAndEmailSmsLoginDisposeTheLoginFormOnceSignedInAfterAWrongPassword()
+        Dim Dialogs As New List(Of Login)
+        Dim SignInAfterAWrongPassword = Sub(M As Form, logout As ToolStripMenuItem, login As ToolStripMenuItem, name As String)
+                                            M.Show()
+                                            logout.Enabled = True : logout.PerformClick()
+                                            Using Answer(Of Login)(Sub(F)
+                                                                       Dialogs.Add(F)
+                                                                       Pick(F, name)
+                                                                       F.Txt_Password.Text = "wrong"
+                                                                       F.Button3.PerformClick()
+                                                                       F.Txt_Password.Text = "admin"
+                                                                       F.Button3.PerformClick()
+                                                                   End Sub)
+                                                login.PerformClick()
+                                            End Using
+                                        End Sub
+        SignInAfterAWrongPassword(Forms.OpticalMDI, Forms.OpticalMDI.TSMLogout, Forms.OpticalMDI.TSMLogin, "OMSADMIN")
+        SignInAfterAWrongPassword(Forms.MDIEmailSmsSystem, Forms.MDIEmailSmsSystem.TSMLogout, Forms.MDIEmailSmsSystem.TSMLogin, "ESMSADMIN")
+        Assert.Equal({True, True}, Dialogs.Select(Function(F) F.IsDisposed))
+        Assert.Equal("ESMSADMIN", Forms.MDIEmailSmsSystem.TSUserName.Text)
+        Forms.MDIEmailSmsSystem.TSMLogout.PerformClick()
+    End Sub
+
+    <Fact>
     Public Sub DonationLoginOfAPlainOperatorLeavesTheMasterClosed()
         Dim Name As String = "SET DONATION " & Tag()
         NewOperator(Name, "pw3", "G")
