@@ -382,6 +382,7 @@ Partial Public Class AdmissionAndBilling
 
         AdmissionMrNoEntering.ShowDialog()
         AdmissionMrNoEntering.TxtMRNo.Focus()
+        AdmissionMrNoEntering.Dispose()
 
 
     End Sub

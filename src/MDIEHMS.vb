@@ -242,17 +242,20 @@ Public Class MDIEHMS
     End Sub
 
     ''' <summary>
-    ''' The admission and billing form is hidden before the modal MR number dialog opens.
-    ''' TSBAdmission repeats these steps.
+    ''' The admission and billing form is hidden before the modal MR number dialog opens. The
+    ''' dialog closes itself, which only hides it, so it is disposed once ShowDialog returns and is
+    ''' not left to the finalizer at exit. TSBAdmission repeats these steps.
     ''' </summary>
     Private Sub TSMSINewAdmission_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSMSINewAdmission.Click
         AdmissionAndBilling.Hide()
         AdmissionMrNoEntering.ShowDialog()
+        AdmissionMrNoEntering.Dispose()
     End Sub
 
     Private Sub TSBAdmission_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSBAdmission.Click
         AdmissionAndBilling.Hide()
         AdmissionMrNoEntering.ShowDialog()
+        AdmissionMrNoEntering.Dispose()
     End Sub
 
     Private Sub TSMSIAdmissionOption_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSMSIAdmissionOption.Click

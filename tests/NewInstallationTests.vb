@@ -107,6 +107,17 @@ Public Class NewInstallationTests
     End Sub
 
     <Fact>
+    Public Sub AdmissionMrNoEntryIsDisposedOnceItHandsOnThePatientAndOnceClosed()
+        Dim Handing As AdmissionMrNoEntering = Forms.AdmissionMrNoEntering
+        Billing(Admitted("")).Close()
+        Dim Closing As AdmissionMrNoEntering = Forms.AdmissionMrNoEntering
+        Using Answer(Of AdmissionMrNoEntering)(Sub(D) D.BtnClose.PerformClick())
+            Forms.MDIEHMS.TSMSINewAdmission.PerformClick()
+        End Using
+        Assert.Equal({True, True}, {Handing.IsDisposed, Closing.IsDisposed})
+    End Sub
+
+    <Fact>
     Public Sub DuplicateReceiptOfAFreeBillShowsAndPrintsANetOfNothing()
         Dim MrNo As String = FreeBill()
         Dim ReceiptNo As String = Scalar(ConSNC, "SELECT RECEIPT_NO FROM CASH_PAYMENT_DETAIL WHERE MR_NO='" & MrNo & "'").ToString
