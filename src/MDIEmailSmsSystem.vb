@@ -67,9 +67,6 @@ Public Class MDIEmailSmsSystem
         ' Children close before the menus lock, so no open form stays usable after logout.
         Call CloseChildrenforms()
         Call LogoutMenuSetting()
-        ' A form closed after ShowDialog is hidden, not disposed, so the typed password would
-        ' otherwise still be there at the next login.
-        Login.Txt_Password.Clear()
     End Sub
 
     Private Sub TSMChangePassword_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSMChangePassword.Click

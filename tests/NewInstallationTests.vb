@@ -33,6 +33,13 @@ Public Class NewInstallationTests
         Return F
     End Function
 
+    ''' <summary>Saves the bill, closing the MR No. prompt that Admission and Billing opens for the next patient.</summary>
+    Private Sub SaveBill(ByVal F As AdmissionAndBilling)
+        Using Answer(Of AdmissionMrNoEntering)(Sub(D) D.BtnClose.PerformClick())
+            F.BtnSave.PerformClick()
+        End Using
+    End Sub
+
     ''' <summary>The admitted patient's bed charge saved through Admission and Billing as a FREE bill; returns his MR No.
     ''' With keep, the form is not closed, so his next bill is made in it.</summary>
     Private Function FreeBill(Optional ByVal keep As Boolean = False) As String
@@ -41,9 +48,7 @@ Public Class NewInstallationTests
         Pick(F.CmbPaymentType, "FREE")
         F.CmbAuthority.SelectedValue = 1
         F.ChkWithoutAadhar.Checked = True
-        Using Answer(Of AdmissionMrNoEntering)(Sub(D) D.BtnClose.PerformClick())
-            F.BtnSave.PerformClick()
-        End Using
+        SaveBill(F)
         If Not keep Then F.Close()
         Return MrNo
     End Function
@@ -92,9 +97,7 @@ Public Class NewInstallationTests
                          Raise(F.CmbPaymentMode, "OnLeave", EventArgs.Empty)
                      End Using
                  End Sub)
-        Using Answer(Of AdmissionMrNoEntering)(Sub(D) D.BtnClose.PerformClick())
-            F.BtnSave.PerformClick()
-        End Using
+        SaveBill(F)
         Assert.Equal("BED CHARGE|500|PC008", Scalar(ConSNC, "SELECT T.CHARGE_TYPE+'|'+CAST(CAST(C.AMOUNT AS INT) AS VARCHAR)+'|'+C.PAYMENT_MODE FROM CASH_DETAIL_MASTER C,CHARGE_TYPE_MASTER T WHERE T.CODE=C.CHARGE_TYPE_CODE AND C.MR_NO='" & MrNo & "'"))
         Assert.Equal("PC001|200|PC006|300|CP001", Scalar(ConSNC, "SELECT M.FIRST_PAYMENT_MODE+'|'+CAST(CAST(M.FIRST_MODE_AMOUNT AS INT) AS VARCHAR)+'|'+M.SECOND_PAYMENT_MODE+'|'+CAST(CAST(M.SECOND_MODE_AMOUNT AS INT) AS VARCHAR)+'|'+C.CORPORATE_CODE " &
             "FROM MIX_PAYMENT_MODE_DETAIL M,CORPORATE_PAYMENT_DETAIL C WHERE C.RECEIPT_NO=M.RECEIPT_NO AND M.MR_NO='" & MrNo & "'"))
@@ -153,9 +156,7 @@ Public Class NewInstallationTests
                          Raise(F.CmbPaymentMode, "OnLeave", EventArgs.Empty)
                      End Using
                  End Sub)
-        Using Answer(Of AdmissionMrNoEntering)(Sub(D) D.BtnClose.PerformClick())
-            F.BtnSave.PerformClick()
-        End Using
+        SaveBill(F)
         Assert.Equal("TID" & Tag, Scalar(ConSNC, "SELECT TID FROM CREDIT_CARD_PAYMENT_DETAIL WHERE MR_NO='" & MrNo & "'"))
         F.Close()
     End Sub
@@ -235,9 +236,7 @@ Public Class NewInstallationTests
         Raise(F.CmbRoomType, "OnLeave", EventArgs.Empty)
         F.CmbRoomNo.SelectedIndex = 0
         F.CmbIDProof.SelectedValue = 3 : F.TxtIDNo.Text = "123456789012"
-        Using Answer(Of AdmissionMrNoEntering)(Sub(D) D.BtnClose.PerformClick())
-            F.BtnSave.PerformClick()
-        End Using
+        SaveBill(F)
         Assert.Equal("95.31|RE|GENERAL", Scalar(ConSNC, "SELECT SURGERY_CODE+'|'+EYE+'|'+ROOM_TYPE FROM IP_ADMISSION WHERE MR_NO='" & MrNo & "'"))
         F.Close()
         ' The seed's room is free again for the room transfer.
