@@ -17,7 +17,7 @@ Public Class AddressBookMDI
         DA.SelectCommand.Parameters.AddWithValue("@PREFIX_CODE", CStr(ReceiptNoPrefixCode))
         Dim DS As New DataSet
         DA.Fill(DS, "COMPANY_NAME_MASTER")
-        strformtext = Trim(DS.Tables("COMPANY_NAME_MASTER").Rows(0).Item("TITLE"))
+        strformtext = Trim(DS.Tables("COMPANY_NAME_MASTER").Rows(0).Item("TITLE").ToString)
         DA = Nothing
         DS = Nothing
     End Sub
