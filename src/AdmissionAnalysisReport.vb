@@ -93,10 +93,10 @@ Public Class AdmissionAnalysisReport
             End If
 
             ' AddDays(1) lets admissions at any time on the last picked day fall inside the range.
-            ' BETWEEN is inclusive, so a row stamped exactly at midnight of the following day also
-            ' matches. The dates are sent as MM/dd/yyyy literals, so the server must read them
-            ' month first.
-            SQL = SQL & "AND I.ADMISSION_DATE BETWEEN '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND '" & DTP2.Value.Date.AddDays(1).ToString("MM/dd/yyyy") & "' AND P.MR_NO=I.MR_NO AND DATEDIFF(YEAR,P.DATE_OF_BIRTH,I.ADMISSION_DATE)>18 GROUP BY C.COUNTER_NAME " & _
+            ' The upper bound is exclusive, so a row stamped exactly at midnight of the following
+            ' day belongs to that day only. The dates are sent as MM/dd/yyyy literals, so the
+            ' server must read them month first.
+            SQL = SQL & "AND I.ADMISSION_DATE >= '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND I.ADMISSION_DATE < '" & DTP2.Value.Date.AddDays(1).ToString("MM/dd/yyyy") & "' AND P.MR_NO=I.MR_NO AND (DATEDIFF(YEAR,P.DATE_OF_BIRTH,I.ADMISSION_DATE)-CASE WHEN MONTH(P.DATE_OF_BIRTH)*100+DAY(P.DATE_OF_BIRTH)>MONTH(I.ADMISSION_DATE)*100+DAY(I.ADMISSION_DATE) THEN 1 ELSE 0 END)>18 GROUP BY C.COUNTER_NAME " & _
                   "UNION ALL SELECT 'Pediatric | '+C.COUNTER_NAME AS AdmissionType," & _
                   "COUNT(*) AS TotalAmdmission," & _
                   "SUM(I.C_AMT) AS TotalAdmissionAmount " & _
@@ -110,14 +110,14 @@ Public Class AdmissionAnalysisReport
                 SQL = SQL & "AND I.CAMP_CODE='' "
             End If
 
-            ' DATEDIFF(YEAR) counts year boundaries crossed, not completed years. A patient born
-            ' late in one year and admitted early in a later year counts one year older than their
-            ' real age, so the adult (>18) and pediatric (<=18) split follows that count. The
+            ' DATEDIFF(YEAR) counts year boundaries crossed, so one is taken off when the birthday
+            ' in the admission year falls after the admission date, giving completed years. The
+            ' adult (>18) and pediatric (<=18) split follows that age. The
             ' operator SELECT after GROUP BY is a second statement in the same batch, so Fill
             ' produces a second table, read below as DS.Tables(1).
-            SQL = SQL & "AND I.ADMISSION_DATE BETWEEN '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND '" & DTP2.Value.Date.AddDays(1).ToString("MM/dd/yyyy") & "' AND P.MR_NO=I.MR_NO AND DATEDIFF(YEAR,P.DATE_OF_BIRTH,I.ADMISSION_DATE)<=18 GROUP BY C.COUNTER_NAME " & _
+            SQL = SQL & "AND I.ADMISSION_DATE >= '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND I.ADMISSION_DATE < '" & DTP2.Value.Date.AddDays(1).ToString("MM/dd/yyyy") & "' AND P.MR_NO=I.MR_NO AND (DATEDIFF(YEAR,P.DATE_OF_BIRTH,I.ADMISSION_DATE)-CASE WHEN MONTH(P.DATE_OF_BIRTH)*100+DAY(P.DATE_OF_BIRTH)>MONTH(I.ADMISSION_DATE)*100+DAY(I.ADMISSION_DATE) THEN 1 ELSE 0 END)<=18 GROUP BY C.COUNTER_NAME " & _
                   "SELECT O.OPERATOR_NAME,COUNT(*),SUM(I.C_AMT) FROM IP_ADMISSION I,OPERATOR_MASTER O,ENTRY_DETAIL_MASTER E " & _
-                  "WHERE I.IPA_NO=E.IPA_NO AND E.MODULE_CODE='ADM' AND E.REMARK='ADMISSION' AND E.USER_CODE=O.OPERATOR_CODE AND I.ADMISSION_DATE BETWEEN '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND '" & DTP2.Value.Date.AddDays(1).ToString("MM/dd/yyyy") & "' "
+                  "WHERE I.IPA_NO=E.IPA_NO AND E.MODULE_CODE='ADM' AND E.REMARK='ADMISSION' AND E.USER_CODE=O.OPERATOR_CODE AND I.ADMISSION_DATE >= '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND I.ADMISSION_DATE < '" & DTP2.Value.Date.AddDays(1).ToString("MM/dd/yyyy") & "' "
 
             If CmbPatientType.Text = "Camp" Then
                 SQL = SQL & "AND I.CAMP_CODE<>'' "
@@ -137,7 +137,7 @@ Public Class AdmissionAnalysisReport
                   "FROM CASH_DETAIL_MASTER C,CLINICAL_DETAIL CD,COUNTER_MASTER CM,MODE_OF_PAYMENT MP,IP_ADMISSION I " & _
                   "WHERE C.IPA_NO=CD.IPA_NO AND CD.counter=CM.Counter_ID AND C.PAYMENT_MODE=MP.PAYMODE_CODE " & _
                   "AND I.IPA_NO=C.IPA_NO AND C.CHARGE_TYPE_CODE=(SELECT CODE FROM CHARGE_TYPE_MASTER WHERE CHARGE_TYPE='ADMISSION CHARGE') " & _
-                  "AND C.DATE BETWEEN '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND '" & DTP2.Value.Date.AddDays(1).ToString("MM/dd/yyyy") & "' "
+                  "AND C.DATE >= '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND C.DATE < '" & DTP2.Value.Date.AddDays(1).ToString("MM/dd/yyyy") & "' "
 
             If CmbPatientType.Text = "Camp" Then
                 SQL = SQL & "AND I.CAMP_CODE<>'' "
@@ -151,7 +151,7 @@ Public Class AdmissionAnalysisReport
             SQL = SQL & _
                   "GROUP BY CM.Counter_name,MP.DESCRIPTION " & _
                   "UNION ALL SELECT 'FREE','',COUNT(I.IPA_NO),0 FROM IP_ADMISSION I,CLINICAL_DETAIL C " & _
-                  "WHERE I.IPA_NO=C.IPA_NO AND C.COUNTER=0 AND I.ADMISSION_DATE BETWEEN '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND '" & DTP2.Value.Date.AddDays(1).ToString("MM/dd/yyyy") & "' "
+                  "WHERE I.IPA_NO=C.IPA_NO AND C.COUNTER=0 AND I.ADMISSION_DATE >= '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND I.ADMISSION_DATE < '" & DTP2.Value.Date.AddDays(1).ToString("MM/dd/yyyy") & "' "
 
             If CmbPatientType.Text = "Camp" Then
                 SQL = SQL & "AND I.CAMP_CODE<>'' "
@@ -170,7 +170,7 @@ Public Class AdmissionAnalysisReport
                   "FROM(SELECT C.MR_NO,C.IPA_NO,P.PATIENT_NAME,CONVERT(VARCHAR(11),C.DATE,113) AS DATE,CM.COUNTER_NAME AS ADM_TYPE,MP.DESCRIPTION As PAYMENT_MODE, C.AMOUNT,O.OPERATOR_NAME AS CASHIER_NAME " & _
                   "From CASH_DETAIL_MASTER C, CLINICAL_DETAIL CD, COUNTER_MASTER CM, MODE_OF_PAYMENT MP,IP_ADMISSION I, PATIENT_REGISTRATION_MASTER P, OPERATOR_MASTER O " & _
                   "Where C.IPA_NO = CD.IPA_NO And CD.counter = CM.Counter_ID And C.PAYMENT_MODE = MP.PAYMODE_CODE And I.IPA_NO=C.IPA_NO And C.MR_NO=P.MR_NO And C.USER_CODE=O.OPERATOR_CODE And C.CHARGE_TYPE_CODE=(SELECT CODE FROM CHARGE_TYPE_MASTER WHERE CHARGE_TYPE='ADMISSION CHARGE') " & _
-                  "AND C.DATE BETWEEN '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND '" & DTP2.Value.Date.AddDays(1).ToString("MM/dd/yyyy") & "' "
+                  "AND C.DATE >= '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND C.DATE < '" & DTP2.Value.Date.AddDays(1).ToString("MM/dd/yyyy") & "' "
 
             If CmbPatientType.Text = "Camp" Then
                 SQL = SQL & "AND I.CAMP_CODE<>'' "
@@ -182,7 +182,7 @@ Public Class AdmissionAnalysisReport
                  "UNION ALL SELECT P.MR_NO,I.IPA_NO,P.PATIENT_NAME,CONVERT(VARCHAR(11),I.ADMISSION_DATE,113) AS DATE,CM.COUNTER_NAME,'',I.C_AMT,O.OPERATOR_NAME " & _
                  "FROM IP_ADMISSION I,CLINICAL_DETAIL C,PATIENT_REGISTRATION_MASTER P,ENTRY_DETAIL_MASTER E,OPERATOR_MASTER O,COUNTER_MASTER CM " & _
                  "WHERE I.IPA_NO=C.IPA_NO AND C.MR_NO=P.MR_NO AND I.IPA_NO=E.IPA_NO AND E.USER_CODE=O.OPERATOR_CODE AND E.REMARK='ADMISSION' " & _
-                 " AND C.COUNTER=0 AND C.COUNTER=CM.COUNTER_ID AND I.ADMISSION_DATE BETWEEN '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND '" & DTP2.Value.Date.AddDays(1).ToString("MM/dd/yyyy") & "'"
+                 " AND C.COUNTER=0 AND C.COUNTER=CM.COUNTER_ID AND I.ADMISSION_DATE >= '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND I.ADMISSION_DATE < '" & DTP2.Value.Date.AddDays(1).ToString("MM/dd/yyyy") & "'"
 
             If CmbPatientType.Text = "Camp" Then
                 SQL = SQL & " AND I.CAMP_CODE<>''"
@@ -207,9 +207,8 @@ Public Class AdmissionAnalysisReport
         Dim TotalAdmission As Integer = 0
         Dim TotalAmount As Double = 0
         Dim TOTAL_ADMISSION As Integer = 0
-        ' Subtotal amounts are held as Integer, so each addition is rounded to a whole number.
-        ' TotalAmount is a Double and keeps fractions.
-        Dim TOTAL_AMOUNT As Integer = 0
+        ' Subtotal amounts are held as Double, like TotalAmount, so fractions are kept.
+        Dim TOTAL_AMOUNT As Double = 0
 
         If CmbReportType.Text = "Categorywise Admission Report" Then
             'FORMATTING %STYLE FOR CMBREPORTTYPE 1
