@@ -173,7 +173,7 @@ Partial Public Class AdmissionAndBilling
                 GrpbFacilityType.Visible = False
                 Exit Sub
             End If
-            ' Any failure here is swallowed, and no charge row is added.
+            ' Any failure here is reported to the user, and no charge row is added.
             Try
                 Dim DTInstituteName As DataTable
                 DTInstituteName = DSChargeList.Tables(0).Clone
@@ -247,7 +247,7 @@ Partial Public Class AdmissionAndBilling
                 Dr = Nothing
                 DTFacilityName = Nothing
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         End If
     End Sub
