@@ -231,7 +231,7 @@ Partial Public Class AdmissionAndBilling
         ' Enter is skipped so that confirming the value does not show the check again.
         If e.KeyCode = Keys.Enter Then
             Exit Sub
-        ElseIf TxtDiscountAmount.Text.Trim <> "" Then
+        ElseIf TxtDiscountAmount.Text.Trim <> "" AndAlso IsNumeric(TxtDiscountAmount.Text.Trim) Then
             CalculateAmount()
             ' The discount must stay below total minus admission fees, unless it is zero. With
             ' total 5000 and fees 500, 4500 or more is refused and 4499 is accepted.
