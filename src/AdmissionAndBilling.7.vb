@@ -65,13 +65,13 @@ Partial Public Class AdmissionAndBilling
                 SQL = "SELECT COUNT(IP_NO) FROM PATIENT_REGISTRATION_MASTER WHERE MR_NO='" & MrNo & "' AND IP_NO IS NOT NULL"
                 Cmd.CommandText = SQL
                 If Cmd.ExecuteScalar = 0 Then
-                    SQL = "SELECT CONTROL_STRING_VALUE+CAST(CONTROL_VALUE AS VARCHAR) FROM RUNNING_NUMBER_CONTROL " & _
-                          "WHERE RNCONTROL_CODE='IP_NO'"
-                    Cmd.CommandText = SQL
-                    IPNo = Cmd.ExecuteScalar
                     SQL = "UPDATE RUNNING_NUMBER_CONTROL SET CONTROL_VALUE=CONTROL_VALUE+1 WHERE RNCONTROL_CODE='IP_NO'"
                     Cmd.CommandText = SQL
                     Cmd.ExecuteNonQuery()
+                    SQL = "SELECT CONTROL_STRING_VALUE+CAST(CONTROL_VALUE-1 AS VARCHAR) FROM RUNNING_NUMBER_CONTROL " & _
+                          "WHERE RNCONTROL_CODE='IP_NO'"
+                    Cmd.CommandText = SQL
+                    IPNo = Cmd.ExecuteScalar
                     If MrNo.Substring(0, 1) = "F" Then IPNo = "F" + IPNo
                     SQL = "UPDATE PATIENT_REGISTRATION_MASTER SET IP_NO='" & IPNo & "' WHERE MR_NO='" & MrNo & "'"
                     Cmd.CommandText = SQL
@@ -319,7 +319,7 @@ Partial Public Class AdmissionAndBilling
                         SQL += "'," & TransactionCharge
                     End If
 
-                    SQL += "," & IIf(CmbPaymentMode.SelectedValue = "PC008", TotalCreditAmount + TransactionCharge, TotalCreditAmount - CInt(TxtDiscountAmount.Text) + TransactionCharge) & ",'" & USERCODE & "')"
+                    SQL += "," & IIf(CmbPaymentMode.SelectedValue = "PC008", TotalCreditAmount + TransactionCharge, TotalCreditAmount - CDbl(TxtDiscountAmount.Text) + TransactionCharge) & ",'" & USERCODE & "')"
 
                 End If
                 If CmbPaymentMode.SelectedValue.ToString.Trim = "PC008" And CmbPaymentMode.Visible = True Then
@@ -329,9 +329,9 @@ Partial Public Class AdmissionAndBilling
 
             End If
 
+            Cmd.Parameters.AddWithValue("@DATE", ServerDate.Date).DbType = DbType.Date
             If SQL <> "" Then
                 Cmd.CommandText = SQL
-                Cmd.Parameters.AddWithValue("@DATE", ServerDate.Date).DbType = DbType.Date
                 Cmd.ExecuteNonQuery()
             End If
 
@@ -347,6 +347,8 @@ Partial Public Class AdmissionAndBilling
                         Cmd.ExecuteNonQuery()
 
                     End If
+                Catch ex As SqlClient.SqlException
+                    Throw
                 Catch ex As Exception
                 End Try
             Next
@@ -390,9 +392,14 @@ Partial Public Class AdmissionAndBilling
 
             MessageBox.Show(SQL, "Done", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
         Catch ex As Exception
-            Trans.Rollback()
-            ConSNC.Close()
-            MessageBox.Show("Error: Record Sucessfully not saved !" + vbCrLf + ex.Message, "Error:", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            If Trans.Connection IsNot Nothing Then
+                Trans.Rollback()
+                ConSNC.Close()
+                MessageBox.Show("Error: Record Sucessfully not saved !" + vbCrLf + ex.Message, "Error:", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Else
+                ConSNC.Close()
+                MessageBox.Show("Record Sucessfully Saved, but an error occurred afterwards !" + vbCrLf + ex.Message, "Error:", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End If
             Exit Sub
         End Try
         ConSNC.Close()
