@@ -39,9 +39,9 @@ Partial Public Class AdmissionAndBilling
         DSChargeList = New DataSet
         DSChargeList.Clear()
         ADPChargeList.Fill(DSChargeList, "ChargeDetail")
-        CmbChargeType.DataSource = DSChargeList.Tables(0)
         CmbChargeType.DisplayMember = "CHARGE_TYPE"
         CmbChargeType.ValueMember = "CODE"
+        CmbChargeType.DataSource = DSChargeList.Tables(0)
         ChargeHead()
     End Sub
 
@@ -144,9 +144,9 @@ Partial Public Class AdmissionAndBilling
         ADPChargeList = New SqlDataAdapter(SQL, ConSNC)
         DSChargeList.Clear()
         ADPChargeList.Fill(DSChargeList, "ChargeDetail")
-        CmbChargeType.DataSource = DSChargeList.Tables(0)
         CmbChargeType.DisplayMember = "CHARGE_TYPE"
         CmbChargeType.ValueMember = "CODE"
+        CmbChargeType.DataSource = DSChargeList.Tables(0)
     End Sub
 
     Private Sub CmbAdmittedfor_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CmbAdmittedfor.KeyDown

@@ -190,7 +190,8 @@ Partial Public Class AdmissionAndBilling
                 DTFacilityDetail = Nothing
 
             Catch ex As Exception
-
+                GrpbFacilityType.Visible = False
+                MessageBox.Show("Error: " & ex.Message, "Error:", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
 
         End If
