@@ -49,9 +49,9 @@ Public Class AdmittedPatientReport
         End If
         If ChkDateFilter.Checked = True Then
             ' The upper bound is DTP2 plus one day, so admissions at any time on the last chosen
-            ' day are included. Example: 01/05 to 01/07 queries '01/05/yyyy' to '01/08/yyyy', and
-            ' BETWEEN also matches midnight of 01/08.
-            SQL &= "AND I.ADMISSION_DATE BETWEEN '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND '" & DTP2.Value.Date.AddDays(1).ToString("MM/dd/yyyy") & "' "
+            ' day are included. Example: 01/05 to 01/07 queries from '01/05/yyyy' up to, but not
+            ' including, '01/08/yyyy'.
+            SQL &= "AND I.ADMISSION_DATE >= '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND I.ADMISSION_DATE < '" & DTP2.Value.Date.AddDays(1).ToString("MM/dd/yyyy") & "' "
         End If
         SQL &= "ORDER BY IC.ICD_DESCRIPTION"
         Dim da As New SqlDataAdapter(SQL, ConSNC)
@@ -108,7 +108,7 @@ Public Class AdmittedPatientReport
         ' grid's row count.
         SQL = "SELECT COUNT(*) AS TOTAL FROM IP_ADMISSION WHERE DISCHARGE_STATUS='ADM' "
         If ChkDateFilter.Checked = True Then
-            SQL &= "AND ADMISSION_DATE BETWEEN '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND '" & DTP2.Value.Date.AddDays(1).ToString("MM/dd/yyyy") & "'"
+            SQL &= "AND ADMISSION_DATE >= '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND ADMISSION_DATE < '" & DTP2.Value.Date.AddDays(1).ToString("MM/dd/yyyy") & "'"
         End If
         LblMessage.Text = "Total no. of Admitted Patient is " & ReturnQueryValue(ConSNC)
         If CmbSpeciality.SelectedValue.ToString = "ALL" Then
