@@ -86,7 +86,11 @@ Public Class BackUp
   Private Sub BtnConnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnConnect.Click
 
     If ChkServerAuthentication.Checked = True Then
-      SqlCon = New SqlConnection("Data Source=" & CmbServerName.Text & ";User ID=" & CmbUserName.Text & ";Password=" & TxtPassword.Text)
+      Dim CsBuilder As New SqlConnectionStringBuilder()
+      CsBuilder.DataSource = CmbServerName.Text
+      CsBuilder.UserID = CmbUserName.Text
+      CsBuilder.Password = TxtPassword.Text
+      SqlCon = New SqlConnection(CsBuilder.ConnectionString)
     Else
       SqlCon = New SqlConnection("Data Source=" & CmbServerName.Text & ";Integrated Security=True")
     End If
@@ -154,7 +158,14 @@ Public Class BackUp
 
     Dim CmdBackUp As New SqlCommand
     Dim BackUpPath As String ' Variable For Storing The BackUp Destination Path Name Variable
-    SqlCon.Open()
+    Try
+      SqlCon.Open()
+    Catch ex As Exception ' If Error Occur
+      TxtMessage.Visible = True
+      TxtMessage.Text += vbCrLf & ex.Message
+      LblBackupStatus.Visible = False
+      Exit Sub
+    End Try
 
     For i = 0 To ChkDataBaseNames.CheckedItems.Count - 1
 
