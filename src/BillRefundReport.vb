@@ -12,9 +12,9 @@ Public Class BillRefundReport
             ' The end bound is the chosen day itself at midnight, not the day after.
             DateTo = ReportGeneration.DTP2.Value.Date
         Else
-            SQL = "SELECT B.RECEIPT_NO,B.MR_NO,P.PATIENT_NAME,B.REFUND_AMOUNT,CA.AUTHORITY_NAME AS REFUND_AUTHORITY,O.OPERATOR_NAME AS CASHIER_NAME FROM BILL_STATUS_MASTER B,CASH_AUTHORITY_MASTER CA,OPERATOR_MASTER O,PATIENT_REGISTRATION_MASTER P WHERE B.CASHIER_CODE = O.OPERATOR_CODE And B.REFUND_AUTHORITY_CODE = CA.CODE And P.MR_NO = B.MR_NO AND B.BILL_MODE='REFUND' AND B.DATE BETWEEN @DateFrom AND @DateTo ORDER BY B.DATE,B.RECEIPT_NO"
-            ' B.DATE is compared against midnight after the chosen end day, so BETWEEN keeps rows
-            ' with any time on that day. A row stamped exactly at that midnight is also included.
+            SQL = "SELECT B.RECEIPT_NO,B.MR_NO,P.PATIENT_NAME,B.REFUND_AMOUNT,CA.AUTHORITY_NAME AS REFUND_AUTHORITY,O.OPERATOR_NAME AS CASHIER_NAME FROM BILL_STATUS_MASTER B,CASH_AUTHORITY_MASTER CA,OPERATOR_MASTER O,PATIENT_REGISTRATION_MASTER P WHERE B.CASHIER_CODE = O.OPERATOR_CODE And B.REFUND_AUTHORITY_CODE = CA.CODE And P.MR_NO = B.MR_NO AND B.BILL_MODE='REFUND' AND B.DATE >= @DateFrom AND B.DATE < @DateTo ORDER BY B.DATE,B.RECEIPT_NO"
+            ' B.DATE is kept below midnight after the chosen end day, so the query keeps rows
+            ' with any time on that day. A row stamped exactly at that midnight is not included.
             DateTo = ReportGeneration.DTP2.Value.Date.AddDays(1)
         End If
         Dim DACASH As New SqlDataAdapter(SQL, ConSNC)
