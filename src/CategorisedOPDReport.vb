@@ -166,7 +166,7 @@ Public Class CategorisedOPDReport
             If DTSub.Columns.Count = 0 Then DTSub.Columns.Add("CATEGORY_DESCRIPTION")
             Dim DRR() As DataRow
             For Each DR As DataRow In DS.Tables(1).DefaultView.ToTable(True, New String() {"CATEGORY_DESCRIPTION"}).Rows
-                DRR = DTSub.Select("CATEGORY_DESCRIPTION='" & DR("CATEGORY_DESCRIPTION").ToString.Trim & "'")
+                DRR = DTSub.Select("CATEGORY_DESCRIPTION='" & DR("CATEGORY_DESCRIPTION").ToString.Trim.Replace("'", "''") & "'")
                 If DRR.Length = 0 Then
                     DTSub.Rows.Add(DR("CATEGORY_DESCRIPTION").ToString.Trim)
                 End If
@@ -181,7 +181,7 @@ Public Class CategorisedOPDReport
             NewMale = 0 : NewFemale = 0
             ReviewMale = 0 : ReviewFemale = 0
             'Count for NEW OPD
-            SQL = "CATEGORY_DESCRIPTION='" & DR("CATEGORY_DESCRIPTION").ToString & "'" & _
+            SQL = "CATEGORY_DESCRIPTION='" & DR("CATEGORY_DESCRIPTION").ToString.Replace("'", "''") & "'" & _
                   " AND SEX='M'" & _
                   " AND INSTANCE_CODE='INSC001'"
             ' Compute gives DBNull when no row matches, and its ToString is "". That case is
@@ -189,20 +189,20 @@ Public Class CategorisedOPDReport
             TempVar = DS.Tables(0).Compute("SUM(OPD)", SQL).ToString
             NewMale = IIf(TempVar.ToString.Trim = "", 0, TempVar)
 
-            SQL = "CATEGORY_DESCRIPTION='" & DR("CATEGORY_DESCRIPTION").ToString & "'" & _
+            SQL = "CATEGORY_DESCRIPTION='" & DR("CATEGORY_DESCRIPTION").ToString.Replace("'", "''") & "'" & _
                   " AND SEX='F'" & _
                   " AND INSTANCE_CODE='INSC001'"
             TempVar = DS.Tables(0).Compute("SUM(OPD)", SQL).ToString
             NewFemale = IIf(TempVar.ToString.Trim = "", 0, TempVar)
 
             'Count for REVIEW OPD
-            SQL = "CATEGORY_DESCRIPTION='" & DR("CATEGORY_DESCRIPTION").ToString & "'" & _
+            SQL = "CATEGORY_DESCRIPTION='" & DR("CATEGORY_DESCRIPTION").ToString.Replace("'", "''") & "'" & _
                   " AND SEX='M'" & _
                   " AND INSTANCE_CODE='INSC002'"
             TempVar = DS.Tables(0).Compute("SUM(OPD)", SQL).ToString
             ReviewMale = IIf(TempVar.ToString.Trim = "", 0, TempVar)
 
-            SQL = "CATEGORY_DESCRIPTION='" & DR("CATEGORY_DESCRIPTION").ToString & "'" & _
+            SQL = "CATEGORY_DESCRIPTION='" & DR("CATEGORY_DESCRIPTION").ToString.Replace("'", "''") & "'" & _
                   " AND SEX='F'" & _
                   " AND INSTANCE_CODE='INSC002'"
             TempVar = DS.Tables(0).Compute("SUM(OPD)", SQL).ToString
@@ -245,8 +245,12 @@ Public Class CategorisedOPDReport
         ' so no blank new-row sits at the end.
         For i As Int16 = 0 To DataGridView1.Rows.Count - 2
             ' Share of the grand total, for example 45 of 300 visits gives "15 %".
-            DataGridView1.Rows(i).Cells("ColPercentage").Value = _
-                Math.Round((DataGridView1.Rows(i).Cells("ColTotalTotal").Value * 100) / TotalRowFirst, 2).ToString & " %"
+            If TotalRowFirst = 0 Then
+                DataGridView1.Rows(i).Cells("ColPercentage").Value = "0 %"
+            Else
+                DataGridView1.Rows(i).Cells("ColPercentage").Value = _
+                    Math.Round((DataGridView1.Rows(i).Cells("ColTotalTotal").Value * 100) / TotalRowFirst, 2).ToString & " %"
+            End If
         Next
 
         DataGridView1.Rows(DataGridView1.Rows.Count - 1).DefaultCellStyle.ForeColor = Color.Blue
@@ -268,26 +272,26 @@ Public Class CategorisedOPDReport
                 NewMale = 0 : NewFemale = 0
                 ReviewMale = 0 : ReviewFemale = 0
                 'Count for NEW OPD
-                SQL = "CATEGORY_DESCRIPTION='" & DR("CATEGORY_DESCRIPTION").ToString & "'" & _
+                SQL = "CATEGORY_DESCRIPTION='" & DR("CATEGORY_DESCRIPTION").ToString.Replace("'", "''") & "'" & _
                       " AND SEX='M'" & _
                       " AND INSTANCE_CODE='INSC001'"
                 TempVar = DS.Tables(1).Compute("SUM(OPD)", SQL).ToString
                 NewMale = IIf(TempVar.ToString.Trim = "", 0, TempVar)
 
-                SQL = "CATEGORY_DESCRIPTION='" & DR("CATEGORY_DESCRIPTION").ToString & "'" & _
+                SQL = "CATEGORY_DESCRIPTION='" & DR("CATEGORY_DESCRIPTION").ToString.Replace("'", "''") & "'" & _
                       " AND SEX='F'" & _
                       " AND INSTANCE_CODE='INSC001'"
                 TempVar = DS.Tables(1).Compute("SUM(OPD)", SQL).ToString
                 NewFemale = IIf(TempVar.ToString.Trim = "", 0, TempVar)
 
                 'Count for REVIEW OPD
-                SQL = "CATEGORY_DESCRIPTION='" & DR("CATEGORY_DESCRIPTION").ToString & "'" & _
+                SQL = "CATEGORY_DESCRIPTION='" & DR("CATEGORY_DESCRIPTION").ToString.Replace("'", "''") & "'" & _
                       " AND SEX='M'" & _
                       " AND INSTANCE_CODE='INSC002'"
                 TempVar = DS.Tables(1).Compute("SUM(OPD)", SQL).ToString
                 ReviewMale = IIf(TempVar.ToString.Trim = "", 0, TempVar)
 
-                SQL = "CATEGORY_DESCRIPTION='" & DR("CATEGORY_DESCRIPTION").ToString & "'" & _
+                SQL = "CATEGORY_DESCRIPTION='" & DR("CATEGORY_DESCRIPTION").ToString.Replace("'", "''") & "'" & _
                       " AND SEX='F'" & _
                       " AND INSTANCE_CODE='INSC002'"
                 TempVar = DS.Tables(1).Compute("SUM(OPD)", SQL).ToString
@@ -388,9 +392,9 @@ Public Class CategorisedOPDReport
                   CInt(Val(TxtAgefrom.Text)) & " AND " & CInt(Val(TxtAgeTo.Text)) & ") "
         End If
 
-        ' Dates are written as MM/dd/yyyy literals, and BETWEEN includes both the from and to
+        ' Dates are written as yyyyMMdd literals, and BETWEEN includes both the from and to
         ' dates.
-        SQL = SQL & "AND PD.VISIT_DATE BETWEEN '" & D1.Date.ToString("MM/dd/yyyy") & "' AND '" & D2.Date.ToString("MM/dd/yyyy") & "' " & _
+        SQL = SQL & "AND PD.VISIT_DATE BETWEEN '" & D1.Date.ToString("yyyyMMdd") & "' AND '" & D2.Date.ToString("yyyyMMdd") & "' " & _
                     "GROUP BY S.CATEGORY_DESCRIPTION,PD.INSTANCE_CODE,P.SEX " & _
                       " ORDER BY S.CATEGORY_DESCRIPTION,PD.INSTANCE_CODE,P.SEX "
     End Sub
