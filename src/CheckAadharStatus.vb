@@ -30,6 +30,7 @@ Public Class CheckAadharStatus
 
     Private Sub TSMIStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSMIStop.Click
         AadharStatusBrowser.Stop() 'stop loading page
+        TSMIProcessing.Visible = False
     End Sub
 
     Private Sub ToolStrip_ItemClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles ToolStrip.ItemClicked
