@@ -178,7 +178,7 @@ Partial Class CorporateDetailMaster
         '
         Me.Label5.AutoSize = True
         Me.Label5.Font = New System.Drawing.Font("Calibri", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label5.Location = New System.Drawing.Point(1, 207)
+        Me.Label5.Location = New System.Drawing.Point(1, 255)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(44, 18)
         Me.Label5.TabIndex = 3
