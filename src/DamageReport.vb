@@ -33,7 +33,7 @@ Public Class DamageReport
             If Not CmbOpticalShop.Text.Trim = "ALL" Then
                 SQL = SQL & "SHOP_NAME=@SHOP AND "
             End If
-            SQL = SQL & "DATE BETWEEN '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND '" & DTP2.Value.Date.ToString("MM/dd/yyyy") & "' GROUP BY ARTICLE_NAME,ITEM ORDER BY ITEM,ARTICLE_NAME"
+            SQL = SQL & "DATE BETWEEN '" & DTP1.Value.Date.ToString("yyyyMMdd") & "' AND '" & DTP2.Value.Date.ToString("yyyyMMdd") & "' GROUP BY ARTICLE_NAME,ITEM ORDER BY ITEM,ARTICLE_NAME"
             adp = New SqlDataAdapter(SQL, ConOptical)
             ' @SHOP is always added, and the SQL text alone decides whether it is used.
             adp.SelectCommand.Parameters.AddWithValue("@SHOP", CmbOpticalShop.Text.Trim)
@@ -54,7 +54,7 @@ Public Class DamageReport
             If Not CmbOpticalShop.Text.Trim = "ALL" Then
                 SQL = SQL & "SHOP_NAME=@SHOP AND "
             End If
-            SQL = SQL & "DATE BETWEEN '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND '" & DTP2.Value.Date.ToString("MM/dd/yyyy") & "' ORDER BY ITEM,ARTICLE_NAME"
+            SQL = SQL & "DATE BETWEEN '" & DTP1.Value.Date.ToString("yyyyMMdd") & "' AND '" & DTP2.Value.Date.ToString("yyyyMMdd") & "' ORDER BY ITEM,ARTICLE_NAME"
             Dim Adp1 As New SqlDataAdapter(SQL, ConOptical)
             Adp1.SelectCommand.Parameters.AddWithValue("@SHOP", CmbOpticalShop.Text.Trim)
             Dim ds1 As New DataSet
@@ -75,13 +75,13 @@ Public Class DamageReport
                 If Not CmbOpticalShop.Text.Trim = "ALL" Then
                     SQL = SQL & "SHOP_NAME=@SHOP AND "
                 End If
-                SQL = SQL & "DATE BETWEEN '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND '" & DTP2.Value.Date.ToString("MM/dd/yyyy") & "' AND ITEM=@ITEM AND ARTICLE_NAME=@ARTICLE " & _
+                SQL = SQL & "DATE BETWEEN '" & DTP1.Value.Date.ToString("yyyyMMdd") & "' AND '" & DTP2.Value.Date.ToString("yyyyMMdd") & "' AND ITEM=@ITEM AND ARTICLE_NAME=@ARTICLE " & _
                         "UNION ALL " & _
                         "SELECT '','','TOTAL=',SUM(QUANTITY) FROM DAMAGE_ITEM_DB WHERE "
                 If Not CmbOpticalShop.Text.Trim = "ALL" Then
                     SQL = SQL & "SHOP_NAME=@SHOP AND "
                 End If
-                SQL = SQL & "DATE BETWEEN '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND '" & DTP2.Value.Date.ToString("MM/dd/yyyy") & "' AND ITEM=@ITEM AND ARTICLE_NAME=@ARTICLE"
+                SQL = SQL & "DATE BETWEEN '" & DTP1.Value.Date.ToString("yyyyMMdd") & "' AND '" & DTP2.Value.Date.ToString("yyyyMMdd") & "' AND ITEM=@ITEM AND ARTICLE_NAME=@ARTICLE"
                 Dim Adp2 As New SqlDataAdapter(SQL, ConOptical)
                 Adp2.SelectCommand.Parameters.AddWithValue("@SHOP", CmbOpticalShop.Text.Trim)
                 Adp2.SelectCommand.Parameters.AddWithValue("@ITEM", ro("ITEM"))
