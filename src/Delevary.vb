@@ -172,7 +172,7 @@ Public Class Delevary
         End If
         ShopName = Nothing
         '################## Date Validation #####################
-        If ServerDate < CDate(TXTOD.Text.Trim).Date Then
+        If TXTOD.Text.Trim <> "" AndAlso ServerDate < CDate(TXTOD.Text.Trim).Date Then
             ' ServerDate is the server's date taken once at form load. A form left open past
             ' midnight still compares against the load day.
             MessageBox.Show("Delivery Date < Order Booking date is not allowed !", "Error:", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -209,7 +209,7 @@ Public Class Delevary
                     SQL = "DECLARE @MAX_REC_NO INT " & _
                           "BEGIN IF (SELECT COUNT(*) FROM OPTICAL_SHOP " & _
                           "WHERE YEAR(DELIVERY_DATE)='" & Date.Today.Year & "')=0 " & _
-                          "SET @MAX_REC_NO=1 Else SET @MAX_REC_NO=(SELECT MAX(REC_NO)+1  " & _
+                          "SET @MAX_REC_NO=1 Else SET @MAX_REC_NO=(SELECT ISNULL(MAX(REC_NO),0)+1  " & _
                           "FROM OPTICAL_SHOP WHERE YEAR(DELIVERY_DATE)='" & Date.Today.Year & _
                           "') UPDATE OPTICAL_SHOP SET DELIVERY_TIME=GETDATE(),REC_NO=@MAX_REC_NO,D_USERCODE =@D_USERCODE,D_BALANCE =@D_BALANCE,BALANCE_AMOUNT=@BALANCE_AMOUNT,DELIVERY_DATE=CONVERT(VARCHAR(10),GETDATE(),101),OD=@OD" & " WHERE ORDER_NO=" & CInt(TXTONO.Text) & " AND  ORDER_DATE=CONVERT(DATETIME,'" & DTP1.Value.Date.Year & "-" & DTP1.Value.Date.Month & "-" & DTP1.Value.Date.Day & " 12:00:00 AM',120) END"
                 End If
@@ -276,7 +276,7 @@ Public Class Delevary
                         TXTONO.Enabled = True
                     End If
                 Catch ex As Exception
-
+                    MsgBox(ex.Message)
                 End Try
                 ConOptical.Close()
                 ConSNC.Close()
@@ -494,6 +494,7 @@ Public Class Delevary
                 UPDATEDELIVERIES()
 
                 Dim Query As String
+                HSNCodeGlass = "" : TaxGlass = "" : HSNCodeFrame = "" : TaxFrame = "" : HSNCodeFitted = "" : TaxFitted = ""
                 Query = "Select HSNCode,TAX_PERCENTAGE from Glass_Master where GLASS_NAME=@NAME"
                 If ConOptical.State = ConnectionState.Closed Then
                     ConOptical.Open()
@@ -610,9 +611,10 @@ Public Class Delevary
     End Sub
 
     Sub PrintSlipContacare()
+        Dim fsReceipt As FileStream = Nothing
         Try
             My.Computer.FileSystem.CreateDirectory(ReceiptFileDestination)
-            Dim fsReceipt As New FileStream(ReceiptFileDestination & "Receipt.txt", FileMode.Create, FileAccess.Write)
+            fsReceipt = New FileStream(ReceiptFileDestination & "Receipt.txt", FileMode.Create, FileAccess.Write)
             Dim tw As New StreamWriter(fsReceipt)
             tw.WriteLine()
             tw.WriteLine()
@@ -766,6 +768,7 @@ Public Class Delevary
             Shell(ReceiptFileDestination & "Receipt.bat")
 
         Catch ex As Exception
+            If fsReceipt IsNot Nothing Then fsReceipt.Close()
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -787,7 +790,7 @@ Public Class Delevary
             tw.WriteLine(Space(15) & "Token No. : " & Trim(TXTONO.Text))
             tw.WriteLine()
             tw.WriteLine()
-            tw.WriteLine("O Date     : " & Trim(TXTOD.Text) & "  O Time : " & TimeOfDay)
+            tw.WriteLine("O Date     : " & Trim(TXTOD.Text) & "  O Time : " & Trim(TXTOT.Text))
             tw.WriteLine()
 
             tw.WriteLine("D Date     : " & Trim(TXTDD.Text) & "  D Time : " & Trim(TXTDT.Text))
