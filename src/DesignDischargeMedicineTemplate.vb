@@ -99,6 +99,9 @@ Public Class DesignDischargeMedicineTemplate
     End Sub
 
     Sub ManipulateRow()
+        If DGVMedicineDetail.CurrentRow Is Nothing Then
+            Exit Sub
+        End If
         BtnAdd.Enabled = False
         BtnEdit.Enabled = True
         BtnDelete.Enabled = True
@@ -127,6 +130,10 @@ Public Class DesignDischargeMedicineTemplate
         ElseIf NUDSequence.Value.ToString = "" Then
             MessageBox.Show("Blank Sequence value is not allowed !", "Error:", MessageBoxButtons.OK, MessageBoxIcon.Error)
             NUDSequence.Focus()
+            Exit Sub
+        ElseIf Not IsValidDays() Then
+            MessageBox.Show("Invalid Days value !", "Error:", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            CmbDays.Focus()
             Exit Sub
         End If
 
@@ -184,6 +191,11 @@ Public Class DesignDischargeMedicineTemplate
         End If
     End Function
 
+    Private Function IsValidDays() As Boolean
+        Dim days As Decimal
+        Return Decimal.TryParse(CmbDays.Text.Trim, System.Globalization.NumberStyles.AllowLeadingSign Or System.Globalization.NumberStyles.AllowDecimalPoint, System.Globalization.CultureInfo.InvariantCulture, days)
+    End Function
+
     Private Sub BtnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnEdit.Click
         If RecordCode = "" Then
             MessageBox.Show("Blank Record Code is not allowed !", "Error:", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -195,6 +207,10 @@ Public Class DesignDischargeMedicineTemplate
         ElseIf NUDSequence.Value.ToString = "" Then
             MessageBox.Show("Blank Sequence value is not allowed !", "Error:", MessageBoxButtons.OK, MessageBoxIcon.Error)
             NUDSequence.Focus()
+            Exit Sub
+        ElseIf Not IsValidDays() Then
+            MessageBox.Show("Invalid Days value !", "Error:", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            CmbDays.Focus()
             Exit Sub
         End If
 
