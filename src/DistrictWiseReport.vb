@@ -209,6 +209,9 @@ Public Class DistrictWiseReport
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
 
+        Dim hdrFont As New Font("Times new roman", 10, FontStyle.Bold)
+        Dim lineFont As New Font("Times new roman", 10, FontStyle.Regular)
+        Dim rowFont As New Font("Times new roman", 8, FontStyle.Regular)
         Try
             Dim ds As New DataSet
             ' Read again on every page. The first row's name is used, so at least one active row
@@ -233,11 +236,11 @@ Public Class DistrictWiseReport
             ' so the printout follows the on-screen layout.
             X = DataGridView1.RowHeadersWidth
             For I = 0 To DataGridView1.Columns.Count - 1
-                e.Graphics.DrawString(DataGridView1.Columns.Item(I).HeaderText, New Font("Times new roman", 10, FontStyle.Bold), Brushes.Black, X, Y)
+                e.Graphics.DrawString(DataGridView1.Columns.Item(I).HeaderText, hdrFont, Brushes.Black, X, Y)
                 X += DataGridView1.Columns.Item(I).Width
             Next I
             Y += 10
-            e.Graphics.DrawString("__________________________________________________________________________________________________________________", New Font("Times new roman", 10, FontStyle.Regular), Brushes.Black, 10, Y)
+            e.Graphics.DrawString("__________________________________________________________________________________________________________________", lineFont, Brushes.Black, 10, Y)
             Y += 20
             ' Prints rows until the page fills. Y grows by 20 per row and the page ends once it
             ' reaches 1065.
@@ -259,15 +262,15 @@ Public Class DistrictWiseReport
                         Next
                         ' The padding is drawn in white, so it only takes up space and does not
                         ' show.
-                        e.Graphics.DrawString(Space, New Font("Times new roman", 8, FontStyle.Regular), Brushes.White, X, Y)
+                        e.Graphics.DrawString(Space, rowFont, Brushes.White, X, Y)
 
                         X += Len(Space) * 5
-                        e.Graphics.DrawString(DataGridView1.Rows(R).Cells(col).Value, New Font("Times new roman", 8, FontStyle.Regular), Brushes.Black, X, Y)
+                        e.Graphics.DrawString(DataGridView1.Rows(R).Cells(col).Value, rowFont, Brushes.Black, X, Y)
                         ' Restores X so the column advance below starts from the column's own left
                         ' edge.
                         X -= Len(Space) * 5
                     Else
-                        e.Graphics.DrawString(DataGridView1.Rows(R).Cells(col).Value, New Font("Times new roman", 8, FontStyle.Regular), Brushes.Black, X, Y)
+                        e.Graphics.DrawString(DataGridView1.Rows(R).Cells(col).Value, rowFont, Brushes.Black, X, Y)
                     End If
                     X += DataGridView1.Columns.Item(col).Width
 
@@ -299,8 +302,16 @@ Public Class DistrictWiseReport
             End If
 
         Catch ex As Exception
+            e.Cancel = True
+            R = 0
+            Y = 20
+            X = 250
             MsgBox(ex.Message)
 
+        Finally
+            hdrFont.Dispose()
+            lineFont.Dispose()
+            rowFont.Dispose()
         End Try
     End Sub
 
