@@ -38,6 +38,7 @@ Public Class DonarDetail
         GetData()
     End Sub
     Private Sub GetData()
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
         Sydara.COMBOSETTING()
         ' UNDO reads CurrentRow, so it must run before Dispose.
         UNDO()
@@ -95,33 +96,33 @@ Public Class DonarDetail
         Sydara.CPOfficeNo = Sydara.TxtContactPersonOfficeNo.Text
         Sydara.CPEmailID = Sydara.TxtContactPersonEmailID.Text
 
-        Sydara.Txt_VP.Text = DataGridView1.CurrentRow.Cells("ADDRESS1").Value
-        Sydara.Txt_Taluk.Text = DataGridView1.CurrentRow.Cells("ADDRESS2").Value
-        Sydara.Txt_Address2.Text = DataGridView1.CurrentRow.Cells("ADDRESS3").Value
-        Sydara.Txt_Age.Text = DataGridView1.CurrentRow.Cells("AGE").Value
+        Sydara.Txt_VP.Text = DataGridView1.CurrentRow.Cells("ADDRESS1").Value.ToString()
+        Sydara.Txt_Taluk.Text = DataGridView1.CurrentRow.Cells("ADDRESS2").Value.ToString()
+        Sydara.Txt_Address2.Text = DataGridView1.CurrentRow.Cells("ADDRESS3").Value.ToString()
+        Sydara.Txt_Age.Text = DataGridView1.CurrentRow.Cells("AGE").Value.ToString()
         Sydara.MS_DOB.Text = DataGridView1.CurrentRow.Cells("DOB").Value
-        Sydara.Cmb_District.Text = DataGridView1.CurrentRow.Cells("DISTRICT").Value
-        Sydara.Txt_PinCode.Text = DataGridView1.CurrentRow.Cells("PINCODE").Value
-        Sydara.TxtPanCardNo.Text = DataGridView1.CurrentRow.Cells("PAN_NO").Value
-        Sydara.Txt_PhoneNo1.Text = DataGridView1.CurrentRow.Cells("OFFICIAL_PHONE_NO").Value
-        Sydara.Txt_PhoneNo2.Text = DataGridView1.CurrentRow.Cells("RESIDENCE_PHONE_NO").Value
-        Sydara.Txt_MobNo1.Text = DataGridView1.CurrentRow.Cells("MOB_NO1").Value
-        Sydara.Txt_MobNo2.Text = DataGridView1.CurrentRow.Cells("MOB_NO2").Value
-        Sydara.Txt_Email1.Text = DataGridView1.CurrentRow.Cells("E_MAIL_ID").Value
-        Sydara.Txt_Email2.Text = DataGridView1.CurrentRow.Cells("OFFICIAL_E_MAIL_ID").Value
-        Sydara.Txt_FaxNo1.Text = DataGridView1.CurrentRow.Cells("FAX_NO").Value
-        Sydara.Txt_FaxNo2.Text = DataGridView1.CurrentRow.Cells("OFFICIAL_FAX_NO").Value
-        Sydara.Cmb_Qualification.Text = DataGridView1.CurrentRow.Cells("QUALIFICATION").Value
-        Sydara.Cmb_Profession.Text = DataGridView1.CurrentRow.Cells("PROFESSION").Value
-        Sydara.Cmb_Group.Text = DataGridView1.CurrentRow.Cells("GROUP_TYPE").Value
-        Sydara.Cmb_Sex.Text = DataGridView1.CurrentRow.Cells("SEX").Value
+        Sydara.Cmb_District.Text = DataGridView1.CurrentRow.Cells("DISTRICT").Value.ToString()
+        Sydara.Txt_PinCode.Text = DataGridView1.CurrentRow.Cells("PINCODE").Value.ToString()
+        Sydara.TxtPanCardNo.Text = DataGridView1.CurrentRow.Cells("PAN_NO").Value.ToString()
+        Sydara.Txt_PhoneNo1.Text = DataGridView1.CurrentRow.Cells("OFFICIAL_PHONE_NO").Value.ToString()
+        Sydara.Txt_PhoneNo2.Text = DataGridView1.CurrentRow.Cells("RESIDENCE_PHONE_NO").Value.ToString()
+        Sydara.Txt_MobNo1.Text = DataGridView1.CurrentRow.Cells("MOB_NO1").Value.ToString()
+        Sydara.Txt_MobNo2.Text = DataGridView1.CurrentRow.Cells("MOB_NO2").Value.ToString()
+        Sydara.Txt_Email1.Text = DataGridView1.CurrentRow.Cells("E_MAIL_ID").Value.ToString()
+        Sydara.Txt_Email2.Text = DataGridView1.CurrentRow.Cells("OFFICIAL_E_MAIL_ID").Value.ToString()
+        Sydara.Txt_FaxNo1.Text = DataGridView1.CurrentRow.Cells("FAX_NO").Value.ToString()
+        Sydara.Txt_FaxNo2.Text = DataGridView1.CurrentRow.Cells("OFFICIAL_FAX_NO").Value.ToString()
+        Sydara.Cmb_Qualification.Text = DataGridView1.CurrentRow.Cells("QUALIFICATION").Value.ToString()
+        Sydara.Cmb_Profession.Text = DataGridView1.CurrentRow.Cells("PROFESSION").Value.ToString()
+        Sydara.Cmb_Group.Text = DataGridView1.CurrentRow.Cells("GROUP_TYPE").Value.ToString()
+        Sydara.Cmb_Sex.Text = DataGridView1.CurrentRow.Cells("SEX").Value.ToString()
         Sydara.DTP1.Value = DataGridView1.CurrentRow.Cells("REG_DATE").Value
-        Sydara.CmbFamilyGroup.Text = DataGridView1.CurrentRow.Cells("FAMILY").Value
-        Sydara.LBL_ID.Text = DataGridView1.CurrentRow.Cells("ID_NO").Value
-        Sydara.Txt_FName.Text = DataGridView1.CurrentRow.Cells("DONAR_NAME").Value
-        Sydara.Txt_NOK.Text = DataGridView1.CurrentRow.Cells("NEXT_OF_KIN").Value
-        Sydara.Lbl_Country.Text = DataGridView1.CurrentRow.Cells("COUNTRY").Value
-        Sydara.Lbl_State.Text = DataGridView1.CurrentRow.Cells("STATE").Value
+        Sydara.CmbFamilyGroup.Text = DataGridView1.CurrentRow.Cells("FAMILY").Value.ToString()
+        Sydara.LBL_ID.Text = DataGridView1.CurrentRow.Cells("ID_NO").Value.ToString()
+        Sydara.Txt_FName.Text = DataGridView1.CurrentRow.Cells("DONAR_NAME").Value.ToString()
+        Sydara.Txt_NOK.Text = DataGridView1.CurrentRow.Cells("NEXT_OF_KIN").Value.ToString()
+        Sydara.Lbl_Country.Text = DataGridView1.CurrentRow.Cells("COUNTRY").Value.ToString()
+        Sydara.Lbl_State.Text = DataGridView1.CurrentRow.Cells("STATE").Value.ToString()
 
         ' ToString turns a DBNull cell into an empty string for these contact columns.
         Sydara.TxtOfficialAddress.Text = (DataGridView1.CurrentRow.Cells("OFFICIAL_ADDRESS").Value).ToString()
