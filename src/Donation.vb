@@ -392,9 +392,9 @@ Partial Public Class Donation
 
 
         If Trim(Txt_DonationKind.Text) = "" Then
-            If Trim(Lbl_DonationKind.Text) = "Qty" Then
+            If Trim(Cmb_DonationKind.Text) <> "MONEY" Then
                 MessageBox.Show("Please Enter No. of Donated " & Trim(Cmb_DonationKind.Text), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            ElseIf Trim(Lbl_DonationKind.Text) = "Donation Amount" Then
+            Else
                 MessageBox.Show("Please Enter Donation Amount", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
             Txt_DonationKind.Focus()
@@ -597,12 +597,18 @@ Partial Public Class Donation
             MessageBox.Show("Blank Reciept No. not allowed", "Reciept No. Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
+        Dim CancelRecieptNo As Integer
+        If Not Integer.TryParse(Trim(TxtCancelRecieptNo.Text), CancelRecieptNo) Then
+            TxtCancelRecieptNo.Focus()
+            MessageBox.Show("Invalid Reciept No.", "Reciept No. Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
 
         If MessageBox.Show("You are Sure for Canceling Donation ?", "Cancel", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then Exit Sub
 
         ' Marks only a live receipt for this centre and company in the year of DTP1. After that
-        ' recieptcheck ignores it. CInt requires the text to be an integer.
-        SQL = "UPDATE DONATION_DB SET STATUS='CANCEL' WHERE RECIEPT_NO=" & CInt(Trim(TxtCancelRecieptNo.Text)) & " AND DONATION_CENTRE='" & DonationCentreCode & "' AND COMPANY_CODE='" & company_code & "' AND STATUS IS NULL AND YEAR(DONATION_DATE)=" & DTP1.Value.Date.Year
+        ' recieptcheck ignores it. The text must parse as an integer.
+        SQL = "UPDATE DONATION_DB SET STATUS='CANCEL' WHERE RECIEPT_NO=" & CancelRecieptNo & " AND DONATION_CENTRE='" & DonationCentreCode & "' AND COMPANY_CODE='" & company_code & "' AND STATUS IS NULL AND YEAR(DONATION_DATE)=" & DTP1.Value.Date.Year
         Dim CMD As New SqlCommand
         CMD.CommandText = SQL
         CMD.CommandType = CommandType.Text
