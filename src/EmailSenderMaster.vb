@@ -126,6 +126,7 @@ Public Class EmailSenderMaster
     End Sub
 
     Private Sub BtnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnEdit.Click
+        If DGVSenderDetail.CurrentRow Is Nothing OrElse DGVSenderDetail.CurrentRow.IsNewRow Then Exit Sub
         ClearDate()
         TxtEmailfrom.Text = DGVSenderDetail.CurrentRow.Cells("EMAIL_ID").Value.ToString
         TxtSenderName.Text = DGVSenderDetail.CurrentRow.Cells("SENDER_NAME").Value.ToString
