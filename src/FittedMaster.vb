@@ -103,7 +103,7 @@ Public Class FittedMaster
     Private Sub get_code()
         ' Casting makes the maximum numeric: codes "7" and "12" give 13, where a text maximum
         ' would pick "7".
-        SQL = "select max(cast(fitted_code as integer))+1 from fitted_master"
+        SQL = "select isnull(max(cast(fitted_code as integer)),0)+1 from fitted_master"
         Dim da As New SqlDataAdapter(SQL, ConOptical)
         Dim ds As New DataSet
         da.Fill(ds, "FITTED_MASTER")
