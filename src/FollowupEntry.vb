@@ -167,6 +167,7 @@ Public Class FollowupEntry
         ' TxtSurDate gets column 4 and TxtSurName gets column 3. TxtSurDate is later sent as a
         ' Date parameter and used to find earlier follow-ups, so it must stay in a form the
         ' current culture can parse.
+        If DgvSurgery.CurrentRow Is Nothing Then Exit Sub
         TxtIpaNo.Text = DgvSurgery.CurrentRow.Cells.Item(0).Value
         TxtEye.Text = DgvSurgery.CurrentRow.Cells.Item(1).Value
         TxtIcdCode.Text = DgvSurgery.CurrentRow.Cells.Item(2).Value
@@ -655,6 +656,7 @@ Public Class FollowupEntry
         Dim Ans As Integer
         Dim Deleterow As Integer
         If e.Button = Windows.Forms.MouseButtons.Right Then
+            If DgvCompDetail.CurrentCell Is Nothing Then Exit Sub
             Ans = MessageBox.Show("Do you want to delete it ?", "Confirmation !", MessageBoxButtons.YesNo)
             Deleterow = DgvCompDetail.CurrentCell.RowIndex
             If Ans = vbYes Then
@@ -776,7 +778,7 @@ Public Class FollowupEntry
             ' The header takes the counter value read before the increment. A counter at 500
             ' stores 500 and leaves 501 behind. The detail rows reuse the same @OPNO.
             SqlStr = "DECLARE @OPNO VARCHAR(15) "
-            SqlStr = SqlStr & "SET @OPNO=(select control_value from running_number_control where rncontrol_code='mr_followup_opno') "
+            SqlStr = SqlStr & "SET @OPNO=(select control_value from running_number_control with (updlock, holdlock) where rncontrol_code='mr_followup_opno') "
             SqlStr = SqlStr & "Update running_number_control set control_value=control_value+1 where rncontrol_code='mr_followup_opno' "
             SqlStr = SqlStr & "insert into mr_followup_hdr(OPNO,MR_NO,SURGERY_CODE,SURGERY_TYPE,SURGERY_NO,SURGERY_DATE,EYE,sysdate,WEARING_GLASSES,L_VISION_UNAIDED,R_VISION_UNAIDED,L_SPH,R_SPH,L_CYL,R_CYL,L_AXIS,R_AXIS,L_VA,R_VA,L_VISION_PH,R_VISION_PH,ASTHIGMATISM,REMARKSVA,VISITDATE,IPA_NO,User_Code) values(@OPNO,@MR_NO,@SURGERY_CODE,'T',@SURGERY_NO,@SURGERY_DATE,@EYE,getdate(),@WEARING_GLASSES,@L_VISION_UNAIDED,@R_VISION_UNAIDED,@L_SPH,@R_SPH,@L_CYL,@R_CYL,@L_AXIS,@R_AXIS,@L_VA,@R_VA,@L_VISION_PH,@R_VISION_PH,@ASTHIGMATISM,@REMARKSVA,@VISITDATE,@IPA_NO,@USER_CODE) "
             cmd.Parameters.AddWithValue("@SURGERY_CODE", TxtIcdCode.Text)
@@ -963,8 +965,8 @@ Public Class FollowupEntry
         End If
         cmd = New SqlCommand(SqlStr, ConSNC)
         dr = cmd.ExecuteReader
+        DgvCompDetail.Rows.Clear()
         If dr.HasRows = True Then
-            DgvCompDetail.Rows.Clear()
             Dim Row(3) As String
             While dr.Read
                 ' Complication rows are dated with the follow-up visit date taken from the picker.

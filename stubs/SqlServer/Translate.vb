@@ -23,6 +23,8 @@ Friend Class Translator
     ''' <summary>Blank string literals that INSERT VALUES or UPDATE SET stores (token indexes): sent as parameters, which
     ''' the session reads as the column's type does in SQL Server ('' is 0 for a number).</summary>
     Private ReadOnly Blanks As New HashSet(Of Integer)
+    ''' <summary>Tokens of table hints such as WITH (UPDLOCK, HOLDLOCK), which PostgreSQL has no place for: left out.</summary>
+    Private ReadOnly Hints As New HashSet(Of Integer)
     Private ReadOnly Union As Boolean
     ''' <summary>Variable/parameter names in the order of $1, $2, ... (one per use)</summary>
     Public ReadOnly ParamNames As New List(Of String)
@@ -96,6 +98,15 @@ Friend Class Translator
         If TypeOf node Is AssignmentSetClause Then stored = {CType(node, AssignmentSetClause).NewValue}
         For Each l In stored.OfType(Of StringLiteral)().Where(Function(x) x.Value.Trim() = "") : Blanks.Add(l.FirstTokenIndex) : Next
         If TypeOf node Is NamedTableReference Then Tables.Add(CType(node, NamedTableReference).SchemaObject.BaseIdentifier.Value.ToLowerInvariant())
+        If TypeOf node Is NamedTableReference AndAlso CType(node, NamedTableReference).TableHints.Count > 0 Then
+            Dim h = CType(node, NamedTableReference).TableHints, a = h(0).FirstTokenIndex - 1, b = h(h.Count - 1).LastTokenIndex + 1
+            While Toks(a).TokenType <> TSqlTokenType.LeftParenthesis : a -= 1 : End While
+            While Toks(b).TokenType <> TSqlTokenType.RightParenthesis : b += 1 : End While
+            Dim w = a - 1
+            While w > 0 AndAlso Toks(w).TokenType = TSqlTokenType.WhiteSpace : w -= 1 : End While
+            If Toks(w).TokenType = TSqlTokenType.With Then a = w
+            For i = a To b : Hints.Add(i) : Next
+        End If
         If TypeOf node Is SelectScalarExpression Then
             Dim n = OutName(CType(node, SelectScalarExpression))
             If n <> "" AndAlso Not WrittenNames.ContainsKey(n.ToLowerInvariant()) Then WrittenNames(n.ToLowerInvariant()) = n
@@ -169,6 +180,7 @@ Friend Class Translator
     Private Function Tok(i As Integer) As String
         Dim t = Toks(i)
         If Blanks.Contains(i) Then ParamNames.Add(t.Text) : Return "$" & ParamNames.Count
+        If Hints.Contains(i) Then Return " "
         Select Case t.TokenType
             Case TSqlTokenType.SingleLineComment, TSqlTokenType.MultilineComment : Return " "
             Case TSqlTokenType.EndOfFile : Return ""
