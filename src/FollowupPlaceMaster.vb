@@ -92,7 +92,7 @@ Public Class FollowupPlaceMaster
         ' ReturnQueryValue runs inside the INSERT concatenation, while SQL still holds this MAX
         ' query, so the new code is read before SQL is overwritten. Codes 1 to 7 give 8. Codes are
         ' cast to integer, so each stored code must be numeric.
-        SQL = "SELECT MAX(cast(PLACE_CODE as integer))+1 FROM rev_followup_place"
+        SQL = "SELECT ISNULL(MAX(cast(PLACE_CODE as integer)),0)+1 FROM rev_followup_place"
         SQL = "INSERT INTO Rev_followup_place(place_code,followup_place,SUN,MON,TUE,WED,THU,FRI,SAT,ACTIVE) VALUES(" & ReturnQueryValue(ConSNC) & ",'" & TxtFollowupPlace.Text.Trim.Replace("'", "''") & "'," & IIf(ChkSunday.Checked = True, 1, 0) & "," & IIf(ChkMonday.Checked = True, 1, 0) & "," & IIf(ChkTuesday.Checked = True, 1, 0) & "," & IIf(ChkWednesday.Checked = True, 1, 0) & "," & IIf(ChkThursday.Checked = True, 1, 0) & "," & IIf(ChkFriday.Checked = True, 1, 0) & "," & IIf(ChkSaturday.Checked = True, 1, 0) & ",'" & CmbActive.Text & "')"
         ExecuteQuery(ConSNC)
         MessageBox.Show("follow-up Place Successfully Added !", "Save !", MessageBoxButtons.OK, MessageBoxIcon.Information)
