@@ -218,11 +218,14 @@ Public Class FrameMaster
         CMD.CommandType = CommandType.Text
         ConOptical.Open()
         Try
-            CMD.ExecuteNonQuery()
-            MessageBox.Show("RECORD SUCCESSFULLY UPDATED", "OK", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            Txt_FrameCode.Clear()
-            Txt_FrameName.Clear()
-            NudFrameAmount.Value = 0.0
+            If CMD.ExecuteNonQuery() > 0 Then
+                MessageBox.Show("RECORD SUCCESSFULLY UPDATED", "OK", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Txt_FrameCode.Clear()
+                Txt_FrameName.Clear()
+                NudFrameAmount.Value = 0.0
+            Else
+                MessageBox.Show("RECORD UPDATING FAILED,RECORD NOT FOUND!", "ERROR", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End If
         Catch ex As Exception
             MessageBox.Show("RECORD UPDATING FAILED,RECORD NOT FOUND!", "ERROR", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
