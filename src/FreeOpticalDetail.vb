@@ -64,11 +64,12 @@ Public Class FreeOpticalDetail
             e.Graphics.DrawString("---------------------------------------------------------------------------------------------------------------------------------------------------------------------", New Font("Times new roman", 10, FontStyle.Regular), Brushes.Black, 10, Y)
             Y += 15
             Dim j As Integer
+            Using cellFont As New Font("Times new roman", 8, FontStyle.Regular)
             While Not R > DataGridView1.Rows.Count - 1
                 X = DataGridView1.RowHeadersWidth
                 j = 0
                 While Not j > DataGridView1.Columns.Count - 1
-                    e.Graphics.DrawString(DataGridView1.Rows(R).Cells(j).Value, New Font("Times new roman", 8, FontStyle.Regular), Brushes.Black, X, Y)
+                    e.Graphics.DrawString(Convert.ToString(DataGridView1.Rows(R).Cells(j).Value), cellFont, Brushes.Black, X, Y)
                     X += DataGridView1.Columns(j).Width
                     j += 1
                 End While
@@ -78,6 +79,7 @@ Public Class FreeOpticalDetail
                     Exit While
                 End If
             End While
+            End Using
 
             ' A full page asks for another one, keeping R. If the last row fills the page exactly,
             ' the next page holds only the headings and the totals.
@@ -101,6 +103,9 @@ Public Class FreeOpticalDetail
 
         Catch ex As Exception
             ' The page ends without HasMorePages, so printing stops here.
+            Y = 20
+            X = 325
+            R = 0
             MsgBox(ex.Message)
         End Try
     End Sub
