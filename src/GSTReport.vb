@@ -143,13 +143,13 @@ Public Class GSTReport
         For Each ro As DataRow In dtblShopName.Rows
             ' SUM over no matching rows gives DBNull, whose text is empty, so an empty result is
             ' taken as 0.
-            FilterValue = ds.Tables(0).Compute("SUM(TOTAL)", "OPTICALSHOP='" + ro(0).ToString + "'").ToString.Trim
+            FilterValue = ds.Tables(0).Compute("SUM(TOTAL)", "OPTICALSHOP='" + ro(0).ToString.Replace("'", "''") + "'").ToString.Trim
             TOTAL = IIf(FilterValue.ToString = "", 0, FilterValue)
-            FilterValue = ds.Tables(0).Compute("SUM(TAX)", "OPTICALSHOP='" + ro(0).ToString + "'").ToString.Trim
+            FilterValue = ds.Tables(0).Compute("SUM(TAX)", "OPTICALSHOP='" + ro(0).ToString.Replace("'", "''") + "'").ToString.Trim
             TAX = IIf(FilterValue.ToString = "", 0, FilterValue)
-            FilterValue = ds.Tables(1).Compute("SUM(REFUND)", "SHOP_NAME='" + ro(0).ToString + "'").ToString.Trim
+            FilterValue = ds.Tables(1).Compute("SUM(REFUND)", "SHOP_NAME='" + ro(0).ToString.Replace("'", "''") + "'").ToString.Trim
             REFUND = IIf(FilterValue.ToString = "", 0, FilterValue)
-            FilterValue = ds.Tables(2).Compute("SUM(UNDELIVERED_AMOUNT)", "OPTICALSHOP='" + ro(0).ToString + "'").ToString.Trim
+            FilterValue = ds.Tables(2).Compute("SUM(UNDELIVERED_AMOUNT)", "OPTICALSHOP='" + ro(0).ToString.Replace("'", "''") + "'").ToString.Trim
             UNDELIVERED_AMOUNT = IIf(FilterValue.ToString = "", 0, FilterValue)
             ' Sale amount is total less tax, and the tax is split evenly into SGST and CGST.
             ' Example: TOTAL 1180 and TAX 180 give 1000, 90 and 90; with REFUND 100 the net is
@@ -221,9 +221,9 @@ Public Class GSTReport
         Next
 
         For Each ro As DataRow In dtblNewRow.Rows
-            FilterValue = ds.Tables(3).Compute("SUM(TOTAL)", "OPERATOR_NAME='" + ro(0).ToString + "'").ToString.Trim
+            FilterValue = ds.Tables(3).Compute("SUM(TOTAL)", "OPERATOR_NAME='" + ro(0).ToString.Replace("'", "''") + "'").ToString.Trim
             TOTAL = IIf(FilterValue.ToString = "", 0, FilterValue)
-            FilterValue = ds.Tables(4).Compute("SUM(REFUND)", "OPERATOR_NAME='" + ro(0).ToString + "'").ToString.Trim
+            FilterValue = ds.Tables(4).Compute("SUM(REFUND)", "OPERATOR_NAME='" + ro(0).ToString.Replace("'", "''") + "'").ToString.Trim
             REFUND = IIf(FilterValue.ToString = "", 0, FilterValue)
             DataGridView1.Rows.Add(ro(0).ToString.Trim, "", "", "", TOTAL, REFUND, TOTAL - REFUND, "")
         Next
