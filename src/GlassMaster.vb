@@ -185,10 +185,13 @@ Public Class GlassMaster
         comm.Parameters.AddWithValue("@GLASS_CODE", Trim(Txt_GlassCode.Text))
         ConOptical.Open()
         Try
-            comm.ExecuteNonQuery()
-            MessageBox.Show("RECORD SUCCESSFULLY UPDATED", "OK", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            Txt_GlassCode.Clear()
-            Txt_GlassName.Clear()
+            If comm.ExecuteNonQuery() > 0 Then
+                MessageBox.Show("RECORD SUCCESSFULLY UPDATED", "OK", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Txt_GlassCode.Clear()
+                Txt_GlassName.Clear()
+            Else
+                MessageBox.Show("RECORD UPDATING FAILED,RECORD NOT FOUND!", "ERROR", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End If
         Catch ex As Exception
             ' Every exception shows this same message, whatever its cause.
             MessageBox.Show("RECORD UPDATING FAILED,RECORD NOT FOUND!", "ERROR", MessageBoxButtons.OK, MessageBoxIcon.Error)
