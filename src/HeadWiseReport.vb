@@ -16,7 +16,7 @@ Public Class HeadWiseReport
         For Each dtrow As DataRow In DSGlobal.Tables(0).Rows
             CmbDonatefor.Items.Add(dtrow("DONATE_TO").ToString.Trim)
         Next
-        ' Setting SelectedIndex in code does not raise Click, so the page settings are not applied
+        ' Setting SelectedIndex in code raises SelectedIndexChanged, so the page settings are applied
         ' at load.
         CmbPageType.SelectedIndex = 0
     End Sub
@@ -143,8 +143,8 @@ Public Class HeadWiseReport
 
     End Sub
 
-    Private Sub CmbPageType_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbPageType.Click
-        If CmbPageType.SelectedIndex <> 0 Then
+    Private Sub CmbPageType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbPageType.SelectedIndexChanged
+        If CmbPageType.SelectedIndex = 0 Then
             PrintMaster.PageSize = 1050
             PrintMaster.PrintDocument1.DefaultPageSettings.Landscape = False
         Else
