@@ -80,7 +80,11 @@ Public Class Login
                         AddressBookMDI.TSMBackEndSetting.Enabled = True
                     End If
                     If My.Settings.SMSService = True Then
-                        Call ShowMessageForm()
+                        Try
+                            Call ShowMessageForm()
+                        Catch ex As Exception
+                            MsgBox(ex.Message)
+                        End Try
                     End If
 
 
@@ -150,7 +154,7 @@ Public Class Login
                 " AND S.RECEIPT_NO=D.RECIEPT_NO AND S.DONATION_DATE=D.DONATION_DATE AND S.COMPANY_CODE=D.COMPANY_CODE " & _
                 "AND S.DONATION_CENTRE=D.DONATION_CENTRE"
         Dim SqlDaBhojan As New SqlDataAdapter(SQL, ConSydaraBen)
-        SqlDaBhojan.SelectCommand.Parameters.AddWithValue("@BHOJAN_DATE", Date.Today.ToString("MM/dd/yyyy"))
+        SqlDaBhojan.SelectCommand.Parameters.AddWithValue("@BHOJAN_DATE", Date.Today)
         SqlDaBhojan.SelectCommand.Parameters.AddWithValue("@DONATION_CENTRE", If(DonationCentreCode, ""))
         SqlDaBhojan.SelectCommand.Parameters.AddWithValue("@COMPANY_CODE", If(company_code, ""))
         Dim SqlDsBhojan As New DataSet
