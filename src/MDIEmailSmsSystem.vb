@@ -66,6 +66,7 @@ Public Class MDIEmailSmsSystem
     Private Sub TSMLogout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSMLogout.Click
         ' Children close before the menus lock, so no open form stays usable after logout.
         Call CloseChildrenforms()
+        EmailMessanger.Close()
         Call LogoutMenuSetting()
     End Sub
 
