@@ -164,12 +164,13 @@ Public Class MENU_ACCESSIBILITY
         cmd.CommandType = CommandType.Text
         cmd.Parameters.AddWithValue("@OPERATOR_NAME", Trim(Cmb_OperatorName.Text))
         ConOptical.Open()
-        ' An error raises no message at all. The reload at the end of this method is the only sign
-        ' of whether the operator was enrolled.
+        ' An error shows a message, and the reload at the end of this method then shows whether
+        ' the operator was enrolled.
         Try
             cmd.ExecuteNonQuery()
             MsgBox("Successfully added in Optical Module")
         Catch ex As Exception
+            MessageBox.Show("Adding in Optical Module failed !", "Error:", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
         ConOptical.Close()
         Call ShowModuleStatus()
