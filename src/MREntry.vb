@@ -112,10 +112,11 @@ Public Class MREntry
         Try
             Dim Stri As String
             If ConSNC.State = ConnectionState.Closed Then ConSNC.Open()
-            Stri = "Select ICD_CODE FROM ICD_CODE_MASTER where ICD_DESCRIPTION=@IcdDescription"
+            Stri = "Select ICD_CODE FROM ICD_CODE_MASTER where ICD_DESCRIPTION=@IcdDescription order by case when ICD_CODE=@IcdCode then 0 else 1 end"
             Dim Cmris As New SqlCommand(Stri, ConSNC)
             Cmris.Parameters.AddWithValue("@IcdDescription", CmbIDescription.Text)
-            ' If several codes share a description, the first row returned is used.
+            Cmris.Parameters.AddWithValue("@IcdCode", CmbICode.Text)
+            ' If several codes share a description, the code already shown is kept; otherwise the first row returned is used.
             Dim icdcode As String = Cmris.ExecuteScalar()
             CmbICode.Text = icdcode
         Catch ex As Exception
@@ -267,8 +268,8 @@ Public Class MREntry
             stri = "Select count(*) from patient_registration_detail where mr_no=@MrNo and VISIT_DATE =@VisitDate"
             Dim cmd As New SqlCommand(stri, ConSNC)
             cmd.Parameters.AddWithValue("@MrNo", TxtMrNo.Text.Trim())
-            ' Only the date part is sent, formatted as MM/dd/yyyy text.
-            cmd.Parameters.AddWithValue("@VisitDate", visitdate.Date.ToString("MM/dd/yyyy"))
+            ' Only the date part is sent, as a date value.
+            cmd.Parameters.AddWithValue("@VisitDate", visitdate.Date)
             temp = cmd.ExecuteScalar
             If temp > 0 Then
                 checkavailability = 1
