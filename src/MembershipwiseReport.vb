@@ -26,8 +26,8 @@ Public Class MembershipwiseReport
 
     Private Sub BtnProcess_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnProcess.Click
 
-        ' Parts joined with + give NULL if any part is NULL, so such a member shows an empty name.
-        SQL = "SELECT M.MEMBER_NAME_TITLE+' '+M.MEMBER_NAME+' '+M.MEMBER_SURNAME AS MEMBER_NAME,M.MEMBERSHIP_NO,G.GROUP_TYPE AS MEMBERSHIP,M.CELL_NO,M.EMAIL_ID FROM MEMBER_DETAIL M,GROUP_MASTER G WHERE G.GROUP_CODE=M.MEMBERSHIP_CATEGORY_CODE"
+        ' Each part is wrapped in ISNULL, so a NULL part does not blank the whole joined name.
+        SQL = "SELECT ISNULL(M.MEMBER_NAME_TITLE,'')+' '+ISNULL(M.MEMBER_NAME,'')+' '+ISNULL(M.MEMBER_SURNAME,'') AS MEMBER_NAME,M.MEMBERSHIP_NO,G.GROUP_TYPE AS MEMBERSHIP,M.CELL_NO,M.EMAIL_ID FROM MEMBER_DETAIL M,GROUP_MASTER G WHERE G.GROUP_CODE=M.MEMBERSHIP_CATEGORY_CODE"
         ' All-or-one is decided by display text, so the "--ALL--" literal here and in the Shown
         ' query must match.
         If CmbMembershipCategory.Text <> "--ALL--" Then
