@@ -119,8 +119,11 @@ Public Class MenuAuthoritySetting
         cmd.Connection = ConSNC
         cmd.CommandText = SQL
         ConSNC.Open()
-        cmd.ExecuteNonQuery()
-        ConSNC.Close()
+        Try
+            cmd.ExecuteNonQuery()
+        Finally
+            ConSNC.Close()
+        End Try
         cmd = Nothing
         MessageBox.Show("Setting Successfully Apply in " & CmbUserName.Text & " !", "Saved", MessageBoxButtons.OK, MessageBoxIcon.Information)
         DGVAuthoritySetting.Enabled = False
