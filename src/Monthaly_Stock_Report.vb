@@ -42,6 +42,9 @@ Public Class Monthaly_Stock_Report
         Lbl_PF.Text = 0
         Lbl_Total.Text = 0
         Lbl_Sub.Text = 0
+        If Trim(Cmb_Item.Text) <> "" And Trim(Cmb_Item.Text) <> "FRAME" And Trim(Cmb_Item.Text) <> "FITTED" And Trim(Cmb_Item.Text) <> "GLASS" Then
+            Exit Sub
+        End If
         If Trim(Cmb_Item.Text) = "" Then
             ' Dates go into the text as month/day/year, so the server must read them month first;
             ' BETWEEN includes both ends. A missing type is stored as the text 'NULL', which is
@@ -672,6 +675,8 @@ LOOP5:
             SQL = "SELECT REG_NO,ORDER_DATE,PATIENT_TYPE,PATIENT_NAME,TOTAL_AMOUNT,AUTHORITY  FROM OPTICAL_SHOP WHERE OPTICALSHOP=@SHOP_NAME AND REMARK='FREE' AND NOT PATIENT_TYPE='FOLLOW_UP' AND NOT (OD='CANCEL' OR OD='REFUND') AND ORDER_DATE BETWEEN '" & DTP1.Value.Date.Month & "/" & DTP1.Value.Date.Day & "/" & DTP1.Value.Date.Year & "' AND '" & DTP2.Value.Date.Month & "/" & DTP2.Value.Date.Day & "/" & DTP2.Value.Date.Year & "' AND NOT FITTED_TYPE='NULL'"
         ElseIf Trim(Cmb_Item.Text) = "GLASS" Then
             SQL = "SELECT REG_NO,ORDER_DATE,PATIENT_TYPE,PATIENT_NAME,TOTAL_AMOUNT,AUTHORITY  FROM OPTICAL_SHOP WHERE OPTICALSHOP=@SHOP_NAME AND REMARK='FREE' AND NOT PATIENT_TYPE='FOLLOW_UP' AND NOT (OD='CANCEL' OR OD='REFUND') AND ORDER_DATE BETWEEN '" & DTP1.Value.Date.Month & "/" & DTP1.Value.Date.Day & "/" & DTP1.Value.Date.Year & "' AND '" & DTP2.Value.Date.Month & "/" & DTP2.Value.Date.Day & "/" & DTP2.Value.Date.Year & "' AND FRAME_TYPE='NULL' AND FITTED_TYPE='NULL'"
+        Else
+            Exit Sub
         End If
         Dim DA As New SqlDataAdapter(SQL, ConOptical)
         DA.SelectCommand.Parameters.AddWithValue("@SHOP_NAME", Cmb_ShopName.Text)
