@@ -99,14 +99,14 @@ Public Class Monthly_Optical_PatientDetail
 
                     ' When no row matches, Compute returns DBNull, whose text is empty; an empty
                     ' string equals Nothing in VB, so the value falls back to 0.
-                    Temp = DS.Tables(1).Compute("SUM(TOTAL_SELL)", "FITTED_TYPE='" & TextExit & "' AND REMARK='PAID'").ToString.Trim
+                    Temp = DS.Tables(1).Compute("SUM(TOTAL_SELL)", "FITTED_TYPE='" & Replace(TextExit, "'", "''") & "' AND REMARK='PAID'").ToString.Trim
                     ' ExitValue holds the PAID count and PaidValue holds the SUBSIDY count.
                     ExitValue = IIf(Temp = Nothing, Val(0), Temp) : Lbl_FtPaid.Text += ExitValue
 
-                    Temp = DS.Tables(1).Compute("SUM(TOTAL_SELL)", "FITTED_TYPE='" & TextExit & "' AND REMARK='FREE'").ToString.Trim
+                    Temp = DS.Tables(1).Compute("SUM(TOTAL_SELL)", "FITTED_TYPE='" & Replace(TextExit, "'", "''") & "' AND REMARK='FREE'").ToString.Trim
                     FreeValue = IIf(Temp = Nothing, Val(0), Temp) : Lbl_FtFree.Text += FreeValue
 
-                    Temp = DS.Tables(1).Compute("SUM(TOTAL_SELL)", "FITTED_TYPE='" & TextExit & "' AND REMARK='SUBSIDY'").ToString.Trim
+                    Temp = DS.Tables(1).Compute("SUM(TOTAL_SELL)", "FITTED_TYPE='" & Replace(TextExit, "'", "''") & "' AND REMARK='SUBSIDY'").ToString.Trim
                     PaidValue = IIf(Temp = Nothing, Val(0), Temp) : Lbl_FtSubsidy.Text += PaidValue
 
                     ' Values must follow the column order Article, Free, Subsidy, Paid, Total. For
@@ -129,17 +129,18 @@ Public Class Monthly_Optical_PatientDetail
             DGVReport.Rows(DGVReport.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightSkyBlue
 
             ' In the all-categories batch, frame results are the first result set.
+            TextExit = Nothing
             For Each row As DataRow In DS.Tables(0).Rows
                 If TextExit <> row("FRAME_TYPE").ToString.Trim Then
                     FreeValue = Val(0) : PaidValue = Val(0) : ExitValue = Val(0) : TextExit = row("FRAME_TYPE").ToString
 
-                    Temp = DS.Tables(0).Compute("SUM(TOTAL_SELL)", "FRAME_TYPE='" & TextExit & "' AND REMARK='PAID'").ToString.Trim
+                    Temp = DS.Tables(0).Compute("SUM(TOTAL_SELL)", "FRAME_TYPE='" & Replace(TextExit, "'", "''") & "' AND REMARK='PAID'").ToString.Trim
                     ExitValue = IIf(Temp = Nothing, Val(0), Temp) : Lbl_FPaid.Text += ExitValue
 
-                    Temp = DS.Tables(0).Compute("SUM(TOTAL_SELL)", "FRAME_TYPE='" & TextExit & "' AND REMARK='FREE'").ToString.Trim
+                    Temp = DS.Tables(0).Compute("SUM(TOTAL_SELL)", "FRAME_TYPE='" & Replace(TextExit, "'", "''") & "' AND REMARK='FREE'").ToString.Trim
                     FreeValue = IIf(Temp = Nothing, Val(0), Temp) : Lbl_FFree.Text += FreeValue
 
-                    Temp = DS.Tables(0).Compute("SUM(TOTAL_SELL)", "FRAME_TYPE='" & TextExit & "' AND REMARK='SUBSIDY'").ToString.Trim
+                    Temp = DS.Tables(0).Compute("SUM(TOTAL_SELL)", "FRAME_TYPE='" & Replace(TextExit, "'", "''") & "' AND REMARK='SUBSIDY'").ToString.Trim
                     PaidValue = IIf(Temp = Nothing, Val(0), Temp) : Lbl_FSubsidy.Text += PaidValue
 
                     DGVReport.Rows.Add(TextExit, FreeValue, PaidValue, ExitValue, FreeValue + PaidValue + ExitValue)
@@ -157,17 +158,18 @@ Public Class Monthly_Optical_PatientDetail
             DGVReport.Rows(DGVReport.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightSkyBlue
 
             ' In the all-categories batch, glass is the third result set.
+            TextExit = Nothing
             For Each row As DataRow In DS.Tables(2).Rows
                 If TextExit <> row("GLASS_TYPE").ToString.Trim Then
                     FreeValue = Val(0) : PaidValue = Val(0) : ExitValue = Val(0) : TextExit = row("GLASS_TYPE").ToString
 
-                    Temp = DS.Tables(2).Compute("SUM(TOTAL_SELL)", "GLASS_TYPE='" & TextExit & "' AND REMARK='PAID'").ToString.Trim
+                    Temp = DS.Tables(2).Compute("SUM(TOTAL_SELL)", "GLASS_TYPE='" & Replace(TextExit, "'", "''") & "' AND REMARK='PAID'").ToString.Trim
                     ExitValue = IIf(Temp = Nothing, Val(0), Temp) : Lbl_PG.Text += ExitValue
 
-                    Temp = DS.Tables(2).Compute("SUM(TOTAL_SELL)", "GLASS_TYPE='" & TextExit & "' AND REMARK='FREE'").ToString.Trim
+                    Temp = DS.Tables(2).Compute("SUM(TOTAL_SELL)", "GLASS_TYPE='" & Replace(TextExit, "'", "''") & "' AND REMARK='FREE'").ToString.Trim
                     FreeValue = IIf(Temp = Nothing, Val(0), Temp) : Lbl_Fg.Text += FreeValue
 
-                    Temp = DS.Tables(2).Compute("SUM(TOTAL_SELL)", "GLASS_TYPE='" & TextExit & "' AND REMARK='SUBSIDY'").ToString.Trim
+                    Temp = DS.Tables(2).Compute("SUM(TOTAL_SELL)", "GLASS_TYPE='" & Replace(TextExit, "'", "''") & "' AND REMARK='SUBSIDY'").ToString.Trim
                     PaidValue = IIf(Temp = Nothing, Val(0), Temp) : Lbl_SG.Text += PaidValue
 
                     DGVReport.Rows.Add(TextExit, FreeValue, PaidValue, ExitValue, FreeValue + PaidValue + ExitValue)
@@ -186,13 +188,13 @@ Public Class Monthly_Optical_PatientDetail
                 If TextExit <> row("FRAME_TYPE").ToString.Trim Then
                     FreeValue = Val(0) : PaidValue = Val(0) : ExitValue = Val(0) : TextExit = row("FRAME_TYPE").ToString
 
-                    Temp = DS.Tables(0).Compute("SUM(TOTAL_SELL)", "FRAME_TYPE='" & TextExit & "' AND REMARK='PAID'").ToString.Trim
+                    Temp = DS.Tables(0).Compute("SUM(TOTAL_SELL)", "FRAME_TYPE='" & Replace(TextExit, "'", "''") & "' AND REMARK='PAID'").ToString.Trim
                     ExitValue = IIf(Temp = Nothing, Val(0), Temp) : Lbl_FPaid.Text += ExitValue
 
-                    Temp = DS.Tables(0).Compute("SUM(TOTAL_SELL)", "FRAME_TYPE='" & TextExit & "' AND REMARK='FREE'").ToString.Trim
+                    Temp = DS.Tables(0).Compute("SUM(TOTAL_SELL)", "FRAME_TYPE='" & Replace(TextExit, "'", "''") & "' AND REMARK='FREE'").ToString.Trim
                     FreeValue = IIf(Temp = Nothing, Val(0), Temp) : Lbl_FFree.Text += FreeValue
 
-                    Temp = DS.Tables(0).Compute("SUM(TOTAL_SELL)", "FRAME_TYPE='" & TextExit & "' AND REMARK='SUBSIDY'").ToString.Trim
+                    Temp = DS.Tables(0).Compute("SUM(TOTAL_SELL)", "FRAME_TYPE='" & Replace(TextExit, "'", "''") & "' AND REMARK='SUBSIDY'").ToString.Trim
                     PaidValue = IIf(Temp = Nothing, Val(0), Temp) : Lbl_FSubsidy.Text += PaidValue
 
                     DGVReport.Rows.Add(TextExit, FreeValue, PaidValue, ExitValue, FreeValue + PaidValue + ExitValue)
@@ -213,13 +215,13 @@ Public Class Monthly_Optical_PatientDetail
                 If TextExit <> row("FITTED_TYPE").ToString.Trim Then
                     FreeValue = Val(0) : PaidValue = Val(0) : ExitValue = Val(0) : TextExit = row("FITTED_TYPE").ToString
 
-                    Temp = DS.Tables(0).Compute("SUM(TOTAL_SELL)", "FITTED_TYPE='" & TextExit & "' AND REMARK='PAID'").ToString.Trim
+                    Temp = DS.Tables(0).Compute("SUM(TOTAL_SELL)", "FITTED_TYPE='" & Replace(TextExit, "'", "''") & "' AND REMARK='PAID'").ToString.Trim
                     ExitValue = IIf(Temp = Nothing, Val(0), Temp) : Lbl_FtPaid.Text += ExitValue
 
-                    Temp = DS.Tables(0).Compute("SUM(TOTAL_SELL)", "FITTED_TYPE='" & TextExit & "' AND REMARK='FREE'").ToString.Trim
+                    Temp = DS.Tables(0).Compute("SUM(TOTAL_SELL)", "FITTED_TYPE='" & Replace(TextExit, "'", "''") & "' AND REMARK='FREE'").ToString.Trim
                     FreeValue = IIf(Temp = Nothing, Val(0), Temp) : Lbl_FtFree.Text += FreeValue
 
-                    Temp = DS.Tables(0).Compute("SUM(TOTAL_SELL)", "FITTED_TYPE='" & TextExit & "' AND REMARK='SUBSIDY'").ToString.Trim
+                    Temp = DS.Tables(0).Compute("SUM(TOTAL_SELL)", "FITTED_TYPE='" & Replace(TextExit, "'", "''") & "' AND REMARK='SUBSIDY'").ToString.Trim
                     PaidValue = IIf(Temp = Nothing, Val(0), Temp) : Lbl_FtSubsidy.Text += PaidValue
 
                     DGVReport.Rows.Add(TextExit, FreeValue, PaidValue, ExitValue, FreeValue + PaidValue + ExitValue)
@@ -239,13 +241,13 @@ Public Class Monthly_Optical_PatientDetail
                 If TextExit <> row("GLASS_TYPE").ToString.Trim Then
                     FreeValue = Val(0) : PaidValue = Val(0) : ExitValue = Val(0) : TextExit = row("GLASS_TYPE").ToString
 
-                    Temp = DS.Tables(0).Compute("SUM(TOTAL_SELL)", "GLASS_TYPE='" & TextExit & "' AND REMARK='PAID'").ToString.Trim
+                    Temp = DS.Tables(0).Compute("SUM(TOTAL_SELL)", "GLASS_TYPE='" & Replace(TextExit, "'", "''") & "' AND REMARK='PAID'").ToString.Trim
                     ExitValue = IIf(Temp = Nothing, Val(0), Temp) : Lbl_PG.Text += ExitValue
 
-                    Temp = DS.Tables(0).Compute("SUM(TOTAL_SELL)", "GLASS_TYPE='" & TextExit & "' AND REMARK='FREE'").ToString.Trim
+                    Temp = DS.Tables(0).Compute("SUM(TOTAL_SELL)", "GLASS_TYPE='" & Replace(TextExit, "'", "''") & "' AND REMARK='FREE'").ToString.Trim
                     FreeValue = IIf(Temp = Nothing, Val(0), Temp) : Lbl_Fg.Text += FreeValue
 
-                    Temp = DS.Tables(0).Compute("SUM(TOTAL_SELL)", "GLASS_TYPE='" & TextExit & "' AND REMARK='SUBSIDY'").ToString.Trim
+                    Temp = DS.Tables(0).Compute("SUM(TOTAL_SELL)", "GLASS_TYPE='" & Replace(TextExit, "'", "''") & "' AND REMARK='SUBSIDY'").ToString.Trim
                     PaidValue = IIf(Temp = Nothing, Val(0), Temp) : Lbl_SG.Text += PaidValue
 
                     DGVReport.Rows.Add(TextExit, FreeValue, PaidValue, ExitValue, FreeValue + PaidValue + ExitValue)
