@@ -272,6 +272,7 @@ Public Class MoreMaster
         Txt_DistrictCode.Clear()
         Txt_State.Clear()
         TxtCountryCode.Clear()
+        Button5.Enabled = False
 
     End Sub
 
@@ -374,8 +375,11 @@ Public Class MoreMaster
         CmdInsertD.Parameters.AddWithValue("@ACTIVE", Cmb_DistrictActive.Text)
 
         ConSydaraBen.Open()
-        CmdInsertD.ExecuteNonQuery()
-        ConSydaraBen.Close()
+        Try
+            CmdInsertD.ExecuteNonQuery()
+        Finally
+            ConSydaraBen.Close()
+        End Try
 
         MessageBox.Show("District Successfully Added", "Save", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
@@ -478,6 +482,7 @@ Public Class MoreMaster
         Txt_GroupCode.Clear()
         Txt_GroupType.Clear()
         Txt_GroupValue.Clear()
+        Button7.Enabled = False
 
     End Sub
 #End Region
@@ -622,6 +627,7 @@ Public Class MoreMaster
 
         TxtFamilyCode.Clear()
         TxtFamilyGroupType.Clear()
+        Button11.Enabled = False
         Show_Family_Group()
 
         CmdInsertFamily = Nothing
@@ -713,6 +719,7 @@ Public Class MoreMaster
 
         TxtFamilyCode.Clear()
         TxtFamilyGroupType.Clear()
+        Button11.Enabled = False
         Show_Family_Group()
         CmdUpdateFamily = Nothing
 
@@ -778,8 +785,11 @@ Public Class MoreMaster
         CmdInsertFamily.Parameters.AddWithValue("@ACTIVE", Cmb_DonationActive.Text)
 
         ConSydaraBen.Open()
-        CmdInsertFamily.ExecuteNonQuery()
-        ConSydaraBen.Close()
+        Try
+            CmdInsertFamily.ExecuteNonQuery()
+        Finally
+            ConSydaraBen.Close()
+        End Try
 
         MessageBox.Show("Donation Centre Successfully Added", "Added", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
