@@ -10,11 +10,14 @@ Public Class NPCBWebPanel
             If NPCBBrowser.Url.ToString.Contains("login.asp") Then
                 If System.IO.File.Exists("C:\Windows\NPCB\NPCB.txt") Then
                     objFileStream = New FileStream("C:\Windows\NPCB\NPCB.txt", FileMode.Open, FileAccess.Read)
-                    objStreamReader = New StreamReader(objFileStream)
-                    NPCBBrowser.Document.GetElementById("T1").InnerText = objStreamReader.ReadLine()
-                    NPCBBrowser.Document.GetElementById("T2").InnerText = objStreamReader.ReadLine()
-                    objStreamReader.Close()
-                    objFileStream.Close()
+                    Try
+                        objStreamReader = New StreamReader(objFileStream)
+                        NPCBBrowser.Document.GetElementById("T1").InnerText = objStreamReader.ReadLine()
+                        NPCBBrowser.Document.GetElementById("T2").InnerText = objStreamReader.ReadLine()
+                        objStreamReader.Close()
+                    Finally
+                        objFileStream.Close()
+                    End Try
                 End If
                 NPCBBrowser.Document.GetElementById("securitycode").Focus()
             ElseIf NPCBBrowser.Url.ToString.Contains("blind.asp") Then
