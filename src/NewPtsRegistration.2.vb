@@ -82,7 +82,7 @@ Partial Public Class NewPtsRegistration
         SQL = SQL & "SELECT SUM(AMOUNT) AS BILLING_AMOUNT FROM CASH_DETAIL_MASTER WHERE CATEGORY_CODE IN ('CATC001','CATC003') AND PAYMENT_MODE='PC001'" & _
                 "AND USER_CODE=@USERCODE AND DATE='" & ServerDate.ToString("MM/dd/yyyy") & "' AND BILL_STATUS<>'CANCEL' "
         SQL = SQL & "SELECT SUM(SUBSIDY_AMOUNT) AS SUBSIDY_AMOUNT FROM CASH_PAYMENT_DETAIL WHERE CATEGORY_CODE='CATC003' AND PAYMENT_MODE='PC001'" & _
-                " AND DATE='" & Date.Today.Date.ToString("MM/dd/yyyy") & "' AND RECEIPT_NO NOT IN (SELECT RECEIPT_NO FROM BILL_STATUS_MASTER WHERE BILL_MODE='CANCEL'" & _
+                " AND DATE='" & ServerDate.ToString("MM/dd/yyyy") & "' AND RECEIPT_NO NOT IN (SELECT RECEIPT_NO FROM BILL_STATUS_MASTER WHERE BILL_MODE='CANCEL'" & _
                 " AND DATE BETWEEN '" & ServerDate.ToString("MM/dd/yyyy") & "' AND '" & ServerDate.AddDays(1).ToString("MM/dd/yyyy") & "') " & _
                 "AND RECEIPT_NO IN (SELECT RECEIPT_NO FROM CASH_DETAIL_MASTER WHERE CATEGORY_CODE='CATC003' AND USER_CODE=@USERCODE AND DATE='" & ServerDate.ToString("MM/dd/yyyy") & "') "
         ' This returns a fixed zero so that table 3 keeps its slot and the later indexes stay as
