@@ -135,6 +135,7 @@ Partial Public Class NewPtsRegistration
             Me.Close()
             PrinterSettingOption.Dispose()
             PrinterSettingOption.ShowDialog()
+            Exit Sub
         End If
 
         ' The handlers are called directly so the fee, patient types, SMS flag and address fields
@@ -265,7 +266,7 @@ Partial Public Class NewPtsRegistration
         MTxtAge.Clear()
         ' Only the first three characters of the next of kin and a space are kept for the next
         ' entry.
-        If Not TxtNOK.Text.Trim = "" Then TxtNOK.Text = TxtNOK.Text.Trim.Substring(0, 3) & " "
+        If Not TxtNOK.Text.Trim = "" Then TxtNOK.Text = TxtNOK.Text.Trim.Substring(0, Math.Min(3, TxtNOK.Text.Trim.Length)) & " "
         TxtDoor.Clear()
         TxtLocality.Clear()
         TxtTaluck.Clear()
