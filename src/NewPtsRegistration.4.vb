@@ -21,7 +21,7 @@ Partial Public Class NewPtsRegistration
             CategoryCode = "EMERGENCY"
         ElseIf CInt(MTxtAge.Text.Substring(0, 3).Trim) < 18 Then
             CategoryCode = "PAEDIATRIC"
-        ElseIf CInt(MTxtAge.Text.Substring(0, 3).Trim) = 18 And (MTxtAge.Text.Substring(4, 2).Trim = "0" Or MTxtAge.Text.Substring(4, 2).Trim = "") Then
+        ElseIf CInt(MTxtAge.Text.Substring(0, 3).Trim) = 18 And (MTxtAge.Text.Substring(4, 2).Trim = "0" Or MTxtAge.Text.Substring(4, 2).Trim = "00" Or MTxtAge.Text.Substring(4, 2).Trim = "") Then
             CategoryCode = "PAEDIATRIC"
         End If
 
@@ -70,6 +70,7 @@ Partial Public Class NewPtsRegistration
 
         Dim CmdSave As New SqlCommand
         Dim Tran As SqlTransaction
+        Dim Committed As Boolean = False
         Dim DR As SqlDataReader
         CmdSave.Connection = ConSNC
 
@@ -243,13 +244,14 @@ Partial Public Class NewPtsRegistration
             ' into the inner Catch and only changes the message shown. The registration stays
             ' saved.
             Tran.Commit()
+            Committed = True
             SMSMSG = ""
             SMSID = ""
             ' A text is sent only when a mobile number is entered and the SMS service is on.
             If MTxtMobileNo.Text.Trim <> "" And SMSService = True Then
                 Try
                     SMSBody = "http://sms.mobile-media.in/api/sendsms.php?usr=" & SMSLoginID & "&pass=" & SMSLoginPass & "&mt=0&fl=0&msisdn=91" & _
-                    MTxtMobileNo.Text.Trim & "&gw=" & GateWay & "&sid=Telrorio&msg=" & SMSPrefix & " " & TxtPatientName.Text.Trim & "," & _
+                    MTxtMobileNo.Text.Trim & "&gw=" & GateWay & "&sid=Telrorio&msg=" & SMSPrefix & " " & Uri.EscapeDataString(TxtPatientName.Text.Trim) & "," & _
                     SMS
 
                     Dim SMSWebRequest As WebRequest = WebRequest.Create(SMSBody)
@@ -260,6 +262,8 @@ Partial Public Class NewPtsRegistration
                     Dim SMSWebResponse As WebResponse = SMSWebRequest.GetResponse()
                     Dim SMSReaderStream As StreamReader = New StreamReader(SMSWebResponse.GetResponseStream)
                     SMSID = SMSReaderStream.ReadLine
+                    SMSReaderStream.Close()
+                    SMSWebResponse.Close()
                     SMSMSG = "SMS Successfully Sended ! " + SMSID
                     ' Keeps the text after the first 16 characters of the reply as the transaction
                     ' id. A shorter reply throws into the inner Catch.
@@ -290,8 +294,12 @@ Partial Public Class NewPtsRegistration
         Catch ex As Exception
             ' Rollback also undoes the running-number updates, so a failed save uses up no MR,
             ' invoice, receipt, referral or premium number.
-            Tran.Rollback()
-            TxtMessage.Text = "Record Saving failed ! Remark: " & ex.Message
+            If Not Committed Then
+                Tran.Rollback()
+                TxtMessage.Text = "Record Saving failed ! Remark: " & ex.Message
+            Else
+                TxtMessage.Text = "Record Successfully Saved ! and MR No is: " & MR_NO & vbCrLf & "Remark: " & ex.Message
+            End If
             TxtMessage.ForeColor = Color.Red
             TxtMessage.Visible = True
         End Try
