@@ -5,10 +5,12 @@ Partial Public Class NewPtsRegistration
     Inherits System.Windows.Forms.Form
 
     Public Sub PrintRegPaper()
+        Dim FS As FileStream = Nothing
+        Dim SW As StreamWriter = Nothing
         Try
             My.Computer.FileSystem.CreateDirectory("C:\RegPrintSetup\")
-            Dim FS As New FileStream("C:\RegPrintSetup\RegPaper.txt", FileMode.Create, FileAccess.Write)
-            Dim SW As New StreamWriter(FS)
+            FS = New FileStream("C:\RegPrintSetup\RegPaper.txt", FileMode.Create, FileAccess.Write)
+            SW = New StreamWriter(FS)
 
             SW.WriteLine()
             SW.WriteLine()
@@ -28,15 +30,15 @@ Partial Public Class NewPtsRegistration
             Dim TEMPST As String = Chr(27) & "FAge     : "
             ' The age mask is read by position: years from characters 0–2, months from characters
             ' 4–5.
-            If MTxtAge.Text.Substring(0, 3).Trim <> 0 And MTxtAge.Text.Substring(0, 3).Trim <> "" Then
+            If MTxtAge.Text.Substring(0, 3).Trim <> "" AndAlso MTxtAge.Text.Substring(0, 3).Trim <> 0 Then
                 TEMPST = TEMPST + MTxtAge.Text.Substring(0, 3).Trim & " Yr. "
             End If
-            If MTxtAge.Text.Substring(4, 2).Trim <> 0 And MTxtAge.Text.Substring(4, 2).Trim <> "" Then
+            If MTxtAge.Text.Substring(4, 2).Trim <> "" AndAlso MTxtAge.Text.Substring(4, 2).Trim <> 0 Then
                 TEMPST = TEMPST & MTxtAge.Text.Substring(4, 2).Trim & " Month "
             End If
             ' Days are printed only when both years and months are zero or blank. For example, a
             ' birth date 10 days before the server date prints "10 Days".
-            If (MTxtAge.Text.Substring(0, 3).Trim = 0 Or MTxtAge.Text.Substring(0, 3).Trim = "") And (MTxtAge.Text.Substring(4, 2).Trim = 0 Or MTxtAge.Text.Substring(4, 2).Trim = "") Then
+            If (MTxtAge.Text.Substring(0, 3).Trim = "" OrElse MTxtAge.Text.Substring(0, 3).Trim = 0) And (MTxtAge.Text.Substring(4, 2).Trim = "" OrElse MTxtAge.Text.Substring(4, 2).Trim = 0) Then
                 TEMPST = TEMPST & DateDiff(DateInterval.Day, DTPDOB.Value.Date, ServerDate.Date) & " Days "
             End If
             TEMPST = TEMPST & "  Sex :"
@@ -131,13 +133,13 @@ Partial Public Class NewPtsRegistration
             SW.WriteLine()
             SW.WriteLine(Space(11) & TxtPatientName.Text.Trim & "  " & TxtNOK.Text.Trim)
             TEMPST = Space(11) & "Age : "
-            If MTxtAge.Text.Substring(0, 3).Trim <> 0 And MTxtAge.Text.Substring(0, 3).Trim <> "" Then
+            If MTxtAge.Text.Substring(0, 3).Trim <> "" AndAlso MTxtAge.Text.Substring(0, 3).Trim <> 0 Then
                 TEMPST = TEMPST & MTxtAge.Text.Substring(0, 3).Trim & " Yr. "
             End If
-            If MTxtAge.Text.Substring(4, 2).Trim <> 0 And MTxtAge.Text.Substring(4, 2).Trim <> "" Then
+            If MTxtAge.Text.Substring(4, 2).Trim <> "" AndAlso MTxtAge.Text.Substring(4, 2).Trim <> 0 Then
                 TEMPST = TEMPST & MTxtAge.Text.Substring(4, 2).Trim & " Month "
             End If
-            If (MTxtAge.Text.Substring(0, 3).Trim = 0 Or MTxtAge.Text.Substring(0, 3).Trim = "") And (MTxtAge.Text.Substring(4, 2).Trim = 0 Or MTxtAge.Text.Substring(4, 2).Trim = "") Then
+            If (MTxtAge.Text.Substring(0, 3).Trim = "" OrElse MTxtAge.Text.Substring(0, 3).Trim = 0) And (MTxtAge.Text.Substring(4, 2).Trim = "" OrElse MTxtAge.Text.Substring(4, 2).Trim = 0) Then
                 TEMPST = TEMPST & DateDiff(DateInterval.Day, DTPDOB.Value.Date, ServerDate.Date) & " Days "
             End If
             If RDBMale.Checked = True Then
@@ -190,6 +192,8 @@ Partial Public Class NewPtsRegistration
             ' here.
             Shell("C:\RegPrintSetup\RegPaper.bat", AppWinStyle.Hide)
         Catch ex As Exception
+            If SW IsNot Nothing Then SW.Close()
+            If FS IsNot Nothing Then FS.Close()
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -231,7 +235,7 @@ Partial Public Class NewPtsRegistration
             MessageBox.Show("Camp Date > Today Date not allowed", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
-        If DTPCampDate.Value.Date < ServerDate.AddDays(-BeforCampDays) Then
+        If DTPCampDate.Value.Date < ServerDate.Date.AddDays(-BeforCampDays) Then
             MessageBox.Show("Camp Date not allowed befor to " & BeforCampDays & " days !", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
