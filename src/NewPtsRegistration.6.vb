@@ -22,10 +22,12 @@ Partial Public Class NewPtsRegistration
         If DSGlobal.Tables(0).Rows.Count = 0 Then
             MessageBox.Show("Record not found !", "No Record", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
+            Dim fs As FileStream = Nothing
+            Dim sr As StreamWriter = Nothing
             Try
                 My.Computer.FileSystem.CreateDirectory("C:\RegPrintSetup\")
-                Dim fs As New FileStream("C:\RegPrintSetup\RegPaper.txt", FileMode.Create, FileAccess.Write)
-                Dim sr As New StreamWriter(fs)
+                fs = New FileStream("C:\RegPrintSetup\RegPaper.txt", FileMode.Create, FileAccess.Write)
+                sr = New StreamWriter(fs)
 
                 For k As Integer = 1 To 5
                     sr.WriteLine()
@@ -126,6 +128,9 @@ Partial Public Class NewPtsRegistration
                 Shell("C:\RegPrintSetup\RegPaper.bat", AppWinStyle.MinimizedFocus)
             Catch ex As Exception
                 MsgBox(ex.Message)
+            Finally
+                If sr IsNot Nothing Then sr.Close()
+                If fs IsNot Nothing Then fs.Close()
             End Try
         End If
 
