@@ -19,12 +19,11 @@ Public Class OperatorWiseSurFUP
         Dim SumofAllNos As Integer = 0
         Dim FromDate As Date = DtpFFrom.Value.Date
         Dim ToDate As Date = DtpFTo.Value.Date
-        ' BETWEEN includes both ends; both dates are sent as date-only strings formatted month
-        ' first.
+        ' BETWEEN includes both ends; both dates are sent as date-only values.
         sql = "Select b.OPERATOR_NAME,count(OPNO) as Nos from Mr_followup_hdr a,OPERATOR_MASTER b where a.VISITDATE between @FromDate And @ToDate And a.USER_CODE=b.OPERATOR_CODE group by OPERATOR_NAME"
         Dim AdapUnits As New SqlClient.SqlDataAdapter(sql, ConSNC)
-        AdapUnits.SelectCommand.Parameters.AddWithValue("@FromDate", FromDate.Date.ToString("MM/dd/yyyy"))
-        AdapUnits.SelectCommand.Parameters.AddWithValue("@ToDate", ToDate.Date.ToString("MM/dd/yyyy"))
+        AdapUnits.SelectCommand.Parameters.AddWithValue("@FromDate", FromDate.Date)
+        AdapUnits.SelectCommand.Parameters.AddWithValue("@ToDate", ToDate.Date)
         Dim DsListUnits As New DataSet
         ' Allows up to 300 seconds for the query.
         AdapUnits.SelectCommand.CommandTimeout = 300
@@ -98,8 +97,8 @@ Public Class OperatorWiseSurFUP
         ' sends 03/06.
         sql = "Select b.OPERATOR_NAME,count(OPNO) as Nos from Mr_followup_hdr a,OPERATOR_MASTER b where a.sysdate>=@FromDate And a.sysdate<@ToDate And a.USER_CODE=b.OPERATOR_CODE group by OPERATOR_NAME"
         Dim AdapUnits As New SqlClient.SqlDataAdapter(sql, ConSNC)
-        AdapUnits.SelectCommand.Parameters.AddWithValue("@FromDate", FromDate.Date.ToString("MM/dd/yyyy"))
-        AdapUnits.SelectCommand.Parameters.AddWithValue("@ToDate", sysdate.Date.ToString("MM/dd/yyyy"))
+        AdapUnits.SelectCommand.Parameters.AddWithValue("@FromDate", FromDate.Date)
+        AdapUnits.SelectCommand.Parameters.AddWithValue("@ToDate", sysdate.Date)
         Dim DsListUnits As New DataSet
         AdapUnits.SelectCommand.CommandTimeout = 300
         AdapUnits.Fill(DsListUnits, "OP")
@@ -201,6 +200,7 @@ Public Class OperatorWiseSurFUP
             Dim xlWorkBook As Excel.Workbook
             Dim xlWorkSheet As Excel.Worksheet
             xlexcel = New Excel.Application
+            Try
             xlWorkBook = xlexcel.Workbooks.Add(Missing)
             xlWorkSheet = xlWorkBook.Sheets("sheet1")
             xlWorkSheet.Cells(rowno, 1) = "Sample Eye Hospital"
@@ -233,15 +233,18 @@ Public Class OperatorWiseSurFUP
                 ' the 300-pixel operator column becomes about 42.9.
                 xlWorkSheet.Columns(j).COLUMNWIDTH = DgvOperatorWise.Columns(j - 1).Width / 7
             Next j
-            xlWorkBook.SaveAs(FileName:=saveFileDialog1.FileName, FileFormat:=Excel.XlFileFormat.xlWorkbookNormal)
+            xlWorkBook.SaveAs(FileName:=saveFileDialog1.FileName, FileFormat:=If(IO.Path.GetExtension(saveFileDialog1.FileName).ToLower() = ".xls", Excel.XlFileFormat.xlExcel8, Excel.XlFileFormat.xlOpenXMLWorkbook))
             xlWorkBook.Close(True, Missing, Missing)
+            Finally
+            xlexcel.DisplayAlerts = False
             xlexcel.Quit()
             saveFileDialog1 = Nothing
             ' Releases the worksheet, then the workbook, then the application, so that every COM
             ' reference is freed after Quit.
-            releaseObject(xlWorkSheet)
-            releaseObject(xlWorkBook)
+            If xlWorkSheet IsNot Nothing Then releaseObject(xlWorkSheet)
+            If xlWorkBook IsNot Nothing Then releaseObject(xlWorkBook)
             releaseObject(xlexcel)
+            End Try
             MessageBox.Show("File exported successfully", "Successfully exported !", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
     End Sub

@@ -23,6 +23,8 @@ Namespace Microsoft.Office.Interop.Excel
 
     Public Enum XlFileFormat
         xlWorkbookNormal = -4143
+        xlOpenXMLWorkbook = 51
+        xlExcel8 = 56
     End Enum
 
     Public Enum XlSaveAsAccessMode
@@ -32,6 +34,8 @@ Namespace Microsoft.Office.Interop.Excel
     <ProgId("Excel.Application")>
     Public Class Application
         Public ReadOnly Property Workbooks As New Workbooks
+        ' Nothing is shown on screen, so there are no alerts to turn off.
+        Public Property DisplayAlerts As Boolean = True
 
         ' Closes every open workbook without saving.
         Public Sub Quit()
