@@ -20,7 +20,7 @@ Public Class OpticalDonationReport
         ' BETWEEN includes both picked days. Rows with a zero amount are left out. Under SQL
         ' Server's default null concatenation, one null address part makes the whole ADDRESS null.
         SQL = "SELECT DELIVERY_DATE AS DATE,REC_NO,PATIENT_NAME AS NAME,VILLEGE_POST+','+TALUK+','+DISTRICT+','+STATE AS ADDRESS,ACTUAL_AMOUNT AS AMOUNT " & _
-                " FROM OPTICAL_SHOP WHERE OD='DELIVERY' AND DELIVERY_DATE BETWEEN '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND '" & DTP2.Value.Date.ToString("MM/dd/yyyy") & "' AND ACTUAL_AMOUNT<>0 "
+                " FROM OPTICAL_SHOP WHERE OD='DELIVERY' AND DELIVERY_DATE BETWEEN '" & DTP1.Value.Date.ToString("yyyyMMdd", Globalization.CultureInfo.InvariantCulture) & "' AND '" & DTP2.Value.Date.ToString("yyyyMMdd", Globalization.CultureInfo.InvariantCulture) & "' AND ACTUAL_AMOUNT<>0 "
         ' "ALL" is the fixed first item from the designer. The shop filter and its parameter below
         ' must stay under the same condition, or the query runs with an unbound @OPTICALSHOP.
         If CmbShopName.Text.Trim <> "ALL" Then SQL += "AND OPTICALSHOP=@OPTICALSHOP "
@@ -71,6 +71,7 @@ Public Class OpticalDonationReport
     Private Y As Int32 = 20
     Private X As Int32 = 250
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        Dim CellFont As New Font("Calibri", 8, FontStyle.Regular)
         Try
             Dim I As Int32
             Dim P As Int32
@@ -124,13 +125,13 @@ Public Class OpticalDonationReport
                         For J = 0 To K
                             BLACK_SPACE = BLACK_SPACE & "_"
                         Next
-                        e.Graphics.DrawString(BLACK_SPACE, New Font("Calibri", 8, FontStyle.Regular), Brushes.White, X, Y)
+                        e.Graphics.DrawString(BLACK_SPACE, CellFont, Brushes.White, X, Y)
                         X += Len(BLACK_SPACE) * 5
 
-                        e.Graphics.DrawString(DataGridView1.Rows(R).Cells(P).Value, New Font("Calibri", 8, FontStyle.Regular), Brushes.Black, X, Y)
+                        e.Graphics.DrawString(Convert.ToString(DataGridView1.Rows(R).Cells(P).Value), CellFont, Brushes.Black, X, Y)
                         X -= Len(BLACK_SPACE) * 5
                     Else
-                        e.Graphics.DrawString(DataGridView1.Rows(R).Cells(P).Value, New Font("Calibri", 8, FontStyle.Regular), Brushes.Black, X, Y)
+                        e.Graphics.DrawString(Convert.ToString(DataGridView1.Rows(R).Cells(P).Value), CellFont, Brushes.Black, X, Y)
                     End If
                     X += DataGridView1.Columns(P).Width
                     P += 1
@@ -167,7 +168,12 @@ Public Class OpticalDonationReport
             R = 0
 
         Catch ex As Exception
+            Y = 20
+            X = 250
+            R = 0
             MsgBox(ex.Message)
+        Finally
+            CellFont.Dispose()
         End Try
     End Sub
 
