@@ -62,8 +62,11 @@ Partial Public Class OptionForm
         ' InvalidOperationException on a connection that is already open. It is closed again right
         ' after the update.
         ConSydaraBen.Open()
-        insertcmd.ExecuteNonQuery()
-        ConSydaraBen.Close()
+        Try
+            insertcmd.ExecuteNonQuery()
+        Finally
+            ConSydaraBen.Close()
+        End Try
         insertcmd = Nothing
         MessageBox.Show("Record Updated Successfully", "Ok", MessageBoxButtons.OK, MessageBoxIcon.Information)
         ' After a save the form is cleared and returns to the state where Edit is enabled and Save
