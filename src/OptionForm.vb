@@ -297,8 +297,9 @@ Partial Public Class OptionForm
     End Sub
 
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
-        ' CURR is set only by the search, so these buttons rely on a search having run first.
+        ' CURR is set only by the search, so these buttons do nothing until a search has run.
         ' CurrencyManager keeps the position in range, so Next on the last row stays there.
+        If CURR Is Nothing Then Exit Sub
         CURR.Position += 1
         If Trim(Me.TxtPANNo.Text) = "" Then
             Me.TxtPANNo.Clear()
@@ -307,6 +308,7 @@ Partial Public Class OptionForm
 
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
         ' Previous on the first row stays at position 0.
+        If CURR Is Nothing Then Exit Sub
         CURR.Position -= 1
         If Trim(Me.TxtPANNo.Text) = "" Then
             Me.TxtPANNo.Clear()
@@ -314,6 +316,7 @@ Partial Public Class OptionForm
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+        If CURR Is Nothing Then Exit Sub
         CURR.Position = 0
         If Trim(Me.TxtPANNo.Text) = "" Then
             Me.TxtPANNo.Clear()
@@ -321,6 +324,7 @@ Partial Public Class OptionForm
     End Sub
 
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
+        If CURR Is Nothing Then Exit Sub
         CURR.Position = CURR.Count - 1
         If Trim(Me.TxtPANNo.Text) = "" Then
             Me.TxtPANNo.Clear()
@@ -366,8 +370,11 @@ Partial Public Class OptionForm
             ' connection opened here.
             ConSydaraBen.Open()
             Try
-                CMD.ExecuteNonQuery()
-                MessageBox.Show("Donation Successfyll Canceled", "Ok", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                If CMD.ExecuteNonQuery() > 0 Then
+                    MessageBox.Show("Donation Successfyll Canceled", "Ok", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Else
+                    MessageBox.Show("Donation Canceling Failed ,Record not found !", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                End If
             Catch ex As Exception
                 MessageBox.Show("Donation Canceling Failed ,Record not found !", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
