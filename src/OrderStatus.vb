@@ -39,7 +39,7 @@ Public Class OrderStatus
         Ds = Nothing
         ' The update does not test PRD_COMPLETE itself, so the check above is what stops a second
         ' marking.
-        SQL = "UPDATE OPTICAL_SHOP SET PRD_COMPLETE='YES',FITTER_CODE=@FITTER_CODE WHERE ORDER_NO=@ORDER_NO AND ORDER_DATE='" & Me.DTPOrderDatePrepare.Value.ToString("MM/dd/yyyy") & "'"
+        SQL = "UPDATE OPTICAL_SHOP SET PRD_COMPLETE='YES',FITTER_CODE=@FITTER_CODE WHERE ORDER_NO=@ORDER_NO AND ORDER_DATE=CONVERT(DATETIME,'" & Me.DTPOrderDatePrepare.Value.Date.Year & "-" & Me.DTPOrderDatePrepare.Value.Date.Month & "-" & Me.DTPOrderDatePrepare.Value.Date.Day & " 12:00:00 AM',120)"
         Dim cmd As New SqlCommand
         cmd.Connection = ConOptical
         cmd.CommandText = SQL
@@ -50,8 +50,11 @@ Public Class OrderStatus
         ' The connection is opened only around this command; Fill opens and closes a closed
         ' connection by itself.
         ConOptical.Open()
-        cmd.ExecuteNonQuery()
-        ConOptical.Close()
+        Try
+            cmd.ExecuteNonQuery()
+        Finally
+            ConOptical.Close()
+        End Try
         MessageBox.Show("Order Successfully Prepared !", "Prepare", MessageBoxButtons.OK, MessageBoxIcon.Information)
         TxtOrderNoPrepare.Clear()
         TxtOrderNoPrepare.Focus()
@@ -104,9 +107,9 @@ Public Class OrderStatus
         LblUnprepared.Text = 0
         For i As Int16 = 0 To Me.DataGridView1.RowCount - 1
             If Me.DataGridView1.Rows(i).IsNewRow Then Continue For
-            If Trim(Me.DataGridView1.Rows(i).Cells("PRD_COMPLETE").Value) = "YES" Then
+            If Trim(Convert.ToString(Me.DataGridView1.Rows(i).Cells("PRD_COMPLETE").Value)) = "YES" Then
                 Me.LblPrepared.Text = Me.LblPrepared.Text + 1
-            ElseIf Trim(Me.DataGridView1.Rows(i).Cells("PRD_COMPLETE").Value) = "NO" Then
+            ElseIf Trim(Convert.ToString(Me.DataGridView1.Rows(i).Cells("PRD_COMPLETE").Value)) = "NO" Then
                 Me.LblUnprepared.Text = Me.LblUnprepared.Text + 1
             End If
         Next
