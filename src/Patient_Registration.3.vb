@@ -141,6 +141,7 @@ Partial Public Class Patient_Registration
             Me.Close()
             PrinterSettingOption.Dispose()
             PrinterSettingOption.ShowDialog()
+            Exit Sub
         End If
 
         ShopName = ShopNameReturn()
