@@ -173,9 +173,12 @@ Partial Public Class Patient_Registration
             Txt_RegNo.Text = ds.Tables("PATIENT_REGISTRATION_MASTER").Rows(0)("MR_NO")
             Txt_PName.Text = ds.Tables("PATIENT_REGISTRATION_MASTER").Rows(0)("PATIENT_NAME")
             Txt_FName.Text = ds.Tables("PATIENT_REGISTRATION_MASTER").Rows(0)("NEXT_OF_KIN")
-            ' Age is the difference of calendar years only, so someone born late in a year shows
-            ' one year older until their birthday.
-            Txt_Age.Text = Date.Today.Year - CDate(ds.Tables("PATIENT_REGISTRATION_MASTER").Rows(0)("DATE_OF_BIRTH")).Year
+            ' Age is the difference of calendar years, less one when this year's birthday is
+            ' still to come.
+            Dim dob As Date = CDate(ds.Tables("PATIENT_REGISTRATION_MASTER").Rows(0)("DATE_OF_BIRTH"))
+            Dim age As Integer = Date.Today.Year - dob.Year
+            If dob.AddYears(age) > Date.Today Then age -= 1
+            Txt_Age.Text = age
             Txt_Sex.Text = ds.Tables("PATIENT_REGISTRATION_MASTER").Rows(0)("SEX")
             CmbTaluk.Text = ds.Tables("PATIENT_REGISTRATION_MASTER").Rows(0)("TALUK_NAME")
             CmbDistrict.Text = ds.Tables("PATIENT_REGISTRATION_MASTER").Rows(0)("DISTRICT_NAME")
