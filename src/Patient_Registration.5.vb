@@ -268,8 +268,12 @@ Partial Public Class Patient_Registration
         Catch ex As Exception
             ' Rolls back the order row, ledger entry, stock decrement, feedback deletion and
             ' procedure record together.
-            st.Rollback()
-            MessageBox.Show("Record Saving Failed ! " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            If st.Connection IsNot Nothing Then
+                st.Rollback()
+                MessageBox.Show("Record Saving Failed ! " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Else
+                MessageBox.Show("Record Saved, but an error occurred afterwards ! " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End If
         End Try
         ' The reset below runs whether or not the save succeeded, so a failed entry has to be
         ' typed again.
