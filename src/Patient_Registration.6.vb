@@ -4,11 +4,13 @@ Partial Public Class Patient_Registration
     Inherits System.Windows.Forms.Form
 
     Public Sub PrintSlipContacare()
+        Dim fs As System.IO.FileStream = Nothing
+        Dim sw As System.IO.StreamWriter = Nothing
         Try
             My.Computer.FileSystem.CreateDirectory(ReceiptFileDestination) 'Create Directory if it does not exist
 
-            Dim fs As New System.IO.FileStream(ReceiptFileDestination & "Receipt.txt", IO.FileMode.Create, IO.FileAccess.Write)
-            Dim sw As New System.IO.StreamWriter(fs)
+            fs = New System.IO.FileStream(ReceiptFileDestination & "Receipt.txt", IO.FileMode.Create, IO.FileAccess.Write)
+            sw = New System.IO.StreamWriter(fs)
             sw.WriteLine()
             sw.WriteLine()
             sw.WriteLine()
@@ -172,6 +174,8 @@ Partial Public Class Patient_Registration
             Shell(ReceiptFileDestination & "Receipt.bat", vbMinimizedFocus)
 
         Catch ex As Exception
+            If sw IsNot Nothing Then sw.Close()
+            If fs IsNot Nothing Then fs.Close()
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -512,7 +516,7 @@ Partial Public Class Patient_Registration
             ' The price comes from the combo's bound value, and the tax is summed from the fitted
             ' rows in DSMaster table 1 for this name. If no row matches, the sum is empty.
             TxtFittedAmount.Text = CmbFitted.SelectedValue.ToString
-            TxtFittedTax.Text = DSMaster.Tables(1).Compute("SUM(TAX_PERCENTAGE)", "FITTED_NAME='" & CmbFitted.Text & "'").ToString().Trim
+            TxtFittedTax.Text = DSMaster.Tables(1).Compute("SUM(TAX_PERCENTAGE)", "FITTED_NAME='" & CmbFitted.Text.Replace("'", "''") & "'").ToString().Trim
 
             AmountCalculation()
         Catch ex As Exception
@@ -538,7 +542,7 @@ Partial Public Class Patient_Registration
             TxtFrameAmount.Text = CmbFrame.SelectedValue.ToString
             ' Frame tax is read from DSMaster table 0, while fitted tax uses table 1. Any error in
             ' this handler leaves the earlier frame values in place.
-            TxtFrameTax.Text = DSMaster.Tables(0).Compute("SUM(TAX_PERCENTAGE)", "FRAME_NAME='" & CmbFrame.Text & "'").ToString().Trim
+            TxtFrameTax.Text = DSMaster.Tables(0).Compute("SUM(TAX_PERCENTAGE)", "FRAME_NAME='" & CmbFrame.Text.Replace("'", "''") & "'").ToString().Trim
 
             AmountCalculation()
         Catch ex As Exception
