@@ -150,11 +150,11 @@ Partial Public Class Patient_Registration
                 Exit Sub
             End If
         Next
-        GET_GLASSAMOUNT_RIGHTEYE()
-        GET_GLASSAMOUNT_LEFTEYE()
-        ' The value is rejected only after both eyes have been repriced with it.
+        ' The value is rejected and cleared before both eyes are repriced.
         MessageBox.Show("Entered Value is Invailid, Please Enter valid value!", "WRONG VALUE", MessageBoxButtons.OK, MessageBoxIcon.Error)
         combo_name.Text = ""
+        GET_GLASSAMOUNT_RIGHTEYE()
+        GET_GLASSAMOUNT_LEFTEYE()
     End Sub
     Private Sub cmbrds_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbREDisSph.SelectedIndexChanged
         ' A fitted or unset mode always leaves the glass total at 0. A loose mode does so only
@@ -228,9 +228,9 @@ Partial Public Class Patient_Registration
             ' ExecuteScalar gives Nothing when no glass row matches.
             HSNCodeGlass = cmd2.ExecuteScalar
             If Opened Then ConOptical.Close()
+            TxtGlassTax.Text = CmbGlass.SelectedValue.ToString
             GET_GLASSAMOUNT_LEFTEYE()
             GET_GLASSAMOUNT_RIGHTEYE()
-            TxtGlassTax.Text = CmbGlass.SelectedValue.ToString
             AmountCalculation()
         Catch ex As Exception
         End Try
@@ -254,7 +254,7 @@ Partial Public Class Patient_Registration
         ' The discount is recomputed only for the key whose character hash equals this value;
         ' other keystrokes leave it unchanged. For example, 10% of a total of 2500 gives 250.
         If e.KeyChar.GetHashCode = 851981 Then
-            TxtDiscountAmount.Text = Math.Round((CInt(TxtSubsidyPercentage.Text) * CDbl(TxtTotalAmount.Text)) / 100)
+            TxtDiscountAmount.Text = Math.Round((CInt(Val(TxtSubsidyPercentage.Text.Trim)) * CDbl(TxtTotalAmount.Text)) / 100)
         End If
     End Sub
     Private Sub cmbredv_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbREDisVision.LostFocus
