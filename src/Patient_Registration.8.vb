@@ -54,6 +54,8 @@ Partial Public Class Patient_Registration
             da.Fill(ds, "PATIENT_REGISTRATION_MASTER")
 
             If ds.Tables("PATIENT_REGISTRATION_MASTER").Rows.Count = 0 Then
+                CmbTaluk.Text = ""
+                Txt_State.Clear()
                 Txt_RegNo.Clear()
                 Txt_PName.Clear()
                 Txt_FName.Clear()
@@ -64,25 +66,33 @@ Partial Public Class Patient_Registration
                 LblCellNo.Text = ""
 
             Else
-                ' These columns are assigned without ToString, so a null in any of them raises an
-                ' exception.
-                Txt_RegNo.Text = ds.Tables("PATIENT_REGISTRATION_MASTER").Rows(0).Item("MR_NO")
-                Txt_PName.Text = ds.Tables("PATIENT_REGISTRATION_MASTER").Rows(0).Item("PATIENT_NAME")
-                Txt_FName.Text = ds.Tables("PATIENT_REGISTRATION_MASTER").Rows(0).Item("NEXT_OF_KIN")
-                ' Age is the difference in calendar years only, so it reads one year high until
-                ' this year's birthday has passed.
-                Txt_Age.Text = Date.Today.Year - CDate(ds.Tables("PATIENT_REGISTRATION_MASTER").Rows(0).Item("DATE_OF_BIRTH")).Year
-                Txt_Sex.Text = ds.Tables("PATIENT_REGISTRATION_MASTER").Rows(0).Item("SEX")
-                CmbTaluk.Text = ds.Tables("PATIENT_REGISTRATION_MASTER").Rows(0).Item("TALUK_NAME")
-                CmbDistrict.Text = ds.Tables("PATIENT_REGISTRATION_MASTER").Rows(0).Item("DISTRICT_NAME")
-                Txt_State.Text = ds.Tables("PATIENT_REGISTRATION_MASTER").Rows(0).Item("STATE_NAME")
-                Txt_VP.Text = ds.Tables("PATIENT_REGISTRATION_MASTER").Rows(0).Item("DOOR")
-                LblCellNo.Text = ds.Tables("PATIENT_REGISTRATION_MASTER").Rows(0).Item("CELL_NO")
+                ' These columns are assigned through ToString, so a null shows as blank.
+                Txt_RegNo.Text = ds.Tables("PATIENT_REGISTRATION_MASTER").Rows(0).Item("MR_NO").ToString
+                Txt_PName.Text = ds.Tables("PATIENT_REGISTRATION_MASTER").Rows(0).Item("PATIENT_NAME").ToString
+                Txt_FName.Text = ds.Tables("PATIENT_REGISTRATION_MASTER").Rows(0).Item("NEXT_OF_KIN").ToString
+                ' Age is in completed years, one less until this year's birthday has passed.
+                Dim dob As Object = ds.Tables("PATIENT_REGISTRATION_MASTER").Rows(0).Item("DATE_OF_BIRTH")
+                If IsDBNull(dob) Then
+                    Txt_Age.Clear()
+                Else
+                    Dim birth As Date = CDate(dob)
+                    Dim age As Integer = Date.Today.Year - birth.Year
+                    If birth.Date > Date.Today.AddYears(-age) Then age -= 1
+                    Txt_Age.Text = age.ToString
+                End If
+                Txt_Sex.Text = ds.Tables("PATIENT_REGISTRATION_MASTER").Rows(0).Item("SEX").ToString
+                CmbTaluk.Text = ds.Tables("PATIENT_REGISTRATION_MASTER").Rows(0).Item("TALUK_NAME").ToString
+                CmbDistrict.Text = ds.Tables("PATIENT_REGISTRATION_MASTER").Rows(0).Item("DISTRICT_NAME").ToString
+                Txt_State.Text = ds.Tables("PATIENT_REGISTRATION_MASTER").Rows(0).Item("STATE_NAME").ToString
+                Txt_VP.Text = ds.Tables("PATIENT_REGISTRATION_MASTER").Rows(0).Item("DOOR").ToString
+                LblCellNo.Text = ds.Tables("PATIENT_REGISTRATION_MASTER").Rows(0).Item("CELL_NO").ToString
 
                 ' The follow-up check runs after the fields are filled. If it fails, the shown
                 ' details are cleared and the order cannot go ahead.
                 If Check_Visit_Date() = False Then
                     MessageBox.Show("Firstly Done/Complete Follow_up", "Follow_up Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    CmbTaluk.Text = ""
+                    Txt_State.Clear()
                     Txt_RegNo.Clear()
                     Txt_PName.Clear()
                     Txt_FName.Clear()
@@ -218,13 +228,13 @@ Partial Public Class Patient_Registration
 
     Private Sub Txt_District_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbDistrict.SelectedIndexChanged
 
-        ' Rows(0) assumes a match; an empty result raises an exception.
+        ' An empty result clears the state.
         SQL = "SELECT TOP 1 STATE_NAME FROM STATE_MASTER WHERE STATE_CODE='" & Trim(CStr(CmbDistrict.SelectedValue)) & "'"
         Dim da As New SqlDataAdapter(SQL, ConSNC)
         Dim ds As New DataSet
         da.Fill(ds, "STATE_MASTER")
 
-        Txt_State.Text = ds.Tables("STATE_MASTER").Rows(0).Item("STATE_NAME").ToString
+        If ds.Tables("STATE_MASTER").Rows.Count > 0 Then Txt_State.Text = ds.Tables("STATE_MASTER").Rows(0).Item("STATE_NAME").ToString Else Txt_State.Clear()
         da = Nothing
         ds = Nothing
 
@@ -235,7 +245,7 @@ Partial Public Class Patient_Registration
         Dim ds As New DataSet
         da.Fill(ds, "DISTRICT_MASTER")
 
-        CmbDistrict.Text = ds.Tables("DISTRICT_MASTER").Rows(0).Item("DISTRICT_NAME").ToString
+        If ds.Tables("DISTRICT_MASTER").Rows.Count > 0 Then CmbDistrict.Text = ds.Tables("DISTRICT_MASTER").Rows(0).Item("DISTRICT_NAME").ToString
         da = Nothing
         ds = Nothing
     End Sub
@@ -319,15 +329,17 @@ Partial Public Class Patient_Registration
         Try
             Dim SQL As String
             SQL = "Select HSNCode from CHARGE_MASTER where CHARGE_TYPE=@CHARGE_TYPE"
+            Dim Opened As Boolean = ConOptical.State = ConnectionState.Closed
+            If Opened Then ConOptical.Open()
             Dim cmd As New SqlCommand(SQL, ConOptical)
             cmd.Parameters.AddWithValue("@CHARGE_TYPE", CmbOtherCharge.Text)
-            ' ExecuteScalar needs ConOptical to be open already.
             HSNCodeoOtherCharge = cmd.ExecuteScalar()
+            If Opened Then ConOptical.Close()
 
             TxtOtherChargeAmont.Text = CmbOtherCharge.SelectedValue.ToString
             ' The tax rate is the sum over matching rows in DSMaster.Tables(2). With no match this
             ' gives an empty string, and the later CDbl fails inside AmountCalculation.
-            TxtOtherChargeTax.Text = DSMaster.Tables(2).Compute("SUM(TAX_PERCENTAGE)", "CHARGE_TYPE='" & CmbOtherCharge.Text & "'").ToString.Trim()
+            TxtOtherChargeTax.Text = DSMaster.Tables(2).Compute("SUM(TAX_PERCENTAGE)", "CHARGE_TYPE='" & CmbOtherCharge.Text.Replace("'", "''") & "'").ToString.Trim()
             AmountCalculation()
         Catch ex As Exception
 
