@@ -1,4 +1,5 @@
 Imports System.Data.SqlClient
+Imports System.Globalization
 Imports CrystalDecisions.CrystalReports.Engine
 Public Class PaymentModeWiseReport
 
@@ -75,7 +76,7 @@ Public Class PaymentModeWiseReport
         AND C.PAYMENT_MODE<>'PC008' "
         If CmbPaymentMode.SelectedValue <> "ALL" Then SQL &= "AND M.PAYMODE_CODE='" & CmbPaymentMode.SelectedValue.ToString.Replace("'", "''") & "' "
         If CmbOperatorName.SelectedValue <> "ALL" Then SQL &= "AND O.OPERATOR_CODE='" & CmbOperatorName.SelectedValue.ToString.Replace("'", "''") & "' "
-        SQL &= "AND C.DATE BETWEEN '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND '" & DTP2.Value.Date.ToString("MM/dd/yyyy") & "'
+        SQL &= "AND C.DATE BETWEEN '" & DTP1.Value.Date.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "' AND '" & DTP2.Value.Date.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "'
         GROUP BY O.OPERATOR_NAME,M.DESCRIPTION
         ORDER BY O.OPERATOR_NAME,M.DESCRIPTION "
 
@@ -133,25 +134,25 @@ Public Class PaymentModeWiseReport
             ' mixed payments. Compute returns "0" when no row matches yet. The subsidy table never
             ' adds entries.
             For Each DTRow In DSGlobal.Tables(0).Rows
-                Temp = DT.Compute("COUNT(OPERATOR_NAME)", "OPERATOR_NAME='" & DTRow("OPERATOR_NAME").ToString & "'").ToString.Trim
+                Temp = DT.Compute("COUNT(OPERATOR_NAME)", "OPERATOR_NAME='" & DTRow("OPERATOR_NAME").ToString.Replace("'", "''") & "'").ToString.Trim
                 If Temp = "0" Then DT.Rows.Add(DTRow("OPERATOR_NAME").ToString.Trim)
-                Temp = DT1.Compute("COUNT(PAYMENT_MODE)", "PAYMENT_MODE='" & DTRow("PAYMENT_MODE").ToString & "'").ToString.Trim
+                Temp = DT1.Compute("COUNT(PAYMENT_MODE)", "PAYMENT_MODE='" & DTRow("PAYMENT_MODE").ToString.Replace("'", "''") & "'").ToString.Trim
                 If Temp = "0" Then DT1.Rows.Add(DTRow("PAYMENT_MODE").ToString.Trim)
             Next
 
             For Each DTRow In DSGlobal.Tables(2).Rows
-                Temp = DT.Compute("COUNT(OPERATOR_NAME)", "OPERATOR_NAME='" & DTRow("OPERATOR_NAME").ToString & "'").ToString.Trim
+                Temp = DT.Compute("COUNT(OPERATOR_NAME)", "OPERATOR_NAME='" & DTRow("OPERATOR_NAME").ToString.Replace("'", "''") & "'").ToString.Trim
                 If Temp = "0" Then DT.Rows.Add(DTRow("OPERATOR_NAME").ToString.Trim)
-                Temp = DT1.Compute("COUNT(PAYMENT_MODE)", "PAYMENT_MODE='" & DTRow("PAYMENT_MODE").ToString & "'").ToString.Trim
+                Temp = DT1.Compute("COUNT(PAYMENT_MODE)", "PAYMENT_MODE='" & DTRow("PAYMENT_MODE").ToString.Replace("'", "''") & "'").ToString.Trim
                 If Temp = "0" Then DT1.Rows.Add(DTRow("PAYMENT_MODE").ToString.Trim)
             Next
 
             For Each DTRow In DSGlobal.Tables(3).Rows
-                Temp = DT.Compute("COUNT(OPERATOR_NAME)", "OPERATOR_NAME='" & DTRow("OPERATOR_NAME").ToString & "'").ToString.Trim
+                Temp = DT.Compute("COUNT(OPERATOR_NAME)", "OPERATOR_NAME='" & DTRow("OPERATOR_NAME").ToString.Replace("'", "''") & "'").ToString.Trim
                 If Temp = "0" Then DT.Rows.Add(DTRow("OPERATOR_NAME").ToString.Trim)
-                Temp = DT1.Compute("COUNT(PAYMENT_MODE)", "PAYMENT_MODE='" & DTRow("FIRST_PAYMENT_MODE").ToString & "'").ToString.Trim
+                Temp = DT1.Compute("COUNT(PAYMENT_MODE)", "PAYMENT_MODE='" & DTRow("FIRST_PAYMENT_MODE").ToString.Replace("'", "''") & "'").ToString.Trim
                 If Temp = "0" Then DT1.Rows.Add(DTRow("FIRST_PAYMENT_MODE").ToString.Trim)
-                Temp = DT1.Compute("COUNT(PAYMENT_MODE)", "PAYMENT_MODE='" & DTRow("SECOND_PAYMENT_MODE").ToString & "'").ToString.Trim
+                Temp = DT1.Compute("COUNT(PAYMENT_MODE)", "PAYMENT_MODE='" & DTRow("SECOND_PAYMENT_MODE").ToString.Replace("'", "''") & "'").ToString.Trim
                 If Temp = "0" Then DT1.Rows.Add(DTRow("SECOND_PAYMENT_MODE").ToString.Trim)
             Next
 
