@@ -140,6 +140,9 @@ Public Class PrintMaster
 
         Catch ex As Exception
             ' An error ends this page with HasMorePages unset, so printing stops.
+            Y = 20
+            X = 250
+            R = 0
             MsgBox(ex.Message)
         End Try
     End Sub
