@@ -108,6 +108,8 @@ Public Class PrintingSlip
         Call PrintSlip()
     End Sub
     Private Sub PrintSlip()
+        Dim paper As System.IO.FileStream = Nothing
+        Dim writer As System.IO.StreamWriter = Nothing
 
         Try
             Dim _DS As New DataSet
@@ -120,8 +122,8 @@ Public Class PrintingSlip
             ' path separator.
             My.Computer.FileSystem.CreateDirectory(ReceiptFileDestination)
             ' FileMode.Create overwrites the previous slip file on every print.
-            Dim paper As System.IO.FileStream = New System.IO.FileStream(ReceiptFileDestination & "slip.txt", System.IO.FileMode.Create, System.IO.FileAccess.Write)
-            Dim writer As System.IO.StreamWriter = New System.IO.StreamWriter(paper)
+            paper = New System.IO.FileStream(ReceiptFileDestination & "slip.txt", System.IO.FileMode.Create, System.IO.FileAccess.Write)
+            writer = New System.IO.StreamWriter(paper)
 
             ''FOR HEADING PART
             Dim X As Integer = 0
@@ -190,6 +192,9 @@ Public Class PrintingSlip
             Shell(ReceiptFileDestination & "slip.bat", AppWinStyle.MinimizedFocus)
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            If writer IsNot Nothing Then writer.Close()
+            If paper IsNot Nothing Then paper.Close()
         End Try
     End Sub
     Private Sub PrintingSlip_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
