@@ -72,8 +72,8 @@ Public Class ProjectDetail
             ' Single quotes are doubled so a code containing one stays a valid filter expression;
             ' any error leaves the boxes with their previous text.
             For Each dr As DataRow In DSVillageMaster.Tables(0).Select("(VILLAGE_CODE='" & CmbVillage.SelectedValue.ToString.Replace("'", "''") & "')")
-                TxtSubCentre.Text = dr("SUB_CENTRE") : TxtBlock.Text = dr("BLOCK")
-                TxtTaluk.Text = dr("TALUK") : TxtDistrict.Text = dr("DISTRICT_NAME")
+                TxtSubCentre.Text = dr("SUB_CENTRE").ToString : TxtBlock.Text = dr("BLOCK").ToString
+                TxtTaluk.Text = dr("TALUK").ToString : TxtDistrict.Text = dr("DISTRICT_NAME").ToString
             Next
         Catch ex As Exception
         End Try
