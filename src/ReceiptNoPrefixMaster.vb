@@ -140,8 +140,11 @@ Public Class ReceiptNoPrefixMaster
             .Parameters.AddWithValue("@ACTIVE", CmbActive.Text.Trim)
         End With
         ConSydaraBen.Open()
-        Cmd.ExecuteNonQuery()
-        ConSydaraBen.Close()
+        Try
+            Cmd.ExecuteNonQuery()
+        Finally
+            ConSydaraBen.Close()
+        End Try
 
         MessageBox.Show("Record Successfully Added", "Saved", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
@@ -186,8 +189,11 @@ Public Class ReceiptNoPrefixMaster
             .Parameters.AddWithValue("@ACTIVE", CmbActive.Text.Trim)
         End With
         ConSydaraBen.Open()
-        Cmd.ExecuteNonQuery()
-        ConSydaraBen.Close()
+        Try
+            Cmd.ExecuteNonQuery()
+        Finally
+            ConSydaraBen.Close()
+        End Try
 
         MessageBox.Show("Record Successfully Updated", "Saved", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
