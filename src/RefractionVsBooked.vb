@@ -135,13 +135,14 @@ Public Class RefractionVsBooked
         End With
         If (m_objSaveFileDlg.ShowDialog = DialogResult.OK) Then
             Dim xlApp As Excel.Application
-            Dim xlWorkBook As Excel.Workbook
-            Dim xlWorkSheet As Excel.Worksheet
+            Dim xlWorkBook As Excel.Workbook = Nothing
+            Dim xlWorkSheet As Excel.Worksheet = Nothing
             Dim misValue As Object = System.Reflection.Missing.Value
             Dim RowCount As Integer = 1
 
             '*****************
             xlApp = New Excel.Application
+            Try
             xlWorkBook = xlApp.Workbooks.Add(misValue)
             xlWorkSheet = xlWorkBook.Sheets("sheet1")
 
@@ -182,16 +183,19 @@ Public Class RefractionVsBooked
             Next
 
             '*****************Saving******************************'
-            xlWorkBook.SaveAs(m_objSaveFileDlg.FileName, misValue, misValue, misValue, misValue, misValue, _
+            xlWorkBook.SaveAs(m_objSaveFileDlg.FileName, If(m_objSaveFileDlg.FileName.EndsWith(".xls", StringComparison.OrdinalIgnoreCase), CObj(Excel.XlFileFormat.xlExcel8), misValue), misValue, misValue, misValue, misValue, _
                 Excel.XlSaveAsAccessMode.xlNoChange, misValue, misValue, _
                misValue, misValue, misValue)
             xlWorkBook.Close(True, misValue, misValue)
+            Finally
+            xlApp.DisplayAlerts = False
             xlApp.Quit()
-            m_objSaveFileDlg = Nothing
             ' Objects are released worksheet first, then workbook, then application, after Quit.
-            releaseObject(xlWorkSheet)
-            releaseObject(xlWorkBook)
+            If xlWorkSheet IsNot Nothing Then releaseObject(xlWorkSheet)
+            If xlWorkBook IsNot Nothing Then releaseObject(xlWorkBook)
             releaseObject(xlApp)
+            End Try
+            m_objSaveFileDlg = Nothing
             MessageBox.Show("File exported successfully", "Successfully exported !", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
             m_objSaveFileDlg = Nothing
