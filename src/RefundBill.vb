@@ -53,7 +53,8 @@ Public Class RefundBill
             ' One batch returns three result sets, read later as Tables(0), (1) and (2) by
             ' position. Reordering the SELECTs breaks every index below.
             SQL = "SELECT REGNO,NAME,actual_amount,refund,cancel,payment FROM cashtable WHERE reciept_no=@ReceiptNo" _
-                & " SELECT SUM(CAST(REFOUND_AMOUNT AS INT)) AS REFUND_AMOUNT FROM REFOUNDTABLE WHERE reciept_no=@ReceiptNo" _
+                & " SELECT ISNULL((SELECT SUM(CAST(REFOUND_AMOUNT AS INT)) FROM REFOUNDTABLE WHERE reciept_no=@ReceiptNo),0)" _
+                & "+ISNULL((SELECT SUM(CAST(REFUND_AMOUNT AS DECIMAL(18,2))) FROM BILL_STATUS_MASTER WHERE BILL_MODE='REFUND' AND RECEIPT_NO=@ReceiptNo),0) AS REFUND_AMOUNT" _
                 & " SELECT CODE,CHARGE_HEAD FROM CHARGE_HEAD_MASTER"
 
             Dim da As New SqlDataAdapter(SQL, ConCALLALIO)
@@ -530,10 +531,12 @@ Public Class RefundBill
                 tran = ConCALLALIO.BeginTransaction()
                 cmdInsert.Transaction = tran
                 cmdInsert.CommandText = SaveSQL
+                Dim Committed As Boolean = False
                 Try
                     cmdInsert.ExecuteNonQuery()
 
                     tran.Commit()
+                    Committed = True
 
                     'User Last Receipt No.
                     NewPtsRegistration.UserCollection()
@@ -551,8 +554,12 @@ Public Class RefundBill
                     End If
 
                 Catch ex As Exception
-                    tran.Rollback()
-                    MessageBox.Show("Record Saving failed ! " & ex.Message, "Error:", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    If Not Committed Then
+                        tran.Rollback()
+                        MessageBox.Show("Record Saving failed ! " & ex.Message, "Error:", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Else
+                        MessageBox.Show("Refund saved, but the screen could not be refreshed ! " & ex.Message, "Warning:", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    End If
                 End Try
             Catch ex As Exception
                 MessageBox.Show("Record Saving failed ! " & ex.Message, "Error:", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -613,14 +620,16 @@ Public Class RefundBill
                 If ds.Tables(1).Rows.Count <> 0 Then
                     FileName = ds.Tables(1).Rows(0).Item(0).ToString.Trim
                 End If
+                Dim fn As FileStream = Nothing
+                Dim p As StreamWriter = Nothing
                 Try
                     ' Folder and file name are joined with no separator, so the folder setting
                     ' must end with one.
                     My.Computer.FileSystem.CreateDirectory(FoderLocation)
 
                     'Program For Printing
-                    Dim fn As New FileStream(FoderLocation & FileName & ".txt", FileMode.Create, FileAccess.Write)
-                    Dim p As New StreamWriter(fn)
+                    fn = New FileStream(FoderLocation & FileName & ".txt", FileMode.Create, FileAccess.Write)
+                    p = New StreamWriter(fn)
                     p.WriteLine()
                     p.WriteLine(Space(40) & "REFUND")
                     p.WriteLine()
@@ -897,6 +906,9 @@ Public Class RefundBill
                     Shell(FoderLocation & FileName & ".bat", AppWinStyle.MinimizedFocus)
                 Catch ex As Exception
                     MsgBox(ex.Message)
+                Finally
+                    If p IsNot Nothing Then p.Close()
+                    If fn IsNot Nothing Then fn.Close()
                 End Try
             End Using
         End Using
