@@ -15,8 +15,8 @@ Public Class ReleaseRoom
         Dim da As New SqlClient.SqlDataAdapter(SQL, ConCALLALIO)
         Dim dt As New DataTable
         da.Fill(dt)
-        CmbRoomType.DataSource = dt
         CmbRoomType.DisplayMember = "ROOM_TYPE"
+        CmbRoomType.DataSource = dt
         dt = Nothing
         da = Nothing
     End Sub
