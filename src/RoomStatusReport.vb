@@ -94,7 +94,7 @@ Public Class RoomStatusReport
                             ' A room is counted as available only when it has code OFC003 and at
                             ' least RoomHoldMinutes have passed since vacating; OccupyRoomCount
                             ' holds that count and fills Available_Rooms.
-                            If tRow("OCCUPY_FLAG_CODE").ToString = "OFC003" And tRow("MINUTES").ToString >= RoomHoldMinutes Then
+                            If tRow("OCCUPY_FLAG_CODE").ToString = "OFC003" AndAlso tRow("MINUTES").ToString >= RoomHoldMinutes Then
                                 OccupyRoomCount = OccupyRoomCount + 1
                             End If
                             If tRow("OCCUPY_FLAG_CODE").ToString = "OFC002" Then
@@ -128,7 +128,7 @@ Public Class RoomStatusReport
                 Dim rowsStatus As DataRow() = ds.Tables(0).Select("ROOM_TYPE='" & CmbRoomType.Text.Trim & "'", "ROOM_TYPE")
                 For Each tRow As DataRow In rowsStatus
                     TotalRoomCount = TotalRoomCount + 1
-                    If tRow("OCCUPY_FLAG_CODE").ToString = "OFC003" And tRow("MINUTES").ToString >= RoomHoldMinutes Then
+                    If tRow("OCCUPY_FLAG_CODE").ToString = "OFC003" AndAlso tRow("MINUTES").ToString >= RoomHoldMinutes Then
                         OccupyRoomCount = OccupyRoomCount + 1
                     End If
                     If tRow("OCCUPY_FLAG_CODE").ToString = "OFC002" Then
