@@ -231,7 +231,7 @@ Public Class SalesManwiseReport
                 ' Adds a zero row for any salesman who has not-willing records but no dispenses,
                 ' so the two result sets line up by name.
                 For Each DRNW As DataRow In DSGlobal.Tables(1).Rows
-                    If DSGlobal.Tables(0).Compute("COUNT(SALESMAN_NAME)", "SALESMAN_NAME='" & DRNW!SALESMAN_NAME & "'").ToString.Trim = 0 Then
+                    If DSGlobal.Tables(0).Compute("COUNT(SALESMAN_NAME)", "SALESMAN_NAME='" & DRNW!SALESMAN_NAME.ToString.Replace("'", "''") & "'").ToString.Trim = 0 Then
                         DSGlobal.Tables(0).Rows.Add(DRNW!SALESMAN_NAME, "0", "", "0", "", "")
                     End If
                 Next
@@ -239,7 +239,7 @@ Public Class SalesManwiseReport
                 For Each DR As DataRow In DSGlobal.Tables(0).Rows
                     ' SQL2 is reused as a scratch string. SUM over no matching rows gives DBNull,
                     ' which becomes "" and is then treated as 0.
-                    SQL2 = DSGlobal.Tables(1).Compute("SUM(NOT_WILLING)", "SALESMAN_NAME='" & DR!SALESMAN_NAME & "'").ToString.Trim
+                    SQL2 = DSGlobal.Tables(1).Compute("SUM(NOT_WILLING)", "SALESMAN_NAME='" & DR!SALESMAN_NAME.ToString.Replace("'", "''") & "'").ToString.Trim
                     DR!NOT_WILLING = If(SQL2 = "", "0", SQL2)
 
                     TotalDispense += CInt(DR!OPTICAL_DISPENSE.ToString)
@@ -254,7 +254,7 @@ Public Class SalesManwiseReport
                     ' shows "25 %".
                     DR("%") = Math.Round(CInt(DR!OPTICAL_DISPENSE) * 100 / TotalDispense, 2) & " %"
                     DR(" %") = Math.Round(CInt(DR!COLLECTION) * 100 / TotalCollection, 2) & " %"
-                    DR("  %") = Math.Round(CInt(DR!NOT_WILLING) * 100 / TotalNW, 2) & " %"
+                    DR("  %") = Math.Round(If(TotalNW = 0, 0, CInt(DR!NOT_WILLING) * 100 / TotalNW), 2) & " %"
                 Next
 
                 ' The TOTAL row is added after the percentages, so it is not included in the
@@ -279,23 +279,23 @@ Public Class SalesManwiseReport
                 ' Builds one output row per salesman from the five per-reason tables, summing them
                 ' into TOTAL_NW.
                 For Each DR As DataRow In DSGlobal.Tables(1).Rows
-                    SQL = DSGlobal.Tables(2).Compute("SUM(MONEY_PROBLEM)", "SALESMAN_NAME='" & DR!SALESMAN_NAME.ToString & "'").ToString.Trim
+                    SQL = DSGlobal.Tables(2).Compute("SUM(MONEY_PROBLEM)", "SALESMAN_NAME='" & DR!SALESMAN_NAME.ToString.Replace("'", "''") & "'").ToString.Trim
                     MoneyProblem = CInt(If(SQL = "", 0, SQL))
                     TotalMoney += MoneyProblem
 
-                    SQL = DSGlobal.Tables(3).Compute("SUM(TIME_PROBLEM)", "SALESMAN_NAME='" & DR!SALESMAN_NAME.ToString & "'").ToString.Trim
+                    SQL = DSGlobal.Tables(3).Compute("SUM(TIME_PROBLEM)", "SALESMAN_NAME='" & DR!SALESMAN_NAME.ToString.Replace("'", "''") & "'").ToString.Trim
                     TimeProblem = CInt(If(SQL = "", 0, SQL))
                     TotalTime += TimeProblem
 
-                    SQL = DSGlobal.Tables(4).Compute("SUM(QUALITY)", "SALESMAN_NAME='" & DR!SALESMAN_NAME.ToString & "'").ToString.Trim
+                    SQL = DSGlobal.Tables(4).Compute("SUM(QUALITY)", "SALESMAN_NAME='" & DR!SALESMAN_NAME.ToString.Replace("'", "''") & "'").ToString.Trim
                     Quality = CInt(If(SQL = "", 0, SQL))
                     TotalQuality += Quality
 
-                    SQL = DSGlobal.Tables(5).Compute("SUM(COSTLY)", "SALESMAN_NAME='" & DR!SALESMAN_NAME.ToString & "'").ToString.Trim
+                    SQL = DSGlobal.Tables(5).Compute("SUM(COSTLY)", "SALESMAN_NAME='" & DR!SALESMAN_NAME.ToString.Replace("'", "''") & "'").ToString.Trim
                     Costly = CInt(If(SQL = "", 0, SQL))
                     TotalCostly += Costly
 
-                    SQL = DSGlobal.Tables(6).Compute("SUM(OTHER_PROBLEM)", "SALESMAN_NAME='" & DR!SALESMAN_NAME.ToString & "'").ToString.Trim
+                    SQL = DSGlobal.Tables(6).Compute("SUM(OTHER_PROBLEM)", "SALESMAN_NAME='" & DR!SALESMAN_NAME.ToString.Replace("'", "''") & "'").ToString.Trim
                     OtherProblem = CInt(If(SQL = "", 0, SQL))
                     TotalOther += OtherProblem
 
@@ -309,11 +309,11 @@ Public Class SalesManwiseReport
                     ' This share is of all reasons combined, while the columns below give shares
                     ' of each reason's own total.
                     DR("%") = Math.Round(CInt(DR!TOTAL_NW) * 100 / (TotalMoney + TotalTime + TotalQuality + TotalCostly + TotalOther), 2) & "%"
-                    DR(" %") = Math.Round(CInt(DR!MONEY) * 100 / TotalMoney, 2) & "%"
-                    DR("  %") = Math.Round(CInt(DR!TIME) * 100 / TotalTime, 2) & "%"
-                    DR("   %") = Math.Round(CInt(DR!QUALITY) * 100 / TotalQuality, 2) & "%"
-                    DR("    %") = Math.Round(CInt(DR!COSTLY) * 100 / TotalCostly, 2) & "%"
-                    DR("     %") = Math.Round(CInt(DR!OTHER) * 100 / TotalOther, 2) & "%"
+                    DR(" %") = Math.Round(If(TotalMoney = 0, 0, CInt(DR!MONEY) * 100 / TotalMoney), 2) & "%"
+                    DR("  %") = Math.Round(If(TotalTime = 0, 0, CInt(DR!TIME) * 100 / TotalTime), 2) & "%"
+                    DR("   %") = Math.Round(If(TotalQuality = 0, 0, CInt(DR!QUALITY) * 100 / TotalQuality), 2) & "%"
+                    DR("    %") = Math.Round(If(TotalCostly = 0, 0, CInt(DR!COSTLY) * 100 / TotalCostly), 2) & "%"
+                    DR("     %") = Math.Round(If(TotalOther = 0, 0, CInt(DR!OTHER) * 100 / TotalOther), 2) & "%"
                 Next
                 ' In the TOTAL row, each percentage column gives that reason's share of the grand
                 ' total.
