@@ -333,8 +333,11 @@ Public Class SendMessage
             cmd.CommandText = SQL
             cmd.Connection = ConSydaraBen
             ConSydaraBen.Open()
-            cmd.ExecuteNonQuery()
-            ConSydaraBen.Close()
+            Try
+                cmd.ExecuteNonQuery()
+            Finally
+                ConSydaraBen.Close()
+            End Try
             Message = "OK"
         Catch ex As Exception
             If IDENTICAL = "S" Or IDENTICAL = "T" Then
@@ -390,9 +393,14 @@ GotoEnd:
         cmd.Connection = ConSydaraBen
         cmd.CommandText = SQL
         cmd.CommandType = CommandType.Text
-        ConSydaraBen.Open()
-        cmd.ExecuteNonQuery()
-        ConSydaraBen.Close()
+        Try
+            ConSydaraBen.Open()
+            cmd.ExecuteNonQuery()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        Finally
+            ConSydaraBen.Close()
+        End Try
     End Sub
 
     Private Sub SendSMS(ByVal MN1 As String, ByVal MN2 As String, ByVal CountryCode As String, ByVal Amount As String, ByVal i As Integer)
@@ -524,7 +532,7 @@ GotoEnd:
             ObjProxy = New WebProxy(ProxyIP, ProxyPort)
             ObjProxy.Credentials = New NetworkCredential(NetUserName, NetPassword)
             Dim mess As String = Trim(TxtSMS.Text)
-            Dim SENDURL As String = "http://sms.mobile-media.in/api/sendsms.php?usr=" & SMSLoginID & "&pass=" & SMSLoginPass & "&mt=0&fl=0&msisdn=" & CountryCode & MobNo & "&gw=" & GateWay & "&sid=" & Trim(TxtMessageTitle.Text) & "&msg=" & Uri.EscapeDataString(mess)
+            Dim SENDURL As String = "http://sms.mobile-media.in/api/sendsms.php?usr=" & SMSLoginID & "&pass=" & SMSLoginPass & "&mt=0&fl=0&msisdn=" & CountryCode & MobNo & "&gw=" & GateWay & "&sid=" & Uri.EscapeDataString(Trim(TxtMessageTitle.Text)) & "&msg=" & Uri.EscapeDataString(mess)
             Dim WrqReq As WebRequest = WebRequest.Create(SENDURL)
             If VarProxySetting = "On" Then
                 WrqReq.Proxy = ObjProxy
@@ -553,8 +561,11 @@ GotoEnd:
             cmd.CommandText = SQL
             cmd.Connection = ConSydaraBen
             ConSydaraBen.Open()
-            cmd.ExecuteNonQuery()
-            ConSydaraBen.Close()
+            Try
+                cmd.ExecuteNonQuery()
+            Finally
+                ConSydaraBen.Close()
+            End Try
             Message = "OK"
         Catch ex As Exception
             TxtMessageSendFailed.Text += vbCrLf & DGVContact.Rows(i).Cells("DONATOR_NAME").Value.ToString & "    " & ex.Message
@@ -624,6 +635,8 @@ GotoEnd:
                 ObjExcel.Workbooks.Close()
                 GrpSheetName.Visible = True
             End If
+            ObjExcel.Quit()
+            If System.Runtime.InteropServices.Marshal.IsComObject(ObjExcel) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(ObjExcel)
         End If
     End Sub
 
@@ -637,6 +650,7 @@ GotoEnd:
             da.Fill(ds)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            Exit Sub
         End Try
         Dim Arr_Col(3), i As Int16
         For i = 0 To ds.Tables(0).Columns.Count - 1
