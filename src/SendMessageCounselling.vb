@@ -285,9 +285,12 @@ Public Class SendMessageCounselling
             Dim Url As String = "http://sms.mobile-media.in/api/sendsms.php?usr=" & UrlValue(SMSLoginID) & "&pass=" & UrlValue(SMSLoginPass) & "&mt=0&fl=0&msisdn=" & UrlValue(CountryCode & MobNo) & "&gw=" & UrlValue(GateWay) & "&sid=" & UrlValue(Trim(TxtMessageTitle.Text)) & "&msg=" & UrlValue(Data)
             Dim WebsiteStream As System.Net.WebRequest = System.Net.WebRequest.Create(Url) ' Proxy :- Create Network Path
             WebsiteStream.Proxy = WebProxy
-            Dim WebsiteResponse As WebResponse = WebsiteStream.GetResponse()
-            Dim Reader As StreamReader = New StreamReader(WebsiteResponse.GetResponseStream())
-            Dim ReaderValue As String = Reader.ReadLine()
+            Dim ReaderValue As String = Nothing
+            Using WebsiteResponse As WebResponse = WebsiteStream.GetResponse()
+                Using Reader As StreamReader = New StreamReader(WebsiteResponse.GetResponseStream())
+                    ReaderValue = Reader.ReadLine()
+                End Using
+            End Using
             If ReaderValue.Substring(0, 16) <> "Transaction ID: " Then
                 If IDENTICAL = "S" Or IDENTICAL = "T" Then
                     TxtMessageSendFailed.Text += vbCrLf & Trim(DS_S.Tables("FAILEDSMS").Rows(i)("DONATOR_NAME").ToString) & "    " & ReaderValue
@@ -471,9 +474,12 @@ Public Class SendMessageCounselling
             Dim Url As String = "http://sms.mobile-media.in/api/sendsms.php?usr=" & UrlValue(SMSLoginID) & "&pass=" & UrlValue(SMSLoginPass) & "&mt=0&fl=0&msisdn=" & UrlValue(CountryCode & MobNo) & "&gw=" & UrlValue(GateWay) & "&sid=" & UrlValue(Trim(TxtMessageTitle.Text)) & "&msg=" & UrlValue(Data)
             Dim WebsiteStream As System.Net.WebRequest = System.Net.WebRequest.Create(Url) ' Proxy :- Create Network Path
             WebsiteStream.Proxy = WebProxy
-            Dim WebsiteResponse As WebResponse = WebsiteStream.GetResponse()
-            Dim Reader As StreamReader = New StreamReader(WebsiteResponse.GetResponseStream())
-            Dim ReaderValue As String = Reader.ReadLine()
+            Dim ReaderValue As String = Nothing
+            Using WebsiteResponse As WebResponse = WebsiteStream.GetResponse()
+                Using Reader As StreamReader = New StreamReader(WebsiteResponse.GetResponseStream())
+                    ReaderValue = Reader.ReadLine()
+                End Using
+            End Using
             If ReaderValue.Substring(0, 16) <> "Transaction ID: " Then
                 TxtMessageSendFailed.Text += vbCrLf & DGVContact.Rows(i).Cells("DONATOR_NAME").Value.ToString & "    " & ReaderValue
                 Return "Error"
@@ -561,6 +567,8 @@ Public Class SendMessageCounselling
 
         Try
             myConnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source='" & myPath & " '; Extended Properties=Excel 8.0;")
+            myConnection.Open()
+            myConnection.Close()
         Catch ex As Exception
             myConnection = New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & myPath & ";Extended Properties=Excel 12.0;")
         End Try
@@ -648,8 +656,17 @@ Public Class SendMessageCounselling
     End Sub
 
     Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
-        DGVContact.DataSource = Nothing
-        DGVContact.Rows.Add(False, "", "", "", "")
+        If DGVContact.DataSource Is Nothing Then
+            DGVContact.Rows.Add(False, "", "", "", "")
+        Else
+            Dim Table As DataTable
+            If TypeOf DGVContact.DataSource Is DataView Then
+                Table = DirectCast(DGVContact.DataSource, DataView).Table
+            Else
+                Table = DirectCast(DGVContact.DataSource, DataSet).Tables(DGVContact.DataMember)
+            End If
+            Table.Rows.Add(Table.NewRow())
+        End If
 
 
     End Sub
@@ -665,11 +682,11 @@ Public Class SendMessageCounselling
                 Exit Sub
             Else
                 For Each row As DataGridViewRow In DGVContact.SelectedRows
-                    DGVContact.Rows.RemoveAt(DGVContact.CurrentRow.Index)
+                    DGVContact.Rows.Remove(row)
                 Next
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
