@@ -68,7 +68,7 @@ Public Class SpectacleDeliveryAnalysis
         Dim TvDelivery As String = 0
         For Each DR As DataRow In DSet.Tables(0).Rows
             ' A shop with no deliveries gives DBNull, whose text is empty, so it counts as 0.
-            OAmt = DSet.Tables(1).Compute("SUM(DELIVERY)", "OPTICALSHOP='" & DR("OPTICALSHOP") & "'").ToString.Trim
+            OAmt = DSet.Tables(1).Compute("SUM(DELIVERY)", "OPTICALSHOP='" & DR("OPTICALSHOP").ToString.Replace("'", "''") & "'").ToString.Trim
             If OAmt = "" Then
                 PDStr = 0
             Else
