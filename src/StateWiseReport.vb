@@ -5,7 +5,7 @@ Public Class StateWiseReport
     Private Sub BtnExecute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnExecute.Click
         Dim strChk As String
         strChk = ""
-        SQL = "SELECT N.DONATOR_NAME,CONVERT(VARCHAR,N.DONATION_DATE,105) AS DONATION_DATE,"
+        SQL = "SELECT * FROM (SELECT N.DONATOR_NAME,CONVERT(VARCHAR,N.DONATION_DATE,105) AS DONATION_DATE,"
         ' Starting at position 3 drops the first two characters of the receipt number, e.g.
         ' 2401234 becomes 01234.
         SQL = SQL & "SUBSTRING(CAST(N.RECIEPT_NO AS VARCHAR),3,LEN(N.RECIEPT_NO)) AS RECEIPT_NO,"
@@ -32,7 +32,7 @@ Public Class StateWiseReport
         SQL = SQL & "SELECT '','','Total Amount=',SUM(AMOUNT) AS AMOUNT,'','' FROM DONATION_DB N "
         SQL = SQL & strChk
 
-        SQL = SQL & " ORDER BY N.DONATION_DATE DESC"
+        SQL = SQL & ") X ORDER BY CONVERT(DATETIME,X.DONATION_DATE,105) DESC"
 
         Dim ADP As New SqlDataAdapter(SQL, ConSydaraBen)
         ' Nothing is replaced with an empty string because a Nothing parameter value would not be
