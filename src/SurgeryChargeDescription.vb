@@ -36,6 +36,7 @@ Public Class SurgeryChargeDescription
 
     Private Sub CmbChargeHead_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbChargeHead.SelectedIndexChanged
         Try
+            If DSRoomType.Tables.Count = 0 Then Exit Sub
             LblProcess.Visible = True
             ' Paints the label now, before the query blocks this thread.
             LblProcess.Refresh()
@@ -79,7 +80,8 @@ Public Class SurgeryChargeDescription
 
             LblProcess.Visible = False
         Catch ex As Exception
-
+            LblProcess.Visible = False
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
     End Sub
