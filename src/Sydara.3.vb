@@ -80,6 +80,7 @@ Partial Public Class Sydara
             .FilterIndex = 2
             If .ShowDialog = Windows.Forms.DialogResult.OK Then
                 ' Image.FromFile keeps the file open while the image is shown in the PictureBox.
+                If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
                 PictureBox1.Image = Image.FromFile(.FileName)
                 Lbl_Photo.Visible = False
                 ' PHOTO_PATH changes only when the dialog returns OK. A cancelled dialog keeps the
@@ -107,7 +108,9 @@ Partial Public Class Sydara
         ' matches none, this line throws before any ID is assigned.
         LBL_ID.Text = MyDataSet.Tables("GROUP_MASTER").Rows(0)("GROUP_VALUE")
 
-        SQL = "SELECT IDNO FROM ID_NO"
+        ' The counter is read and advanced in one transaction, so two users never get the same
+        ' value: the UPDATE locks the row until COMMIT, and the SELECT returns the value before it.
+        SQL = "BEGIN TRAN UPDATE ID_NO SET IDNO=IDNO+1 SELECT IDNO-1 AS IDNO FROM ID_NO COMMIT TRAN"
         Da_TITLE = New SqlDataAdapter(SQL, ConSydaraBen)
         Da_TITLE.Fill(MyDataSet, "ID_NO")
         ' The member ID is the group's GROUP_VALUE followed by the current counter, with nothing
@@ -116,25 +119,6 @@ Partial Public Class Sydara
         LBL_ID.Text = Trim(LBL_ID.Text) & CInt(MyDataSet.Tables("ID_NO").Rows(0)("IDNO"))
         'MEMBER ID CODE IS ALWAYS NUMERIC
 
-        UPDATE_IDNO()
-    End Sub
-    'UPDATE IDNO IN ID_NO
-    Private Sub UPDATE_IDNO()
-        Dim X As Integer
-        Dim Da_TITLE As New SqlDataAdapter
-        Dim ds As New DataSet
-        SQL = "SELECT IDNO FROM ID_NO"
-        Da_TITLE = New SqlDataAdapter(SQL, ConSydaraBen)
-        Da_TITLE.Fill(ds, "ID_NO")
-        ' The counter is read again here instead of reusing the value GET_IDNO showed, so both
-        ' reads must see the same row for the shown ID and the stored counter to agree.
-        X = CInt(ds.Tables("ID_NO").Rows(0)("IDNO"))
-        ' The counter is advanced before the insert runs. A save that fails afterwards still uses
-        ' up this number, and retrying takes the next one.
-        X = X + 1
-        SQL = "UPDATE ID_NO SET IDNO=" & X
-        Da_TITLE = New SqlDataAdapter(SQL, ConSydaraBen)
-        Da_TITLE.Fill(ds, "ID_NO")
     End Sub
     'TO CHECKING DISTRICT ALREADY EXIST OR NOT
     Private Function CHECKDISTRICT() As Int16
@@ -371,14 +355,14 @@ Partial Public Class Sydara
             ' The file is read again at save time, so it must still exist at the chosen path when
             ' Register is pressed.
             Dim FS As New FileStream(PHOTO_PATH, FileMode.Open, FileAccess.Read)
-            Dim PHOTOBLOB(FS.Length()) As Byte
+            Dim PHOTOBLOB(FS.Length() - 1) As Byte
             FS.Read(PHOTOBLOB, 0, FS.Length)
             FS.Close()
             CMD.Parameters.Add("@PHOTO", PHOTOBLOB)
         End If
         CMD.Parameters.AddWithValue("@OPERATOR_CODE", USERCODE).DbType = DbType.String
-        ' The connection is opened only for the insert. The adapter Fill calls in GET_IDNO and
-        ' UPDATE_IDNO run before this with the connection closed.
+        ' The connection is opened only for the insert. The adapter Fill calls in GET_IDNO run
+        ' before this with the connection closed.
         ConSydaraBen.Open()
         Try
             CMD.ExecuteNonQuery()
