@@ -169,13 +169,19 @@ Partial Public Class Sydara
 
 
         ' This runs before the confirmation prompt, so a duplicate is reported without asking
-        ' first. A non-numeric receipt number throws here, outside any Try.
-        If recieptcheck() = 0 Then
-            MessageBox.Show("Reciept No. " & Trim(TxtRecieptNo.Text) & " already Exist, Duplicate Reciept No. not allowed", _
-                             "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        ' first. A non-numeric receipt number is reported as invalid here.
+        Try
+            If recieptcheck() = 0 Then
+                MessageBox.Show("Reciept No. " & Trim(TxtRecieptNo.Text) & " already Exist, Duplicate Reciept No. not allowed", _
+                                 "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                TxtRecieptNo.Focus()
+                Exit Sub
+            End If
+        Catch ex As Exception When TypeOf ex Is InvalidCastException OrElse TypeOf ex Is OverflowException
+            MessageBox.Show("Please Enter Valid Reciept No. !", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             TxtRecieptNo.Focus()
             Exit Sub
-        End If
+        End Try
         'IF USER DONT SELECT RADIO BUTTON
         If RadioButton1.Checked = False Then
             Try
@@ -280,7 +286,7 @@ Partial Public Class Sydara
         ' tests must stay in step or the command fails.
         If PHOTO_PATH <> "" Then
             Dim fs As New System.IO.FileStream(PHOTO_PATH, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-            Dim imageContent As Byte() = New Byte(fs.Length) {}
+            Dim imageContent As Byte() = New Byte(fs.Length - 1) {}
             fs.Read(imageContent, 0, fs.Length)
             fs.Close()
 
