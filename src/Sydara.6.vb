@@ -48,7 +48,7 @@ Partial Public Class Sydara
     Private Sub Txt_FName_KeyUp()
 
         ' SelectedValue holds the ID_NO used in the query below.
-        If Txt_FName.SelectedValue.ToString.Trim = "" Then Exit Sub
+        If Txt_FName.SelectedValue Is Nothing OrElse Txt_FName.SelectedValue.ToString.Trim = "" Then Exit Sub
         ' The column aliases are the cell names UNDO reads. The inner join drops members whose
         ' district code has no DISTRICT_MASTER row.
         SQL = "SELECT G.NAME AS DONAR_NAME,G.NEXT_OF_KIN,G.DOB,G.VILLEGE_POST AS ADDRESS1,G.TALUK AS ADDRESS2,G.ADDRESS2 AS ADDRESS3,G.SEX,G.PHOTO,G.AGE,G.ID_NO,G.REG_DATE,D.DISTRICT,D.STATE,D.COUNTRY,G.OFFICIAL_ADDRESS,G.PINCODE,G.MOB_NO1,G.MOB_NO2,G.PHONE_NO1 AS OFFICIAL_PHONE_NO,G.PHONE_NO2 AS RESIDENCE_PHONE_NO,G.E_MAIL1 AS E_MAIL_ID,G.E_MAIL2 AS OFFICIAL_E_MAIL_ID,G.FAX_NO1 AS FAX_NO,G.FAX_NO2 AS OFFICIAL_FAX_NO,G.QUALIFICATION,G.PROFESSION,G.GROUP_TYPE,G.PAN_NO,G.FAMILY,CP_NAME,CP_CELL_NO,CP_OFFICE_NO,CP_EMAIL_ID FROM SYDARA_DB G INNER JOIN DISTRICT_MASTER D ON G.DISTRICT=D.DISTRICT_CODE WHERE G.ID_NO=@ID_NO"
@@ -180,37 +180,37 @@ Partial Public Class Sydara
         CPOfficeNo = TxtContactPersonOfficeNo.Text
         CPEmailID = TxtContactPersonEmailID.Text
 
-        ' A NULL in these columns cannot convert to text and throws. The contact-person columns
-        ' below go through ToString and become empty instead.
-        Txt_VP.Text = DataGridView1.CurrentRow.Cells("ADDRESS1").Value
-        Txt_Taluk.Text = DataGridView1.CurrentRow.Cells("ADDRESS2").Value
-        Txt_Address2.Text = DataGridView1.CurrentRow.Cells("ADDRESS3").Value
-        Txt_Age.Text = DataGridView1.CurrentRow.Cells("AGE").Value
-        MS_DOB.Text = DataGridView1.CurrentRow.Cells("DOB").Value
-        Cmb_District.Text = DataGridView1.CurrentRow.Cells("DISTRICT").Value
+        ' A NULL in these text columns becomes empty text, as the contact-person columns
+        ' below do through ToString.
+        Txt_VP.Text = CellText(DataGridView1.CurrentRow.Cells("ADDRESS1").Value)
+        Txt_Taluk.Text = CellText(DataGridView1.CurrentRow.Cells("ADDRESS2").Value)
+        Txt_Address2.Text = CellText(DataGridView1.CurrentRow.Cells("ADDRESS3").Value)
+        Txt_Age.Text = CellText(DataGridView1.CurrentRow.Cells("AGE").Value)
+        MS_DOB.Text = CellText(DataGridView1.CurrentRow.Cells("DOB").Value)
+        Cmb_District.Text = CellText(DataGridView1.CurrentRow.Cells("DISTRICT").Value)
 
-        Txt_PinCode.Text = DataGridView1.CurrentRow.Cells("PINCODE").Value
-        TxtPanCardNo.Text = DataGridView1.CurrentRow.Cells("PAN_NO").Value
-        Txt_PhoneNo1.Text = DataGridView1.CurrentRow.Cells("OFFICIAL_PHONE_NO").Value
-        Txt_PhoneNo2.Text = DataGridView1.CurrentRow.Cells("RESIDENCE_PHONE_NO").Value
-        Txt_MobNo1.Text = DataGridView1.CurrentRow.Cells("MOB_NO1").Value
-        Txt_MobNo2.Text = DataGridView1.CurrentRow.Cells("MOB_NO2").Value
-        Txt_Email1.Text = DataGridView1.CurrentRow.Cells("E_MAIL_ID").Value
-        Txt_Email2.Text = DataGridView1.CurrentRow.Cells("OFFICIAL_E_MAIL_ID").Value
-        Txt_FaxNo1.Text = DataGridView1.CurrentRow.Cells("FAX_NO").Value
-        Txt_FaxNo2.Text = DataGridView1.CurrentRow.Cells("OFFICIAL_FAX_NO").Value
-        Cmb_Qualification.Text = DataGridView1.CurrentRow.Cells("QUALIFICATION").Value
-        Cmb_Profession.Text = DataGridView1.CurrentRow.Cells("PROFESSION").Value
-        Cmb_Group.Text = DataGridView1.CurrentRow.Cells("GROUP_TYPE").Value
-        Cmb_Sex.Text = DataGridView1.CurrentRow.Cells("SEX").Value
+        Txt_PinCode.Text = CellText(DataGridView1.CurrentRow.Cells("PINCODE").Value)
+        TxtPanCardNo.Text = CellText(DataGridView1.CurrentRow.Cells("PAN_NO").Value)
+        Txt_PhoneNo1.Text = CellText(DataGridView1.CurrentRow.Cells("OFFICIAL_PHONE_NO").Value)
+        Txt_PhoneNo2.Text = CellText(DataGridView1.CurrentRow.Cells("RESIDENCE_PHONE_NO").Value)
+        Txt_MobNo1.Text = CellText(DataGridView1.CurrentRow.Cells("MOB_NO1").Value)
+        Txt_MobNo2.Text = CellText(DataGridView1.CurrentRow.Cells("MOB_NO2").Value)
+        Txt_Email1.Text = CellText(DataGridView1.CurrentRow.Cells("E_MAIL_ID").Value)
+        Txt_Email2.Text = CellText(DataGridView1.CurrentRow.Cells("OFFICIAL_E_MAIL_ID").Value)
+        Txt_FaxNo1.Text = CellText(DataGridView1.CurrentRow.Cells("FAX_NO").Value)
+        Txt_FaxNo2.Text = CellText(DataGridView1.CurrentRow.Cells("OFFICIAL_FAX_NO").Value)
+        Cmb_Qualification.Text = CellText(DataGridView1.CurrentRow.Cells("QUALIFICATION").Value)
+        Cmb_Profession.Text = CellText(DataGridView1.CurrentRow.Cells("PROFESSION").Value)
+        Cmb_Group.Text = CellText(DataGridView1.CurrentRow.Cells("GROUP_TYPE").Value)
+        Cmb_Sex.Text = CellText(DataGridView1.CurrentRow.Cells("SEX").Value)
         DTP1.Value = DataGridView1.CurrentRow.Cells("REG_DATE").Value
-        CmbFamilyGroup.Text = DataGridView1.CurrentRow.Cells("FAMILY").Value
+        CmbFamilyGroup.Text = CellText(DataGridView1.CurrentRow.Cells("FAMILY").Value)
 
-        LBL_ID.Text = DataGridView1.CurrentRow.Cells("ID_NO").Value
-        Txt_FName.Text = DataGridView1.CurrentRow.Cells("DONAR_NAME").Value
-        Txt_NOK.Text = DataGridView1.CurrentRow.Cells("NEXT_OF_KIN").Value
-        Lbl_Country.Text = DataGridView1.CurrentRow.Cells("COUNTRY").Value
-        Lbl_State.Text = DataGridView1.CurrentRow.Cells("STATE").Value
+        LBL_ID.Text = CellText(DataGridView1.CurrentRow.Cells("ID_NO").Value)
+        Txt_FName.Text = CellText(DataGridView1.CurrentRow.Cells("DONAR_NAME").Value)
+        Txt_NOK.Text = CellText(DataGridView1.CurrentRow.Cells("NEXT_OF_KIN").Value)
+        Lbl_Country.Text = CellText(DataGridView1.CurrentRow.Cells("COUNTRY").Value)
+        Lbl_State.Text = CellText(DataGridView1.CurrentRow.Cells("STATE").Value)
 
         TxtOfficialAddress.Text = DataGridView1.CurrentRow.Cells("OFFICIAL_ADDRESS").Value.ToString
         TxtContactPersonName.Text = DataGridView1.CurrentRow.Cells("CP_NAME").Value.ToString
@@ -219,6 +219,11 @@ Partial Public Class Sydara
         TxtContactPersonEmailID.Text = DataGridView1.CurrentRow.Cells("CP_EMAIL_ID").Value.ToString
 
     End Sub
+
+    Private Function CellText(ByVal Value As Object) As String
+        If Value Is Nothing OrElse IsDBNull(Value) Then Return ""
+        Return CStr(Value)
+    End Function
 
     ''' <summary>
     ''' An exception stops the restore at that field and is ignored, so later fields keep the
@@ -390,10 +395,13 @@ Partial Public Class Sydara
             ' The proxy is built every time but used only when VarProxySetting is exactly "On".
             If VarProxySetting = "On" Then WbReq.Proxy = Proxy
             WbRes = WbReq.GetResponse
-            Dim SIRead As New IO.StreamReader(WbRes.GetResponseStream)
-            SMSTranID = SIRead.ReadLine
-            SIRead.Close()
-            WbRes.Close()
+            Try
+                Using SIRead As New IO.StreamReader(WbRes.GetResponseStream)
+                    SMSTranID = SIRead.ReadLine
+                End Using
+            Finally
+                WbRes.Close()
+            End Try
             ' Only the first line of the reply is read. Any reply without that exact prefix counts
             ' as a failure, and its text is shown to the user as the error.
             If Not SMSTranID.StartsWith("Transaction ID: ", StringComparison.Ordinal) Then
@@ -431,9 +439,9 @@ Partial Public Class Sydara
             MyCommand.Parameters.AddWithValue("@DONATION_DATE", DTP1.Value.Date).DbType = DbType.Date
         End If
         MyCommand.Parameters.AddWithValue("@ID_NO", Trim(LBL_ID.Text))
-        ' The log keeps the trimmed receipt text as typed, leading zeros included: prefix "12" and
-        ' "045" give "12045".
-        MyCommand.Parameters.AddWithValue("@RECEIPT_NO", ReceiptNoPrefixCode & Trim(TxtRecieptNo.Text))
+        ' The log keeps the receipt as the donation rows do, leading zeros dropped: prefix "12" and
+        ' "045" give "1245".
+        MyCommand.Parameters.AddWithValue("@RECEIPT_NO", ReceiptNoPrefixCode & CInt(Trim(TxtRecieptNo.Text)))
         MyCommand.Parameters.AddWithValue("@DONATION_CENTRE", If(DonationCentreCode, ""))
         MyCommand.Parameters.AddWithValue("@COMPANY_CODE", If(company_code, ""))
         MyCommand.Parameters.AddWithValue("@MOB_NO1", If(MN1, ""))
