@@ -57,13 +57,15 @@ Partial Public Class Sydara
         dSendMSG = System.Net.WebRequest.Create("http://sms.mobile-media.in/api/querystatus.php?usr=" & SMSLoginID & "&pass=" & SMSLoginPass & "&msgid=" & Me.TxtTransactionID.Text)
         ' The proxy is used only when VarProxySetting is exactly "On".
         If VarProxySetting = "On" Then dSendMSG.Proxy = MyProxy
-        Dim Response As System.Net.WebResponse = dSendMSG.GetResponse()
-        Dim Reader As New System.IO.StreamReader(Response.GetResponseStream)
+        Using Response As System.Net.WebResponse = dSendMSG.GetResponse()
+        Using Reader As New System.IO.StreamReader(Response.GetResponseStream)
         Dim TransactionStatus As String
 
         ' Only the first line of the response is shown as the status.
         TransactionStatus = Reader.ReadLine()
         Me.TxtStatus.Text = TransactionStatus
+        End Using
+        End Using
     End Sub
     ''' <summary>
     ''' Any mode other than index 0 sends focus straight to the cheque, draft or UTR number.
