@@ -149,8 +149,8 @@ Partial Public Class Sydara
                 TxtAmount.Focus()
                 Exit Sub
             End Try
-            ' Only zero is rejected here.
-            If CDbl(Trim(TxtAmount.Text)) = 0 Then
+            ' Zero and negative amounts are rejected here.
+            If CDbl(Trim(TxtAmount.Text)) <= 0 Then
                 MessageBox.Show("Amount Zero(0) is not valid", "Sorry", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 TxtAmount.Focus()
                 Exit Sub
@@ -211,12 +211,12 @@ Partial Public Class Sydara
               CInt(ReceiptNoPrefixCode & CInt(Trim(TxtRecieptNo.Text))) & ",@DONATOR_NAME," & _
               "@DONATE_TO,@DONATION_HEAD,@REMARK,'MONEY',@AMOUNT," & _
               "@DONATION_VIA,@CHEQUE_DRAFT_NO,@CHEQUE_DRAFT_DATE,@BANK_NAME,@QTY,@OPERATOR_CODE,@DONATION_CENTRE,@COMPANY_CODE,@DONAR_NAME_IN_RECEIPT,'"
-        ' When no important date is chosen, 01/01/1900 is stored. Dates are written as MM/dd/yyyy
-        ' text inside the SQL.
+        ' When no important date is chosen, 01/01/1900 is stored. A chosen date is written as
+        ' yyyyMMdd text inside the SQL.
         If CmbImportantDateForDonation.Text.Trim() = "None" Then
             SQL = SQL + ("01/01/1900")
         Else
-            SQL = SQL + (DTPImportantDateForDanation.Value.Date.ToString("MM/dd/yyyy"))
+            SQL = SQL + (DTPImportantDateForDanation.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture))
         End If
         ' The specific-project flag is stored as the text "True" or "False".
         SQL = SQL & "',@IMPORTANT_DONATION_REMARK,'" & RDBSpecificProjectYes.Checked.ToString() & "',@SPECIFIC_PROJECT_NAME,@OTHER_PROJECT,'"
@@ -242,7 +242,7 @@ Partial Public Class Sydara
         cmd.Connection = ConSydaraBen
         cmd.CommandText = SQL
         cmd.CommandType = CommandType.Text
-        cmd.Parameters.AddWithValue("@DONATION_DATE", DTP_DonDate.Value.Date).DbType = DbType.Date
+        cmd.Parameters.AddWithValue("@DONATION_DATE", IIf(DTP_DonDate.Visible = True, DTP_DonDate.Value.Date, DTP1.Value.Date)).DbType = DbType.Date
         cmd.Parameters.AddWithValue("@CHEQUE_DRAFT_DATE", DTPCheckDate.Value.Date).DbType = DbType.Date
 
         If RdbYes.Checked = True Then
@@ -284,9 +284,13 @@ Partial Public Class Sydara
             TodayDonation = TodayDonation + CDbl(Trim(TxtAmount.Text))
             AddressBookMDI.TSSLblTD.Text = TodayDonation
             AddressBookMDI.TSSLblCD.Text = CurrentDonation
-            ' SendSMS runs inside the same Try. An exception there reports "Record Saving failed"
-            ' even though the row is already saved.
-            SendSMS()
+            ' SendSMS has its own Try, so an exception there does not report the saved row as
+            ' failed.
+            Try
+                SendSMS()
+            Catch smsEx As Exception
+                MessageBox.Show("Message Sending failed ! " + smsEx.Message, "Error:", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End Try
             'Variables
             RecieptNumber = CDbl(Trim(TxtRecieptNo.Text))
             Amount = Trim(TxtAmount.Text)
