@@ -137,13 +137,13 @@ Public Class TimewiseOpticalBookingDeliveryReport
         OpticalMDI.TSSMProcessing.Visible = False
     End Sub
     ''' <summary>
-    ''' Converts an hour to a label, e.g. 13 gives "1 PM " and 12 gives "12 AM ".
+    ''' Converts an hour to a label, e.g. 13 gives "1 PM ", 12 gives "12 PM " and 0 gives "12 AM ".
     ''' </summary>
     Public Function TimeDetail(ByVal Time As String) As String
-        If Time <= 12 Then
-            TimeDetail = Time & " AM "
+        If CInt(Time) Mod 24 < 12 Then
+            TimeDetail = IIf(CInt(Time) Mod 24 = 0, 12, CInt(Time) Mod 24) & " AM "
         Else
-            TimeDetail = Time - 12 & " PM "
+            TimeDetail = IIf(CInt(Time) = 12, 12, CInt(Time) - 12) & " PM "
         End If
     End Function
 
