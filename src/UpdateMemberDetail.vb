@@ -81,8 +81,11 @@ Public Class UpdateMemberDetail
         CMD.Parameters.AddWithValue("@CELL_NO", MTxtCellNo.Text.Trim)
         CMD.Parameters.AddWithValue("@EMAIL_ID", TxtEmailID.Text.Trim)
         ConSelteVia.Open()
-        CMD.ExecuteNonQuery()
-        ConSelteVia.Close()
+        Try
+            CMD.ExecuteNonQuery()
+        Finally
+            ConSelteVia.Close()
+        End Try
         MessageBox.Show("Record Successfully Updated !", "Updated !", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
         ' ClearData switches back to the search view. SerialNo still holds the updated row, so the
@@ -271,6 +274,7 @@ Public Class UpdateMemberDetail
     End Sub
 
     Private Sub DataGridView1_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
         SelectRows(DataGridView1.CurrentRow.Index)
     End Sub
 
