@@ -95,11 +95,11 @@ Public Class WardPatientsReport
         ElseIf RdbDischargedPatient.Checked Then
             Where += "AND I.DISCHARGE_STATUS='DIS' "
         End If
-        ' The upper bound is DTP2 plus one day, so times on the last chosen day fall inside
-        ' BETWEEN. For example, 05 to 10 becomes BETWEEN 05 AND 11.
+        ' The upper bound is DTP2 plus one day, taken as exclusive, so times on the last chosen day
+        ' fall inside the range. For example, 05 to 10 becomes >= 05 AND < 11.
         If ChkDateFilter.Checked Then
-            Where += "AND I." & If(RdbDischargedPatient.Checked, "DISCHARGE_DATE", "ADMISSION_DATE")
-            Where += " BETWEEN '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND '" & DTP2.Value.Date.AddDays(1).ToString("MM/dd/yyyy") & "' "
+            Where += "AND I." & If(RdbDischargedPatient.Checked, "DISCHARGE_DATE", "ADMISSION_DATE") & " >= '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' "
+            Where += "AND I." & If(RdbDischargedPatient.Checked, "DISCHARGE_DATE", "ADMISSION_DATE") & " < '" & DTP2.Value.Date.AddDays(1).ToString("MM/dd/yyyy") & "' "
         End If
 
         ' Where is appended to both halves, so each parameter name appears twice but is added
