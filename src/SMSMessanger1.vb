@@ -300,6 +300,8 @@ Sucess:
                 GrpSheetName.Visible = True
 
             End If
+            objXl.Quit()
+            If System.Runtime.InteropServices.Marshal.IsComObject(objXl) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(objXl)
         End If
 
     End Sub
