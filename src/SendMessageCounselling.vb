@@ -556,6 +556,8 @@ Public Class SendMessageCounselling
                 ExcelApp.Workbooks.Close()
                 GrpSheetName.Visible = True
             End If
+            ExcelApp.Quit()
+            If System.Runtime.InteropServices.Marshal.IsComObject(ExcelApp) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(ExcelApp)
 
         End If
     End Sub
