@@ -729,8 +729,17 @@ GotoEnd:
     End Sub
 
     Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
-        DGVContact.DataSource = Nothing
-        DGVContact.Rows.Add(False, "", "", "", "")
+        If DGVContact.DataSource Is Nothing Then
+            DGVContact.Rows.Add(False, "", "", "", "")
+        Else
+            Dim Table As DataTable
+            If TypeOf DGVContact.DataSource Is DataView Then
+                Table = DirectCast(DGVContact.DataSource, DataView).Table
+            Else
+                Table = DirectCast(DGVContact.DataSource, DataSet).Tables(DGVContact.DataMember)
+            End If
+            Table.Rows.Add(Table.NewRow())
+        End If
     End Sub
 
     Private Sub RemoveRowToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveRowToolStripMenuItem.Click
