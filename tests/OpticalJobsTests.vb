@@ -77,6 +77,20 @@ Public Class OpticalJobsTests
     End Sub
 
     <Fact>
+    Public Sub OrderBookingShowsTheAgeInCompletedYears()
+        Exec(ConSNC, "INSERT INTO STATE_MASTER(STATE_CODE,STATE_NAME) VALUES('" & Tag & "','T95 STATE') INSERT INTO DISTRICT_MASTER(DISTRICT_CODE,DISTRICT_NAME,STATE_CODE) VALUES('" & Tag & "','T95 DISTRICT','" & Tag & "') " &
+             "INSERT INTO TALUK_MASTER(TALUK_CODE,TALUK_NAME,DISTRICT_CODE) VALUES('" & Tag & "','T95 TALUK " & Tag & "','" & Tag & "') " &
+             "INSERT INTO PATIENT_REGISTRATION_MASTER(MR_NO,PATIENT_NAME,NEXT_OF_KIN,DATE_OF_BIRTH,SEX,DOOR,TALUK,STATE,POLICE_STATION) VALUES('" & Tag & "','T95 RAVI','T95 KIN','" & Dt(Date.Today.AddYears(-40).AddDays(1)) & "','M','T95 VILLAGE','" & Tag & "','" & Tag & "','9000000000')")
+        Dim F As Patient_Registration = Open("OrderBookingToolStripMenuItem")
+        Assert.True(WaitFor(Function() F.CmbOpticalShop.Text = "MAIN"))
+        Pick(F.CmbPatientType, "OPD")
+        Enter(F.Txt_RegNo, Tag)
+        ' The fortieth birthday is tomorrow.
+        Assert.Equal("T95 RAVI|39", F.Txt_PName.Text & "|" & F.Txt_Age.Text)
+        F.Close()
+    End Sub
+
+    <Fact>
     Public Sub OrderStatusMarksTheOrderPreparedByTheFitter()
         Order(1, "ORDER", "NO")
         Order(2, "ORDER", "YES")
