@@ -100,9 +100,9 @@ Public Class PaymentModeWiseReport
         AND B.REFUND_MODE=M.PAYMODE_CODE "
         If CmbPaymentMode.SelectedValue <> "ALL" Then SQL &= "AND M.PAYMODE_CODE='" & CmbPaymentMode.SelectedValue.ToString.Replace("'", "''") & "' "
         If CmbOperatorName.SelectedValue <> "ALL" Then SQL &= "AND O.OPERATOR_CODE='" & CmbOperatorName.SelectedValue.ToString.Replace("'", "''") & "' "
-        ' The upper bound is one day past DTP2, so rows dated during the last selected day fall
-        ' inside BETWEEN.
-        SQL &= "AND B.DATE BETWEEN '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND '" & (DTP2.Value.AddDays(1)).Date.ToString("MM/dd/yyyy") & "'
+        ' The upper bound is one day past DTP2 and left out, so rows dated during the last selected
+        ' day fall inside the range and a row at midnight after it does not.
+        SQL &= "AND B.DATE >= '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND B.DATE < '" & (DTP2.Value.AddDays(1)).Date.ToString("MM/dd/yyyy") & "'
         GROUP BY O.OPERATOR_NAME,M.DESCRIPTION
         ORDER BY O.OPERATOR_NAME,M.DESCRIPTION "
 
