@@ -173,9 +173,8 @@ Public Class PrinterTests
         F.DTP1.Value = #4/1/2048# : F.DTP2.Value = #4/1/2048#
         F.TSMExecute.PerformClick()
         PrintsThenPreviewsAndPrintsAgain(Sub() F.ToolStripButton4.PerformClick(), Sub() F.ToolStripButton3.PerformClick(), "TOTAL AMOUNT:")
-        ' Landscape, set by a click on the page type box, previews a page wider than tall.
-        F.CmbPageType.SelectedIndex = 0
-        F.CmbPageType.PerformClick()
+        ' Landscape, picked in the page type box, previews a page wider than tall.
+        F.CmbPageType.SelectedIndex = 1
         Dim Page As Drawing.Printing.PreviewPageInfo = PreviewPages(Sub() F.ToolStripButton3.PerformClick())(0)
         Assert.True(Page.PhysicalSize.Width > Page.PhysicalSize.Height)
         F.Close()
