@@ -90,6 +90,7 @@ Public Class NPCBWebPanel
     End Sub
     Private Sub TSMIStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSMIStop.Click
         NPCBBrowser.Stop()
+        TSMIProcessing.Visible = False
     End Sub
     Private Sub NPCBBrowser_StatusTextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NPCBBrowser.StatusTextChanged
         On Error Resume Next
