@@ -137,6 +137,11 @@ Public Class ReleaseRoom
         TotalSelected()
     End Sub
 
+    Private Sub DGVPatientDetail_CurrentCellDirtyStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DGVPatientDetail.CurrentCellDirtyStateChanged
+        ' Commit the tick at once so CellValueChanged fires without leaving the cell.
+        If DGVPatientDetail.IsCurrentCellDirty Then DGVPatientDetail.CommitEdit(DataGridViewDataErrorContexts.Commit)
+    End Sub
+
     Private Sub BtnRelease_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnRelease.Click
         If CDbl(LblSelectedRoomsCounter.Text) = 0 Then
             MessageBox.Show("Plz. Select any Record for Releasing Room !", "Error:", MessageBoxButtons.OK, MessageBoxIcon.Error)
