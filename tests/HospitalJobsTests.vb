@@ -263,6 +263,17 @@ Public Class HospitalJobsTests
         F.Close()
     End Sub
 
+    ' Cancel keeps the first three characters of the next of kin, or all of a shorter one.
+    <Fact>
+    Public Sub NewRegistrationCancelKeepsAShortNextOfKin()
+        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[EYE PATIENT REGISTRATION PRINTER]", {"PRINTER", "T96PRN"})
+        Dim F As NewPtsRegistration = Open(Forms.MDIEHMS.TSMNewPtsReg)
+        F.TxtNOK.Text = "RA"
+        F.BtnCancel.PerformClick()
+        Assert.Equal("RA ", F.TxtNOK.Text)
+        F.Close()
+    End Sub
+
     <Fact>
     Public Sub WardPanelSavesTheRoomsFloorAndActivity()
         Exec(ConSNC, "DELETE FROM ROOM_MASTER WHERE ROOM_TYPE='T96 PANEL' DELETE FROM CURRENT_ROOM_STATUS WHERE ROOM_TYPE='T96 PANEL' " &
