@@ -79,6 +79,7 @@ Partial Public Class Sydara
         Txt_MobNo1.Clear()
         Txt_MobNo2.Clear()
         PHOTO_PATH = Nothing
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = Nothing
         Lbl_Photo.Visible = True
         TxtPanCardNo.Clear()
