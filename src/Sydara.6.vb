@@ -490,11 +490,11 @@ Partial Public Class Sydara
               "@BANK_NAME,@QTY,@OPERATOR_CODE,@DONATION_CENTRE,@COMPANY_CODE,@DONAR_NAME_IN_RECEIPT,'"
 
         ' A "None" choice stores 1 January 1900 rather than an empty date; other choices are
-        ' written month first.
+        ' written as yyyyMMdd.
         If CmbImportantDateForDonation.Text.Trim = "None" Then
             SQL = SQL & "01/01/1900"
         Else
-            SQL = SQL & DTPImportantDateForDanation.Value.Date.ToString("MM/dd/yyyy")
+            SQL = SQL & DTPImportantDateForDanation.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture)
         End If
 
         ' SPECIFIC_PROJECT receives "True" or "False" from Boolean.ToString.
