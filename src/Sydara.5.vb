@@ -166,6 +166,12 @@ Partial Public Class Sydara
             MessageBox.Show("Please Enter Valid Amount !", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try
+        ' A negative amount is refused, as it would reduce the running totals.
+        If CDbl(Trim(TxtAmount.Text)) < 0 Then
+            MessageBox.Show("Please Enter Valid Amount !", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            TxtAmount.Focus()
+            Exit Sub
+        End If
 
 
         ' This runs before the confirmation prompt, so a duplicate is reported without asking
