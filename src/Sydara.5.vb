@@ -304,12 +304,17 @@ Partial Public Class Sydara
         SQLCmd.Parameters.AddWithValue("@OPERATOR_CODE", USERCODE).DbType = DbType.String
         ConSydaraBen.Open()
 
-        ' Exceptions from the insert, savedonation and SendSMS all land in the one Catch and show
-        ' the same message.
+        ' Exceptions from the insert and savedonation land in the one Catch and show the same
+        ' message. SendSMS has its own Try, so an exception there does not report the saved rows
+        ' as failed.
         Try
             SQLCmd.ExecuteNonQuery()
             savedonation()
-            SendSMS()
+            Try
+                SendSMS()
+            Catch smsEx As Exception
+                MessageBox.Show("Message Sending failed ! " + smsEx.Message, "Error:", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End Try
             MessageBox.Show(Trim(Cmb_Title.Text) & " " & Trim(Txt_FName.Text) & " Successfully Registered" _
                            & vbNewLine & "Your ID No is : " & Trim(LBL_ID.Text), "Registered", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
