@@ -418,6 +418,12 @@ Partial Public Class Donation
             MessageBox.Show("Please Enter Valid Amount !", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try
+        ' A negative amount or quantity is refused.
+        If CDbl(Trim(Txt_DonationKind.Text)) < 0 Then
+            MessageBox.Show("Please Enter Valid Amount !", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Txt_DonationKind.Focus()
+            Exit Sub
+        End If
 
 
 
