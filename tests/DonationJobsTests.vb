@@ -157,6 +157,84 @@ Public Class DonationJobsTests
     End Sub
 
     <Fact>
+    Public Sub SydaraStoresThePhotoChosenByteForByte()
+        UseCodes()
+        Group()
+        Dim Photo = IO.Path.GetTempFileName()
+        IO.File.WriteAllBytes(Photo, {1, 2, 3, 4, 5})
+        Dim F = NewDonation("PHOTO " & Tag, District("DIST " & Tag, "STATE " & Tag), "505", #3/9/2033#)
+        ' As the photo dialog leaves it once the file is chosen.
+        GetType(Sydara).GetField("PHOTO_PATH", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(F, Photo)
+        Answering(DialogResult.Yes, Sub() F.BtnRegister_Donation.PerformClick())
+        Assert.Equal(New Byte() {1, 2, 3, 4, 5}, CType(Scalar(ConSydaraBen, "SELECT PHOTO FROM SYDARA_DB WHERE NAME='PHOTO " & Tag & "'"), Byte()))
+        F.Close()
+        IO.File.Delete(Photo)
+    End Sub
+
+    <Fact>
+    Public Sub SydaraLogsTheMessageUnderTheReceiptNoOfTheDonation()
+        UseCodes()
+        Group()
+        Dim F = NewDonation("ZERO " & Tag, District("DIST " & Tag, "STATE " & Tag), "0506", #3/10/2033#)
+        Answering(DialogResult.Yes, Sub() F.BtnRegister_Donation.PerformClick())
+        Dim IdNo As String = Scalar(ConSydaraBen, "SELECT ID_NO FROM DONATION_DB WHERE RECIEPT_NO=10506 AND DONATION_CENTRE='" & Num & "'")
+        Assert.Equal("NMO", Scalar(ConSydaraBen, "SELECT REASON_CODE FROM MESSAGE_SEND WHERE RECEIPT_NO=10506 AND ID_NO='" & IdNo & "'"))
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub SydaraRefusesAReceiptNoPastAnInteger()
+        UseCodes()
+        Group()
+        ' The box takes up to 15 digits.
+        Dim F = NewDonation("LONG " & Tag, District("DIST " & Tag, "STATE " & Tag), "99999999999", #3/11/2033#)
+        Answering(DialogResult.Yes, Sub() F.BtnRegister_Donation.PerformClick())
+        Assert.Null(Scalar(ConSydaraBen, "SELECT ID_NO FROM SYDARA_DB WHERE NAME='LONG " & Tag & "'"))
+        F.Close()
+    End Sub
+
+    ''' <summary>Neither a new donor's donation nor a known donor's (picked in DonarDetail) takes a negative amount.</summary>
+    <Fact>
+    Public Sub SydaraRefusesANegativeAmount()
+        UseCodes()
+        Group()
+        Dim F = NewDonation("MINUS " & Tag, District("DIST " & Tag, "STATE " & Tag), "508", #3/12/2033#)
+        F.TxtAmount.Text = "-100"
+        Answering(DialogResult.Yes, Sub() F.BtnRegister_Donation.PerformClick())
+        Assert.Null(Scalar(ConSydaraBen, "SELECT ID_NO FROM SYDARA_DB WHERE NAME='MINUS " & Tag & "'"))
+        F.TxtAmount.Text = "1500"
+        Answering(DialogResult.Yes, Sub() F.BtnRegister_Donation.PerformClick())
+        F.Txt_FName.Text = "MINUS " & Tag
+        WithIdle(Sub()
+                     Using Answer(Of DonarDetail)(Sub(D) D.BtnOk.PerformClick())
+                         GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Txt_FName, {New KeyPressEventArgs(ChrW(13))})
+                     End Using
+                 End Sub)
+        F.TxtRecieptNo.Text = "509"
+        Pick(F.CmbDonationHead, "GENERAL")
+        Pick(F.CmbDonateFor, "GENERAL")
+        F.TxtRequiredReceiptName.Text = "MINUS " & Tag
+        F.TxtAmount.Text = "-100"
+        Answering(DialogResult.Yes, Sub() F.Btn_Donation.PerformClick())
+        Assert.Equal(0, CInt(Scalar(ConSydaraBen, "SELECT COUNT(*) FROM DONATION_DB WHERE RECIEPT_NO=10509 AND DONATION_CENTRE='" & Num & "'")))
+        F.TxtAmount.Text = "100"
+        Answering(DialogResult.Yes, Sub() F.Btn_Donation.PerformClick())
+        Assert.Equal(1, CInt(Scalar(ConSydaraBen, "SELECT COUNT(*) FROM DONATION_DB WHERE RECIEPT_NO=10509 AND DONATION_CENTRE='" & Num & "'")))
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub DonationRefusesToCancelANonNumericReceiptNo()
+        UseCodes()
+        Dim F As Donation = OpenDonation(Forms.AddressBookMDI.DonationToolStripMenuItem)
+        Raise(F.Button3, "OnClick", EventArgs.Empty)
+        F.TxtCancelRecieptNo.Text = "12A"
+        Answering(DialogResult.Yes, Sub() F.BtnCencelDonation.PerformClick())
+        Assert.True(F.GroupBox5.Visible)
+        F.Close()
+    End Sub
+
+    <Fact>
     Public Sub DistrictWiseReportTotalsTheDistrictsDonationsInTheRangeOnEveryExecute()
         UseCodes()
         Dim Code = District("DIST " & Tag, "STATE " & Tag)
