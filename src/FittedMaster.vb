@@ -238,12 +238,15 @@ Public Class FittedMaster
         SqlCmdUpdateItem.Parameters.AddWithValue("@FittedCode", Trim(Txt_FittedCode.Text))
         ConOptical.Open()
         Try
-            SqlCmdUpdateItem.ExecuteNonQuery()
-            MessageBox.Show("RECORD SUCCESSFULLY UPDATED", "OK", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            Txt_FittedCode.Clear()
-            Txt_FittedName.Clear()
-            NudFittedAmount.Value = 0.0
-            NudTaxPercentage.Value = 0.0
+            If SqlCmdUpdateItem.ExecuteNonQuery() > 0 Then
+                MessageBox.Show("RECORD SUCCESSFULLY UPDATED", "OK", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Txt_FittedCode.Clear()
+                Txt_FittedName.Clear()
+                NudFittedAmount.Value = 0.0
+                NudTaxPercentage.Value = 0.0
+            Else
+                MessageBox.Show("RECORD UPDATING FAILED,RECORD NOT FOUND!", "ERROR", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End If
 
         Catch ex As Exception
             MessageBox.Show("RECORD UPDATING FAILED,RECORD NOT FOUND!", "ERROR", MessageBoxButtons.OK, MessageBoxIcon.Error)
