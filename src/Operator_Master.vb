@@ -256,14 +256,17 @@ Public Class Operator_Master
         cmd.Parameters.AddWithValue("@OPERATOR_CODE", Trim(Txt_OperatorCode.Text))
         ConOptical.Open()
         Try
-            cmd.ExecuteNonQuery()
-            MessageBox.Show("RECORD SUCCESSFULLY UPDATED", "OK", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            Txt_OperatorCode.Clear()
-            Txt_OperatorName.Clear()
-            Txt_Password.Clear()
-            Txt_RePassword.Clear()
-            Cmb_GroupCode.Text = ""
-            Button3.Enabled = False
+            If cmd.ExecuteNonQuery() > 0 Then
+                MessageBox.Show("RECORD SUCCESSFULLY UPDATED", "OK", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Txt_OperatorCode.Clear()
+                Txt_OperatorName.Clear()
+                Txt_Password.Clear()
+                Txt_RePassword.Clear()
+                Cmb_GroupCode.Text = ""
+                Button3.Enabled = False
+            Else
+                MessageBox.Show("RECORD UPDATING FAILED,RECORD NOT FOUND!", "ERROR", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End If
         Catch ex As Exception
             MessageBox.Show("RECORD UPDATING FAILED,RECORD NOT FOUND!", "ERROR", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
