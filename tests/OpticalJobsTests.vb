@@ -121,6 +121,16 @@ Public Class OpticalJobsTests
     End Sub
 
     <Fact>
+    Public Sub DeliverySaveWithNoOrderLoadedRefusesForAUserOfAllShops()
+        Exec(ConOptical, "DELETE FROM OPERATOR_SHOP_SETTING WHERE OPERATOR_CODE='" & Tag & "' INSERT INTO OPERATOR_SHOP_SETTING(OPERATOR_CODE,SHOP_NAME) VALUES('" & Tag & "','ALL')")
+        Dim F As Delevary = Open("DeliveryToolStripMenuItem")
+        USERCODE = Tag
+        Answering(DialogResult.Yes, Sub() F.Btn_Save.PerformClick())
+        Assert.Equal("", F.TxtStatus.Text)
+        F.Close()
+    End Sub
+
+    <Fact>
     Public Sub RefundRecordsTheReasonAndGivesTheFrameBack()
         Order(1, "DELIVERY", frame:=Tag & " FRAME")
         Exec(ConOptical, "INSERT INTO STOCK_STATUS(SHOP_NAME,ITEM_NAME,ARTICLE_NAME,BALANCE) VALUES('MAIN','FRAME','" & Tag & " FRAME',3) " &
