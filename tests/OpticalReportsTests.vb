@@ -15,14 +15,14 @@ Public Class OpticalReportsTests
 
     ''' <summary>An active shop of that name whose orders of earlier runs are gone, with the operator OMSADMIN signed in.</summary>
     Private Sub Shop(ByVal name As String)
-        Exec(ConOptical, "DELETE FROM SHOP_MASTER WHERE SHOP_NAME='" & name & "' INSERT INTO SHOP_MASTER(SHOP_NAME,SHOP_OWNER,ACTIVE) VALUES('" & name & "','O3','Y')")
-        Exec(ConOptical, "DELETE FROM OPTICAL_SHOP WHERE OPTICALSHOP='" & name & "'")
+        Exec(ConOptical, "DELETE FROM SHOP_MASTER WHERE SHOP_NAME='" & name.Replace("'", "''") & "' INSERT INTO SHOP_MASTER(SHOP_NAME,SHOP_OWNER,ACTIVE) VALUES('" & name.Replace("'", "''") & "','O3','Y')")
+        Exec(ConOptical, "DELETE FROM OPTICAL_SHOP WHERE OPTICALSHOP='" & name.Replace("'", "''") & "'")
         USERCODE = "1"
     End Sub
 
     ''' <summary>Orders of the shop: each row gives the listed columns after OPTICALSHOP.</summary>
     Private Sub Orders(ByVal shop As String, ByVal cols As String, ParamArray rows() As String)
-        Exec(ConOptical, "INSERT INTO OPTICAL_SHOP(OPTICALSHOP," & cols & ") VALUES" & String.Join(",", rows.Select(Function(R) "('" & shop & "'," & R & ")")))
+        Exec(ConOptical, "INSERT INTO OPTICAL_SHOP(OPTICALSHOP," & cols & ") VALUES" & String.Join(",", rows.Select(Function(R) "('" & shop.Replace("'", "''") & "'," & R & ")")))
     End Sub
 
     ''' <summary>The grid's rows as text, cells joined by |, leaving out the new-row line.</summary>
@@ -204,6 +204,58 @@ Public Class OpticalReportsTests
         F.BtnExecute.PerformClick()
         Assert.Equal({"O3 TIME|9 AM  >= To < 10 AM |2|0", "|10 AM  >= To < 11 AM |2|0", "|2 PM  >= To < 3 PM |0|2", "|Sub Total :|4|2", "|waiting for Delivery: 1||"},
                      Lines(F.DataGridView1, 0, 1, 2, 3))
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub OpticalSellReportTakesATypeWithAnApostropheInEachSection()
+        Shop("O3 SELL2")
+        ' The last fitted type and the first frame type have the same name.
+        Orders("O3 SELL2", "ORDER_DATE,OD,REMARK,FRAME_TYPE,FITTED_TYPE,GLASS_TYPE", "'2047-04-10','ORDER','PAID','NULL','O3 RAM''S','NULL'", "'2047-04-11','ORDER','FREE','O3 RAM''S','NULL','NULL'")
+        Dim F As Monthly_Optical_PatientDetail = Open("OpticalSellReportToolStripMenuItem")
+        Pick(F.Cmb_ShopName, "O3 SELL2") : Pick(F.Cmb_Item, "--- ALL ---")
+        F.DTP1.Value = #4/1/2047# : F.DTP2.Value = #4/30/2047#
+        F.BtnExecute.PerformClick()
+        Assert.Equal({"Fitted Report :||||", "O3 RAM'S|0|0|1|1", "Total:|0|0|1|1", "||||", "Frame Report :||||", "O3 RAM'S|1|0|0|1", "Total:|1|0|0|1", "||||",
+                      "Glass Report :||||", "Total:|0|0|0|0", "Grand Total:|1|0|1|2"}, Lines(F.DGVReport, 0, 1, 2, 3, 4))
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub StockReportShowsNoCountsForATypedUnknownItem()
+        Shop("O3 STOCK2")
+        Orders("O3 STOCK2", "ORDER_DATE,OD,REMARK,PATIENT_TYPE,FRAME_TYPE,FITTED_TYPE,ACTUAL_AMOUNT", "'2047-03-03','ORDER','PAID','OPD','NULL','NULL',80")
+        Dim F As Monthaly_Stock_Report = Open("StockReportToolStripMenuItem")
+        Pick(F.Cmb_ShopName, "O3 STOCK2") : F.Cmb_Item.Text = "FRAMES"
+        F.DTP1.Value = #3/1/2047# : F.DTP2.Value = #3/31/2047#
+        Answering(DialogResult.OK, Sub() F.Btn_ShowReport.PerformClick())
+        Assert.Equal({"0", "0", "0"}, {F.Lbl_paid.Text, F.Lbl_Total.Text, F.Lbl_Amount.Text})
+        Assert.Empty(Lines(F.DataGridView1, 0))
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub SpectacleDeliveryAnalysisTakesAShopWithAnApostrophe()
+        Shop("O3 RAM'S SPECT")
+        Orders("O3 RAM'S SPECT", "ORDER_DATE,DELIVERY_DATE,OD,FITTED", "'2047-09-02','2047-09-02','DELIVERY','No'")
+        Dim F As SpectacleDeliveryAnalysis = Open("TSMSpectacleDeliveryAnalysis")
+        Pick(F.CmbShopName, "O3 RAM'S SPECT") : Pick(F.CmbArticleType, "--- ALL ---")
+        F.DTP1.Value = #9/1/2047# : F.DTP2.Value = #9/30/2047#
+        F.BtnExecute.PerformClick()
+        Assert.Equal("O3 RAM'S SPECT|Total order Booking: 1|1|100 %", Lines(F.DataGridView1, 0, 1, 2, 3)(0))
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub TimewiseReportLabelsTheMidnightAndNoonHours()
+        Shop("O3 NOON")
+        Orders("O3 NOON", "ORDER_DATE,ORDER_TIME,DELIVERY_DATE,DELIVERY_TIME,OD", "'2047-10-05','2047-10-05 00:30',NULL,NULL,'ORDER'", "'2047-10-05','2047-10-05 12:10',NULL,NULL,'ORDER'")
+        Dim F As TimewiseOpticalBookingDeliveryReport = Open("TSMTimewiseOpticalBookingDeliveryReport")
+        Pick(F.CmbShopName, "O3 NOON")
+        F.DTP1.Value = #10/1/2047# : F.DTP2.Value = #10/31/2047#
+        F.DTPDeliveryFrom.Value = #10/1/2047# : F.DTPDeliveryTo.Value = #10/31/2047#
+        F.BtnExecute.PerformClick()
+        Assert.Equal({"O3 NOON|12 AM  >= To < 1 AM |1|0", "|12 PM  >= To < 1 PM |1|0", "|Sub Total :|2|0", "|waiting for Delivery: 2||"}, Lines(F.DataGridView1, 0, 1, 2, 3))
         F.Close()
     End Sub
 End Class
