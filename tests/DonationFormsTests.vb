@@ -1,4 +1,4 @@
-' The forms of the donation module (issue 7), each opened as AddressBookMDI or Developer opens it,
+' The forms of the donation module, each opened as AddressBookMDI or Developer opens it,
 ' on rows each test inserts under codes of its own (the database is reset per run, not per test).
 Public Class DonationFormsTests
 

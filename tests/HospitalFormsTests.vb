@@ -1,4 +1,4 @@
-' Tests of the hospital module's (MDIEHMS) forms of issue 6, each through the form's default
+' Tests of the hospital module's (MDIEHMS) forms, each through the form's default
 ' instance as the program opens it, on rows inserted here. Keys start with T6 so that the rows are
 ' these tests' own; each setup deletes them first, so a second run finds the same data.
 Public Class HospitalFormsTests

@@ -1,4 +1,4 @@
-' The forms of the optical shop module (issue 5), each opened from OpticalMDI's menu, on rows each
+' The forms of the optical shop module, each opened from OpticalMDI's menu, on rows each
 ' test inserts under shop and article names of its own (the database is reset per run, not per test).
 Public Class OpticalFormsTests
     Private ReadOnly Forms As Global.ITDepartment.My.MyProject.MyForms = Global.ITDepartment.My.MyProject.Forms

@@ -1,4 +1,4 @@
-' The order jobs of the optical shop (issue 5): booking, status, delivery, refund, order detail,
+' The order jobs of the optical shop: booking, status, delivery, refund, order detail,
 ' slip printing and glass prescription, each opened from OpticalMDI as operator 1 (OMSADMIN,
 ' shop MAIN), on orders of a day and with codes of each test's own.
 Public Class OpticalJobsTests
