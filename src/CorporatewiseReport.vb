@@ -39,10 +39,10 @@ Public Class CorporatewiseReport
             If CmbCorporateName.SelectedValue.ToString.Trim <> "ALL" Then
                 SQL = SQL & "AND C.CORPORATE_CODE=@CORPORATE_CODE "
             End If
-            ' Cancellations are matched up to the day after the end date, so a cancel logged late
+            ' Cancellations are matched up to, not at, midnight after the end date, so a cancel logged late
             ' on the last day still removes that receipt.
             SQL = SQL & "AND CD.RECEIPT_NO NOT IN 
-            (SELECT RECEIPT_NO FROM BILL_STATUS_MASTER WHERE DATE BETWEEN '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND '" & DTP2.Value.AddDays(1).Date.ToString("MM/dd/yyyy") & "' AND BILL_MODE='CANCEL')
+            (SELECT RECEIPT_NO FROM BILL_STATUS_MASTER WHERE DATE >= '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND DATE < '" & DTP2.Value.AddDays(1).Date.ToString("MM/dd/yyyy") & "' AND BILL_MODE='CANCEL')
             GROUP BY C.CORPORATE_NAME
             ORDER BY C.CORPORATE_NAME "
 
@@ -52,7 +52,7 @@ Public Class CorporatewiseReport
             FROM CORPORATE_PAYMENT_DETAIL CD,CORPORATE_MASTER C,BILL_STATUS_MASTER B
             WHERE CD.CORPORATE_CODE=C.CORPORATE_CODE AND CD.RECEIPT_NO=B.RECEIPT_NO
             AND B.BILL_MODE='REFUND'
-            AND B.DATE BETWEEN '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND '" & DTP2.Value.AddDays(1).Date.ToString("MM/dd/yyyy") & "' "
+            AND B.DATE >= '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND B.DATE < '" & DTP2.Value.AddDays(1).Date.ToString("MM/dd/yyyy") & "' "
             If CmbCorporateName.SelectedValue.ToString.Trim <> "ALL" Then
                 SQL = SQL & "AND C.CORPORATE_CODE=@CORPORATE_CODE "
             End If
@@ -69,7 +69,7 @@ Public Class CorporatewiseReport
             AND CD.LOGIN_CODE=O.OPERATOR_CODE
             AND CD.DATE BETWEEN '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND '" & DTP2.Value.Date.ToString("MM/dd/yyyy") & "'
             AND CD.RECEIPT_NO NOT IN 
-            (SELECT RECEIPT_NO FROM BILL_STATUS_MASTER WHERE DATE BETWEEN '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND '" & DTP2.Value.AddDays(1).Date.ToString("MM/dd/yyyy") & "' AND BILL_MODE='CANCEL') "
+            (SELECT RECEIPT_NO FROM BILL_STATUS_MASTER WHERE DATE >= '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND DATE < '" & DTP2.Value.AddDays(1).Date.ToString("MM/dd/yyyy") & "' AND BILL_MODE='CANCEL') "
             If CmbCorporateName.SelectedValue.ToString.Trim <> "ALL" Then
                 SQL = SQL & "AND C.CORPORATE_CODE=@CORPORATE_CODE "
             End If
