@@ -83,29 +83,29 @@ Partial Public Class NewPtsRegistration
                 "AND USER_CODE=@USERCODE AND DATE='" & ServerDate.ToString("MM/dd/yyyy") & "' AND BILL_STATUS<>'CANCEL' "
         SQL = SQL & "SELECT SUM(SUBSIDY_AMOUNT) AS SUBSIDY_AMOUNT FROM CASH_PAYMENT_DETAIL WHERE CATEGORY_CODE='CATC003' AND PAYMENT_MODE='PC001'" & _
                 " AND DATE='" & ServerDate.ToString("MM/dd/yyyy") & "' AND RECEIPT_NO NOT IN (SELECT RECEIPT_NO FROM BILL_STATUS_MASTER WHERE BILL_MODE='CANCEL'" & _
-                " AND DATE BETWEEN '" & ServerDate.ToString("MM/dd/yyyy") & "' AND '" & ServerDate.AddDays(1).ToString("MM/dd/yyyy") & "') " & _
+                " AND DATE >= '" & ServerDate.ToString("MM/dd/yyyy") & "' AND DATE < '" & ServerDate.AddDays(1).ToString("MM/dd/yyyy") & "') " & _
                 "AND RECEIPT_NO IN (SELECT RECEIPT_NO FROM CASH_DETAIL_MASTER WHERE CATEGORY_CODE='CATC003' AND USER_CODE=@USERCODE AND DATE='" & ServerDate.ToString("MM/dd/yyyy") & "') "
         ' This returns a fixed zero so that table 3 keeps its slot and the later indexes stay as
         ' they are.
         SQL = SQL & "SELECT 0 AS ADM_AMOUNT "
-        SQL = SQL & "SELECT SUM(REFUND_AMOUNT) AS REFUND_AMOUNT FROM BILL_STATUS_MASTER WHERE BILL_MODE='REFUND' AND DATE BETWEEN '" & ServerDate.ToString("MM/dd/yyyy") & "' " & _
-                    "AND '" & ServerDate.AddDays(1).ToString("MM/dd/yyyy") & "' AND CASHIER_CODE=@USERCODE AND REFUND_MODE='PC001' "
+        SQL = SQL & "SELECT SUM(REFUND_AMOUNT) AS REFUND_AMOUNT FROM BILL_STATUS_MASTER WHERE BILL_MODE='REFUND' AND DATE >= '" & ServerDate.ToString("MM/dd/yyyy") & "' " & _
+                    "AND DATE < '" & ServerDate.AddDays(1).ToString("MM/dd/yyyy") & "' AND CASHIER_CODE=@USERCODE AND REFUND_MODE='PC001' "
         SQL = SQL & "SELECT SUM(M.FIRST_MODE_AMOUNT) AS FIRST_MODE_AMOUNT
         FROM MIX_PAYMENT_MODE_DETAIL M
         WHERE M.FIRST_PAYMENT_MODE='PC001' 
-        AND M.DATE BETWEEN '" & ServerDate.ToString("MM/dd/yyyy") & "' AND '" & ServerDate.AddDays(1).ToString("MM/dd/yyyy") & "' AND M.LOGIN_CODE=@USERCODE AND M.RECEIPT_NO NOT IN (SELECT RECEIPT_NO FROM BILL_STATUS_MASTER WHERE BILL_MODE='CANCEL'" & _
-                " AND DATE BETWEEN '" & ServerDate.ToString("MM/dd/yyyy") & "' AND '" & ServerDate.AddDays(1).ToString("MM/dd/yyyy") & "') "
+        AND M.DATE >= '" & ServerDate.ToString("MM/dd/yyyy") & "' AND M.DATE < '" & ServerDate.AddDays(1).ToString("MM/dd/yyyy") & "' AND M.LOGIN_CODE=@USERCODE AND M.RECEIPT_NO NOT IN (SELECT RECEIPT_NO FROM BILL_STATUS_MASTER WHERE BILL_MODE='CANCEL'" & _
+                " AND DATE >= '" & ServerDate.ToString("MM/dd/yyyy") & "' AND DATE < '" & ServerDate.AddDays(1).ToString("MM/dd/yyyy") & "') "
         SQL = SQL & "SELECT SUM(M.SECOND_MODE_AMOUNT) AS SECOND_MODE_AMOUNT
         FROM MIX_PAYMENT_MODE_DETAIL M
         WHERE M.SECOND_PAYMENT_MODE='PC001' 
-        AND M.DATE BETWEEN '" & ServerDate.ToString("MM/dd/yyyy") & "' AND '" & ServerDate.AddDays(1).ToString("MM/dd/yyyy") & "' AND M.LOGIN_CODE=@USERCODE AND M.RECEIPT_NO NOT IN (SELECT RECEIPT_NO FROM BILL_STATUS_MASTER WHERE BILL_MODE='CANCEL'" & _
-                " AND DATE BETWEEN '" & ServerDate.ToString("MM/dd/yyyy") & "' AND '" & ServerDate.AddDays(1).ToString("MM/dd/yyyy") & "') "
+        AND M.DATE >= '" & ServerDate.ToString("MM/dd/yyyy") & "' AND M.DATE < '" & ServerDate.AddDays(1).ToString("MM/dd/yyyy") & "' AND M.LOGIN_CODE=@USERCODE AND M.RECEIPT_NO NOT IN (SELECT RECEIPT_NO FROM BILL_STATUS_MASTER WHERE BILL_MODE='CANCEL'" & _
+                " AND DATE >= '" & ServerDate.ToString("MM/dd/yyyy") & "' AND DATE < '" & ServerDate.AddDays(1).ToString("MM/dd/yyyy") & "') "
         SQL = SQL & "SELECT SUM(C.AMOUNT) AS ADM_AMOUNT 
         FROM CASH_DETAIL_MASTER C,MIX_PAYMENT_MODE_DETAIL M
         WHERE C.RECEIPT_NO='' AND C.PAYMENT_MODE='PC008' 
         AND M.INVOICE_NO=C.INVOICE_NO AND M.MR_NO=C.MR_NO AND M.FIRST_PAYMENT_MODE='PC001'
         AND C.DATE='" & ServerDate.ToString("MM/dd/yyyy") & "' AND C.USER_CODE=@USERCODE
-        AND C.INVOICE_NO IN (SELECT C.INVOICE_NO FROM BILL_STATUS_MASTER B,CASH_DETAIL_MASTER C WHERE B.BILL_MODE='CANCEL' AND B.DATE BETWEEN  '" & ServerDate.ToString("MM/dd/yyyy") & "' AND '" & ServerDate.AddDays(1).ToString("MM/dd/yyyy") & "' AND B.RECEIPT_NO=C.RECEIPT_NO) "
+        AND C.INVOICE_NO IN (SELECT C.INVOICE_NO FROM BILL_STATUS_MASTER B,CASH_DETAIL_MASTER C WHERE B.BILL_MODE='CANCEL' AND B.DATE >= '" & ServerDate.ToString("MM/dd/yyyy") & "' AND B.DATE < '" & ServerDate.AddDays(1).ToString("MM/dd/yyyy") & "' AND B.RECEIPT_NO=C.RECEIPT_NO) "
 
         ' Total = registration + billing - subsidy + 0 - refund + first mixed + second mixed +
         ' table 7. For example, 500 + 1200 - 200 + 0 - 100 + 300 + 50 + 0 = 1750.
