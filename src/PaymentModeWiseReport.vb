@@ -115,9 +115,9 @@ Public Class PaymentModeWiseReport
         If CmbOperatorName.SelectedValue <> "ALL" Then SQL &= "AND O.OPERATOR_CODE='" & CmbOperatorName.SelectedValue.ToString.Replace("'", "''") & "' "
         ' Mixed-payment receipts cancelled within the same widened range are left out.
         SQL &= "AND MM.RECEIPT_NO NOT IN (SELECT RECEIPT_NO FROM BILL_STATUS_MASTER
-        WHERE BILL_MODE='CANCEL' AND DATE BETWEEN '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND '" & (DTP2.Value.AddDays(1)).Date.ToString("MM/dd/yyyy") & "')
+        WHERE BILL_MODE='CANCEL' AND DATE >= '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND DATE < '" & (DTP2.Value.AddDays(1)).Date.ToString("MM/dd/yyyy") & "')
         AND MM.FIRST_PAYMENT_MODE=M1.PAYMODE_CODE AND MM.SECOND_PAYMENT_MODE=M2.PAYMODE_CODE
-        AND MM.DATE BETWEEN '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND '" & (DTP2.Value.AddDays(1)).Date.ToString("MM/dd/yyyy") & "'
+        AND MM.DATE >= '" & DTP1.Value.Date.ToString("MM/dd/yyyy") & "' AND MM.DATE < '" & (DTP2.Value.AddDays(1)).Date.ToString("MM/dd/yyyy") & "'
         GROUP BY O.OPERATOR_NAME,M1.DESCRIPTION,M2.DESCRIPTION
         ORDER BY O.OPERATOR_NAME,M1.DESCRIPTION,M2.DESCRIPTION "
 
