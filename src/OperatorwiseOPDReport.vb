@@ -27,8 +27,8 @@ Public Class OperatorwiseOPDReport
             & "        FROM ENTRY_DETAIL_MASTER E,OPERATOR_MASTER O" & vbCrLf _
             & "        WHERE E.USER_CODE=O.OPERATOR_CODE" & vbCrLf _
             & "        AND E.REMARK='NEW REGISTRATION' AND E.MODULE_CODE='MOD1'" & vbCrLf _
-            & "        AND E.DATE BETWEEN '" & DTP1.Value.Date.ToString("MM/dd/yyyy") _
-            & "' AND '" & DTP2.Value.AddDays(1).Date.ToString("MM/dd/yyyy") & "' "
+            & "        AND E.DATE >= '" & DTP1.Value.Date.ToString("MM/dd/yyyy") _
+            & "' AND E.DATE < '" & DTP2.Value.AddDays(1).Date.ToString("MM/dd/yyyy") & "' "
         '----------
         If CmbOperatorName.SelectedValue <> "ALL" Then
             SQL = SQL & "AND E.USER_CODE='" & CmbOperatorName.SelectedValue.ToString & "' "
@@ -42,8 +42,8 @@ Public Class OperatorwiseOPDReport
             & "        From ENTRY_DETAIL_MASTER E, OPERATOR_MASTER O" & vbCrLf _
             & "        WHERE E.USER_CODE = O.OPERATOR_CODE" & vbCrLf _
             & "        AND E.REMARK='FOLLOWUP' AND E.MODULE_CODE='MOD1'" & vbCrLf _
-            & "        AND E.DATE BETWEEN '" & DTP1.Value.Date.ToString("MM/dd/yyyy") _
-            & "' AND '" & DTP2.Value.AddDays(1).Date.ToString("MM/dd/yyyy") & "' "
+            & "        AND E.DATE >= '" & DTP1.Value.Date.ToString("MM/dd/yyyy") _
+            & "' AND E.DATE < '" & DTP2.Value.AddDays(1).Date.ToString("MM/dd/yyyy") & "' "
         '----------
         If CmbOperatorName.SelectedValue <> "ALL" Then
             SQL = SQL & "AND E.USER_CODE='" & CmbOperatorName.SelectedValue.ToString & "' "
