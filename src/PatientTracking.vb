@@ -106,8 +106,8 @@ Public Class PatientTracking
             If ChkAdmissionDateFilter.Checked = True Then
                 ' The end date gets one extra day so admissions timed later on DTP2's date still
                 ' match. The dates go into the SQL as MM/dd/yyyy text, not as parameters.
-                SQL &= "AND I.ADMISSION_DATE BETWEEN '" & DTP1.Value.Date.ToString("MM/dd/yyyy") &
-                       "' AND '" & DTP2.Value.Date.AddDays(1).ToString("MM/dd/yyyy") & "' "
+                SQL &= "AND I.ADMISSION_DATE >= '" & DTP1.Value.Date.ToString("MM/dd/yyyy") &
+                       "' AND I.ADMISSION_DATE < '" & DTP2.Value.Date.AddDays(1).ToString("MM/dd/yyyy") & "' "
             End If
             If RdbRegFollowupDateFilter.Checked = True Then
                 ' Unlike the admission range, no day is added here, so the range ends at DTP4's
