@@ -51,10 +51,10 @@ Public Class ReportGeneration
         SQL = "SELECT B.RECEIPT_NO,B.MR_NO,P.PATIENT_NAME,CONVERT(VARCHAR(11),B.DATE,113) AS DATE,B.TOTAL_AMOUNT,CA.AUTHORITY_NAME,B.REMARK," & _
               "O.OPERATOR_NAME AS CASHIER_NAME FROM BILL_STATUS_MASTER B LEFT JOIN PATIENT_REGISTRATION_MASTER P ON P.MR_NO=B.MR_NO " & _
               "LEFT JOIN CASH_AUTHORITY_MASTER CA ON CA.CODE=B.REFUND_AUTHORITY_CODE LEFT JOIN OPERATOR_MASTER O ON O.OPERATOR_CODE=B.CASHIER_CODE " & _
-              "WHERE B.BILL_MODE='CANCEL' AND B.DATE BETWEEN @DateFrom AND @DateTo ORDER BY B.DATE,B.RECEIPT_NO"
+              "WHERE B.BILL_MODE='CANCEL' AND B.DATE >= @DateFrom AND B.DATE < @DateTo ORDER BY B.DATE,B.RECEIPT_NO"
         Dim Da As New SqlDataAdapter(SQL, ConSNC)
         Da.SelectCommand.Parameters.AddWithValue("@DateFrom", DTP1.Value.Date)
-        ' B.DATE holds the time of cancelling, so the range ends at midnight after the last day.
+        ' B.DATE holds the time of cancelling, so the range ends before midnight after the last day.
         Da.SelectCommand.Parameters.AddWithValue("@DateTo", DTP2.Value.Date.AddDays(1))
         Dim Dt As New DataTable
         Da.Fill(Dt)
