@@ -102,7 +102,7 @@ Public Class BillCategorywiseReport
                         "REFUND_CATEGORY_MASTER R,CHARGE_HEAD_MASTER CH " & _
                         "WHERE B.CASHIER_CODE = O.OPERATOR_CODE And B.REFUND_AUTHORITY_CODE = CA.CODE And P.MR_NO = B.MR_NO AND M.PAYMODE_CODE=B.REFUND_MODE " & _
                         "AND B.REFUND_CATEGORY_CODE=R.CATEGORY_CODE AND CH.CODE=B.REFUND_HEAD_CODE AND B.BILL_MODE='REFUND' " & _
-                        "AND B.DATE BETWEEN @FROM_DATE AND @TO_DATE "
+                        "AND B.DATE >= @FROM_DATE AND B.DATE < @TO_DATE "
             If CmbPaymentMode.SelectedValue.ToString.Trim <> "ALL" Then SQL = SQL & "AND B.REFUND_MODE=@PAYMENT_MODE "
             SQL = SQL & "ORDER BY B.DATE,B.RECEIPT_NO"
         End If
@@ -117,9 +117,9 @@ Public Class BillCategorywiseReport
         If RdbBillingDetail.Checked Then
             ADP.SelectCommand.Parameters.AddWithValue("@TO_DATE", DTP2.Value.Date)
         Else
-            ' The refund end date is pushed one day later so that BETWEEN also covers refunds
+            ' The refund end date is pushed one day later so that the range also covers refunds
             ' stamped at any time on the chosen last day. For example, To = 5 March gives an upper
-            ' bound of 6 March 00:00.
+            ' bound of 6 March 00:00, left out.
             ADP.SelectCommand.Parameters.AddWithValue("@TO_DATE", DTP2.Value.Date.AddDays(1))
         End If
         Dim DS As New DataSet
