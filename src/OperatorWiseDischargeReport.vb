@@ -17,10 +17,10 @@ Public Class OperatorWiseDischargeReport
         MDIEHMS.TSSLblWorking.Visible = True
         MDIEHMS.StatusStrip.Refresh()
         SQL = "SELECT O.OPERATOR_NAME,COUNT(*) AS DISCHARGED FROM ENTRY_DETAIL_MASTER E,OPERATOR_MASTER O WHERE E.USER_CODE=O.OPERATOR_CODE " & _
-              "AND E.MODULE_CODE='DIS' AND E.REMARK='DISCHARGE' AND E.DATE BETWEEN @FromDate AND @ToDate GROUP BY O.OPERATOR_NAME ORDER BY O.OPERATOR_NAME"
+              "AND E.MODULE_CODE='DIS' AND E.REMARK='DISCHARGE' AND E.DATE >= @FromDate AND E.DATE < @ToDate GROUP BY O.OPERATOR_NAME ORDER BY O.OPERATOR_NAME"
         Dim Da As New SqlDataAdapter(SQL, ConSNC)
         Da.SelectCommand.Parameters.AddWithValue("@FromDate", DTP1.Value.Date)
-        ' E.DATE holds the time of discharge, so the range ends at midnight after the last day.
+        ' E.DATE holds the time of discharge, so the range ends before midnight after the last day.
         Da.SelectCommand.Parameters.AddWithValue("@ToDate", DTP2.Value.Date.AddDays(1))
         Dim Dt As New DataTable
         Da.Fill(Dt)
