@@ -128,11 +128,10 @@ Public Class PatientStatusReport
             SQL = SQL & "AND I.PATIENT_TYPE=@PatientType "
             Params.Add(New SqlParameter("@PatientType", CmbPatientType.SelectedValue.ToString))
         End If
-        SQL = SQL & "AND I.ADMISSION_DATE BETWEEN @FromDate AND @ToDate ORDER BY IC.ICD_DESCRIPTION"
+        SQL = SQL & "AND I.ADMISSION_DATE >= @FromDate AND I.ADMISSION_DATE < @ToDate ORDER BY IC.ICD_DESCRIPTION"
         Params.Add(New SqlParameter("@FromDate", DTP1.Value.Date))
         ' The end date is moved to midnight of the next day so the whole last day is included. For
-        ' example, 1 Mar to 3 Mar queries 1 Mar 00:00 through 4 Mar 00:00. BETWEEN is inclusive,
-        ' so an admission at exactly 4 Mar 00:00 also matches.
+        ' example, 1 Mar to 3 Mar queries 1 Mar 00:00 up to, not including, 4 Mar 00:00.
         Params.Add(New SqlParameter("@ToDate", DTP2.Value.Date.AddDays(1)))
 
 
