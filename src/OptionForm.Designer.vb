@@ -17,7 +17,7 @@ Partial Class OptionForm
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
-    'The fields are declared in OptionForm.vb and OptionForm.2.vb; only the buttons are declared here.
+    'The fields are declared in OptionForm.vb and OptionForm.Edit.vb; only the buttons are declared here.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.TxtRecieptNo1 = New System.Windows.Forms.MaskedTextBox()
@@ -76,7 +76,7 @@ Partial Class OptionForm
         Me.TxtCPOfficeNo = New System.Windows.Forms.TextBox()
         Me.TxtCPEmailID = New System.Windows.Forms.TextBox()
         Me.DataGridView1 = New System.Windows.Forms.DataGridView()
-        'OptionForm.2 names the Enable and Save buttons BtnEdit and BtnSaveEdit.
+        'OptionForm.Edit names the Enable and Save buttons BtnEdit and BtnSaveEdit.
         Me.BtnEdit = Me.BtnEnable
         Me.BtnSaveEdit = Me.Btn_Save
         CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
