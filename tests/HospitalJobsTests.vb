@@ -524,34 +524,11 @@ Public Class HospitalJobsTests
             Open(Forms.MDIEHMS.TSMSIRefund)
         End Using
         Assert.Equal("T96OLDMR|600|300|961", Scalar(ConSNC, "SELECT MR_NO+'|'+CAST(CAST(TOTAL_AMOUNT AS INT) AS VARCHAR)+'|'+CAST(CAST(REFUND_AMOUNT AS INT) AS VARCHAR)+'|'+CAST(REFUND_HEAD_CODE AS VARCHAR) FROM BILL_STATUS_MASTER WHERE RECEIPT_NO='T96OLD' AND BILL_MODE='REFUND'"))
-    End Sub
-
-    ' The refund this form saved first is taken off the old receipt's balance when it is loaded again.
-    <Fact>
-    Public Sub RefundBillTakesItsOwnEarlierRefundOffAnOldReceiptsBalance()
-        SaveSoftwareSetting(Global.ITDepartment.My.MySettings.Default.SettingsLocation, "[BILLING RECEIPT PRINTER]", {"PRINTER", "T96PRN"})
-        ChargeHead()
-        Exec(ConSNC, "DELETE FROM CASHTABLE WHERE RECIEPT_NO='T96OLD2' DELETE FROM REFOUNDTABLE WHERE RECIEPT_NO='T96OLD2' DELETE FROM BILL_STATUS_MASTER WHERE RECEIPT_NO='T96OLD2' " &
-            "DELETE FROM REFUND_CATEGORY_MASTER WHERE CATEGORY_CODE='T96H' INSERT INTO REFUND_CATEGORY_MASTER(CATEGORY_CODE,REFUND_CATEGORY,ACTIVE) VALUES('T96H','HALF REFUND','Y') " &
-            "INSERT INTO CASHTABLE(RECIEPT_NO,RECIEPT_DATE,REGNO,NAME,ACTUAL_AMOUNT,CANCEL,REFUND) VALUES('T96OLD2','2010-05-05','T96OLDMR','T96 OLD PATIENT',800,'NO','NO') " &
-            "INSERT INTO REFOUNDTABLE(RECIEPT_NO,REGNO,REFOUND_AMOUNT) VALUES('T96OLD2','T96OLDMR',200)")
-        Using Answer(Of RefundBill)(DialogResult.Yes, Sub(F)
-                                                            F.ChkOldReceipt.Checked = True
-                                                            F.TxtReceiptNo.Text = "T96OLD2"
-                                                            F.BtnSubmit.PerformClick()
-                                                            F.CmbRefundHead.SelectedValue = 961
-                                                            F.CmbRefundCategory.SelectedValue = "T96H"
-                                                            F.CmbRefundMode.SelectedValue = "PC001"
-                                                            F.TxtRemark.Text = "T96 OLD HALF"
-                                                            F.BtnRefundAmount.PerformClick()
-                                                            F.TSClose.PerformClick()
-                                                        End Sub)
-            Open(Forms.MDIEHMS.TSMSIRefund)
-        End Using
+        ' The refund this form saved is taken off the old receipt's balance when it is loaded again.
         Dim Balance As String = Nothing
         Using Answer(Of RefundBill)(DialogResult.Yes, Sub(F)
                                                             F.ChkOldReceipt.Checked = True
-                                                            F.TxtReceiptNo.Text = "T96OLD2"
+                                                            F.TxtReceiptNo.Text = "T96OLD"
                                                             F.BtnSubmit.PerformClick()
                                                             Balance = F.TxtTotalAmount.Text
                                                             F.TSClose.PerformClick()
