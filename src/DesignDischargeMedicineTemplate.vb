@@ -131,7 +131,7 @@ Public Class DesignDischargeMedicineTemplate
             MessageBox.Show("Blank Sequence value is not allowed !", "Error:", MessageBoxButtons.OK, MessageBoxIcon.Error)
             NUDSequence.Focus()
             Exit Sub
-        ElseIf Not IsValidDays() Then
+        ElseIf CmbDays.Text.Trim = "" Then
             MessageBox.Show("Invalid Days value !", "Error:", MessageBoxButtons.OK, MessageBoxIcon.Error)
             CmbDays.Focus()
             Exit Sub
@@ -191,11 +191,6 @@ Public Class DesignDischargeMedicineTemplate
         End If
     End Function
 
-    Private Function IsValidDays() As Boolean
-        Dim days As Decimal
-        Return Decimal.TryParse(CmbDays.Text.Trim, System.Globalization.NumberStyles.AllowLeadingSign Or System.Globalization.NumberStyles.AllowDecimalPoint, System.Globalization.CultureInfo.InvariantCulture, days)
-    End Function
-
     Private Sub BtnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnEdit.Click
         If RecordCode = "" Then
             MessageBox.Show("Blank Record Code is not allowed !", "Error:", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -208,7 +203,7 @@ Public Class DesignDischargeMedicineTemplate
             MessageBox.Show("Blank Sequence value is not allowed !", "Error:", MessageBoxButtons.OK, MessageBoxIcon.Error)
             NUDSequence.Focus()
             Exit Sub
-        ElseIf Not IsValidDays() Then
+        ElseIf CmbDays.Text.Trim = "" Then
             MessageBox.Show("Invalid Days value !", "Error:", MessageBoxButtons.OK, MessageBoxIcon.Error)
             CmbDays.Focus()
             Exit Sub

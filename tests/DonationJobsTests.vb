@@ -207,7 +207,7 @@ Public Class DonationJobsTests
         F.Txt_FName.Text = "MINUS " & Tag
         WithIdle(Sub()
                      Using Answer(Of DonarDetail)(Sub(D) D.BtnOk.PerformClick())
-                         GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Txt_FName, {New KeyPressEventArgs(ChrW(13))})
+                         Raise(F.Txt_FName, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
                      End Using
                  End Sub)
         F.TxtRecieptNo.Text = "509"
