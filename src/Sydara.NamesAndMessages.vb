@@ -476,7 +476,7 @@ Partial Public Class Sydara
 
     End Sub
 
-    Private Sub savedonation()
+    Private Sub savedonation(ByVal Tr As SqlTransaction)
         ' The receipt number is formed while the SQL is built, before anything runs. Prefix "12"
         ' and text " 045" give CInt("1245") = 1245. Non-numeric text throws InvalidCastException
         ' and a result past Int32 throws OverflowException, so no row is written.
@@ -525,6 +525,7 @@ Partial Public Class Sydara
         End If
 
         MyCommand.Connection = ConSydaraBen
+        MyCommand.Transaction = Tr
         MyCommand.CommandText = SQL
         MyCommand.CommandType = CommandType.Text
         MyCommand.Parameters.AddWithValue("@DONATION_DATE", DTP1.Value.Date).DbType = DbType.Date

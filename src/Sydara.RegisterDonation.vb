@@ -303,13 +303,17 @@ Partial Public Class Sydara
         ' The connection is opened outside the Try, so an Open failure is not caught by it.
         SQLCmd.Parameters.AddWithValue("@OPERATOR_CODE", USERCODE).DbType = DbType.String
         ConSydaraBen.Open()
+        Dim Tr As SqlTransaction = ConSydaraBen.BeginTransaction
 
-        ' Exceptions from the insert and savedonation land in the one Catch and show the same
-        ' message. SendSMS has its own Try, so an exception there does not report the saved rows
-        ' as failed.
+        ' The donor and its donation are one transaction, committed before SendSMS logs the
+        ' message: an exception from the insert or savedonation lands in the one Catch, which
+        ' rolls both back and shows the same message. SendSMS has its own Try, so an exception
+        ' there does not report the saved rows as failed.
         Try
+            SQLCmd.Transaction = Tr
             SQLCmd.ExecuteNonQuery()
-            savedonation()
+            savedonation(Tr)
+            Tr.Commit()
             Try
                 SendSMS()
             Catch smsEx As Exception
@@ -340,6 +344,7 @@ Partial Public Class Sydara
             clear()
 
         Catch ex As Exception
+            If Tr.Connection IsNot Nothing Then Tr.Rollback()
             MessageBox.Show("Record Saving failed !", "Error:", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
         ConSydaraBen.Close()

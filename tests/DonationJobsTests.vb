@@ -223,6 +223,26 @@ Public Class DonationJobsTests
         F.Close()
     End Sub
 
+    ''' <summary>
+    ''' A cheque no. that the box takes (30 characters) but the donation row can't (20) fails the
+    ''' donation after the donor's insert: neither stays, and the shorter no. then saves one donor.
+    ''' </summary>
+    <Fact>
+    Public Sub SydaraKeepsNoDonorWhoseDonationFailed()
+        UseCodes()
+        Group()
+        Dim F = NewDonation("CHEQUE " & Tag, District("DIST " & Tag, "STATE " & Tag), "510", #3/13/2033#)
+        Pick(F.CmbVia, "Cheque")
+        Pick(F.CmbBankName, "OTHER BANK")
+        F.TxtDraftCheckNo.Text = "123456 SBI CITY BRANCH"
+        Answering(DialogResult.Yes, Sub() F.BtnRegister_Donation.PerformClick())
+        Assert.Null(Scalar(ConSydaraBen, "SELECT ID_NO FROM SYDARA_DB WHERE NAME='CHEQUE " & Tag & "'"))
+        F.TxtDraftCheckNo.Text = "123456"
+        Answering(DialogResult.Yes, Sub() F.BtnRegister_Donation.PerformClick())
+        Assert.Equal(1, CInt(Scalar(ConSydaraBen, "SELECT COUNT(*) FROM SYDARA_DB WHERE NAME='CHEQUE " & Tag & "'")))
+        F.Close()
+    End Sub
+
     <Fact>
     Public Sub DonationRefusesToCancelANonNumericReceiptNo()
         UseCodes()
