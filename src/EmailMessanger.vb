@@ -342,6 +342,8 @@ Public Class EmailMessanger
                     GRBMailSending.Refresh()
                     Flag = Flag + 1
 
+                    ' Each row's body starts empty, as a row the outer Catch skipped keeps its own.
+                    EmailBody = ""
                     If TxtEmailPrefix.Text <> "" Then
                         If TxtTradeNo.Text.Trim <> "" Then
                             EmailBody = TxtEmailPrefix.Text & TxtTradeNo.Text
@@ -353,7 +355,7 @@ Public Class EmailMessanger
                             EmailBody = TxtEmailPrefix.Text & " "
                         End If
                     End If
-                    EmailBody = starting & "<b>Dear</b> "
+                    EmailBody = EmailBody & starting & "<b>Dear</b> "
                     If ChkTitle.Checked Then EmailBody = EmailBody & DataGridView1.Rows(i).Cells("TITLE").Value.ToString.Trim & " "
                     If ChkMemberName.Checked Then EmailBody = EmailBody & DataGridView1.Rows(i).Cells("MEMBER_NAME").Value.ToString.Trim & " "
                     If ChkMemberSurname.Checked Then EmailBody = EmailBody & DataGridView1.Rows(i).Cells("SURNAME").Value.ToString.Trim & " "

@@ -73,6 +73,17 @@ Public Class ServicesTests
         Next
     End Sub
 
+    ''' <summary>Email Messanger with the sender picked and, after Enter Detail Manualy, these addresses typed into its list and all selected.</summary>
+    Private Shared Function EmailMessangerWithTyped(ByVal typed As String()) As EmailMessanger
+        Dim F As EmailMessanger = OpenEmailMessanger()
+        PickMailSender(F)
+        Pick(F.CmbMembership, "GENERAL")
+        F.DeleteRows()
+        TypeIntoLastRow(F.DataGridView1, "EMAIL_ID", typed)
+        F.ChkSelectAll.Checked = True
+        Return F
+    End Function
+
     <Fact>
     Public Sub SmsGoesOutThroughTheProxyAndItsStatusComesBack()
         SmsSettings()
@@ -181,6 +192,23 @@ Public Class ServicesTests
             Assert.Contains(Mails, Function(M) M.Contains("X-Envelope-To: " & Address & vbCrLf))
         Next
         F.Close()
+    End Sub
+    <Fact>
+    Public Sub EmailMessangerPutsThePrefixAndEachRowsTradeNumberBeforeTheBody()
+        Dim Tag = Guid.NewGuid.ToString("N").Substring(0, 8)
+        Dim Typed = {"p" & Tag & "@example.org", "q" & Tag & "@example.org"}
+        Dim F = EmailMessangerWithTyped(Typed)
+        F.TxtSubject.Text = "Prefix " & Tag
+        F.TxtEmailPrefix.Text = "Ref " : F.TxtTradeNo.Text = "100"
+
+        Answering(DialogResult.Yes, Sub() F.BtnSend.PerformClick())
+        Dim TradeNo = F.TxtTradeNo.Text
+        F.Close()
+        Dim Mails = MailsWithSubject("Prefix " & Tag)
+        For Each N In {0, 1}
+            Assert.Contains("Ref 10" & N & "<br /><Center>", Mails.Single(Function(M) M.Contains("X-Envelope-To: " & Typed(N) & vbCrLf)))
+        Next
+        Assert.Equal("102", TradeNo)
     End Sub
     <Fact>
     Public Sub SmsMessangerSendsEveryNumberTypedIntoItsList()
