@@ -484,9 +484,9 @@ Public Class EmailMessanger
                     Flag = Flag + 1
                 End If
             Next
-            ' From the start, this needs at least two selected rows. After any batch send, Flag is
-            ' already 2.
-            If Flag > 1 Then SmtpServer.Send(mailMsg)
+            ' The last message holds the addresses added since the last batch send (or all of
+            ' them, one alone too) and goes out unless that send took the last one.
+            If mailMsg.To.Count > 0 Then SmtpServer.Send(mailMsg)
         End If
         i = 0
         EmailBody = Nothing

@@ -210,6 +210,25 @@ Public Class ServicesTests
         Next
         Assert.Equal("102", TradeNo)
     End Sub
+    <Theory>
+    <InlineData(1)>
+    <InlineData(91)>
+    Public Sub EmailMessangerWithoutBodySettingMailsEverySelectedRowOnce(ByVal count As Integer)
+        Dim Tag = Guid.NewGuid.ToString("N").Substring(0, 8)
+        Dim Typed = Enumerable.Range(1, count).Select(Function(N) "r" & N & "x" & Tag & "@example.org").ToArray
+        Dim F = EmailMessangerWithTyped(Typed)
+        F.ChkBodySetting.Checked = False
+        F.TxtSubject.Text = "Bulk " & Tag
+
+        Try
+            Answering(DialogResult.Yes, Sub() F.BtnSend.PerformClick())
+        Finally
+            F.Close()
+        End Try
+        ' Each stored mail's envelope names its recipients; 91 rows fill the first batch exactly.
+        Dim Sent = MailsWithSubject("Bulk " & Tag).SelectMany(Function(M) M.Split({vbCrLf}, StringSplitOptions.None).First(Function(L) L.StartsWith("X-Envelope-To: ")).Substring(15).Split({", "}, StringSplitOptions.None))
+        Assert.Equal(Typed.OrderBy(Function(A) A), Sent.OrderBy(Function(A) A))
+    End Sub
     <Fact>
     Public Sub SmsMessangerSendsEveryNumberTypedIntoItsList()
         SmsSettings()
