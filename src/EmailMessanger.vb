@@ -446,14 +446,15 @@ Public Class EmailMessanger
             For i = 0 To DataGridView1.Rows.Count - 2
                 If DataGridView1.Rows(i).Cells(0).Value Then
                     mailMsg.IsBodyHtml = True
-                    ' All batch recipients share one To list and see each other's addresses.
-                    mailMsg.To.Add(DataGridView1.Rows(i).Cells("EMAIL_ID").Value.ToString.Trim)
+                    ' All batch recipients share one To list and see each other's addresses. A row
+                    ' without an address adds none (To.Add throws on an empty one).
+                    If DataGridView1.Rows(i).Cells("EMAIL_ID").Value.ToString.Trim <> "" Then mailMsg.To.Add(DataGridView1.Rows(i).Cells("EMAIL_ID").Value.ToString.Trim)
                     If DataGridView1.Rows(i).Cells("EMAIL_ID").Value.ToString.Trim <> "" Then
 
                         ' Recipients pile up in To, and the current row is added before this test,
                         ' so the first message goes out with 91 addresses and later ones with 89.
                         ' For example, 100 selected rows give one send of 91 addresses, then a
-                        ' final send of 9.
+                        ' final send of 9. A selected row without an address counts in Flag too.
                         If Flag >= 90 Then
                             SmtpServer.Send(mailMsg)
                             Flag = 1

@@ -230,6 +230,22 @@ Public Class ServicesTests
         Assert.Equal(Typed.OrderBy(Function(A) A), Sent.OrderBy(Function(A) A))
     End Sub
     <Fact>
+    Public Sub EmailMessangerWithoutBodySettingPassesOverASelectedRowWithoutAddress()
+        Dim Tag = Guid.NewGuid.ToString("N").Substring(0, 8)
+        Dim F = EmailMessangerWithTyped({"w" & Tag & "@example.org"})
+        ' A name typed into the next row, with no address, and that row ticked too.
+        TypeIntoLastRow(F.DataGridView1, "MEMBER_NAME", {"Nomail " & Tag})
+        F.DataGridView1.Rows(1).Cells(0).Value = True
+        F.ChkBodySetting.Checked = False
+        F.TxtSubject.Text = "Blank " & Tag
+        Try
+            Answering(DialogResult.Yes, Sub() F.BtnSend.PerformClick())
+        Finally
+            F.Close()
+        End Try
+        Assert.Contains("X-Envelope-To: w" & Tag & "@example.org" & vbCrLf, MailsWithSubject("Blank " & Tag).Single)
+    End Sub
+    <Fact>
     Public Sub SmsMessangerSendsEveryNumberTypedIntoItsList()
         SmsSettings()
         Dim Forms = Global.ITDepartment.My.MyProject.Forms
