@@ -89,7 +89,9 @@ Public Class GlassPrescription
                     CmbNLEV.Text = DsGetDetail.Tables(1).Rows(0).Item("NLE_V").ToString.Trim
                     TxtInstruction.Text = DsGetDetail.Tables(1).Rows(0).Item("INSTRUCTION").ToString.Trim
                     ' CmbTechnician is a drop-down list, so setting Text selects the item whose
-                    ' display name matches.
+                    ' display name matches. The selection is cleared first: a technician who is no
+                    ' longer active is not in the list, and Save then keeps the code stored.
+                    CmbTechnician.SelectedIndex = -1
                     CmbTechnician.Text = DsGetDetail.Tables(1).Rows(0).Item("OPTH_TECHNICIAN").ToString.Trim
                     BtnPrint.Enabled = True
                     BtnEdit.Enabled = True
@@ -237,8 +239,9 @@ Public Class GlassPrescription
 
     Private Sub BtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSave.Click
         ' The update and the audit row go in one batch on ConSNC. SqlText doubles single quotes so
-        ' typed values stay inside their quoted literals.
-        SQL = "UPDATE GLASS_PRESCRIPTION_NO SET DRE_SPH='" & SqlText(CmbDRESph.Text.Trim) & "',NRE_SPH='" & SqlText(CmbNRESph.Text.Trim) & "',RE_CYL='" & SqlText(CmbRECyl.Text.Trim) & "',RE_AXIS='" & SqlText(CmbREAxis.Text.Trim) & "',DRE_V='" & SqlText(CmbDREV.Text.Trim) & "',NRE_V='" & SqlText(CmbNREV.Text.Trim) & "',DLE_SPH='" & SqlText(CmbDLESph.Text.Trim) & "',NLE_SPH='" & SqlText(CmbNLESph.Text.Trim) & "',LE_CYL='" & SqlText(CmbLECyl.Text.Trim) & "',LE_AXIS='" & SqlText(CmbLEAxis.Text.Trim) & "',DLE_V='" & SqlText(CmbDLEV.Text.Trim) & "',NLE_V='" & SqlText(CmbNLEV.Text.Trim) & "',INSTRUCTION='" & SqlText(TxtInstruction.Text.Trim) & "',OPTH_TECH_CODE='" & SqlText(CmbTechnician.SelectedValue.ToString.Trim) & "' WHERE SL_NO=" & SL_NO & " AND MR_NO='" & SqlText(TxtMRNo.Text.Trim) & "' INSERT INTO ENTRY_DETAIL_MASTER(MR_NO,MODULE_CODE,DATE,USER_CODE,REMARK) VALUES('" & SqlText(TxtMRNo.Text.Trim) & "','OMS',GETDATE(),'" & USERCODE & "','EDIT PRESCRIPTION')"
+        ' typed values stay inside their quoted literals. With no technician picked the stored
+        ' code stays.
+        SQL = "UPDATE GLASS_PRESCRIPTION_NO SET DRE_SPH='" & SqlText(CmbDRESph.Text.Trim) & "',NRE_SPH='" & SqlText(CmbNRESph.Text.Trim) & "',RE_CYL='" & SqlText(CmbRECyl.Text.Trim) & "',RE_AXIS='" & SqlText(CmbREAxis.Text.Trim) & "',DRE_V='" & SqlText(CmbDREV.Text.Trim) & "',NRE_V='" & SqlText(CmbNREV.Text.Trim) & "',DLE_SPH='" & SqlText(CmbDLESph.Text.Trim) & "',NLE_SPH='" & SqlText(CmbNLESph.Text.Trim) & "',LE_CYL='" & SqlText(CmbLECyl.Text.Trim) & "',LE_AXIS='" & SqlText(CmbLEAxis.Text.Trim) & "',DLE_V='" & SqlText(CmbDLEV.Text.Trim) & "',NLE_V='" & SqlText(CmbNLEV.Text.Trim) & "',INSTRUCTION='" & SqlText(TxtInstruction.Text.Trim) & "',OPTH_TECH_CODE=" & If(CmbTechnician.SelectedIndex < 0, "OPTH_TECH_CODE", "'" & SqlText(CmbTechnician.SelectedValue.ToString.Trim) & "'") & " WHERE SL_NO=" & SL_NO & " AND MR_NO='" & SqlText(TxtMRNo.Text.Trim) & "' INSERT INTO ENTRY_DETAIL_MASTER(MR_NO,MODULE_CODE,DATE,USER_CODE,REMARK) VALUES('" & SqlText(TxtMRNo.Text.Trim) & "','OMS',GETDATE(),'" & USERCODE & "','EDIT PRESCRIPTION')"
         ExecuteQuery(ConSNC)
         MessageBox.Show("Record Successfully Updated !", "Save", MessageBoxButtons.OK, MessageBoxIcon.Information)
         ' Calling the handler directly reloads even though BtnShowDetail is disabled. Row 0 is
