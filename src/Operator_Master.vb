@@ -157,7 +157,7 @@ Public Class Operator_Master
         DataGridView1.DataMember = ("OPERATOR_MASTER")
         DataGridView1.Columns.Item("OPERATOR_CODE").Width = 120
         DataGridView1.Columns.Item("OPERATOR_NAME").Width = 210
-        DataGridView1.Columns.Item("PASSWORD").Width = 100
+        DataGridView1.Columns.Item("PASSWORD").Visible = False
         DS.Tables(0).Select("")
         Call gridcolor()
 
@@ -183,7 +183,7 @@ Public Class Operator_Master
                 Cmb_GroupCode.Items.Add(DataGridView1.Rows(i).Cells("GROUP_CODE").Value)
             End If
         Next i
-        Cmb_GroupCode.SelectedIndex = 0
+        If Cmb_GroupCode.Items.Count > 0 Then Cmb_GroupCode.SelectedIndex = 0
     End Sub
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         If Microsoft.VisualBasic.Trim(Txt_OperatorCode.Text) = "" Then

@@ -238,6 +238,51 @@ Public Class SettingsJobsTests
     End Sub
 
     <Fact>
+    Public Sub OperatorMasterHidesThePasswordsOfItsListAndAnEditKeepsThem()
+        Dim Code As String = NewOperator("SET HIDDEN " & Tag(), "pw6", "O")
+        Forms.OpticalMDI.Show()
+        Forms.OpticalMDI.OperatorMasterToolStripMenuItem.Enabled = True
+        Forms.OpticalMDI.OperatorMasterToolStripMenuItem.PerformClick()
+        Dim F As Operator_Master = Forms.Operator_Master
+        Assert.False(F.DataGridView1.Columns("PASSWORD").Visible)
+        ClickRow(F.DataGridView1, "OPERATOR_CODE", Code)
+        Assert.Equal("pw6|pw6", F.Txt_Password.Text & "|" & F.Txt_RePassword.Text)
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub OperatorMasterOpensForAGroupWhoseOperatorsAllMovedAndAddsItsFirst()
+        Forms.OpticalMDI.Show()
+        Forms.OpticalMDI.OperatorMasterToolStripMenuItem.Enabled = True
+        Forms.OpticalMDI.OperatorMasterToolStripMenuItem.PerformClick()
+        Dim F As Operator_Master = Forms.Operator_Master
+        Dim Codes As List(Of String) = F.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells("OPERATOR_CODE").Value.ToString).ToList
+        Dim Moved As String = "M" & Tag().Substring(0, 7)
+        Try
+            ' The unlocked form moves every operator of OMS's group O to another group.
+            Raise(F.LblManageAllUser, "OnClick", EventArgs.Empty)
+            F.TxtManageUserPassword.Text = "admin"
+            F.BtnConnect.PerformClick()
+            For Each Code As String In Codes
+                ClickRow(F.DataGridView1, "OPERATOR_CODE", Code)
+                F.Cmb_GroupCode.Text = Moved
+                Answering(DialogResult.Yes, Sub() F.Button3.PerformClick())
+            Next
+            F.Close()
+            Forms.OpticalMDI.OperatorMasterToolStripMenuItem.PerformClick()
+            F = Forms.Operator_Master
+            Assert.Equal(0, F.DataGridView1.Rows.Count)
+            F.Txt_OperatorName.Text = "SET FIRST " & Moved
+            F.Txt_Password.Text = "pw7" : F.Txt_RePassword.Text = "pw7"
+            Answering(DialogResult.Yes, Sub() F.Button2.PerformClick())
+            F.Close()
+            Assert.Equal("O", Scalar(ConOptical, "SELECT GROUP_CODE FROM OPERATOR_MASTER WHERE OPERATOR_NAME='SET FIRST " & Moved & "'"))
+        Finally
+            Exec(ConOptical, "UPDATE OPERATOR_MASTER SET GROUP_CODE='O' WHERE GROUP_CODE='" & Moved & "'")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub MenuAccessibilityEnrolsAnOperatorAndAppliesItsRights()
         Dim Name As String = "SET RIGHTS " & Tag()
         Dim Code As String = NewOperator(Name, "pw5", "O")
