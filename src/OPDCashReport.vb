@@ -41,10 +41,10 @@ Public Class OPDCashReport
         DS = New DataSet
         ' Allows up to 300 seconds for the query over a long date range.
         ADP.SelectCommand.CommandTimeout = 300
-        ' Dates go in as MM/dd/yyyy strings and BETWEEN is inclusive, so both the From and To days
-        ' are counted.
-        ADP.SelectCommand.Parameters.AddWithValue("@FromDate", DTP1.Value.Date.ToString("MM/dd/yyyy"))
-        ADP.SelectCommand.Parameters.AddWithValue("@ToDate", DTP2.Value.Date.ToString("MM/dd/yyyy"))
+        ' Dates go in as dates, whatever the session's date order, and BETWEEN is inclusive, so
+        ' both the From and To days are counted.
+        ADP.SelectCommand.Parameters.AddWithValue("@FromDate", DTP1.Value.Date)
+        ADP.SelectCommand.Parameters.AddWithValue("@ToDate", DTP2.Value.Date)
         Call ADP.Fill(DS, "REPORT")
 
         Dim ct As String = ""
