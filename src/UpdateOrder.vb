@@ -227,10 +227,13 @@ Public Class UpdateOrder
                     ' With no row, or only one, in the grid, Update stops without any message.
                     If DGV.Rows.Count = 0 Then Exit Sub
                     If DGV.Rows.Count - 1 = 0 Then Exit Sub
+                    ' A conversion that fails below (an empty or non-numeric order number or
+                    ' amount, a fractional percentage) is shown by the Catch, and Finally closes
+                    ' the connection opened for the update.
+                    Try
                     If DGV.Rows.Count - 1 = 1 Then
                         ' Rows are matched on the order date at midnight plus the order number.
-                        ' CInt throws on an empty or non-numeric Txt_OrderNo, and nothing in this
-                        ' handler catches it.
+                        ' CInt throws on an empty or non-numeric Txt_OrderNo.
                         SQL = "UPDATE OPTICAL_SHOP SET REG_NO=@REG_NO,ORDER_NO=@ORDER_NO," & _
                         "OPTICALSHOP=@OPTICALSHOP,PATIENT_TYPE=@PATIENT_TYPE,ORDER_DATE=@ORDER_DATE,ORDER_TIME=@ORDER_TIME," & _
                         "DELIVERY_DATE=@DELIVERY_DATE,DELIVERY_TIME=@DELIVERY_TIME,OD=@OD,SER_NO_OP=@SER_NO_OP,PATIENT_NAME=@PATIENT_NAME," & _
@@ -345,7 +348,11 @@ Public Class UpdateOrder
                     ' The message appears only when exactly one row changed. Zero or several rows
                     ' give no feedback.
                     If cmd.ExecuteNonQuery = 1 Then MessageBox.Show("RECORD SUCCESSFULLY UPDATED", "UPDATE", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                    ConOptical.Close()
+                    Catch ex As Exception
+                        MsgBox(ex.Message)
+                    Finally
+                        ConOptical.Close()
+                    End Try
                 End If
             End If
         End If
