@@ -124,7 +124,7 @@ Public Class RefundOrder
             MessageBox.Show("Order is not Prepared", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
 
-            If Trim(TxtStatus.Text) = "REFUND" Then
+            If (Trim(TxtStatus.Text) = "REFUND") Or (Trim(TxtStatus.Text) = "CANCEL") Then
                 MessageBox.Show("DELIVERY FAILED", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
             Else
@@ -160,7 +160,7 @@ Public Class RefundOrder
 
                                 MessageBox.Show("RECORD SUCCESSFULLY SAVED")
                             Catch ex As Exception
-
+                                MsgBox(ex.Message)
                             End Try
                             ConOptical.Close()
 
