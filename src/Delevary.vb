@@ -145,7 +145,7 @@ Public Class Delevary
 
     End Sub
     ''' <summary>
-    ''' Checks run in this order: prepared, not refunded, not already delivered, shop rights, order
+    ''' Checks run in this order: prepared, not refunded or cancelled, not already delivered, shop rights, order
     ''' date, then confirmation. A blank status means no order is loaded.
     ''' </summary>
     Private Sub Btn_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Save.Click
@@ -153,7 +153,7 @@ Public Class Delevary
             MessageBox.Show("Order is not Prepared !", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
-        If Trim(TxtStatus.Text) = "REFUND" Then
+        If (Trim(TxtStatus.Text) = "REFUND") Or (Trim(TxtStatus.Text) = "CANCEL") Then
             MessageBox.Show("DELIVERY FAILED !", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If

@@ -121,6 +121,17 @@ Public Class OpticalJobsTests
     End Sub
 
     <Fact>
+    Public Sub DeliveryRefusesAPreparedOrderThatWasCancelled()
+        Order(1, "CANCEL", amount:=100)
+        Dim F As Delevary = Open("DeliveryToolStripMenuItem")
+        F.DTP1.Value = Day
+        Answering(DialogResult.OK, Sub() Enter(F.TXTONO, "1"))
+        Answering(DialogResult.Yes, Sub() F.Btn_Save.PerformClick())
+        Assert.Equal("CANCEL|80.00", Scalar(ConOptical, "SELECT OD+'|'+CAST(BALANCE_AMOUNT AS VARCHAR) FROM OPTICAL_SHOP WHERE ORDER_NO=1 AND ORDER_DATE='" & Dt(Day) & "'"))
+        F.Close()
+    End Sub
+
+    <Fact>
     Public Sub DeliverySaveWithNoOrderLoadedRefusesForAUserOfAllShops()
         Exec(ConOptical, "DELETE FROM OPERATOR_SHOP_SETTING WHERE OPERATOR_CODE='" & Tag & "' INSERT INTO OPERATOR_SHOP_SETTING(OPERATOR_CODE,SHOP_NAME) VALUES('" & Tag & "','ALL')")
         Dim F As Delevary = Open("DeliveryToolStripMenuItem")
