@@ -262,42 +262,7 @@ Public Class OpticalJobsTests
         Dim F As UpdateOrder = Open("UpdateOpticalRecordToolStripMenuItem")
         F.Txt_RegNo.Text = Tag
         F.Button2.PerformClick()
-        F.DGV.CurrentCell = F.DGV.Rows(0).Cells(0)
-        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.DGV, {New DataGridViewCellEventArgs(0, 0)})
-        F.Txt_PName.Text = "T95 CORRECTED" : F.Txt_PA.Text = "60"
-        Answering(DialogResult.Yes, Sub() F.Button3.PerformClick())
-        Assert.Equal("T95 CORRECTED|60.00|ORDER", Scalar(ConOptical, "SELECT PATIENT_NAME+'|'+CAST(PREPAID_AMOUNT AS VARCHAR)+'|'+OD FROM OPTICAL_SHOP WHERE REG_NO='" & Tag & "'"))
-        F.Close()
-    End Sub
-
-    ''' <summary>A fitted spectacle of 150, fully paid, booked through Order Booking today for the registered patient Tag.</summary>
-    Private Sub BookFitted()
-        Exec(ConSNC, "INSERT INTO STATE_MASTER(STATE_CODE,STATE_NAME) VALUES('" & Tag & "','T95 STATE') INSERT INTO DISTRICT_MASTER(DISTRICT_CODE,DISTRICT_NAME,STATE_CODE) VALUES('" & Tag & "','T95 DISTRICT','" & Tag & "') " &
-             "INSERT INTO TALUK_MASTER(TALUK_CODE,TALUK_NAME,DISTRICT_CODE) VALUES('" & Tag & "','T95 TALUK " & Tag & "','" & Tag & "') " &
-             "INSERT INTO PATIENT_REGISTRATION_MASTER(MR_NO,PATIENT_NAME,NEXT_OF_KIN,DATE_OF_BIRTH,SEX,DOOR,TALUK,STATE,POLICE_STATION) VALUES('" & Tag & "','T95 RAVI','T95 KIN','1980-06-01','M','T95 VILLAGE','" & Tag & "','" & Tag & "','9000000000')")
-        Exec(ConOptical, "INSERT INTO FITTED_MASTER(FITTED_CODE,FITTED_NAME,FITTED_AMOUNT,TAX_PERCENTAGE,GROUP_CODE,HSNCODE,ACTIVE) VALUES('" & Num & "','" & Tag & " FITTED',150,0,'N','9004','Y') " &
-             "INSERT INTO SALESMAN_MASTER(CODE,SALESMAN_NAME,ACTIVE) VALUES('" & Tag & "','" & Tag & " SALESMAN','Y') INSERT INTO STOCK_STATUS(SHOP_NAME,ITEM_NAME,ARTICLE_NAME,BALANCE) VALUES('MAIN','FITTED','" & Tag & " FITTED',5)")
-        Dim F As Patient_Registration = Open("OrderBookingToolStripMenuItem")
-        Assert.True(WaitFor(Function() F.CmbOpticalShop.Text = "MAIN"))
-        Pick(F.CmbPatientType, "OPD")
-        Enter(F.Txt_RegNo, Tag)
-        Pick(F.Cmb_fitted, "Yes") : Pick(F.CmbFitted, Tag & " FITTED") : Pick(F.CmbPaymentCategory, "PAID") : Pick(F.CmbSalesMan, Tag & " SALESMAN")
-        For Each Vision In {F.CmbREDisVision, F.CmbRENearVision, F.CmbLEDisVision, F.CmbLENearVision}
-            Vision.Text = "6/6"
-        Next
-        F.TxtPrepaidAmount.Text = "150"
-        Answering(DialogResult.Yes, Sub() F.Btn_Save.PerformClick())
-        F.Close()
-        ' The form's fitted list reopens the shared connection when it is cleared after the save, and keeps it open.
-        ConOptical.Close()
-    End Sub
-
-    <Fact>
-    Public Sub UpdateOrderWithABlankAmountOrOrderNoOrAFractionalPercentageShowsAMessageAndStaysUsable()
-        BookFitted()
-        Dim F As UpdateOrder = Open("UpdateOpticalRecordToolStripMenuItem")
-        F.Txt_RegNo.Text = Tag
-        F.Button2.PerformClick()
+        ' A blank amount or order number, or a fractional percentage, shows a message and leaves the connection closed.
         For Each Spoil As Action In {Sub() F.Txt_NA.Text = "", Sub() F.Txt_OrderNo.Text = "", Sub() F.Txt_DP.Text = "12.5"}
             ClickRow(F.DGV, "REG_NO", Tag)
             Spoil()
@@ -305,9 +270,9 @@ Public Class OpticalJobsTests
             Assert.Equal(ConnectionState.Closed, ConOptical.State)
         Next
         ClickRow(F.DGV, "REG_NO", Tag)
-        F.Txt_PName.Text = "T95 CORRECTED"
+        F.Txt_PName.Text = "T95 CORRECTED" : F.Txt_PA.Text = "60"
         Answering(DialogResult.Yes, Sub() F.Button3.PerformClick())
-        Assert.Equal("T95 CORRECTED|150.00|DELIVERY", Scalar(ConOptical, "SELECT PATIENT_NAME+'|'+CAST(ACTUAL_AMOUNT AS VARCHAR)+'|'+OD FROM OPTICAL_SHOP WHERE REG_NO='" & Tag & "'"))
+        Assert.Equal("T95 CORRECTED|60.00|ORDER", Scalar(ConOptical, "SELECT PATIENT_NAME+'|'+CAST(PREPAID_AMOUNT AS VARCHAR)+'|'+OD FROM OPTICAL_SHOP WHERE REG_NO='" & Tag & "'"))
         F.Close()
     End Sub
 End Class

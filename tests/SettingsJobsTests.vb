@@ -230,24 +230,14 @@ Public Class SettingsJobsTests
         Dim Row As Integer = Listed().IndexOf(Code)
         F.DataGridView1.CurrentCell = F.DataGridView1.Rows(Row).Cells(1)
         Raise(F.DataGridView1, "OnCellClick", New DataGridViewCellEventArgs(1, Row))
+        ' The list hides the passwords; the row's own still fills the masked boxes.
+        Assert.False(F.DataGridView1.Columns("PASSWORD").Visible)
+        Assert.Equal("pw4|pw4", F.Txt_Password.Text & "|" & F.Txt_RePassword.Text)
         F.Txt_OperatorName.Text = "SET EDITED " & Code
         F.Txt_Password.Text = "new4" : F.Txt_RePassword.Text = "new4"
         Answering(DialogResult.Yes, Sub() F.Button3.PerformClick())
         F.Close()
         Assert.Equal("SET EDITED " & Code & "|new4|O", Scalar(ConOptical, "SELECT OPERATOR_NAME + '|' + PASSWORD + '|' + GROUP_CODE FROM OPERATOR_MASTER WHERE OPERATOR_CODE='" & Code & "'"))
-    End Sub
-
-    <Fact>
-    Public Sub OperatorMasterHidesThePasswordsOfItsListAndAnEditKeepsThem()
-        Dim Code As String = NewOperator("SET HIDDEN " & Tag(), "pw6", "O")
-        Forms.OpticalMDI.Show()
-        Forms.OpticalMDI.OperatorMasterToolStripMenuItem.Enabled = True
-        Forms.OpticalMDI.OperatorMasterToolStripMenuItem.PerformClick()
-        Dim F As Operator_Master = Forms.Operator_Master
-        Assert.False(F.DataGridView1.Columns("PASSWORD").Visible)
-        ClickRow(F.DataGridView1, "OPERATOR_CODE", Code)
-        Assert.Equal("pw6|pw6", F.Txt_Password.Text & "|" & F.Txt_RePassword.Text)
-        F.Close()
     End Sub
 
     <Fact>
