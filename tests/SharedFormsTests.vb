@@ -4,9 +4,9 @@ Public Class SharedFormsTests
 
     <Fact>
     Public Sub ChangePasswordFromTheOpticalMenuSavesTheNewPassword()
-        Exec(ConOptical, "DELETE FROM OPERATOR_MASTER WHERE OPERATOR_CODE='T81'")
-        Exec(ConOptical, "INSERT INTO OPERATOR_MASTER(OPERATOR_CODE,OPERATOR_NAME,PASSWORD,GROUP_CODE,ACTIVE) VALUES('T81','Test Eighty One','old81','O','Y')")
-        USERCODE = "T81" : FormName = ""
+        Exec(ConOptical, "DELETE FROM OPERATOR_MASTER WHERE OPERATOR_CODE='9081'")
+        Exec(ConOptical, "INSERT INTO OPERATOR_MASTER(OPERATOR_CODE,OPERATOR_NAME,PASSWORD,GROUP_CODE,ACTIVE) VALUES('9081','Test Eighty One','old81','O','Y')")
+        USERCODE = "9081" : FormName = ""
         Forms.OpticalMDI.Show()
         Forms.OpticalMDI.TSMChangePassword.Enabled = True
         Forms.OpticalMDI.TSMChangePassword.PerformClick()
@@ -16,7 +16,7 @@ Public Class SharedFormsTests
         Using Answer(Of Form)(Nothing)
             F.BtnSave.PerformClick()
         End Using
-        Assert.Equal("new81", Scalar(ConOptical, "SELECT PASSWORD FROM OPERATOR_MASTER WHERE OPERATOR_CODE='T81'"))
+        Assert.Equal("new81", Scalar(ConOptical, "SELECT PASSWORD FROM OPERATOR_MASTER WHERE OPERATOR_CODE='9081'"))
     End Sub
 
     <Fact>
