@@ -145,8 +145,8 @@ Public Class Delevary
 
     End Sub
     ''' <summary>
-    ''' Checks run in this order: prepared, not refunded or cancelled, not already delivered, shop rights, order
-    ''' date, then confirmation. A blank status means no order is loaded.
+    ''' Checks run in this order: prepared, not refunded or cancelled, not already delivered, shop
+    ''' rights, order date, then confirmation. A blank status means no order is loaded.
     ''' </summary>
     Private Sub Btn_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Save.Click
         If Trim(TxtPrdComplete.Text) = "NO" Then

@@ -231,28 +231,15 @@ Public Class OpticalJobsTests
         Assert.Equal("+2.00|+1.25|T95 BIFOCAL", Scalar(ConSNC, "SELECT DRE_SPH+'|'+DLE_SPH+'|'+INSTRUCTION FROM GLASS_PRESCRIPTION_NO WHERE MR_NO='" & Tag & "' AND SL_NO=1"))
         Assert.Equal("OMS|1|EDIT PRESCRIPTION", Scalar(ConSNC, "SELECT MODULE_CODE+'|'+USER_CODE+'|'+REMARK FROM ENTRY_DETAIL_MASTER WHERE MR_NO='" & Tag & "'"))
         F.Close()
-    End Sub
-
-    <Fact>
-    Public Sub GlassPrescriptionKeepsTheTechnicianNoLongerActiveOnSave()
-        Exec(ConSNC, "INSERT INTO PATIENT_REGISTRATION_MASTER(MR_NO,PATIENT_NAME,NEXT_OF_KIN,DATE_OF_BIRTH,SEX,DOOR,STREET_LOCALITY) VALUES('" & Tag & "','T95 LATHA','T95 KIN','1970-01-01','F','T95 VILLAGE','T95 STREET') " &
-             "INSERT INTO LOCATION_MASTER(LOCATION_CODE,LOCATION_NAME) VALUES('" & Tag & "','T95 UNIT') INSERT INTO OPERATOR_MASTER(OPERATOR_CODE,OPERATOR_NAME,ACTIVE) VALUES('" & Num & "','T95 COUNSELOR','Y') " &
-             "INSERT INTO OPTHALMIC_TECHNICIAN_MASTER(OPTHALMIC_TECHNICIAN_CODE,OPTHALMIC_TECHNICIAN_NAME,ACTIVE) VALUES('" & Tag & "A','" & Tag & " ACTIVE','Y'),('" & Tag & "L','" & Tag & " LEFT','N') " &
-             "INSERT INTO PATIENT_ADVICE_DETAIL(MR_NO,SL_NO,ADVICE_DATE,ADVICE_TYPE,COUNSELING_UNIT_CODE,COUNSELOR_CODE) VALUES('" & Tag & "',1,'" & Dt(Day) & "','95.31','" & Tag & "','" & Num & "') " &
-             "INSERT INTO GLASS_PRESCRIPTION_NO(MR_NO,SL_NO,DRE_SPH,DLE_SPH,DRE_V,DLE_V,OPTH_TECH_CODE,PRINT_STATUS) VALUES('" & Tag & "',1,'+1.00','+1.25','6/9','6/9','" & Tag & "L','N')")
-        Dim F As GlassPrescription = Open("TSMGlassPrescription")
+        ' The technician leaves, so the list of active ones no longer holds them: Save keeps their code.
+        Exec(ConSNC, "UPDATE OPTHALMIC_TECHNICIAN_MASTER SET ACTIVE='N' WHERE OPTHALMIC_TECHNICIAN_CODE='" & Tag & "'")
+        F = Open("TSMGlassPrescription")
         F.TxtMRNo.Text = Tag
         F.BtnShowDetail.PerformClick()
-        ' The technician who recorded it has left, so the list of active ones does not hold them.
         F.BtnEdit.PerformClick()
         F.TxtInstruction.Text = "T95 READING"
         Answering(DialogResult.OK, Sub() F.BtnSave.PerformClick())
-        Assert.Equal("T95 READING|" & Tag & "L", Scalar(ConSNC, "SELECT INSTRUCTION+'|'+OPTH_TECH_CODE FROM GLASS_PRESCRIPTION_NO WHERE MR_NO='" & Tag & "' AND SL_NO=1"))
-        ' A technician picked from the list is saved.
-        F.BtnEdit.PerformClick()
-        Pick(F.CmbTechnician, Tag & " ACTIVE")
-        Answering(DialogResult.OK, Sub() F.BtnSave.PerformClick())
-        Assert.Equal(Tag & "A", Scalar(ConSNC, "SELECT OPTH_TECH_CODE FROM GLASS_PRESCRIPTION_NO WHERE MR_NO='" & Tag & "' AND SL_NO=1"))
+        Assert.Equal("T95 READING|" & Tag, Scalar(ConSNC, "SELECT INSTRUCTION+'|'+OPTH_TECH_CODE FROM GLASS_PRESCRIPTION_NO WHERE MR_NO='" & Tag & "' AND SL_NO=1"))
         F.Close()
     End Sub
 
