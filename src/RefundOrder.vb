@@ -419,17 +419,18 @@ Public Class RefundOrder
     End Sub
     ''' <summary>
     ''' Gives back the stock issued for this order: it removes the ledger entries and adds one to
-    ''' the fitted or frame balance.
+    ''' the fitted or frame balance, in the caller's transaction.
     ''' </summary>
-    Private Sub UPDATESTORE()
+    Private Sub UPDATESTORE(ByVal Tr As SqlTransaction)
 
         Try
-            ' The ledger rows are deleted first and are not restored if the balance step below
-            ' fails. An error there is swallowed by the empty catch. The shared connection must
-            ' already be open, because this method never opens it.
+            ' The ledger rows are deleted first. An error in the balance step below is thrown on to
+            ' the caller, which rolls the delete back with its transaction. The shared connection
+            ' must already be open, because this method never opens it.
             SQL = "DELETE FROM STOCK_LEDGER WHERE ORDER_NO=" & CInt(TXTONO.Text) & " AND  ISSUE_DATE=CONVERT(DATETIME,'" & DTP1.Value.Date.Year & "-" & DTP1.Value.Date.Month & "-" & DTP1.Value.Date.Day & " 12:00:00 AM',120)"
             Dim CMD As New SqlCommand
             CMD.Connection = ConOptical
+            CMD.Transaction = Tr
             CMD.CommandText = SQL
             CMD.CommandType = CommandType.Text
             CMD.ExecuteNonQuery()
@@ -445,14 +446,14 @@ Public Class RefundOrder
             End If
 
             Dim DASSCD As New SqlDataAdapter(SQL, ConOptical)
+            DASSCD.SelectCommand.Transaction = Tr
             DASSCD.SelectCommand.Parameters.AddWithValue("@SHOP_NAME", TextBox16.Text)
             DASSCD.SelectCommand.Parameters.AddWithValue("@ARTICLE_NAME", If(TXTF.Text = "Yes", TXTFFT.Text, TXTFT.Text))
             Dim DSASSCD As New DataSet
             DSASSCD.Clear()
             DASSCD.Fill(DSASSCD, "STOCK_STATUS")
             ' Rows(0) needs a matching STOCK_STATUS row for this shop, item and article. With
-            ' none, the exception ends the method through the empty catch and the balance stays as
-            ' it was.
+            ' none, the exception goes to the caller, which rolls the ledger delete back.
             BALCD = DSASSCD.Tables("STOCK_STATUS").Rows(0).Item(0)
             If TXTF.Text = "Yes" Then
                 ' Returns one unit to stock. For example, a balance of 4 is written back as 5.
@@ -476,7 +477,7 @@ Public Class RefundOrder
             CMD.ExecuteNonQuery()
             'UPDATE STOCK BALANCE OF FRAME----------------------------------------------
         Catch ex As Exception
-
+            Throw
         End Try
 
 
@@ -518,8 +519,10 @@ Public Class RefundOrder
     End Sub
     Private Sub Btn_ReasonOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_ReasonOk.Click
         ' The connection is opened before Try. An Exit Sub inside Try still runs Finally, so it is
-        ' closed when validation fails.
+        ' closed when validation fails. The status, the stock and the refund record are one
+        ' transaction: an exception in any of them rolls all three back.
         ConOptical.Open()
+        Dim Tr As SqlTransaction = ConOptical.BeginTransaction
         Try
             If Trim(Cmb_Reason.Text) = "" Then
                 MessageBox.Show("Please Select Reason", "Reason Must", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -536,6 +539,7 @@ Public Class RefundOrder
             SQL = "UPDATE OPTICAL_SHOP SET OD='REFUND' WHERE ORDER_NO=" & CInt(TXTONO.Text) & " AND  ORDER_DATE=CONVERT(DATETIME,'" & DTP1.Value.Date.Year & "-" & DTP1.Value.Date.Month & "-" & DTP1.Value.Date.Day & " 12:00:00 AM',120)"
             Dim CMD As New SqlCommand
             CMD.Connection = ConOptical
+            CMD.Transaction = Tr
             CMD.CommandText = SQL
             CMD.CommandType = CommandType.Text
             Dim COUNT As Integer = 0
@@ -549,13 +553,14 @@ Public Class RefundOrder
                 ' If only one is "NULL", UPDATESTORE still runs and picks the item by TXTF.
                 If Trim(TXTFT.Text) = "NULL" And Trim(TXTFFT.Text) = "NULL" Then
                 Else
-                    Call UPDATESTORE()
+                    Call UPDATESTORE(Tr)
                 End If
 
 
                 ' REFUND reads every amount, name and order number from the form's text boxes, so
                 ' it must run before BINDINGCLEAR on the next line empties them.
-                Call REFUND()
+                Call REFUND(Tr)
+                Tr.Commit()
                 Call BINDINGCLEAR()
                 Call DATABINDINGCLEAR()
                 MessageBox.Show("Successfully Optical Refunded", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -568,6 +573,7 @@ Public Class RefundOrder
             End If
 
         Catch ex As Exception
+            If Tr.Connection IsNot Nothing Then Tr.Rollback()
             MsgBox(ex.Message)
         Finally
             ConOptical.Close()
@@ -577,21 +583,22 @@ Public Class RefundOrder
 
     ''' <summary>
     ''' Writes one REFUND_DB row copied from the loaded order, plus the chosen reason and authority.
-    ''' The shared connection must already be open.
+    ''' The shared connection must already be open, with the caller's transaction.
     ''' </summary>
-    Private Sub REFUND()
+    Private Sub REFUND(ByVal Tr As SqlTransaction)
         SQL = "INSERT INTO REFUND_DB(SHOP_NAME,PATIENT_NAME,GLASS_TYPE,FRAME_TYPE,FITTED_TYPE,GLASS_AMOUNT,FRAME_AMOUNT,FITTED_AMOUNT,TOTAL_AMOUNT,PREPAID_AMOUNT,ACTUAL_AMOUNT,REMARK,DISCOUNT,BALANCE_AMOUNT,REG_NO,SER_NO_OP,ORDER_DATE,ORDER_NO,REFUND_DATE,REFUND_AUTHORITY,REASON,OPERATOR_CODE) VALUES(@SHOP_NAME,@PATIENT_NAME,@GLASS_TYPE,@FRAME_TYPE,@FITTED_TYPE,@GLASS_AMOUNT,@FRAME_AMOUNT,@FITTED_AMOUNT,@TOTAL_AMOUNT,@PREPAID_AMOUNT,@ACTUAL_AMOUNT,@REMARK,@DISCOUNT,@BALANCE_AMOUNT,@REG_NO,@SER_NO_OP,@ORDER_DATE,@ORDER_NO,@REFUND_DATE,@REFUND_AUTHORITY,@REASON,@OPERATOR_CODE)"
         Dim CMDREFUND As New SqlCommand
         CMDREFUND.CommandText = SQL
         CMDREFUND.CommandType = CommandType.Text
         CMDREFUND.Connection = ConOptical
+        CMDREFUND.Transaction = Tr
         CMDREFUND.Parameters.AddWithValue("@SHOP_NAME", Trim(TextBox16.Text)).DbType = DbType.String
         CMDREFUND.Parameters.AddWithValue("@PATIENT_NAME", Trim(TXTPN.Text)).DbType = DbType.String
         CMDREFUND.Parameters.AddWithValue("@GLASS_TYPE", Trim(TXTGT.Text)).DbType = DbType.String
         CMDREFUND.Parameters.AddWithValue("@FRAME_TYPE", Trim(TXTFT.Text)).DbType = DbType.String
         CMDREFUND.Parameters.AddWithValue("@FITTED_TYPE", Trim(TXTFFT.Text)).DbType = DbType.String
         ' Every amount box must hold a number, because CDbl throws on empty text. The caller's
-        ' catch then reports the error after OD has already been set to REFUND.
+        ' catch then rolls back the REFUND status and the stock, and reports the error.
         CMDREFUND.Parameters.AddWithValue("@GLASS_AMOUNT", CDbl(TXTGA.Text)).DbType = DbType.Double
         CMDREFUND.Parameters.AddWithValue("@FRAME_AMOUNT", CDbl(TXTFA.Text)).DbType = DbType.Double
         CMDREFUND.Parameters.AddWithValue("@FITTED_AMOUNT", CDbl(TXTFFA.Text)).DbType = DbType.Double
@@ -604,8 +611,7 @@ Public Class RefundOrder
         CMDREFUND.Parameters.AddWithValue("@REG_NO", Trim(TextBox15.Text)).DbType = DbType.String
         CMDREFUND.Parameters.AddWithValue("@SER_NO_OP", Trim(Txt_SerNo.Text)).DbType = DbType.String
         CMDREFUND.Parameters.AddWithValue("@ORDER_DATE", DTP1.Value.Date).DbType = DbType.DateTime
-        ' The parameter is typed Int16, so the order number must fit in -32768 to 32767.
-        CMDREFUND.Parameters.AddWithValue("@ORDER_NO", CInt(Trim(TXTONO.Text))).DbType = DbType.Int16
+        CMDREFUND.Parameters.AddWithValue("@ORDER_NO", CInt(Trim(TXTONO.Text))).DbType = DbType.Int32
         CMDREFUND.Parameters.AddWithValue("@REFUND_DATE", Date.Today).DbType = DbType.DateTime
         CMDREFUND.Parameters.AddWithValue("@REFUND_AUTHORITY", Trim(Cmb_RefundAuthority.Text)).DbType = DbType.String
         CMDREFUND.Parameters.AddWithValue("@REASON", Trim(Cmb_Reason.Text)).DbType = DbType.String
@@ -666,8 +672,9 @@ Public Class RefundOrder
     End Sub
     Private Sub Button5_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         ' As in Btn_ReasonOk_Click, Finally closes this connection even when validation leaves
-        ' through Exit Sub.
+        ' through Exit Sub, and the status, the stock and the cancel record are one transaction.
         ConOptical.Open()
+        Dim Tr As SqlTransaction = ConOptical.BeginTransaction
         Try
             If Trim(Cmb_Reason.Text) = "" Then
                 MessageBox.Show("Please Select Reason", "Reason Must", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -684,6 +691,7 @@ Public Class RefundOrder
             SQL = "UPDATE OPTICAL_SHOP SET OD='CANCEL' WHERE ORDER_NO=" & CInt(TXTONO.Text) & " AND  ORDER_DATE=CONVERT(DATETIME,'" & DTP1.Value.Date.Year & "-" & DTP1.Value.Date.Month & "-" & DTP1.Value.Date.Day & " 12:00:00 AM',120)"
             Dim CMD As New SqlCommand
             CMD.Connection = ConOptical
+            CMD.Transaction = Tr
             CMD.CommandText = SQL
             CMD.CommandType = CommandType.Text
             Dim COUNT As Integer = 0
@@ -693,13 +701,14 @@ Public Class RefundOrder
 
                 If Trim(TXTFT.Text) = "NULL" And Trim(TXTFFT.Text) = "NULL" Then
                 Else
-                    Call UPDATESTORE()
+                    Call UPDATESTORE(Tr)
                 End If
 
 
                 ' INSERT_INTO_CANCEL takes the order number from TXTONO, so it must run before
                 ' BINDINGCLEAR blanks that box.
-                Call INSERT_INTO_CANCEL()
+                Call INSERT_INTO_CANCEL(Tr)
+                Tr.Commit()
                 Call BINDINGCLEAR()
                 Call DATABINDINGCLEAR()
                 MessageBox.Show("Successfully Order Cancel", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -712,6 +721,7 @@ Public Class RefundOrder
             End If
 
         Catch ex As Exception
+            If Tr.Connection IsNot Nothing Then Tr.Rollback()
             MsgBox(ex.Message)
         Finally
             ConOptical.Close()
@@ -720,12 +730,13 @@ Public Class RefundOrder
 
     ''' <summary>
     ''' Records the cancel date, the order key, the reason, the authority and the operator. The
-    ''' caller must have opened the connection.
+    ''' caller must have opened the connection (and may pass its transaction).
     ''' </summary>
-    Private Sub INSERT_INTO_CANCEL()
+    Private Sub INSERT_INTO_CANCEL(Optional ByVal Tr As SqlTransaction = Nothing)
         SQL = "INSERT INTO CANCEL_MASTER(CANCEL_DATE,ORDER_DATE,ORDER_NO,REASON,AUTHORITY,OPERATOR_CODE) VALUES(@CANCEL_DATE,@ORDER_DATE," & CInt(Trim(TXTONO.Text)) & ",@REASON,@AUTHORITY,@OPERATOR_CODE)"
         Dim CMDCANCEL As New SqlCommand
         CMDCANCEL.Connection = ConOptical
+        CMDCANCEL.Transaction = Tr
         CMDCANCEL.CommandText = SQL
         CMDCANCEL.CommandType = CommandType.Text
         CMDCANCEL.Parameters.AddWithValue("@CANCEL_DATE", Date.Today).DbType = DbType.Date
