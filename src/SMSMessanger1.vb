@@ -320,6 +320,7 @@ Sucess:
             ADP_MemCon.Fill(ds_contact)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            Exit Sub
         End Try
 
         ' The empty row to type a number into (see SendMessage_Load).
