@@ -141,8 +141,8 @@ Public Class EmailMessanger
         If Sfile.ShowDialog = Windows.Forms.DialogResult.Cancel Then Exit Sub
         LnkExport.Text = "Exporting Continue..."
         LnkExport.Refresh()
+        Dim ExcelPrg As Excel.Application = Nothing
         Try
-            Dim ExcelPrg As Excel.Application
             Dim ExcelWbk As Excel.Workbook
             Dim ExcelSht As Excel.Worksheet
             Dim Omission As Object = Reflection.Missing.Value
@@ -173,7 +173,9 @@ Public Class EmailMessanger
             ExcelPrg.Quit()
             Sfile = Nothing
         Catch ex As Exception
-
+            ' The unsaved workbook is dropped without a prompt, so the application still quits.
+            MessageBox.Show(ex.Message)
+            If ExcelPrg IsNot Nothing Then ExcelPrg.DisplayAlerts = False : ExcelPrg.Quit()
         End Try
         LnkExport.Text = "Export Details"
     End Sub
@@ -208,6 +210,8 @@ Public Class EmailMessanger
                 ExcelApp.Workbooks.Close()
                 GrpSheetName.Visible = True
             End If
+            ExcelApp.Quit()
+            If System.Runtime.InteropServices.Marshal.IsComObject(ExcelApp) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(ExcelApp)
         End If
     End Sub
     Private Sub LoadRecords()
@@ -223,6 +227,7 @@ Public Class EmailMessanger
             dadbook.Fill(dsbook)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            Exit Sub
         End Try
         ' The empty row to type an address into (see EmailMessanger_Shown).
         dsbook.Tables(0).Rows.Add()
@@ -370,8 +375,8 @@ Public Class EmailMessanger
                     Next
 
                     ' A blank or malformed EMAIL_ID or attachment path throws inside this block.
-                    ' The Catch then skips the row silently, although the progress number has
-                    ' already advanced.
+                    ' The Catch shows the error with the row: Yes ends the send as below, and No
+                    ' skips the row, although the progress number has already advanced.
                     Try
                         ' MailAddress.ToString yields the display-name form, which the string
                         ' constructor parses back. A blank sender name falls back to the address.
@@ -408,7 +413,7 @@ Public Class EmailMessanger
                         End If
                         EmailBody = ""
                     Catch ex As Exception
-
+                        If MessageBox.Show(ex.Message & vbCrLf & "Row No : " & i + 1 & vbCrLf & "You want to break Process...", "Error:", MessageBoxButtons.YesNo, MessageBoxIcon.Error) = Windows.Forms.DialogResult.Yes Then Exit Sub
                     End Try
 
                 End If
@@ -491,7 +496,7 @@ Public Class EmailMessanger
         End If
         i = 0
         EmailBody = Nothing
-        ' This box is shown even when rows were skipped after errors.
+        ' This box is shown too when rows were skipped after their errors were shown.
         MessageBox.Show("Emails Successfully Sended !", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
         GRBMailSending.Visible = False
     End Sub
