@@ -246,6 +246,19 @@ Public Class ServicesTests
         Assert.Contains("X-Envelope-To: w" & Tag & "@example.org" & vbCrLf, MailsWithSubject("Blank " & Tag).Single)
     End Sub
     <Fact>
+    Public Sub EmailMessangerWithBodySettingEndsTheSendOnYesToARowWhoseMailCannotBeMade()
+        Dim Tag = Guid.NewGuid.ToString("N").Substring(0, 8)
+        Dim F = EmailMessangerWithTyped({"abc", "v" & Tag & "@example.org"})
+        F.TxtSubject.Text = "Malformed " & Tag
+        Try
+            Answering(DialogResult.Yes, Sub() F.BtnSend.PerformClick())
+        Finally
+            F.Close()
+        End Try
+        ' The first row's error is shown, and Yes to it ends the send before the second row.
+        Assert.Empty(MailsWithSubject("Malformed " & Tag))
+    End Sub
+    <Fact>
     Public Sub SmsMessangerSendsEveryNumberTypedIntoItsList()
         SmsSettings()
         Dim Forms = Global.ITDepartment.My.MyProject.Forms
