@@ -109,7 +109,7 @@ Public Class OpticalJobsTests
 
     <Fact>
     Public Sub DeliveryClosesThePreparedOrderWithAReceiptNumber()
-        Order(1, "ORDER", amount:=100)
+        Order(1, "ORDER", amount:=100) : Order(2, "CANCEL", amount:=100)
         Dim F As Delevary = Open("DeliveryToolStripMenuItem")
         F.DTP1.Value = Day
         Answering(DialogResult.OK, Sub() Enter(F.TXTONO, "1"))
@@ -117,17 +117,10 @@ Public Class OpticalJobsTests
         Answering(DialogResult.Yes, Sub() F.Btn_Save.PerformClick())
         Assert.Equal("DELIVERY|80.00|0.00|1|" & Dt(Date.Today), Scalar(ConOptical, "SELECT OD+'|'+CAST(D_BALANCE AS VARCHAR)+'|'+CAST(BALANCE_AMOUNT AS VARCHAR)+'|'+D_USERCODE+'|'+CONVERT(VARCHAR(10),DELIVERY_DATE,120) FROM OPTICAL_SHOP WHERE ORDER_NO=1 AND ORDER_DATE='" & Dt(Day) & "'"))
         Assert.True(CInt(Scalar(ConOptical, "SELECT REC_NO FROM OPTICAL_SHOP WHERE ORDER_NO=1 AND ORDER_DATE='" & Dt(Day) & "'")) > 0)
-        F.Close()
-    End Sub
-
-    <Fact>
-    Public Sub DeliveryRefusesAPreparedOrderThatWasCancelled()
-        Order(1, "CANCEL", amount:=100)
-        Dim F As Delevary = Open("DeliveryToolStripMenuItem")
-        F.DTP1.Value = Day
-        Answering(DialogResult.OK, Sub() Enter(F.TXTONO, "1"))
+        ' A prepared order that was cancelled is refused: it stays CANCEL with its balance.
+        Answering(DialogResult.OK, Sub() Enter(F.TXTONO, "2"))
         Answering(DialogResult.Yes, Sub() F.Btn_Save.PerformClick())
-        Assert.Equal("CANCEL|80.00", Scalar(ConOptical, "SELECT OD+'|'+CAST(BALANCE_AMOUNT AS VARCHAR) FROM OPTICAL_SHOP WHERE ORDER_NO=1 AND ORDER_DATE='" & Dt(Day) & "'"))
+        Assert.Equal("CANCEL|80.00", Scalar(ConOptical, "SELECT OD+'|'+CAST(BALANCE_AMOUNT AS VARCHAR) FROM OPTICAL_SHOP WHERE ORDER_NO=2 AND ORDER_DATE='" & Dt(Day) & "'"))
         F.Close()
     End Sub
 

@@ -250,11 +250,8 @@ Public Class ServicesTests
         Dim Tag = Guid.NewGuid.ToString("N").Substring(0, 8)
         Dim F = EmailMessangerWithTyped({"abc", "v" & Tag & "@example.org"})
         F.TxtSubject.Text = "Malformed " & Tag
-        Try
-            Answering(DialogResult.Yes, Sub() F.BtnSend.PerformClick())
-        Finally
-            F.Close()
-        End Try
+        Answering(DialogResult.Yes, Sub() F.BtnSend.PerformClick())
+        F.Close()
         ' The first row's error is shown, and Yes to it ends the send before the second row.
         Assert.Empty(MailsWithSubject("Malformed " & Tag))
     End Sub
